@@ -1,0 +1,4 @@
+Partial Class reportdataset
+    Partial Class DataTable1DataTable
+    End Class
+End Class

@@ -1,0 +1,2 @@
+Partial Class sparesform8dataset
+End Class
