@@ -1,0 +1,43 @@
+' Stand-in for Microsoft.VisualBasic.PowerPacks' PrintForm (not to be had here). Print() takes a picture of the form
+' from the screen and saves it as a PNG in PrintFileName, or in $EVLETO_PRINT_DIR (default: <temp>/prints).
+Imports System.ComponentModel
+Imports System.Drawing
+Imports System.Drawing.Imaging
+Imports System.Drawing.Printing
+Imports System.IO
+Imports System.Windows.Forms
+
+Namespace Microsoft.VisualBasic.PowerPacks.Printing
+
+    Public Class PrintForm
+        Inherits Component
+
+        Public Sub New(container As IContainer)
+            container.Add(Me)
+        End Sub
+
+        Public Property DocumentName As String
+        Public Property Form As Form
+        Public Property PrintAction As PrintAction
+        Public Property PrinterSettings As New PrinterSettings
+        Public Property PrintFileName As String
+
+        Public Sub Print()
+            Dim area = Form.ClientSize
+            Using picture As New Bitmap(Math.Max(1, area.Width), Math.Max(1, area.Height))
+                Using g = Graphics.FromImage(picture)
+                    g.CopyFromScreen(Form.PointToScreen(Point.Empty), Point.Empty, area)
+                End Using
+                Dim target = PrintFileName
+                If String.IsNullOrEmpty(target) Then
+                    Dim folder = Environment.GetEnvironmentVariable("EVLETO_PRINT_DIR")
+                    If String.IsNullOrEmpty(folder) Then folder = Path.Combine(Path.GetTempPath(), "prints")
+                    Directory.CreateDirectory(folder)
+                    target = Path.Combine(folder, DocumentName & "-" & DateTime.Now.ToString("yyyyMMddHHmmssfff") & ".png")
+                End If
+                picture.Save(target, ImageFormat.Png)
+            End Using
+        End Sub
+    End Class
+
+End Namespace

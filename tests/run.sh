@@ -1,0 +1,23 @@
+#!/bin/bash
+# Builds the program and its tests, starts the SQL Server stand-in, and runs the tests under Mono and Xvfb.
+# Prints the closing line "N passed, N failed"; exits non-zero when the build or a test fails.
+set -e
+cd "$(dirname "$0")/.."
+dotnet build tests/evleto.Tests/evleto.Tests.vbproj -v q -nologo -clp:ErrorsOnly
+OUT=tests/evleto.Tests/bin/Debug/net48
+cp -u ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/* "$OUT"/
+source stubs/SqlServer/start.sh
+export MONO_IOMAP=all
+export EVLETO_PRINT_DIR=${EVLETO_PRINT_DIR:-/tmp/evleto-prints} EVLETO_EXPORT_DIR=${EVLETO_EXPORT_DIR:-/tmp/evleto-exports}
+set +e
+(cd "$OUT" && xvfb-run -a mono xunit.console.exe evleto.Tests.dll -parallel none -noshadow -nologo -xml /tmp/evleto-tests.xml "$@") 
+rc=$?
+python3 - <<'PY'
+import xml.etree.ElementTree as ET
+try:
+    a = ET.parse('/tmp/evleto-tests.xml').getroot().find('assembly')
+    print(f"{a.get('passed')} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed")
+except Exception as e:
+    print("0 passed, 1 failed")
+PY
+exit $rc
