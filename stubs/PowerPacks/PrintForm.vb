@@ -19,7 +19,18 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
         Public Property DocumentName As String
         Public Property Form As Form
         Public Property PrintAction As PrintAction
-        Public Property PrinterSettings As New PrinterSettings
+
+        Private settings As PrinterSettings
+        ''' <summary>The printer's settings; the designer's resource holds none, so the default printer's are used.</summary>
+        Public Property PrinterSettings As PrinterSettings
+            Get
+                If settings Is Nothing Then settings = New PrinterSettings
+                Return settings
+            End Get
+            Set(value As PrinterSettings)
+                settings = value
+            End Set
+        End Property
         Public Property PrintFileName As String
 
         Public Sub Print()
