@@ -6,9 +6,7 @@ cd "$(dirname "$0")/.."
 dotnet build tests/evleto.Tests/evleto.Tests.vbproj -v q -nologo -clp:ErrorsOnly
 OUT=tests/evleto.Tests/bin/Debug/net48
 cp -u ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/* "$OUT"/
-source stubs/SqlServer/start.sh
-export MONO_IOMAP=all
-export EVLETO_PRINT_DIR=${EVLETO_PRINT_DIR:-/tmp/evleto-prints} EVLETO_EXPORT_DIR=${EVLETO_EXPORT_DIR:-/tmp/evleto-exports}
+source env.sh
 set +e
 (cd "$OUT" && xvfb-run -a mono xunit.console.exe evleto.Tests.dll -parallel none -noshadow -nologo -xml /tmp/evleto-tests.xml "$@") 
 rc=$?
