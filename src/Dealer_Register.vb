@@ -132,6 +132,55 @@ Public Class Dealer_Register
 
     End Sub
 
+    ''' <summary>
+    ''' Fills the grid's one row with the register figures for dtpfrom..dtpto: opening unsold stock,
+    ''' purchases within and from outside the state, sales within and outside the state with their
+    ''' dispatch vouchers, total sold and balance.
+    ''' </summary>
+    Private Sub btnsearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            Dim fdate As Date = dtpfrom.Value.Date
+            Dim tdate As Date = dtpto.Value.Date
+            Dim unsold As Double = dr.fetchstock(fdate)
+            Dim statepur As Double = dr.fetchtotalpurchase_local(fdate, tdate)
+            Dim outpur As Double = dr.fetchtotalpurchase_other(fdate, tdate)
+            Dim soldstate As Double = dr.fetchtotalsale_local(fdate, tdate)
+            Dim soldout As Double = dr.fetchtotalsale_other(fdate, tdate)
+            Dim dtlocal As DataTable = dr.fetchtotalsale_local_dispatch(fdate, tdate)
+            Dim dtother As DataTable = dr.fetchtotalsale_other_dispatch(fdate, tdate)
+            Dim dislocal As New List(Of String)
+            For i = 0 To dtlocal.Rows.Count - 1
+                dislocal.Add(dtlocal.Rows(i)(0) & " " & dtlocal.Rows(i)(1))
+            Next
+            Dim disother As New List(Of String)
+            Dim states As New List(Of String)
+            For i = 0 To dtother.Rows.Count - 1
+                disother.Add(dtother.Rows(i)(0) & " " & dtother.Rows(i)(1))
+                If Not states.Contains(dtother.Rows(i)(2) & "") Then states.Add(dtother.Rows(i)(2) & "")
+            Next
+            Dim tot As Double = unsold + statepur + outpur
+            dgv.Rows.Clear()
+            dgv.Rows.Add()
+            dgv.Rows(0).Cells("colslno").Value = 1
+            dgv.Rows(0).Cells("colmonth").Value = getMonthName(fdate.Month) & " " & fdate.Year & " - " & getMonthName(tdate.Month) & " " & tdate.Year
+            dgv.Rows(0).Cells("colu_stock").Value = unsold
+            dgv.Rows(0).Cells("cols_stock").Value = statepur
+            dgv.Rows(0).Cells("colo_stock").Value = outpur
+            dgv.Rows(0).Cells("coltot").Value = tot
+            dgv.Rows(0).Cells("colsoldstock").Value = soldstate
+            dgv.Rows(0).Cells("coldis_state").Value = String.Join(", ", dislocal)
+            dgv.Rows(0).Cells("colsoldout").Value = soldout
+            dgv.Rows(0).Cells("coloutside_dis").Value = String.Join(", ", disother)
+            dgv.Rows(0).Cells("colstate").Value = String.Join(", ", states)
+            dgv.Rows(0).Cells("coltotalsold").Value = soldstate + soldout
+            dgv.Rows(0).Cells("colbal").Value = tot - (soldstate + soldout)
+            dgv.Rows(0).Cells("colremark").Value = txtRemarks.Text.Trim
+        Catch ex As SqlException
+            Me.Close()
+            login.Show()
+        End Try
+    End Sub
+
     Private Sub dtpfrom_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpfrom.ValueChanged
     End Sub
 

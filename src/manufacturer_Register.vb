@@ -98,6 +98,45 @@ Public Class manufacturer_Register
             End If
         End If
     End Sub
+    ''' <summary>
+    ''' Fills the grid's one row with the register figures for dtpfrom..dtpto: opening unsold
+    ''' manufactured stock, quantity manufactured, sales within the state with their dispatch
+    ''' vouchers, total sold and balance. The outside-state columns are hidden and stay 0 / empty.
+    ''' </summary>
+    Private Sub btnsearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            Dim fdate As Date = dtpfrom.Value.Date
+            Dim tdate As Date = dtpto.Value.Date
+            Dim unsold As Double = dr.fetchstock_manufacturer(fdate)
+            Dim made As Double = dr.fetchtotal_manufactured(fdate, tdate)
+            Dim soldstate As Double = dr.fetchtotalsale_local1(fdate, tdate)
+            Dim dtlocal As DataTable = dr.fetchtotalsale_local_dispatch(fdate, tdate)
+            Dim dislocal As New List(Of String)
+            For i = 0 To dtlocal.Rows.Count - 1
+                dislocal.Add(dtlocal.Rows(i)(0) & " " & dtlocal.Rows(i)(1))
+            Next
+            Dim tot As Double = unsold + made
+            dgv.Rows.Clear()
+            dgv.Rows.Add()
+            dgv.Rows(0).Cells("colslno").Value = 1
+            dgv.Rows(0).Cells("colmonth").Value = getMonthName(fdate.Month) & " " & fdate.Year & " - " & getMonthName(tdate.Month) & " " & tdate.Year
+            dgv.Rows(0).Cells("colu_stock").Value = unsold
+            dgv.Rows(0).Cells("cols_stock").Value = made
+            dgv.Rows(0).Cells("colo_stock").Value = 0
+            dgv.Rows(0).Cells("coltot").Value = tot
+            dgv.Rows(0).Cells("colsoldstock").Value = soldstate
+            dgv.Rows(0).Cells("coldis_state").Value = String.Join(", ", dislocal)
+            dgv.Rows(0).Cells("colsoldout").Value = 0
+            dgv.Rows(0).Cells("coloutside_dis").Value = ""
+            dgv.Rows(0).Cells("colstate").Value = ""
+            dgv.Rows(0).Cells("coltotalsold").Value = soldstate
+            dgv.Rows(0).Cells("colbal").Value = tot - soldstate
+        Catch ex As SqlException
+            Me.Close()
+            login.Show()
+        End Try
+    End Sub
+
     Sub dealerprint()
         Dim dt As New DataTable
         Dim ds As New CrystalDecisions.CrystalReports.Engine.ReportDocument()

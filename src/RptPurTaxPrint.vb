@@ -1,0 +1,36 @@
+Option Strict Off
+Option Explicit On
+
+''' <summary>
+''' Report class for the embedded RptPurTaxPrint.rpt layout (the layout itself is not in the repository).
+''' </summary>
+Public Class RptPurTaxPrint
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "RptPurTaxPrint.rpt"
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return true
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "evleto.RptPurTaxPrint.rpt"
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+End Class
