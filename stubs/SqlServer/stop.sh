@@ -1,0 +1,15 @@
+#!/usr/bin/env bash
+# A stand-in for SQL Server: stops the TDS server and the PostgreSQL cluster started by start.sh.
+pgdir="${1:-${EVLETO_PG_DIR:-/tmp/evleto-pg}}"
+if [ -f "$pgdir/tds.pid" ]; then
+  kill "$(cat "$pgdir/tds.pid")" 2>/dev/null
+  rm -f "$pgdir/tds.pid"
+fi
+if [ -f "$pgdir/data/PG_VERSION" ]; then
+  if [ "$(id -u)" = 0 ]; then
+    runuser -u postgres -- /usr/lib/postgresql/15/bin/pg_ctl -D "$pgdir/data" -m fast stop >/dev/null 2>&1
+  else
+    /usr/lib/postgresql/15/bin/pg_ctl -D "$pgdir/data" -m fast stop >/dev/null 2>&1
+  fi
+fi
+exit 0
