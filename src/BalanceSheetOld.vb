@@ -18,7 +18,7 @@ Public Class BalanceSheetOld
         dt = fc.fetch_fina_year()
         Try
             txtfyear.Text = (((dt.Rows(0)(0)) & "/") & dt.Rows(0)(1))
-            dtpFromdate.Text = dt.Rows(0)(0)
+            dtpFromdate.Value = dt.Rows(0)(0)
         Catch ex As IndexOutOfRangeException
             ' dt.Rows(0) throws IndexOutOfRangeException when no financial year row exists. Only
             ' that case is caught, and the From picker keeps its current value.

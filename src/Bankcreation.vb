@@ -185,8 +185,8 @@ Public Class Bankcreation
         txtaccno.Text = ""
         txtiamt.Text = ""
         txtplace.Text = ""
-        accdate.Text = Date.Today
-        pdate.Text = Date.Today
+        accdate.Value = Date.Today
+        pdate.Value = Date.Today
     End Sub
 
     ''' <summary>
@@ -385,8 +385,8 @@ Public Class Bankcreation
                 txtbname.Text = dgv.CurrentRow.Cells("colbank").Value
                 txtplace.Text = dgv.CurrentRow.Cells("colplace").Value
                 txtaccno.Text = dgv.CurrentRow.Cells("colaccount").Value
-                accdate.Text = dgv.CurrentRow.Cells("colaccdate").Value
-                pdate.Text = dgv.CurrentRow.Cells("coldate").Value
+                accdate.Value = dgv.CurrentRow.Cells("colaccdate").Value
+                pdate.Value = dgv.CurrentRow.Cells("coldate").Value
                 ' Rounds to 2 places, for example 1500.4567 becomes 1500.46.
                 txtiamt.Text = Math.Round(dgv.CurrentRow.Cells("coliamt").Value, 2)
                 cboCD.Text = dgv.CurrentRow.Cells("coltype").Value

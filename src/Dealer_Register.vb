@@ -21,7 +21,7 @@ Public Class Dealer_Register
             dt = dr.fetchcompany()
             txtdealer.Text = dt.Rows(0).Item(0) & "," & dt.Rows(0).Item(1)
             txtlicenceno.Text = dt.Rows(0).Item(2)
-            dtp1.Text = dt.Rows(0).Item(3)
+            dtp1.Value = dt.Rows(0).Item(3)
             txtmeasure.Focus()
         Catch ex As Exception
             Me.Close()

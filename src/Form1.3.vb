@@ -206,6 +206,39 @@ Partial Public Class Form1
 
 
     End Function
+    ''' <summary>
+    ''' Gives the destination's TableName the source's ColumnName with the source's type and size:
+    ''' added when the destination lacks it, otherwise altered to that type. Types are written as
+    ''' AddTable writes them.
+    ''' </summary>
+    Private Function CopyColumn(ByVal TableName As String, ByVal ColumnName As String) As Integer
+        Try
+            Dim dt As DataTable = New DataTable
+            Dim a1 As SqlDataAdapter = New SqlDataAdapter("select data_type,character_maximum_length,numeric_precision,numeric_scale from information_schema.columns where table_name=@TableName and column_name=@ColumnName", con1str)
+            a1.SelectCommand.Parameters.Add("@TableName", SqlDbType.VarChar, 500).Value = TableName
+            a1.SelectCommand.Parameters.Add("@ColumnName", SqlDbType.VarChar, 500).Value = ColumnName
+            a1.Fill(dt)
+            If dt.Rows.Count = 0 Then Return 0
+            Dim coltype As String = dt.Rows(0).Item(0).ToString
+            Select Case coltype
+                Case "char", "varchar"
+                    coltype = coltype & "(" & Val(dt.Rows(0).Item(1).ToString) & ")"
+                Case "numeric", "decimal"
+                    coltype = coltype & "(" & Val(dt.Rows(0).Item(2).ToString) & "," & Val(dt.Rows(0).Item(3).ToString) & ")"
+            End Select
+            Dim con2 As SqlConnection = New SqlConnection(con2str)
+            con2.Open()
+            Dim cmd As SqlCommand = New SqlCommand("select count(*) from information_schema.columns where table_name=@TableName and column_name=@ColumnName", con2)
+            cmd.Parameters.Add("@TableName", SqlDbType.VarChar, 500).Value = TableName
+            cmd.Parameters.Add("@ColumnName", SqlDbType.VarChar, 500).Value = ColumnName
+            Dim verb As String = IIf(cmd.ExecuteScalar > 0, " alter column ", " add ")
+            cmd = New SqlCommand("alter table [" & TableName.Replace("]", "]]") & "]" & verb & "[" & ColumnName.Replace("]", "]]") & "] " & coltype, con2)
+            CopyColumn = cmd.ExecuteNonQuery
+            con2.Close()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information)
+        End Try
+    End Function
     Private Sub FetchTablesColumn()
         Try
 

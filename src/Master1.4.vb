@@ -386,7 +386,7 @@ Partial Public Class master1
         Bankchequedetails.Location = New Point(0, 0)
         Bankchequedetails.WindowState = FormWindowState.Normal
     End Sub
-    Private Sub AddNewCustomerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewCustomerToolStripMenuItem.Click
+    Private Sub AddNewCustomerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewCustomerToolStripMenuItem.Click, NewAmcCustomerToolStripMenuItem.Click
         OldCustomerEntry.Text = "New Customer Entry"
         OldCustomerEntry.Show()
         ' CustType is assigned after Show, so code in Load on first display still sees its earlier

@@ -7,7 +7,7 @@ Public Class ModifyDatabase3
     Dim ma As New MacAddress
     Dim con As New connectionclass
     Dim trans As SqlTransaction
-    Dim cn As New SqlConnection(con.dupconstr)
+    Dim cn As New SqlConnection(selectcom_name.cnstr)
     Private Sub ModifyDatabase3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This label text is what gets saved as macid on insert.
         lblMacid.Text = ma.getMacAddress

@@ -271,7 +271,7 @@ Partial Public Class OldCustomerEntry
 
                     ' The row is located by the label values, the brand, model and serial as they
                     ' were before editing.
-                    updcustrec = Me.updatecustomerrecords(lblCom.Text.Trim().ToUpper(), lblModel.Text.Trim().ToUpper(), lblMeSlno.Text.Trim().ToUpper())
+                    updcustrec = ms.updatecustomerrecords(lblCom.Text.Trim().ToUpper(), lblModel.Text.Trim().ToUpper(), lblMeSlno.Text.Trim().ToUpper(), con1, trans)
 
                 End If
 
@@ -351,7 +351,7 @@ Partial Public Class OldCustomerEntry
 
                     If machhist = 0 Then
                         ' The reference passed is "OC" followed by the lblcno text.
-                        machhist = insertstampingdetails(cbocompany.Text.Trim().ToUpper(), cbomodel.Text.Trim().ToUpper(), txtslnom.Text.Trim().ToUpper(), dtpStampDate.Text, txtlmo.Text.Trim().ToUpper(), txtlmoregion.Text.Trim().ToUpper(), cbopanchayath.Text.Trim().ToUpper(), txtcerno.Text.Trim(), "OC" + lblcno.Text.Trim(), con1, trans)
+                        machhist = ch.insertstampingdetails(cbocompany.Text.Trim().ToUpper(), cbomodel.Text.Trim().ToUpper(), txtslnom.Text.Trim().ToUpper(), dtpStampDate.Text, txtlmo.Text.Trim().ToUpper(), txtlmoregion.Text.Trim().ToUpper(), cbopanchayath.Text.Trim().ToUpper(), txtcerno.Text.Trim(), "OC" + lblcno.Text.Trim(), lblMachineID.Text, con1, trans)
                     End If
 
                 End If

@@ -312,12 +312,8 @@ Partial Public Class PaymentEntry
     ''' This runs on con1 and trans, so it must be called between BeginTransaction and Commit. Only
     ''' rows with status 0 for the company are reduced.
     ''' </summary>
-    Public Function updatecashstatusforcinhand(ByVal company As String, ByVal cashinhand As Double) As Integer
-        Dim cmd As New SqlCommand("update cashstatus set cashinhand=cashinhand-@cashinhand,cashstatus=1 where company=@company and status=0", con1, trans)
-        cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
-        cmd.Parameters.Add("@cashinhand", SqlDbType.Money, 500).Value = cashinhand
-        Dim i As Integer = cmd.ExecuteNonQuery()
-        Return i
+    Public Function updatecashstatusfordelete(ByVal company As String, ByVal cashinhand As Double) As Integer
+        Return cash.subtractcashinhand(company, cashinhand, con1, trans)
     End Function
     ''' <summary>
     ''' This uses con.dupcon outside the save transaction. Only bank rows with status 0 that match

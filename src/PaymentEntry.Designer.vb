@@ -548,7 +548,6 @@ Partial Class PaymentEntry
         Me.btnmodify.TabIndex = 161
         Me.btnmodify.Text = "Modify"
         Me.btnmodify.UseVisualStyleBackColor = True
-        Me.btnmodify.Visible = False
         '
         'Label17
         '

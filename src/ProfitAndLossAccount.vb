@@ -424,7 +424,7 @@ Public Class ProfitAndLossAccount
         dt = fc.fetch_fina_year
         Try
             txtfyear.Text = dt.Rows(0).Item(0) & "/" & dt.Rows(0).Item(1)
-            dtpFromdate.Text = dt.Rows(0).Item(0)
+            dtpFromdate.Value = dt.Rows(0).Item(0)
         Catch ex As IndexOutOfRangeException
             MsgBox("Please set the financial year", MsgBoxStyle.Information)
         End Try

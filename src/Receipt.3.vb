@@ -493,13 +493,6 @@ cashup:
     ''' inside trans.
     ''' </summary>
     Public Function updatecashstatus(ByVal company As String, ByVal cashinhand As Double) As Integer
-        Dim res As Integer
-        Dim comd As SqlCommand
-        comd = New SqlCommand("update cashstatus set cashinhand=cashinhand+@cashinhand,cashstatus=1 where company=@company and status=0", con1, trans)
-        comd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
-        comd.Parameters.Add("@cashinhand", SqlDbType.Money, 500).Value = cashinhand
-        res = comd.ExecuteNonQuery()
-        Return res
-
+        Return cash.addcashinhand(company, cashinhand, con1, trans)
     End Function
 End Class

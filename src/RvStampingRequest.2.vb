@@ -4,8 +4,8 @@ Imports DevComponents.DotNetBar
 Partial Public Class RvStampingRequest
     Inherits System.Windows.Forms.Form
 
-    Dim st As stampingclass
-    Dim se As machinesalesentryclass
+    Dim st As New stampingclass
+    Dim se As New machinesalesentryclass
 
     Friend WithEvents cboCompany As System.Windows.Forms.ComboBox
     Friend WithEvents cboModel As System.Windows.Forms.ComboBox
@@ -199,7 +199,7 @@ Partial Public Class RvStampingRequest
     ''' Runs on every text change of the model box, so it looks up the model again for each
     ''' keystroke.
     ''' </summary>
-    Private Sub cboModel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboModel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboModel.TextChanged
         lblmin.Text = se.Fetchminvalue(cboCompany.Text.Trim.ToUpper, cboModel.Text.Trim.ToUpper)
         lblmax.Text = se.Fetchmaxvalue(cboCompany.Text.Trim.ToUpper, cboModel.Text.Trim.ToUpper)
         lblsensitive.Text = se.Fetchsensitivity(cboCompany.Text.Trim.ToUpper, cboModel.Text.Trim.ToUpper)

@@ -1,10 +1,10 @@
 Partial Public Class RvStampingRequest
     Inherits System.Windows.Forms.Form
 
-    Dim co As companyregisteration
-    Dim con As connectionclass
-    Dim sr As stamprequestclass
-    Dim con1 As SqlClient.SqlConnection
+    Dim co As New companyregisteration
+    Dim con As New connectionclass
+    Dim sr As New stamprequestclass
+    Dim con1 As New SqlClient.SqlConnection(New connectionclass().dupconstr)
     Dim trans As SqlClient.SqlTransaction
 
     Friend WithEvents cbopanchayath As System.Windows.Forms.ComboBox
@@ -152,7 +152,7 @@ Partial Public Class RvStampingRequest
         dr.Close()
         con.sqlcon.Close()
     End Sub
-    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Dim dt As New DataTable
         dt = co.fetchcompanydetails
         Dim row As Integer
@@ -282,10 +282,10 @@ Partial Public Class RvStampingRequest
         txtTotal.Text = totfee + Val(txtConveyance.Text)
     End Sub
 
-    Private Sub txtConveyance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtConveyance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtConveyance.TextChanged
         totalfee()
     End Sub
-    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
 
         Dim changedCost As Integer
         Dim dtreqmaster As New DataTable
@@ -410,4 +410,257 @@ Partial Public Class RvStampingRequest
         txtAtsite.Enabled = True
         txtConveyance.Enabled = True
     End Sub
+    Dim cash As New cashclass
+    Dim com As New companyregisteration
+    Dim oe As New otherexpensesclass
+    Dim amc As New amcentryclass
+    Dim User As New clsUserRights
+    Dim fc As New Finantialclass
+
+    Private Sub RvStampingRequest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        User.SetUserRights(master1.lblUser.Text.Trim)
+        clear()
+    End Sub
+    ''' <summary>
+    ''' Readies the form for a new re-verification request (stamp form "R"), as StampingRequest does.
+    ''' </summary>
+    Sub clear()
+        Dim dtym As New DataTable
+        dtym = fc.fetch_fina_year
+        Try
+            txtfyear.Text = dtym.Rows(0).Item(0) & "/" & dtym.Rows(0).Item(1)
+        Catch ex As System.IndexOutOfRangeException
+        End Try
+        dgv.Rows.Clear()
+        cbosearchid.Text = ""
+        cbopanchayath.Text = ""
+        txtlmo.Clear()
+        txtCircle.Clear()
+        txtAtsite.Text = ""
+        txtConveyance.Clear()
+        txtTotal.Clear()
+        txtTotcollection.Clear()
+        txtmodtot.Clear()
+        txtmodcollamt.Clear()
+        txtclass.Clear()
+        txtFees.Clear()
+        txtCollectAmt.Text = 0
+        cboCompany.Text = ""
+        cboModel.Text = ""
+        cbomeSlno.Text = ""
+        lblCustID.Text = ""
+        lblMachineID.Text = ""
+        lblOldMachineID.Text = ""
+        dtpReqDate.Value = Date.Today
+        EnableEditing()
+        btnSubmit.Enabled = True
+        btnModify.Enabled = False
+        btnEdit.Visible = False
+        fetchreqid()
+        loadreqid()
+        Dim al As ArrayList = st.loadpanchayath()
+        cbopanchayath.Items.Clear()
+        For i As Integer = 0 To al.Count - 1
+            If Not IsDBNull(al(i)) AndAlso Not cbopanchayath.Items.Contains(al(i)) Then
+                cbopanchayath.Items.Add(al(i))
+            End If
+        Next
+        Dim companies As AutoCompleteStringCollection = amc.autocompletecompany
+        cboCompany.Items.Clear()
+        For i As Integer = 0 To companies.Count - 1
+            cboCompany.Items.Add(companies(i))
+        Next
+    End Sub
+    Private Sub cbopanchayath_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbopanchayath.SelectedIndexChanged
+        Dim al As ArrayList = st.loadlmodetails(cbopanchayath.Text)
+        If al.Count >= 2 Then
+            txtlmo.Text = al(0)
+            txtCircle.Text = al(1)
+        End If
+    End Sub
+    Private Sub cboCompany_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboCompany.SelectedIndexChanged
+        Dim models As AutoCompleteStringCollection = amc.autocompletemodel(cboCompany.Text.Trim.ToUpper)
+        cboModel.Items.Clear()
+        For i As Integer = 0 To models.Count - 1
+            cboModel.Items.Add(models(i))
+        Next
+    End Sub
+    Private Sub cboModel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        cboModel_TextChanged(sender, e)
+    End Sub
+    Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
+        clear()
+    End Sub
+    Private Sub btnDueList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDueList.Click
+        stampingremainder.MdiParent = master1
+        stampingremainder.Show()
+        stampingremainder.Location = New Point(0, 0)
+    End Sub
+    ''' <summary>
+    ''' Adds the machine on the form (usually passed in from the stamping due list) to the request.
+    ''' </summary>
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+        If cboCompany.Text.Trim = "" Then
+            MsgBox("Please select a manufacturar's name", MsgBoxStyle.Information, "Select Manufacturar")
+            cboCompany.Focus()
+        ElseIf cboModel.Text.Trim = "" Then
+            MsgBox("Please select a mechine model", MsgBoxStyle.Information, "Select Model")
+            cboModel.Focus()
+        ElseIf cbomeSlno.Text.Trim = "" Then
+            MsgBox("Please enter MECINE SLNO ", MsgBoxStyle.Information, "Mechine Slno")
+            cbomeSlno.Focus()
+        ElseIf txtclass.Text.Trim = "" Then
+            MsgBox("Please enter Class ", MsgBoxStyle.Information, "Class")
+            txtclass.Focus()
+        ElseIf txtCollectAmt.Text.Trim = "" Or Not IsNumeric(txtCollectAmt.Text) Then
+            MsgBox("Please enter collected amount ", MsgBoxStyle.Information, "Class")
+            txtCollectAmt.Clear()
+            txtCollectAmt.Focus()
+        ElseIf txtFees.Text.Trim = "" Or Not IsNumeric(txtFees.Text) Then
+            MsgBox("Please enter Fees ", MsgBoxStyle.Information, "Fees")
+            txtFees.Clear()
+            txtFees.Focus()
+        ElseIf st.fetchrequeststatusmodify(cboCompany.Text.Trim.ToUpper, cboModel.Text.Trim.ToUpper, cbomeSlno.Text.Trim.ToUpper, cbosearchid.Text.Trim.ToUpper) = "exist" Then
+            MsgBox("The request has been already created for this machine", MsgBoxStyle.Information, "Duplicate Request")
+            cboCompany.Focus()
+        Else
+            For i As Integer = 0 To dgv.Rows.Count - 1
+                If cboCompany.Text.Trim.ToUpper = dgv.Rows(i).Cells("colCompany").Value And cboModel.Text.Trim.ToUpper = dgv.Rows(i).Cells("colModel").Value And cbomeSlno.Text.Trim.ToUpper = dgv.Rows(i).Cells("colSlno").Value Then
+                    MsgBox("Item already entered ", MsgBoxStyle.Information, "Duplicate Entry")
+                    cboCompany.Focus()
+                    Exit Sub
+                End If
+            Next
+            Dim n As Integer = dgv.NewRowIndex
+            dgv.Rows.Add()
+            dgv.Rows(n).Cells("colCompany").Value = cboCompany.Text.Trim.ToUpper
+            dgv.Rows(n).Cells("colModel").Value = cboModel.Text.Trim.ToUpper
+            dgv.Rows(n).Cells("colSlno").Value = cbomeSlno.Text.Trim.ToUpper
+            dgv.Rows(n).Cells("colMax").Value = lblmax.Text.Trim.ToUpper
+            dgv.Rows(n).Cells("colSensitivity").Value = lblsensitive.Text.Trim.ToUpper
+            dgv.Rows(n).Cells("colMin").Value = lblmin.Text.Trim.ToUpper
+            dgv.Rows(n).Cells("colClass").Value = txtclass.Text.Trim.ToUpper
+            dgv.Rows(n).Cells("colFee").Value = txtFees.Text.Trim
+            dgv.Rows(n).Cells("colqty").Value = 1
+            dgv.Rows(n).Cells("colCAmt").Value = txtCollectAmt.Text.Trim
+            dgv.Rows(n).Cells("colIsSeries").Value = "N"
+            dgv.Rows(n).Cells("colRange").Value = cbomeSlno.Text.Trim & "-" & cbomeSlno.Text.Trim
+            dgv.Rows(n).Cells("colCUstID").Value = lblCustID.Text.Trim
+            dgv.Rows(n).Cells("colMahineID").Value = FetchMachineID(cboCompany.Text.Trim.ToUpper, cboModel.Text.Trim.ToUpper, cbomeSlno.Text.Trim.ToUpper)
+            totalfee()
+            txtclass.Clear()
+            txtFees.Clear()
+            cboCompany.Text = ""
+            cboModel.Text = ""
+            cbomeSlno.Text = ""
+            lblCustID.Text = ""
+            txtCollectAmt.Text = 0
+            cboCompany.Focus()
+        End If
+    End Sub
+    ''' <summary>
+    ''' Saves the request as StampingRequest's Submit does: the master row (stamp form "R"), one row
+    ''' per machine, the conveyance and collection as other expenses, and the cash movements, all in
+    ''' one transaction.
+    ''' </summary>
+    Private Sub btnSubmit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmit.Click
+        If Not User.Right_To_Add_Trn Then
+            MsgBox("You Have No Right To Add Transaction", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        lblMachineID.Text = "M" & GenerateMachineID()
+        If cbopanchayath.Text.Trim = "" Then
+            MsgBox("Please enter Panchayath", MsgBoxStyle.Information, Title:="Panjayath")
+            cbopanchayath.Focus()
+            Exit Sub
+        End If
+        If txtlmo.Text.Trim = "" Then
+            MsgBox("Please enter LMO", MsgBoxStyle.Information, Title:="Lmo")
+            txtlmo.Focus()
+            Exit Sub
+        End If
+        If txtCircle.Text.Trim = "" Then
+            MsgBox("Please enter Circle", MsgBoxStyle.Information, Title:="Circle")
+            txtCircle.Focus()
+            Exit Sub
+        End If
+        If txtAtsite.Text.Trim = "" Then
+            MsgBox("Please enter Spot", MsgBoxStyle.Information, Title:="spot")
+            txtAtsite.Focus()
+            Exit Sub
+        End If
+        If Not IsNumeric(txtConveyance.Text.Trim) Then
+            MsgBox("Please enter Coneyance fee", MsgBoxStyle.Information, Title:="conveyance")
+            txtConveyance.Focus()
+            Exit Sub
+        End If
+        If dgv.Rows(0).Cells("colCompany").Value = "" Then
+            MsgBox("Please Add a mechine for request !", MsgBoxStyle.Information, Title:="Add Mechine")
+            cboCompany.Focus()
+            Exit Sub
+        End If
+        Dim dt As DataTable = co.fetchcompanydetails()
+        If dt.Rows.Count = 0 Then
+            MsgBox("Company address is not entered", MsgBoxStyle.Information, Title:="No entry")
+            Exit Sub
+        End If
+        Try
+            con1.Open()
+            trans = con1.BeginTransaction
+            If cash.checkcashstate(com.fetch_company, con1, trans) = 0 Then
+                cash.changecashstate(com.fetch_company, con1, trans)
+            End If
+            Dim res1 As Integer = insertstampingRequestMaster(dgv.Rows.Count - 1, cbopanchayath.Text.Trim.ToUpper, txtCircle.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, dtpReqDate.Value.ToShortDateString, "R", con1, trans)
+            If res1 > 0 Then
+                For i = 0 To dgv.Rows.Count - 2
+                    Dim machineID As String = dgv.Rows(i).Cells("colMahineID").Value
+                    If machineID = "" Then
+                        machineID = "M" & Val(lblMachineID.Text.Remove(0, 1) + i + 1)
+                        UpdateMachineID()
+                    End If
+                    res1 = insertstampingRequest(CStr(dt.Rows(0).Item(0)), 1, dgv.Rows(i).Cells("colCompany").Value, dgv.Rows(i).Cells("colModel").Value, dgv.Rows(i).Cells("colSlno").Value, Val(dgv.Rows(i).Cells("colFee").Value), cbopanchayath.Text.Trim.ToUpper, txtCircle.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, dgv.Rows(i).Cells("colMin").Value, dgv.Rows(i).Cells("colMax").Value, dgv.Rows(i).Cells("colSensitivity").Value, txtAtsite.Text.Trim.ToUpper, "-", dtpReqDate.Value.ToShortDateString, CStr(dt.Rows(0).Item(11)), CStr(dt.Rows(0).Item(12)), CStr(dt.Rows(0).Item(1)), CStr(dt.Rows(0).Item(10)), CStr(dt.Rows(0).Item(11)), CStr(dgv.Rows(i).Cells("colClass").Value), Val(dgv.Rows(i).Cells("colCAmt").Value), dgv.Rows(i).Cells("colCUstID").Value, dgv.Rows(i).Cells("colRange").Value, machineID, con1, trans)
+                Next
+            End If
+            oe.insertotherexpenseswithidduplicate(lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, CDbl(txtConveyance.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping Conveyance fee by cash", "Debit", "Stamping Request", 0, "ca" & generate_otherexp_Id(con1, trans), txtfyear.Text.Trim, con1, trans)
+            res1 = oe.insertotherexpenseswithidduplicate("C" & lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, Val(txtTotcollection.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping fee Collected by cash", "Credit", "Stamping Request", 0, "ca" & generate_otherexp_Id(con1, trans), txtfyear.Text.Trim, con1, trans)
+            If res1 > 0 Then
+                If cash.cashstatuscheck(com.fetch_company, con1, trans) = 0 Then
+                    trans.Rollback()
+                    con1.Close()
+                    MsgBox("please do the cashinhand entry", MsgBoxStyle.Information, "cash in hand entry")
+                    Exit Sub
+                End If
+                cash.subtractcashinhand(com.fetch_company, txtTotal.Text, con1, trans)
+                cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpReqDate.Value.ToShortDateString, 0, txtTotal.Text.Trim, lblid.Text.Trim.ToUpper & "C", txtlmo.Text.Trim.ToUpper & "-Stamping Request", txtfyear.Text.Trim, con1, trans)
+                cash.addcashinhand(com.fetch_company, Val(txtTotcollection.Text), con1, trans)
+                cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpReqDate.Value.ToShortDateString, Val(txtTotcollection.Text), 0, lblid.Text.Trim.ToUpper & "D", txtlmo.Text.Trim.ToUpper & "-Stamping Request Collection", txtfyear.Text.Trim, con1, trans)
+                If cash.CheckNegativeCash(com.fetch_company, CDbl(txtTotal.Text), con1, trans) < 0 Then
+                    trans.Rollback()
+                    con1.Close()
+                    MsgBox("Negative Cash Balance", MsgBoxStyle.Critical)
+                    Exit Sub
+                End If
+                MsgBox("Successfully submitted the Request")
+                trans.Commit()
+                con1.Close()
+                btnSubmit.Enabled = False
+                btnAdd.Enabled = False
+                btnPrint.Enabled = True
+                btnPrint.Focus()
+                DisableEditing()
+            End If
+        Catch ex As Exception
+            trans.Rollback()
+            con1.Close()
+            MsgBox(ex.Message & " Failed...!")
+        End Try
+    End Sub
+    Function generate_otherexp_Id(ByVal con1 As SqlClient.SqlConnection, ByVal trans As SqlClient.SqlTransaction) As String
+        Dim cmd3 As New SqlClient.SqlCommand("select max(slno) from other_expenses where type='Stamping Request'", con1, trans)
+        Dim obje As Object = cmd3.ExecuteScalar
+        If obje Is System.DBNull.Value Then
+            Return "1"
+        End If
+        Return CStr(CStr(obje) + 1)
+    End Function
 End Class

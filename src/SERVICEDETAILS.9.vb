@@ -137,8 +137,8 @@ Partial Public Class servicedetails
         Else
             Cmd = " select receiptno from servicemaster where status=0 order by 1"
         End If
-        If dupcon.State = ConnectionState.Closed Then dupcon.Open()
-        SqCmdBuilder = New SqlClient.SqlDataAdapter(Cmd, dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+        SqCmdBuilder = New SqlClient.SqlDataAdapter(Cmd, con.dupcon)
         SqCmdBuilder.Fill(dtable)
         Autoc = New AutoCompleteStringCollection()
         Autoc.Clear()
@@ -150,7 +150,7 @@ Partial Public Class servicedetails
             MsgBox(odbcex.Message)
         End Try
         ' dupcon is closed here even if it was already open when the call began.
-        dupcon.Close()
+        con.dupcon.Close()
         TxtBox.AutoCompleteCustomSource = Autoc
         TxtBox.AutoCompleteMode = AutoCompleteMode.SuggestAppend
         TxtBox.AutoCompleteSource = AutoCompleteSource.CustomSource
@@ -172,8 +172,8 @@ Partial Public Class servicedetails
         ' makes the query fail.
         Dim StrCmd As String = " SELECT receiptno FROM  (SELECT        CAST(receiptno AS integer) AS receiptno FROM SERVICEMASTER WHERE (status = 0) GROUP BY receiptno) AS t ORDER BY receiptno "
         dtable.Rows.Clear()
-        If dupcon.State = ConnectionState.Closed Then dupcon.Open()
-        Dim dadapter = New SqlClient.SqlDataAdapter(StrCmd, dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+        Dim dadapter = New SqlClient.SqlDataAdapter(StrCmd, con.dupcon)
         dadapter.Fill(dtable)
         cmbSearch.Items.Clear()
         Try
@@ -238,14 +238,14 @@ Partial Public Class servicedetails
     Private Function Enable_Incentive() As Boolean
         Dim status As Boolean
         Try
-            If dupcon.State = ConnectionState.Closed Then dupcon.Open()
-            Dim cmd As New SqlCommand("select show_incentive from companymaster ", sqlcon)
+            If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+            Dim cmd As New SqlCommand("select show_incentive from companymaster ", con.sqlcon)
             Dim dr As SqlDataReader = cmd.ExecuteReader
             While dr.Read
                 status = dr(0)
             End While
             dr.Close()
-            dupcon.Close()
+            con.dupcon.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -361,16 +361,16 @@ Partial Public Class servicedetails
         Dim dt As New DataTable
 
         Dim msg As String = "notexist"
-        Dim da As New SqlDataAdapter("select company,model,meslno from stamping_details where status=0 and (company = @company) AND (model = @model) AND (meslno = @meslno) AND (name <> @name) AND (place <> @place) ", sqlcon)
+        Dim da As New SqlDataAdapter("select company,model,meslno from stamping_details where status=0 and (company = @company) AND (model = @model) AND (meslno = @meslno) AND (name <> @name) AND (place <> @place) ", con.sqlcon)
         da.SelectCommand.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         da.SelectCommand.Parameters.Add("@model", SqlDbType.VarChar, 500).Value = model
         da.SelectCommand.Parameters.Add("@meslno", SqlDbType.VarChar, 500).Value = slno
         da.SelectCommand.Parameters.Add("@name", SqlDbType.VarChar, 500).Value = CName
         da.SelectCommand.Parameters.Add("@place", SqlDbType.VarChar, 500).Value = Place
 
-        If sqlcon.State = ConnectionState.Closed Then sqlcon.Open()
+        If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
         da.Fill(dt)
-        sqlcon.Close()
+        con.sqlcon.Close()
         If dt.Rows.Count > 0 Then
             msg = "exist"
         End If
@@ -378,15 +378,15 @@ Partial Public Class servicedetails
         If msg <> "exist" Then
             Dim dt1 As New DataTable
             msg = "notexist"
-            Dim da1 As New SqlDataAdapter("select company,model,meslno from customer_records where status=0  and (company = @company) AND (model = @model) AND (meslno = @meslno) AND (name <> @name) AND (place <> @place)", sqlcon)
+            Dim da1 As New SqlDataAdapter("select company,model,meslno from customer_records where status=0  and (company = @company) AND (model = @model) AND (meslno = @meslno) AND (name <> @name) AND (place <> @place)", con.sqlcon)
             da1.SelectCommand.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
             da1.SelectCommand.Parameters.Add("@model", SqlDbType.VarChar, 500).Value = model
             da1.SelectCommand.Parameters.Add("@meslno", SqlDbType.VarChar, 500).Value = slno
             da1.SelectCommand.Parameters.Add("@name", SqlDbType.VarChar, 500).Value = CName
             da1.SelectCommand.Parameters.Add("@place", SqlDbType.VarChar, 500).Value = Place
-            If sqlcon.State = ConnectionState.Closed Then sqlcon.Open()
+            If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da1.Fill(dt1)
-            sqlcon.Close()
+            con.sqlcon.Close()
             If dt1.Rows.Count > 0 Then
                 msg = "exist"
             End If
@@ -475,7 +475,7 @@ Partial Public Class servicedetails
                 ' Default shown when no contract row is found.
                 dgviewspare.Rows(j).Cells(12).Value = "Nill"
 
-                Dim AMCdate As New SqlDataAdapter("SELECT  todate, withspare, amcstatus FROM   AMC_DETAILS WHERE        (status = 0) AND (company = @company) AND (model = @MODEL) AND (meslno = @meslno) AND (customer = @customer) AND (place = @place)", dupcon)
+                Dim AMCdate As New SqlDataAdapter("SELECT  todate, withspare, amcstatus FROM   AMC_DETAILS WHERE        (status = 0) AND (company = @company) AND (model = @MODEL) AND (meslno = @meslno) AND (customer = @customer) AND (place = @place)", con.dupcon)
                 AMCdate.SelectCommand.Parameters.Add("@Customer", SqlDbType.VarChar, 500).Value = txtcustname.Text.Trim.ToUpper
                 AMCdate.SelectCommand.Parameters.Add("@Place", SqlDbType.VarChar, 500).Value = txtPlace.Text.Trim.ToUpper
                 ' Cells 7 to 9 are passed as company, model and serial. They must be the columns
@@ -524,16 +524,16 @@ Partial Public Class servicedetails
     ''' </summary>
     Function Company_ModelAndMeslnoCheck1(ByVal company As String, ByVal model As String) As String
         Dim res As String = ""
-        Dim cmd As New SqlClient.SqlCommand("select * from mechine_details where status=0 and company=@company and model=@model ", sqlcon)
+        Dim cmd As New SqlClient.SqlCommand("select * from mechine_details where status=0 and company=@company and model=@model ", con.sqlcon)
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         cmd.Parameters.Add("@model", SqlDbType.VarChar, 500).Value = model
-        If sqlcon.State = ConnectionState.Closed Then sqlcon.Open()
+        If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
         Dim dr As SqlDataReader = cmd.ExecuteReader
         If dr.HasRows = False Then
             res = "The Machine does not exist!,Please try another model"
         End If
         dr.Close()
-        sqlcon.Close()
+        con.sqlcon.Close()
         Return res
     End Function
     Private Sub cmbSearch_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSearch.Leave

@@ -70,6 +70,46 @@ Partial Public Class SelectCompany
         End If
 
     End Sub
+    ''' <summary>
+    ''' Go: finds the company in dbpath, checks that it is bound to this machine, writes its
+    ''' connection string to the three connection files and moves on to login. This form and
+    ''' selectcom_name are only hidden, because Trial and Activation1 read cmbcompany later.
+    ''' </summary>
+    Private Sub btnapply_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim company As String = cmbcompany.Text.Trim.ToUpper
+        If company = "" Then
+            MsgBox("Please enter company name", MsgBoxStyle.Information, "Company")
+            cmbcompany.Focus()
+            Exit Sub
+        End If
+        Dim dt As DataTable = fetch_dbpath(company)
+        If dt.Rows.Count = 0 Then
+            MsgBox("This company is not registered. Please enter the registered company name", MsgBoxStyle.Information, "Company")
+            cmbcompany.Focus()
+            Exit Sub
+        End If
+        Dim macadd As New MacAddress
+        If macadd.CheckMacAddress(fetch_Companymacid(company).Rows(0)("macid").ToString) = 0 Then
+            MsgBox("This company is not registered on this system", MsgBoxStyle.Critical, "Company")
+            Exit Sub
+        End If
+        lbldbpath.Text = dt.Rows(0)("dbpath")
+        ' The same string registration used to build the company tables (con1str): the database
+        ' file is <folder>\<COMPANY>.mdf.
+        Dim constr As String = "Data Source=.\SQLEXPRESS;Integrated Security=True;Connect Timeout=30;User Instance=True;AttachDbFilename=" & lbldbpath.Text & "\" & company & ".mdf"
+        For Each file As String In New String() {"connectiond.txt", "connection.txt", "connectionduplicate.txt"}
+            Dim sw As New System.IO.StreamWriter(Application.StartupPath & "\\" & file)
+            sw.Write(constr)
+            sw.Close()
+        Next
+        Me.Hide()
+        selectcom_name.Hide()
+        login.Show()
+        login.Txt_pwd.Text = ""
+        login.Txt_user.Text = ""
+        login.Focus()
+        login.Txt_user.Focus()
+    End Sub
     Function fetch_dbtype(ByVal company As String) As DataTable
         ' Unlike fetch_dbpath, no status filter, so inactive rows are returned too.
         Dim dainward As SqlDataAdapter = New SqlDataAdapter("select databasetype,datasource from dbpath where company=@company", cn)

@@ -6,8 +6,8 @@ Imports CrystalDecisions.Shared
 Partial Public Class StampingRequest
     Inherits System.Windows.Forms.Form
 
-    Private con As connectionclass
-    Private sr As stamprequestclass
+    Private con As New connectionclass
+    Private sr As New stamprequestclass
 
     Friend WithEvents chkIsNumeric As System.Windows.Forms.CheckBox
     Friend WithEvents dgv As System.Windows.Forms.DataGridView

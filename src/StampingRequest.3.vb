@@ -3,8 +3,8 @@ Imports System.Data.SqlClient
 Partial Public Class StampingRequest
     Inherits System.Windows.Forms.Form
 
-    Dim se As machinesalesentryclass
-    Dim con1 As SqlConnection
+    Dim se As New machinesalesentryclass
+    Dim con1 As New SqlConnection(New connectionclass().dupconstr)
 
     Public TrnType As String
 

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Partial Public Class StampingRequest
     Inherits System.Windows.Forms.Form
 
-    Dim st As stampingclass
+    Dim st As New stampingclass
 
     Friend WithEvents lblCustID As System.Windows.Forms.Label
     Friend WithEvents colIsSeries As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class StampingRequest
     Inherits System.Windows.Forms.Form
 
@@ -958,4 +959,13 @@ Partial Class StampingRequest
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents colbtnremove As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents txtfyear As System.Windows.Forms.TextBox
 End Class

@@ -297,4 +297,251 @@ Partial Public Class StampingRequest
         clear()
     End Sub
 
+    Dim cash As New cashclass
+    Dim com As New companyregisteration
+    Dim co As New companyregisteration
+    Dim oe As New otherexpensesclass
+    Dim trans As SqlTransaction
+    Dim User As New clsUserRights
+    Dim fc As New Finantialclass
+
+    Private Sub StampingRequest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        User.SetUserRights(master1.lblUser.Text.Trim)
+        clear()
+    End Sub
+    ''' <summary>
+    ''' Readies the form for a new request: the next request id, the open requests for search, the
+    ''' panchayaths and the companies in stock. Also run after a print and by Refresh.
+    ''' </summary>
+    Sub clear()
+        Dim dtym As New DataTable
+        dtym = fc.fetch_fina_year
+        Try
+            txtfyear.Text = dtym.Rows(0).Item(0) & "/" & dtym.Rows(0).Item(1)
+        Catch ex As System.IndexOutOfRangeException
+        End Try
+        dgv.Rows.Clear()
+        cbosearchid.Text = ""
+        cbopanchayath.Text = ""
+        txtlmo.Clear()
+        txtCircle.Clear()
+        txtAtsite.Text = ""
+        txtConveyance.Clear()
+        txtTotal.Clear()
+        txtTotcollection.Clear()
+        txtmodtot.Clear()
+        txtmodcollamt.Clear()
+        txtclass.Clear()
+        txtFees.Clear()
+        txtCollectAmt.Text = 0
+        txtSSlno.Clear()
+        txtESlno.Clear()
+        cboModel.Text = ""
+        cbomeSlno.Text = ""
+        lblCustID.Text = ""
+        lblMachineID.Text = ""
+        lblOldMachineID.Text = ""
+        dtpReqDate.Value = Date.Today
+        EnableEditing()
+        btnSubmit.Enabled = True
+        btnModify.Enabled = False
+        btnEdit.Visible = False
+        fetchreqid()
+        loadreqid()
+        loadpanchayath()
+        LoadCompanyfornonstamping()
+    End Sub
+    Sub loadpanchayath()
+        Dim al As ArrayList = st.loadpanchayath()
+        cbopanchayath.Items.Clear()
+        For i As Integer = 0 To al.Count - 1
+            If Not IsDBNull(al(i)) AndAlso Not cbopanchayath.Items.Contains(al(i)) Then
+                cbopanchayath.Items.Add(al(i))
+            End If
+        Next
+    End Sub
+    Public Sub LoadCompanyfornonstamping()
+        Dim se1 As ArrayList = se.LoadCompanyfornonstamping(TrnType)
+        cboCompany.Items.Clear()
+        For i As Integer = 0 To se1.Count - 1
+            cboCompany.Items.Add(se1.Item(i))
+        Next
+        Try
+            cboCompany.SelectedIndex = 0
+        Catch ex As Exception
+        End Try
+    End Sub
+    Function generate_otherexp_Id(ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As String
+        Dim cmd3 As New SqlCommand("select max(slno) from other_expenses where type='Stamping Request'", con1, trans)
+        Dim obje As Object = cmd3.ExecuteScalar
+        If obje Is System.DBNull.Value Then
+            Return "1"
+        End If
+        Return CStr(CStr(obje) + 1)
+    End Function
+
+    Private Sub cbopanchayath_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbopanchayath.SelectedIndexChanged
+        ' loadlmodetails gives lmo, lmoregion pairs; the first pair fills LMO and circle.
+        Dim al As ArrayList = st.loadlmodetails(cbopanchayath.Text)
+        If al.Count >= 2 Then
+            txtlmo.Text = al(0)
+            txtCircle.Text = al(1)
+        End If
+    End Sub
+    Private Sub cboCompany_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboCompany.SelectedIndexChanged
+        cboModel.Text = ""
+        cboModel.Items.Clear()
+        Dim al As ArrayList = se.Loadmodelfornonstamping(cboCompany.Text.Trim.ToUpper)
+        For i As Integer = 0 To al.Count - 1
+            cboModel.Items.Add(al(i))
+        Next
+    End Sub
+    Private Sub cboModel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboModel.SelectedIndexChanged
+        cbomeSlno.Text = ""
+        lblmin.Text = ""
+        lblmax.Text = ""
+        lblsensitive.Text = ""
+        cbomeSlno.Items.Clear()
+        Dim al As ArrayList = se.Loadmeslnofornonstamping(cboCompany.Text.Trim.ToUpper, cboModel.Text.Trim.ToUpper, IIf(btnSubmit.Enabled, "", cbosearchid.Text.Trim), TrnType)
+        For i As Integer = 0 To al.Count - 1
+            cbomeSlno.Items.Add(al(i))
+        Next
+        lblmin.Text = se.Fetchminvalue(cboCompany.Text.Trim.ToUpper, cboModel.Text.Trim.ToUpper)
+        lblmax.Text = se.Fetchmaxvalue(cboCompany.Text.Trim.ToUpper, cboModel.Text.Trim.ToUpper)
+        lblsensitive.Text = se.Fetchsensitivity(cboCompany.Text.Trim.ToUpper, cboModel.Text.Trim.ToUpper)
+        Dim dt As DataTable = st.fetchstampcharge(cboCompany.Text.Trim.ToUpper, cboModel.Text.Trim.ToUpper)
+        If dt.Rows.Count > 0 Then
+            If IsDBNull(dt.Rows(0).Item(0)) = False Then
+                txtFees.Text = Math.Round(dt.Rows(0).Item(0), 2)
+                txtclass.Text = dt.Rows(0).Item(1)
+            End If
+        End If
+    End Sub
+    Private Sub cboCompany_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboCompany.GotFocus
+        If cboCompany.Items.Count = 0 Then LoadCompanyfornonstamping()
+    End Sub
+    Private Sub cboModel_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboModel.GotFocus
+        If cboModel.Items.Count = 0 And cboCompany.Text.Trim <> "" Then cboCompany_SelectedIndexChanged(sender, e)
+    End Sub
+    ''' <summary>
+    ''' The serial range panel closes once focus moves on past the serial numbers.
+    ''' </summary>
+    Private Sub PastSerial_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtclass.GotFocus, txtFees.GotFocus, txtCollectAmt.GotFocus, btnAdd.GotFocus
+        ExpCtrl.Expanded = False
+    End Sub
+    ''' <summary>
+    ''' Enter moves to the next field of the request and Escape back to the previous one.
+    ''' </summary>
+    Private Sub Fields_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dtpReqDate.KeyDown, cbopanchayath.KeyDown, txtAtsite.KeyDown, txtConveyance.KeyDown, cboCompany.KeyDown, cboModel.KeyDown, cbomeSlno.KeyDown, txtclass.KeyDown, txtFees.KeyDown, txtCollectAmt.KeyDown, btnAdd.KeyDown
+        Dim order() As Control = {dtpReqDate, cbopanchayath, txtAtsite, txtConveyance, cboCompany, cboModel, cbomeSlno, txtclass, txtFees, txtCollectAmt, btnAdd}
+        Dim n As Integer = Array.IndexOf(order, sender)
+        If e.KeyCode = Keys.Enter And n < order.Length - 1 Then
+            order(n + 1).Focus()
+        ElseIf e.KeyCode = Keys.Escape And n > 0 Then
+            order(n - 1).Focus()
+        End If
+    End Sub
+    Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
+        clear()
+    End Sub
+    Private Sub btnDueList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDueList.Click
+        stampingremainder.MdiParent = master1
+        stampingremainder.Show()
+        stampingremainder.Location = New Point(0, 0)
+    End Sub
+    ''' <summary>
+    ''' Opens a searched request for change; Modify then saves it.
+    ''' </summary>
+    Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
+        EnableEditing()
+        btnModify.Enabled = True
+        btnEdit.Enabled = False
+        btnSubmit.Enabled = False
+    End Sub
+    ''' <summary>
+    ''' Rewrites a searched request in one transaction: the master row, its machine rows, both
+    ''' expense entries, and the cash, whose earlier movements (txtmodtot, txtmodcollamt) are
+    ''' reversed before the new ones are booked as Submit books them.
+    ''' </summary>
+    Private Sub btnModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModify.Click
+        If Not User.Right_To_Mod_Trn Then
+            MsgBox("You Have No Right To Modify Transaction", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        lblMachineID.Text = "M" & GenerateMachineID()
+        If cbopanchayath.Text.Trim = "" Then
+            MsgBox("Please enter Panchayath", MsgBoxStyle.Information, Title:="Panjayath")
+            cbopanchayath.Focus()
+            Exit Sub
+        End If
+        If txtlmo.Text.Trim = "" Then
+            MsgBox("Please enter LMO", MsgBoxStyle.Information, Title:="Lmo")
+            txtlmo.Focus()
+            Exit Sub
+        End If
+        If txtCircle.Text.Trim = "" Then
+            MsgBox("Please enter Circle", MsgBoxStyle.Information, Title:="Circle")
+            txtCircle.Focus()
+            Exit Sub
+        End If
+        If Not IsNumeric(txtConveyance.Text.Trim) Then
+            MsgBox("Please enter Coneyance fee", MsgBoxStyle.Information, Title:="conveyance")
+            txtConveyance.Focus()
+            Exit Sub
+        End If
+        If dgv.Rows(0).Cells(2).Value = "" Then
+            MsgBox("Please Add a mechine for request !", MsgBoxStyle.Information, Title:="Add Mechine")
+            cboCompany.Focus()
+            Exit Sub
+        End If
+        Dim dt As DataTable = co.fetchcompanydetails()
+        If dt.Rows.Count = 0 Then
+            MsgBox("Company address is not entered", MsgBoxStyle.Information, Title:="No entry")
+            Exit Sub
+        End If
+        Try
+            con1.Open()
+            trans = con1.BeginTransaction
+            sr.updatestampingRequestMaster(dgv.Rows.Count - 1, cbopanchayath.Text.Trim.ToUpper, txtCircle.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, dtpReqDate.Value.ToShortDateString, txtAtsite.Text.Trim, CDbl(txtConveyance.Text.Trim), CDbl(txtTotal.Text.Trim), lblid.Text.Trim, con1, trans)
+            sr.DeletestampingRequest(lblid.Text.Trim, con1, trans)
+            For i = 0 To dgv.Rows.Count - 2
+                Dim machineID As String = dgv.Rows(i).Cells("colMachineID").Value
+                If machineID = "" Then
+                    machineID = "M" & Val(lblMachineID.Text.Remove(0, 1) + i + 1)
+                    UpdateMachineID()
+                End If
+                insertstampingRequest(CStr(dt.Rows(0).Item(0)), 1, dgv.Rows(i).Cells("colCompany").Value, dgv.Rows(i).Cells("colModel").Value, dgv.Rows(i).Cells("colSlno").Value, Val(dgv.Rows(i).Cells("colFee").Value), cbopanchayath.Text.Trim.ToUpper, txtCircle.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, dgv.Rows(i).Cells("colMin").Value, dgv.Rows(i).Cells("colMax").Value, dgv.Rows(i).Cells("colSensitivity").Value, txtAtsite.Text.Trim.ToUpper, "-", dtpReqDate.Value.ToShortDateString, CStr(dt.Rows(0).Item(11)), CStr(dt.Rows(0).Item(12)), CStr(dt.Rows(0).Item(1)), CStr(dt.Rows(0).Item(10)), CStr(dt.Rows(0).Item(11)), CStr(dgv.Rows(i).Cells("colClass").Value), dgv.Rows(i).Cells("colCAmt").Value, dgv.Rows(i).Cells("colCustID").Value, IIf(Trim(dgv.Rows(i).Cells("colRange").Value) = "", " ", Trim(dgv.Rows(i).Cells("colRange").Value)), dgv.Rows(i).Cells("colpno").Value, machineID, con1, trans)
+            Next
+            oe.deleteotherexpreport(lblid.Text.Trim, con1, trans)
+            oe.deleteotherexpreport("C" & lblid.Text.Trim, con1, trans)
+            oe.insertotherexpenseswithidduplicate(lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, CDbl(txtConveyance.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping Conveyance fee by cash", "Debit", "Stamping Request", 0, "ca" & generate_otherexp_Id(con1, trans), txtfyear.Text.Trim, con1, trans)
+            oe.insertotherexpenseswithidduplicate("C" & lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, CDbl(txtTotcollection.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping fee Collected by cash", "Credit", "Stamping Request", 0, "ca" & generate_otherexp_Id(con1, trans), txtfyear.Text.Trim, con1, trans)
+            ' The cash moved when the request was first saved is put back, with its history rows.
+            cash.addcashinhand(com.fetch_company, Val(txtmodtot.Text), con1, trans)
+            cash.deletecashtrans(cash.getcashid(lblid.Text.Trim.ToUpper & "C", con1, trans), con1, trans)
+            cash.subtractcashinhand(com.fetch_company, Val(txtmodcollamt.Text), con1, trans)
+            cash.deletecashtrans(cash.getcashid(lblid.Text.Trim.ToUpper & "D", con1, trans), con1, trans)
+            cash.subtractcashinhand(com.fetch_company, txtTotal.Text, con1, trans)
+            cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpReqDate.Value.ToShortDateString, 0, txtTotal.Text.Trim, lblid.Text.Trim.ToUpper & "C", txtlmo.Text.Trim.ToUpper & "-Stamping Request", txtfyear.Text.Trim, con1, trans)
+            cash.addcashinhand(com.fetch_company, txtTotcollection.Text, con1, trans)
+            cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpReqDate.Value.ToShortDateString, txtTotcollection.Text.Trim, 0, lblid.Text.Trim.ToUpper & "D", txtlmo.Text.Trim.ToUpper & "-Stamping Request Collection", txtfyear.Text.Trim, con1, trans)
+            If cash.CheckNegativeCash(com.fetch_company, CDbl(txtTotal.Text), con1, trans) < 0 Then
+                trans.Rollback()
+                con1.Close()
+                MsgBox("Negative Cash Balance", MsgBoxStyle.Critical)
+                Exit Sub
+            End If
+            trans.Commit()
+            con1.Close()
+            MsgBox("Successfully Modified the Request")
+            txtmodtot.Text = txtTotal.Text
+            txtmodcollamt.Text = txtTotcollection.Text
+            DisableEditing()
+            btnEdit.Enabled = True
+        Catch ex As Exception
+            trans.Rollback()
+            con1.Close()
+            MsgBox(ex.Message & " Failed...!")
+        End Try
+    End Sub
 End Class

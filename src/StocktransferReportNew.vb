@@ -52,7 +52,7 @@ Public Class StocktransferReportNew
             dgviewitem.Rows(n).Cells("colrack").Value = dt.Rows(i).Item(5)
             dgviewitem.Rows(n).Cells("colbcode").Value = dt.Rows(i).Item(6)
             dgviewitem.Rows(n).Cells("colCategory").Value = dt.Rows(i).Item(7)
-            dgviewitem.Rows(n).Cells("colSubCategory").Value = dt.Rows(i).Item(8)
+            dgviewitem.Rows(n).Cells("colSubcategory").Value = dt.Rows(i).Item(8)
         Next
     End Sub
     Private Sub btnsearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsearch.Click

@@ -14,7 +14,7 @@ Public Class TradingAcc
             ' The first financial-year row supplies the start date. With no row, Rows(0) throws
             ' IndexOutOfRangeException, a message is shown, and the picker keeps its default
             ' before the search runs.
-            dtFrom.Text = dt.Rows(0).Item(0)
+            dtFrom.Value = dt.Rows(0).Item(0)
         Catch ex As IndexOutOfRangeException
             MsgBox("Please set the financial year", MsgBoxStyle.Information)
         End Try

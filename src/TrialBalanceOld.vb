@@ -729,7 +729,7 @@ Public Class TrialBalanceOld
         Try
             txtfyear.Text = fyear.Rows(0)(0) & "/" & fyear.Rows(0)(1)
             ' Only the start of the year is copied to a picker; the To picker keeps its default.
-            dtpFromdate.Text = fyear.Rows(0)(0)
+            dtpFromdate.Value = fyear.Rows(0)(0)
         Catch ex As IndexOutOfRangeException
             MsgBox("Please set the financial year", MsgBoxStyle.Information)
         End Try

@@ -4,9 +4,512 @@ Option Explicit On
 Partial Public Class WeighDataset
     Inherits Global.System.Data.DataSet
     
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0"),  _
+     Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class complaint_recordsDataTable
         Inherits Global.System.Data.DataTable
         Implements Global.System.Collections.IEnumerable
+        
+        Private columnslno As Global.System.Data.DataColumn
+        
+        Private columncno As Global.System.Data.DataColumn
+        
+        Private columncdate As Global.System.Data.DataColumn
+        
+        Private columncompany As Global.System.Data.DataColumn
+        
+        Private columnmodel As Global.System.Data.DataColumn
+        
+        Private columnmeslno As Global.System.Data.DataColumn
+        
+        Private columncustname As Global.System.Data.DataColumn
+        
+        Private columncustaddress As Global.System.Data.DataColumn
+        
+        Private columncustplace As Global.System.Data.DataColumn
+        
+        Private columncustphone As Global.System.Data.DataColumn
+        
+        Private columncomplaint As Global.System.Data.DataColumn
+        
+        Private columnassigned As Global.System.Data.DataColumn
+        
+        Private columnlaststampdate As Global.System.Data.DataColumn
+        
+        Private columnnextstampdate As Global.System.Data.DataColumn
+        
+        Private columnquarter As Global.System.Data.DataColumn
+        
+        Private columnsyear As Global.System.Data.DataColumn
+        
+        Private columnlmo As Global.System.Data.DataColumn
+        
+        Private columnlmocircle As Global.System.Data.DataColumn
+        
+        Private columnpanchayath As Global.System.Data.DataColumn
+        
+        Private columntype As Global.System.Data.DataColumn
+        
+        Private columnamcstatus As Global.System.Data.DataColumn
+        
+        Private columnamctodate As Global.System.Data.DataColumn
+        
+        Private columnservicestatus As Global.System.Data.DataColumn
+        
+        Private columnwithspare As Global.System.Data.DataColumn
+        
+        Private columnstatus As Global.System.Data.DataColumn
+        
+        Private columnreceiptno As Global.System.Data.DataColumn
+        
+        Private columnstate As Global.System.Data.DataColumn
+        
+        Private columncustid As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "complaint_records"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property slnoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnslno
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property cnoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncno
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property cdateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncdate
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property companyColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncompany
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property modelColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnmodel
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property meslnoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnmeslno
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property custnameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncustname
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property custaddressColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncustaddress
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property custplaceColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncustplace
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property custphoneColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncustphone
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property complaintColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncomplaint
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property assignedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnassigned
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property laststampdateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlaststampdate
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property nextstampdateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnnextstampdate
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property quarterColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnquarter
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property syearColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnsyear
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property lmoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlmo
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property lmocircleColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlmocircle
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property panchayathColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnpanchayath
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property typeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columntype
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property amcstatusColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnamcstatus
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property amctodateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnamctodate
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property servicestatusColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnservicestatus
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property withspareColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnwithspare
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property statusColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnstatus
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property receiptnoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnreceiptno
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property stateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnstate
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property custidColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncustid
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As complaint_recordsRow
+            Get
+                Return CType(Me.Rows(index),complaint_recordsRow)
+            End Get
+        End Property
+        
+        Public Event complaint_recordsRowChanging As complaint_recordsRowChangeEventHandler
+        
+        Public Event complaint_recordsRowChanged As complaint_recordsRowChangeEventHandler
+        
+        Public Event complaint_recordsRowDeleting As complaint_recordsRowChangeEventHandler
+        
+        Public Event complaint_recordsRowDeleted As complaint_recordsRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overloads Sub Addcomplaint_recordsRow(ByVal row As complaint_recordsRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overloads Function Addcomplaint_recordsRow(ByVal cno As Long, ByVal _cdate As Date, ByVal company As String, ByVal model As String, ByVal meslno As String, ByVal custname As String, ByVal custaddress As String, ByVal custplace As String, ByVal custphone As String, ByVal complaint As String, ByVal assigned As Boolean, ByVal laststampdate As Date, ByVal nextstampdate As Date, ByVal quarter As String, ByVal syear As Integer, ByVal lmo As String, ByVal lmocircle As String, ByVal panchayath As String, ByVal type As String, ByVal amcstatus As String, ByVal amctodate As Date, ByVal servicestatus As String, ByVal withspare As String, ByVal status As Boolean, ByVal receiptno As Long, ByVal state As String, ByVal custid As String) As complaint_recordsRow
+            Dim rowcomplaint_recordsRow As complaint_recordsRow = CType(Me.NewRow,complaint_recordsRow)
+            Dim columnValuesArray() As Object = New Object() {Nothing, cno, _cdate, company, model, meslno, custname, custaddress, custplace, custphone, complaint, assigned, laststampdate, nextstampdate, quarter, syear, lmo, lmocircle, panchayath, type, amcstatus, amctodate, servicestatus, withspare, status, receiptno, state, custid}
+            rowcomplaint_recordsRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowcomplaint_recordsRow)
+            Return rowcomplaint_recordsRow
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overridable Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As complaint_recordsDataTable = CType(MyBase.Clone,complaint_recordsDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New complaint_recordsDataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Friend Sub InitVars()
+            Me.columnslno = MyBase.Columns("slno")
+            Me.columncno = MyBase.Columns("cno")
+            Me.columncdate = MyBase.Columns("cdate")
+            Me.columncompany = MyBase.Columns("company")
+            Me.columnmodel = MyBase.Columns("model")
+            Me.columnmeslno = MyBase.Columns("meslno")
+            Me.columncustname = MyBase.Columns("custname")
+            Me.columncustaddress = MyBase.Columns("custaddress")
+            Me.columncustplace = MyBase.Columns("custplace")
+            Me.columncustphone = MyBase.Columns("custphone")
+            Me.columncomplaint = MyBase.Columns("complaint")
+            Me.columnassigned = MyBase.Columns("assigned")
+            Me.columnlaststampdate = MyBase.Columns("laststampdate")
+            Me.columnnextstampdate = MyBase.Columns("nextstampdate")
+            Me.columnquarter = MyBase.Columns("quarter")
+            Me.columnsyear = MyBase.Columns("syear")
+            Me.columnlmo = MyBase.Columns("lmo")
+            Me.columnlmocircle = MyBase.Columns("lmocircle")
+            Me.columnpanchayath = MyBase.Columns("panchayath")
+            Me.columntype = MyBase.Columns("type")
+            Me.columnamcstatus = MyBase.Columns("amcstatus")
+            Me.columnamctodate = MyBase.Columns("amctodate")
+            Me.columnservicestatus = MyBase.Columns("servicestatus")
+            Me.columnwithspare = MyBase.Columns("withspare")
+            Me.columnstatus = MyBase.Columns("status")
+            Me.columnreceiptno = MyBase.Columns("receiptno")
+            Me.columnstate = MyBase.Columns("state")
+            Me.columncustid = MyBase.Columns("custid")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Sub InitClass()
+            Me.columnslno = New Global.System.Data.DataColumn("slno", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnslno)
+            Me.columncno = New Global.System.Data.DataColumn("cno", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncno)
+            Me.columncdate = New Global.System.Data.DataColumn("cdate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncdate)
+            Me.columncompany = New Global.System.Data.DataColumn("company", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncompany)
+            Me.columnmodel = New Global.System.Data.DataColumn("model", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnmodel)
+            Me.columnmeslno = New Global.System.Data.DataColumn("meslno", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnmeslno)
+            Me.columncustname = New Global.System.Data.DataColumn("custname", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncustname)
+            Me.columncustaddress = New Global.System.Data.DataColumn("custaddress", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncustaddress)
+            Me.columncustplace = New Global.System.Data.DataColumn("custplace", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncustplace)
+            Me.columncustphone = New Global.System.Data.DataColumn("custphone", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncustphone)
+            Me.columncomplaint = New Global.System.Data.DataColumn("complaint", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncomplaint)
+            Me.columnassigned = New Global.System.Data.DataColumn("assigned", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnassigned)
+            Me.columnlaststampdate = New Global.System.Data.DataColumn("laststampdate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnlaststampdate)
+            Me.columnnextstampdate = New Global.System.Data.DataColumn("nextstampdate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnnextstampdate)
+            Me.columnquarter = New Global.System.Data.DataColumn("quarter", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnquarter)
+            Me.columnsyear = New Global.System.Data.DataColumn("syear", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnsyear)
+            Me.columnlmo = New Global.System.Data.DataColumn("lmo", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnlmo)
+            Me.columnlmocircle = New Global.System.Data.DataColumn("lmocircle", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnlmocircle)
+            Me.columnpanchayath = New Global.System.Data.DataColumn("panchayath", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnpanchayath)
+            Me.columntype = New Global.System.Data.DataColumn("type", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columntype)
+            Me.columnamcstatus = New Global.System.Data.DataColumn("amcstatus", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnamcstatus)
+            Me.columnamctodate = New Global.System.Data.DataColumn("amctodate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnamctodate)
+            Me.columnservicestatus = New Global.System.Data.DataColumn("servicestatus", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnservicestatus)
+            Me.columnwithspare = New Global.System.Data.DataColumn("withspare", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnwithspare)
+            Me.columnstatus = New Global.System.Data.DataColumn("status", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnstatus)
+            Me.columnreceiptno = New Global.System.Data.DataColumn("receiptno", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnreceiptno)
+            Me.columnstate = New Global.System.Data.DataColumn("state", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnstate)
+            Me.columncustid = New Global.System.Data.DataColumn("custid", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncustid)
+            Me.columnslno.AutoIncrement = true
+            Me.columnslno.AutoIncrementSeed = -1
+            Me.columnslno.AutoIncrementStep = -1
+            Me.columnslno.AllowDBNull = false
+            Me.columnslno.ReadOnly = true
+            Me.columncompany.MaxLength = 500
+            Me.columnmodel.MaxLength = 500
+            Me.columnmeslno.MaxLength = 200
+            Me.columncustname.MaxLength = 400
+            Me.columncustaddress.MaxLength = 1000
+            Me.columncustplace.MaxLength = 500
+            Me.columncustphone.MaxLength = 100
+            Me.columncomplaint.MaxLength = 5000
+            Me.columnquarter.MaxLength = 500
+            Me.columnlmo.MaxLength = 500
+            Me.columnlmocircle.MaxLength = 500
+            Me.columnpanchayath.MaxLength = 500
+            Me.columntype.MaxLength = 500
+            Me.columnamcstatus.MaxLength = 500
+            Me.columnservicestatus.MaxLength = 500
+            Me.columnwithspare.MaxLength = 500
+            Me.columnstate.MaxLength = 300
+            Me.columncustid.MaxLength = 50
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Function Newcomplaint_recordsRow() As complaint_recordsRow
+            Return CType(Me.NewRow,complaint_recordsRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New complaint_recordsRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(complaint_recordsRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent complaint_recordsRowChanged(Me, New complaint_recordsRowChangeEvent(CType(e.Row,complaint_recordsRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent complaint_recordsRowChanging(Me, New complaint_recordsRowChangeEvent(CType(e.Row,complaint_recordsRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent complaint_recordsRowDeleted(Me, New complaint_recordsRowChangeEvent(CType(e.Row,complaint_recordsRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent complaint_recordsRowDeleting(Me, New complaint_recordsRowChangeEvent(CType(e.Row,complaint_recordsRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub Removecomplaint_recordsRow(ByVal row As complaint_recordsRow)
+            Me.Rows.Remove(row)
+        End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType

@@ -230,6 +230,21 @@ Public Class amcentryclass
         Return msg
     End Function
 
+    ''' <summary>
+    ''' updateamc inside the caller's connection and transaction.
+    ''' </summary>
+    Function updateamc(ByVal company As String, ByVal model As String, ByVal meslno As String, ByVal fromdate As Date, ByVal amcamount As Double, ByVal withspare As String, ByVal amcstatus As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
+        Dim cmd As SqlCommand = New SqlCommand("update AMC_DETAILS set fromdate=@fromdate,todate=@fromdate+365,amcamount=@amcamount,withspare=@withspare,amcstatus=@amcstatus where company=@company and model=@model and meslno=@meslno and status=0", con1, trans)
+        cmd.Parameters.Add("@company", SqlDbType.VarChar, 200).Value = company
+        cmd.Parameters.Add("@model", SqlDbType.VarChar, 200).Value = model
+        cmd.Parameters.Add("@meslno", SqlDbType.VarChar, 200).Value = meslno
+        cmd.Parameters.Add("@withspare", SqlDbType.VarChar, 500).Value = withspare
+        cmd.Parameters.Add("@amcamount", SqlDbType.Money, 100).Value = amcamount
+        cmd.Parameters.Add("@fromdate", SqlDbType.DateTime, 100).Value = fromdate
+        cmd.Parameters.Add("@amcstatus", SqlDbType.VarChar, 200).Value = amcstatus
+        Return cmd.ExecuteNonQuery
+    End Function
+
 
     Function getdate(ByVal slno As Integer) As Date
         Dim dt As Date

@@ -165,7 +165,7 @@ Partial Public Class companyregistrationmaster
  "[typ] [bit] NULL CONSTRAINT [DF_purchaseaccounts_typ]  DEFAULT (0)," & _
  "[paymode] [varchar](500)  NULL," & _
  "[Ledger] [varchar](500)  NULL" & _
- ") ON [PRIMARY]", con1, tabletrans)
+ ",[pno] [varchar](500) NULL,[dealer] [varchar](500) NULL,[DOP] [datetime] NULL) ON [PRIMARY]", con1, tabletrans)
         i = cmd1.ExecuteNonQuery()
         Return i
     End Function
@@ -348,7 +348,7 @@ Partial Public Class companyregistrationmaster
  "[tax] [float] NULL," & _
  "[PDATE] [datetime] NULL," & _
 "[CATEGORY] [varchar](500) NULL,[SUBCATEGORY] [varchar](500) NULL,[CGSTper] [float] NOT NULL CONSTRAINT [DF_SPARES_PURCHASE_DETAILS _CGSTper] DEFAULT (0),[SGSTper] [float] NOT NULL CONSTRAINT [DF_SPARES_PURCHASE_DETAILS _SGSTper] DEFAULT (0),[CGSTamt] [money] NOT NULL CONSTRAINT [DF_SPARES_PURCHASE_DETAILS _CGSTamt]  DEFAULT (0),[SGSTamt] [money] NOT NULL CONSTRAINT [DF_SPARES_PURCHASE_DETAILS _SGSTamt]  DEFAULT (0)" & _
- ") ON [PRIMARY]", con1, tabletrans)
+ ",[DISTRIBUTER] [varchar](500) NULL) ON [PRIMARY]", con1, tabletrans)
         i = cmd1.ExecuteNonQuery()
         Return i
     End Function
@@ -420,7 +420,7 @@ vbTab & "[adv] [varchar](50) NULL" & _
  "[SALEDATE] [datetime] NULL," & _
 "[CATEGORY] [varchar](500) NULL,[SUBCATEGORY] [varchar](500) NULL," & _
 "[CGSTper] [float] NOT NULL CONSTRAINT [DF_spares_sales_details _CGSTper] DEFAULT (0),[SGSTper] [float] NOT NULL CONSTRAINT [DF_spares_sales_details _SGSTper] DEFAULT (0),[CGSTamt] [money] NOT NULL CONSTRAINT [DF_spares_sales_details _CGSTamt]  DEFAULT (0),[SGSTamt] [money] NOT NULL CONSTRAINT [DF_spares_sales_details _SGSTamt]  DEFAULT (0)" & _
- ") ON [PRIMARY]", con1, tabletrans)
+ ",[cess] [money] NULL,[DISTRIBUTER] [varchar](500) NULL) ON [PRIMARY]", con1, tabletrans)
         i = cmd1.ExecuteNonQuery()
         Return i
     End Function
@@ -468,7 +468,7 @@ vbTab & "[adv] [varchar](50) NULL" & _
  "[adv_settings] [varchar](500)  NULL," & _
  "[TCS] [money] NULL," & _
  "[TDS] [money] NULL" & _
- ") ON [PRIMARY]", con1, tabletrans)
+ ",[cess] [money] NULL) ON [PRIMARY]", con1, tabletrans)
         i = cmd1.ExecuteNonQuery()
         Return i
     End Function
@@ -550,7 +550,7 @@ vbTab & "[adv] [varchar](50) NULL" & _
  "[StampingCharge] [varchar](150)  NULL," & _
  "[reqeststatus] [bit] NULL CONSTRAINT [DF_stamping_details_reqeststatus]  DEFAULT (0)," & _
 "[removestatus] [bit] NULL CONSTRAINT [DF_stamping_details_removestatus]  DEFAULT (0),[CUSTID][VARCHAR](50) NULL ,[machine_id] [varchar](50) null,[engineer] [varchar](100) null" & _
- ") ON [PRIMARY]", con1, tabletrans)
+ ",[new_lmo] [varchar](500) NULL,[new_panchayath] [varchar](500) NULL,[new_lmoregion] [varchar](500) NULL) ON [PRIMARY]", con1, tabletrans)
         i = cmd1.ExecuteNonQuery()
         Return i
     End Function

@@ -68,11 +68,10 @@ Partial Public Class companyregistrationmaster
     Dim cononline As New SqlConnection(con.onlineconstr)
     Public ServerName As String
     ''' <summary>
-    ''' |DataDirectory| is resolved when the connection opens, and User Instance=True attaches
-    ''' Database3.mdf to a per-user SQL Server Express instance. A connection attempt gives up after
-    ''' 30 seconds.
+    ''' User Instance=True attaches Database3.mdf, beside the program, to a per-user SQL Server
+    ''' Express instance. A connection attempt gives up after 30 seconds.
     ''' </summary>
-    Dim cn As New SqlClient.SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\Database3.mdf;Integrated Security=True;Connect Timeout=30;User Instance=True")
+    Dim cn As New SqlClient.SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=" & Application.StartupPath & "\Database3.mdf;Integrated Security=True;Connect Timeout=30;User Instance=True")
     Dim con1 As New SqlConnection
     Dim com As New companyregisteration
 

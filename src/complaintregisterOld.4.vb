@@ -79,7 +79,7 @@ Partial Public Class complaintregisterOld
         Try
             ' Only an exact True allows adding; any other value stops the handler before anything
             ' else runs.
-            If Right_To_Add_Trn <> True Then
+            If User.Right_To_Add_Trn <> True Then
                 MsgBox("You Have No Right To Add Transaction", MsgBoxStyle.Critical)
                 Exit Sub
             End If

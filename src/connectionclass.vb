@@ -106,7 +106,7 @@ Public Class connectionclass
     ''' </summary>
     Public Function onlinecon() As SqlClient.SqlConnection
         Try
-            Dim conn As New SqlClient.SqlConnection("Data Source=203.0.113.10,1433;Initial Catalog=sample_Regdb;User ID=appuser;Password=<password>")
+            Dim conn As New SqlClient.SqlConnection("Data Source=" & onlineserver() & ";Initial Catalog=sample_Regdb;User ID=appuser;Password=<password>")
             conn.Open()
             Return conn
         Catch ex As Exception
@@ -129,17 +129,26 @@ Public Class connectionclass
         sr.Close()
         Return str
     End Function
+    ''' <summary>
+    ''' Address of the online registration server, read from OnlineServer.txt beside the program.
+    ''' A missing file throws inside the callers' Try, so they fall back to the local CineView.
+    ''' </summary>
+    Function onlineserver() As String
+        Dim sr As StreamReader = New StreamReader(System.Windows.Forms.Application.StartupPath & "\\OnlineServer.txt")
+        onlineserver = sr.ReadToEnd.Trim
+        sr.Close()
+    End Function
     Public Function onlineconstr() As String
         Try
 
             ' This connection only tests reachability and is closed again. An unreachable host
             ' delays the return by the connection timeout before the local string is chosen.
-            Dim conn As New SqlClient.SqlConnection("Data Source=203.0.113.10,1433;Initial Catalog=sample_Regdb;User ID=appuser;Password=<password>")
+            Dim conn As New SqlClient.SqlConnection("Data Source=" & onlineserver() & ";Initial Catalog=sample_Regdb;User ID=appuser;Password=<password>")
             conn.Open()
             If conn.State = ConnectionState.Open Then
                 conn.Close()
             End If
-            Return "Data Source=203.0.113.10,1433;Initial Catalog=sample_Regdb;User ID=appuser;Password=<password>"
+            Return "Data Source=" & onlineserver() & ";Initial Catalog=sample_Regdb;User ID=appuser;Password=<password>"
         Catch ex As Exception
             Return "Data Source=.;Initial Catalog=CineView;Integrated Security=True"
         End Try

@@ -287,7 +287,7 @@ Public Class customerhistory
             dgv.Rows(i).Cells("colId").Value = dt.Rows(i)(6)
             ' "Coleng" reaches colENg because DataGridView column names are matched without regard
             ' to case.
-            dgv.Rows(i).Cells("Coleng").Value = IIf(Not IsDBNull(dt.Rows(i)(7)), dt.Rows(i)(7), "")
+            dgv.Rows(i).Cells("colENg").Value = IIf(Not IsDBNull(dt.Rows(i)(7)), dt.Rows(i)(7), "")
         Next
 
     End Sub

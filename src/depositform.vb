@@ -49,7 +49,7 @@ Public Class Depositform
 
                         j = cc.addTransation(cc.generate_Trasaction_Id, cc.getBankId(cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper), cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper, ddate.Value.ToShortDateString, cboaccno.Text, 0, CType(txtamt.Text, Double), 0, lbldeid.Text, txtincharge.Text.Trim.ToUpper & "-" & "Amount by Deposit", txtfyear.Text.Trim)
 
-                        c = cc.addcashtransaction(generate_cashTrasaction_Id, ddate.Value.ToShortDateString, 0, CType(txtamt.Text.Trim, Double), lbldeid.Text.Trim, txtincharge.Text.Trim.ToUpper & "-" & "Amount for deposit ", lbldeid.Text.Trim, txtfyear.Text.Trim)
+                        c = cc.addcashtransaction(cc.generate_cashTrasaction_Id, ddate.Value.ToShortDateString, 0, CType(txtamt.Text.Trim, Double), lbldeid.Text.Trim, txtincharge.Text.Trim.ToUpper & "-" & "Amount for deposit ", lbldeid.Text.Trim, txtfyear.Text.Trim)
 
                     End If
                     If j > 0 And c > 0 Then
@@ -215,7 +215,7 @@ Public Class Depositform
                     c = cc.addTransation(cc.generate_Trasaction_Id, cc.getBankId(cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper), cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper, ddate.Value.ToShortDateString, cboaccno.Text, 0, CType(txtamt.Text, Double), 0, lbldeid.Text, txtincharge.Text.Trim.ToUpper & "-" & "Amount by Deposit", txtfyear.Text.Trim)
 
                     h = cc.delete_cashtrans(cc.getcashid(lbldeid.Text.Trim, lbldeid.Text.Trim))
-                    a = cc.addcashtransaction(generate_cashTrasaction_Id, ddate.Value.ToShortDateString, 0, CType(txtamt.Text.Trim, Double), lbldeid.Text.Trim, txtincharge.Text.Trim.ToUpper & "-" & "Amount for deposit ", lbldeid.Text.Trim, txtfyear.Text.Trim)
+                    a = cc.addcashtransaction(cc.generate_cashTrasaction_Id, ddate.Value.ToShortDateString, 0, CType(txtamt.Text.Trim, Double), lbldeid.Text.Trim, txtincharge.Text.Trim.ToUpper & "-" & "Amount for deposit ", lbldeid.Text.Trim, txtfyear.Text.Trim)
 
                 End If
 
@@ -414,30 +414,5 @@ Public Class Depositform
     Private Sub txtamt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtamt.TextChanged
 
     End Sub
-    ''' <summary>
-    ''' Next cash history id is "cash" plus one more than the highest slno. Because + binds tighter
-    ''' than &amp;, sid + 1 is worked out first, so a max of 41 gives "cash42". An empty table
-    ''' returns DBNull and gives "cash1".
-    ''' </summary>
-    Public Function generate_cashTrasaction_Id() As String
-        Dim cmd As SqlCommand = New SqlCommand("select max(slno) from cashtransactionhistory", con.dupcon)
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-
-        Dim id As String
-        Dim num As Object = cmd.ExecuteScalar()
-        If num Is DBNull.Value Then
-            id = "cash" & 1
-        Else
-
-            Dim sid As String
-            sid = num
-            id = "cash" & sid + 1
-
-        End If
-        generate_cashTrasaction_Id = id.ToString
-        con.dupcon.Close()
-    End Function
 
 End Class

@@ -246,7 +246,7 @@ Public Class engineermaster
                 txtName.Text = dgv.CurrentRow.Cells(2).Value
                 ' Setting Text makes the picker parse the cell value, which is a raw date after
                 ' loadgrid and a string after a search.
-                dtpDateofjoining.Text = dgv.CurrentRow.Cells(3).Value
+                dtpDateofjoining.Value = dgv.CurrentRow.Cells(3).Value
                 txtaddress.Text = dgv.CurrentRow.Cells(4).Value
                 txtphone.Text = dgv.CurrentRow.Cells(5).Value
                 txtdesignation.Text = dgv.CurrentRow.Cells(6).Value

@@ -782,7 +782,7 @@ Public Class machineStockTransfer
             ' for the header, and make, model, meslno, p_price, s_price, saletax for the lines.
             txtPurpose.Text = dt1.Rows(0)(0)
             txtName.Text = dt1.Rows(0)(1)
-            dtpstockdate.Text = dt1.Rows(0)(2)
+            dtpstockdate.Value = dt1.Rows(0)(2)
             lblId.Text = dt1.Rows(0)(4)
             dt2 = loadstocktransferdetails(txtsearch.Text.Trim().ToUpper())
             For i As Integer = 0 To dt2.Rows.Count - 1

@@ -384,7 +384,7 @@ Partial Public Class machinepurchaseentryvbOld
             txtRemarks.Focus()
         End If
     End Sub
-    Private Sub cmbstate_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cmbstate_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbstate.KeyDown
         If e.KeyCode = Keys.Enter Then
             cbocompany.Focus()
         ElseIf e.KeyCode = Keys.Escape Then

@@ -83,7 +83,7 @@ Partial Public Class machinesalesentry
         End Try
     End Sub
 
-    Private Sub txtchamt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtchamt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtcamt.TextChanged
 
 
         Call changes()

@@ -16,7 +16,7 @@ Public Class manufacturer_Register
             ' "Name,Address". If the load fails, the Catch leaves the fields as they are.
             txtdealer.Text = dt.Rows(0)(0) & "," & dt.Rows(0)(1)
             txtlicenceno.Text = dt.Rows(0)(4)
-            dtp1.Text = dt.Rows(0)(3)
+            dtp1.Value = dt.Rows(0)(3)
             txtmeasure.Focus()
         Catch ex As Exception
 

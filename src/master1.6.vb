@@ -30,8 +30,10 @@ Partial Public Class master1
 
     End Sub
 
-    Private Sub RefreshMenuToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub RefreshMenuToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshMenuToolStripMenuItem.Click
+        If (MsgBox("Do you want to refresh menu items ?", MsgBoxStyle.YesNo)) = MsgBoxResult.Yes Then
+            RefreshMenuItems()
+        End If
     End Sub
     Private Sub RefreshMenuItems()
         Try
@@ -232,7 +234,7 @@ Partial Public Class master1
 
     End Sub
 
-    Private Sub CreateUserToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CreateUserToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateUserToolStripMenuItem1.Click
         UserRights.MdiParent = Me
         ' Manual start position makes Windows Forms use the Location set before Show.
         UserRights.StartPosition = FormStartPosition.Manual
@@ -352,5 +354,131 @@ Partial Public Class master1
         StampingRequest.WindowState = FormWindowState.Normal
     End Sub
 
+
+    ''' <summary>
+    ''' The company's package, "FULL PACK" or "STAMPING", as Activation1.selectpackage reads it.
+    ''' Nothing when company_master has no row for the company.
+    ''' </summary>
+    Function SelectPackage() As String
+        Dim package As String
+        Dim cmd As New SqlCommand("Select package from company_master where company=@company ", con.dupcon)
+        cmd.Parameters.Add("@company", SqlDbType.VarChar, 250).Value = com.fetch_company
+        Dim dr As SqlDataReader = cmd.ExecuteReader
+        While dr.Read
+            If Not IsDBNull(dr(0)) Then package = dr(0)
+        End While
+        dr.Close()
+        cmd.Connection.Close()
+        Return package
+    End Function
+    ''' <summary>
+    ''' The company settings CompanySettings edits. With several company rows the last one read
+    ''' wins; on error the message is shown and False is returned.
+    ''' </summary>
+    Public Function Machine_Wise_Service() As Boolean
+        Return CompanySetting("Machine_Wise_Service")
+    End Function
+    Function IsEngineerWise() As Boolean
+        Return CompanySetting("mf_engineer_wise")
+    End Function
+    Function Purch_Without_Meslno() As Boolean
+        Return CompanySetting("Purch_Without_slno")
+    End Function
+    Private Function CompanySetting(ByVal column As String) As Boolean
+        Try
+            Dim cmd As New SqlCommand("select " & column & " from companymaster ", con.sqlcon)
+            Dim setting As Boolean
+            Dim read As SqlDataReader = cmd.ExecuteReader
+            While read.Read
+                setting = read(0)
+            End While
+            read.Close()
+            cmd.Connection.Close()
+            Return setting
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Function
+    ''' <summary>
+    ''' Activation1.Update_Admin_Menus_By_Package on the caller's transaction: every menu outside
+    ''' ids 1 to 10 gets package 0 and user -1 gets the shortcut view.
+    ''' </summary>
+    Function Update_Admin_Menus_By_Package(ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
+        Dim cmd As New SqlCommand("UPDATE USER_MENUS SET package = 0 WHERE   (menu_id not IN (1,2,3,4,5,6,7,8,9,10 ))", con1, trans)
+        Dim cmd1 As New SqlCommand("UPDATE USERs SET view_shortcut=1 WHERE userid=-1", con1, trans)
+        cmd.ExecuteNonQuery()
+        Return cmd1.ExecuteNonQuery()
+    End Function
+
+    Private Sub ActivatePackageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActivatePackageToolStripMenuItem.Click
+        Activation1.MdiParent = Me
+        Activation1.Show()
+        Activation1.Location = New Point(0, 0)
+    End Sub
+
+    Private Sub MachineWiseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MachineWiseToolStripMenuItem.Click
+        OldCustomerEntry.Text = "Old Customer Entry"
+        OldCustomerEntry.Show()
+        OldCustomerEntry.CustType = "Old customer"
+        OldCustomerEntry.MdiParent = Me
+        OldCustomerEntry.Location = New Point(0, 0)
+        OldCustomerEntry.WindowState = FormWindowState.Normal
+    End Sub
+
+    Private Sub CustomerWiseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomerWiseToolStripMenuItem.Click
+        customersearching.Show()
+        customersearching.MdiParent = Me
+        customersearching.Location = New Point(0, 0)
+        customersearching.WindowState = FormWindowState.Normal
+    End Sub
+
+    Private Sub AmcToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AmcToolStripMenuItem.Click
+        OldCustomerEntry.Text = "Amc Customer Stamping Details"
+        OldCustomerEntry.Show()
+        OldCustomerEntry.CustType = "Amc"
+        OldCustomerEntry.MdiParent = Me
+        OldCustomerEntry.Location = New Point(0, 0)
+        OldCustomerEntry.WindowState = FormWindowState.Normal
+    End Sub
+
+    Private Sub ServiceToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ServiceToolStripMenuItem1.Click
+        OldCustomerEntry.Text = "Service Customer Stamping Details"
+        OldCustomerEntry.Show()
+        OldCustomerEntry.CustType = "Service"
+        OldCustomerEntry.MdiParent = Me
+        OldCustomerEntry.Location = New Point(0, 0)
+        OldCustomerEntry.WindowState = FormWindowState.Normal
+    End Sub
+
+    Private Sub DealerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DealerToolStripMenuItem.Click
+        StampingRequest.Text = "Dealer Stamping"
+        StampingRequest.TrnType = "Dealer"
+        StampingRequest.MdiParent = Me
+
+        StampingRequest.Show()
+        StampingRequest.Location = New Point(0, 0)
+        StampingRequest.WindowState = FormWindowState.Normal
+    End Sub
+
+    Private Sub AMCVisitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AMCVisitToolStripMenuItem.Click
+        AmcVisitingReport.MdiParent = Me
+        AmcVisitingReport.Show()
+        AmcVisitingReport.Location = New Point(0, 0)
+        AmcVisitingReport.WindowState = FormWindowState.Normal
+    End Sub
+
+    Private Sub StockByPurchaseReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StockByPurchaseReportToolStripMenuItem.Click
+        stampeditemsreport.MdiParent = Me
+        stampeditemsreport.Show()
+        stampeditemsreport.Location = New Point(0, 0)
+        stampeditemsreport.WindowState = FormWindowState.Normal
+    End Sub
+
+    Private Sub TradingAccountToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TradingAccountToolStripMenuItem.Click
+        TradingAcc.MdiParent = Me
+        TradingAcc.Show()
+        TradingAcc.Location = New Point(0, 0)
+        TradingAcc.WindowState = FormWindowState.Normal
+    End Sub
 
 End Class

@@ -455,7 +455,7 @@ Public Class master2
         ' Engineer mode of the shared report. The purpose column header is relabelled to hold
         ' engineer names.
         StocktransferReportNew.TrnType = "Engg"
-        StocktransferReportNew.dgviewitem.Columns("colPurpose").HeaderText = "Engineer Name"
+        StocktransferReportNew.dgviewitem.Columns("colpurpose").HeaderText = "Engineer Name"
     End Sub
 
     Private Sub EnggToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnggToolStripMenuItem.Click

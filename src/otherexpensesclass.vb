@@ -312,4 +312,35 @@ Public Class otherexpensesclass
         Return id1
     End Function
 
+    ''' <summary>
+    ''' The oeid stored with the live other_expenses row of this id; the last row read wins, and
+    ''' Nothing is returned when there is none.
+    ''' </summary>
+    Public Function getoeid(ByVal id As String) As String
+        Dim oeid As String
+        Dim cmd As New SqlClient.SqlCommand("select oeid from other_expenses where status=0 and id=@id", cn.sqlcon)
+        cmd.Parameters.Add("@id", SqlDbType.VarChar, 100).Value = id
+        Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
+        Do While dr.Read
+            oeid = dr(0).ToString
+        Loop
+        dr.Close()
+        cmd.Connection.Close()
+        Return oeid
+    End Function
+
+    ''' <summary>
+    ''' The next slno of the given other_expenses type (max+1, "1" when none), read inside the
+    ''' caller's transaction. Callers prefix it with "ca" to make the oeid.
+    ''' </summary>
+    Public Function generate_otherexp_Id(ByVal type As String, ByVal con1 As SqlClient.SqlConnection, ByVal trans As SqlClient.SqlTransaction) As String
+        Dim cmd As New SqlClient.SqlCommand("select max(slno) from other_expenses where type=@type", con1, trans)
+        cmd.Parameters.Add("@type", SqlDbType.VarChar, 300).Value = type
+        Dim obj As Object = cmd.ExecuteScalar
+        If obj Is DBNull.Value Or obj Is Nothing Then
+            Return "1"
+        End If
+        Return (CLng(obj) + 1).ToString
+    End Function
+
 End Class

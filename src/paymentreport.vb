@@ -33,7 +33,7 @@ Public Class paymentreport
         Next
         ' The From date starts at the first value of the financial year. Changing it fires
         ' ValueChanged, which reloads the grid with the year now set.
-        dtpFrom.Text = dtyear.Rows(0)(0)
+        dtpFrom.Value = dtyear.Rows(0)(0)
 
     End Sub
 

@@ -309,7 +309,7 @@ Partial Public Class salesaccounts
             txtcno.Focus()
         End If
     End Sub
-    Private Sub dtpchdate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dtpchdate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dtpcdate.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtPAmt.Focus()
         End If
@@ -330,7 +330,7 @@ Partial Public Class salesaccounts
             dtpcdate.Focus()
         End If
     End Sub
-    Private Sub txtbank_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtbank_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtbank.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtcno.Focus()
         End If

@@ -381,4 +381,34 @@ Public Class salesaccountsclass
     End Function
 
 
+    ''' <summary>
+    ''' Sales-side mirror of purchaseaccounts.IsDebtor / GetRctAmount / GetActualAmt: the same party
+    ''' looked up on the other ledger, purchaseaccounts (typ 1 rows of a Pmt_Creditor).
+    ''' </summary>
+    Public Function IsCreditor(ByVal distributer As String) As Boolean
+        Dim cmd As New SqlCommand("select distributer from purchaseaccounts inner join sundry_details d on d.name=distributer where typ=1 and distributer=@distributor and d.type='Pmt_Creditor' ", cn.dupcon)
+        cmd.Parameters.Add("@distributor", SqlDbType.VarChar, 550).Value = distributer
+        Dim dr As SqlDataReader = cmd.ExecuteReader()
+        IsCreditor = dr.HasRows()
+        dr.Close()
+        cmd.Connection.Close()
+    End Function
+    ''' <summary>
+    ''' Paid to the party, paidamt plus camt over its typ 1 purchase accounts; 0 when none.
+    ''' </summary>
+    Public Function GetRctAmount(ByVal distributer As String) As Double
+        Return sumpurchaseaccounts("select sum(paidamt)+sum(camt) from purchaseaccounts where distributer=@distributer and typ=1", distributer)
+    End Function
+    Public Function GetActualAmt(ByVal distributer As String) As Double
+        Return sumpurchaseaccounts("select sum(actualamt) actamt from purchaseaccounts where distributer=@distributer and typ=1 ", distributer)
+    End Function
+    Private Function sumpurchaseaccounts(ByVal qry As String, ByVal distributer As String) As Double
+        Dim cmd As New SqlCommand(qry, cn.dupcon)
+        cmd.Parameters.Add("@distributer", SqlDbType.VarChar, 550).Value = distributer
+        Dim obj As Object = cmd.ExecuteScalar
+        cmd.Connection.Close()
+        If obj Is Nothing OrElse IsDBNull(obj) Then Return 0
+        Return obj
+    End Function
+
 End Class

@@ -6,8 +6,8 @@ Public Class selectcom_name
     ''' throws here.
     ''' </summary>
     Public servername As String = getSErvername()
-    Dim serverpart As String = "Data Source=" & "'" & servername & "'" & ";Initial Catalog=DATABASE3;User ID=SA;Connect Timeout=30;Network Library=dbnmpntw;Max Pool Size=9999"
-    Dim cpart As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\Database3.mdf;Integrated Security=True;Connect Timeout=30;User Instance=True"
+    Dim serverpart As String = "Data Source=" & "'" & servername & "'" & ";Initial Catalog=DATABASE3;User ID=SA;Connect Timeout=30;Max Pool Size=9999"
+    Dim cpart As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=" & Application.StartupPath & "\Database3.mdf;Integrated Security=True;Connect Timeout=30;User Instance=True"
     ''' <summary>
     ''' An empty file selects the local attached Database3.mdf; any other content, trailing line
     ''' breaks included, becomes the quoted Data Source.

@@ -112,7 +112,7 @@ Public Class sparessalessearch
             dgv.Rows(i).Cells(15).Value = dr.Rows(i)(13)
             dgv.Rows(i).Cells(16).Value = dr.Rows(i)(14)
             dgv.Rows(i).Cells(17).Value = dr.Rows(i)(15)
-            dgv.Rows(i).Cells("COLCESS").Value = dr.Rows(i)("CESS")
+            dgv.Rows(i).Cells("colcess").Value = dr.Rows(i)("CESS")
             ' A cash sale has no cheque, so its cheque date cell shows "Nill".
             If dgv.Rows(i).Cells(9).Value = "Cash" Then
                 dgv.Rows(i).Cells(11).Value = "Nill"
@@ -155,7 +155,7 @@ Public Class sparessalessearch
             dgv.Rows(i).Cells(15).Value = dr.Rows(i)(13)
             dgv.Rows(i).Cells(16).Value = dr.Rows(i)(14)
             dgv.Rows(i).Cells(17).Value = dr.Rows(i)(15)
-            dgv.Rows(i).Cells("COLCESS").Value = dr.Rows(i)("CESS")
+            dgv.Rows(i).Cells("colcess").Value = dr.Rows(i)("CESS")
             If dgv.Rows(i).Cells(9).Value = "Cash" Then
                 dgv.Rows(i).Cells(11).Value = "Nill"
             End If
@@ -221,7 +221,7 @@ Public Class sparessalessearch
             dgv1.Rows(i).Cells(2).Value = dr.Rows(i)(6)
             ' This must run after the category, subcategory, item name and batch cells are filled,
             ' because it looks up the purchase price from those four cells.
-            dgv1.Rows(i).Cells(8).Value = pp.fetchPurcahsePrice(dgv1.Rows(i).Cells("colCategory").Value, dgv1.Rows(i).Cells("colSubCategory").Value, dgv1.Rows(i).Cells("colitemname").Value, dgv1.Rows(i).Cells("colBcode").Value)
+            dgv1.Rows(i).Cells(8).Value = pp.fetchPurcahsePrice(dgv1.Rows(i).Cells("colCategory").Value, dgv1.Rows(i).Cells("colSubcategory").Value, dgv1.Rows(i).Cells("colitemname").Value, dgv1.Rows(i).Cells("colBcode").Value)
             ' Val turns an empty or non-numeric cell into 0, so such a line adds nothing to either
             ' sum.
             p = p + Val(dgv1.Rows(i).Cells(7).Value)

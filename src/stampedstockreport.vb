@@ -96,13 +96,13 @@ Public Class stampedstockreport
                 UpchkStock = 0
                 Dim cmd As New SqlCommand("update machine_stock set model=@MODEL WHERE Machine_Id=@Machine_Id", con.dupcon)
                 cmd.Parameters.Add("@Model", SqlDbType.VarChar, 500).Value = dgv1.Rows(i).Cells("col").Value
-                cmd.Parameters.Add("@Machine_Id", SqlDbType.VarChar, 500).Value = dgv1.Rows(i).Cells("colMachineId").Value.ToString.ToUpper
+                cmd.Parameters.Add("@Machine_Id", SqlDbType.VarChar, 500).Value = dgv1.Rows(i).Cells("colMachineID").Value.ToString.ToUpper
                 UpchkStock = cmd.ExecuteNonQuery
                 ' The stamping record is updated only when the machine was found in stock.
                 If UpchkStock > 0 Then
                     Dim cmd1 As New SqlCommand("update stamping_details set model=@MODEL WHERE Machine_Id=@Machine_Id", con.dupcon)
                     cmd1.Parameters.Add("@Model", SqlDbType.VarChar, 500).Value = dgv1.Rows(i).Cells("col").Value
-                    cmd1.Parameters.Add("@Machine_Id", SqlDbType.VarChar, 500).Value = dgv1.Rows(i).Cells("colMachineId").Value.ToString.ToUpper
+                    cmd1.Parameters.Add("@Machine_Id", SqlDbType.VarChar, 500).Value = dgv1.Rows(i).Cells("colMachineID").Value.ToString.ToUpper
                     UpchkStamp = cmd1.ExecuteNonQuery
                 End If
             Next

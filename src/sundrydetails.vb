@@ -556,7 +556,7 @@ Public Class sundrydetails
                         ' Saves the new limit under type "Creditor" with the row's current
                         ' balance. The grid's Limit cell is not updated until the list is
                         ' reloaded.
-                        Dim res As Integer = sun.modify(dgvdebitor.CurrentRow.Cells("colslno").Value, dgvdebitor.CurrentRow.Cells("colBalance").Value, "Creditor", Convert.ToDouble(entry))
+                        Dim res As Integer = sun.modify(dgvdebitor.CurrentRow.Cells("colslno").Value, dgvdebitor.CurrentRow.Cells("colbalance").Value, "Creditor", Convert.ToDouble(entry))
                         If res > 0 Then MsgBox("Credit limit updated successfully", MsgBoxStyle.Information, "Success")
 
                     End If
@@ -755,7 +755,7 @@ Public Class sundrydetails
             If Trn_Type = "Rct_Debtor" Then
                 dgvcreditor.Rows.Clear()
                 txttotaldebtors.Clear()
-                loaddgvRct_Debtors()
+                LoadGridbyRct_Debtors()
             End If
         Catch ex As SqlException
             Me.Close()

@@ -502,7 +502,7 @@ Public Class sundrydetailsOld
                     End If
                     ' The row's current balance is sent with the new limit. The Limit column is
                     ' not updated here; it shows the new value only after the list is reloaded.
-                    msg2 = sun.modify(dgvdebitor.CurrentRow.Cells("colslno").Value, dgvdebitor.CurrentRow.Cells("colBalance").Value, "Creditor", Convert.ToDouble(msg1))
+                    msg2 = sun.modify(dgvdebitor.CurrentRow.Cells("colslno").Value, dgvdebitor.CurrentRow.Cells("colbalance").Value, "Creditor", Convert.ToDouble(msg1))
                     If msg2 > 0 Then
                         MsgBox("Credit limit updated successfully", MsgBoxStyle.Information, "Success")
                     End If
@@ -695,7 +695,7 @@ Public Class sundrydetailsOld
             If Trn_Type = "Rct_Debtor" Then
                 dgvcreditor.Rows.Clear()
                 txttotaldebtors.Clear()
-                Call loaddgvRct_Debtors()
+                Call LoadGridbyRct_Debtors()
             End If
         Catch ex As SqlClient.SqlException
             Me.Close()

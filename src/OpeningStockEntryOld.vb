@@ -1,0 +1,11 @@
+''' <summary>
+''' Opening stock with one serial number (MeSlNo) per machine, used when the company setting
+''' Purch_Without_Slno is off.
+''' </summary>
+Public Class OpeningStockEntryOld
+    Protected Overrides ReadOnly Property WithSlNo() As Boolean
+        Get
+            Return True
+        End Get
+    End Property
+End Class
