@@ -34,6 +34,7 @@ Public Module Ui
         Dim failure As Exception = Nothing
         marshal.Invoke(New MethodInvoker(Sub()
                                              Try
+                                                 evleto.My.MyApplication.UseShortDates()
                                                  action()
                                              Catch ex As Exception
                                                  failure = ex
