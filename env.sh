@@ -7,3 +7,11 @@ lpadmin -d PDF 2>/dev/null
 source "$(dirname "${BASH_SOURCE[0]}")/stubs/SqlServer/start.sh"
 export MONO_IOMAP=all
 export EVLETO_PRINT_DIR=${EVLETO_PRINT_DIR:-/tmp/evleto-prints} EVLETO_EXPORT_DIR=${EVLETO_EXPORT_DIR:-/tmp/evleto-exports}
+# The master database DATABASE3 and the registration fallback CineView, when they don't exist yet (error 1801).
+for f in "$(dirname "${BASH_SOURCE[0]}")"/src/sql/*.sql; do
+  SQLFILE="$f" csharp -r:System.Data -e '
+    var c = new System.Data.SqlClient.SqlConnection("Data Source=.;Initial Catalog=master;Integrated Security=True"); c.Open();
+    try { foreach (var b in System.Text.RegularExpressions.Regex.Split(System.IO.File.ReadAllText(Environment.GetEnvironmentVariable("SQLFILE")), @"^\s*GO\s*$", System.Text.RegularExpressions.RegexOptions.Multiline))
+            if (b.Trim() != "") new System.Data.SqlClient.SqlCommand(b, c).ExecuteNonQuery();
+    } catch (System.Data.SqlClient.SqlException e) { if (e.Number != 1801) throw; }'
+done

@@ -313,4 +313,22 @@ z:
         updateamcvisitingstatus = sqlcmd.ExecuteNonQuery()
         con.sqlcon.Close()
     End Function
+
+    ''' <summary>
+    ''' Refresh: clears the chosen machine, its visits and the searches, and lists the AMC machines again.
+    ''' </summary>
+    Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
+        txtCustomer.Clear()
+        txtMachine.Clear()
+        txtModel.Clear()
+        txtslno.Clear()
+        txtPurpose.Clear()
+        lblcount.Text = "0"
+        dgv.Rows.Clear()
+        dtpVdate.Value = Now()
+        txtsearchCust.Clear()
+        txtSearchMachine.Clear()
+        txtSearchSlno.Clear()
+        loadreport("ALL")
+    End Sub
 End Class

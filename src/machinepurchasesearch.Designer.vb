@@ -236,10 +236,10 @@ Partial Class machinepurchasesearch
         '
         DataGridViewCellStyle3.BackColor = System.Drawing.Color.Silver
         Me.dgv.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle3
-        Me.dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv.BackgroundColor = System.Drawing.SystemColors.ActiveBorder
         Me.dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colSelect, Me.colUpdate, Me.colPurchaseNo, Me.colbillno, Me.colpdate, Me.colDistributer, Me.colplace, Me.colPrice, Me.coldiscount, Me.commode, Me.cno, Me.colchdate, Me.colcamt, Me.coltaxamt, Me.colPaidAmt, Me.colBalAmt, Me.colRemarks, Me.colSalesman, Me.colFright, Me.colbtnTrans})
+        Me.dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv.Location = New System.Drawing.Point(3, 78)
         Me.dgv.Name = "dgv"
         Me.dgv.ReadOnly = True
