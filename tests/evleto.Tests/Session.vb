@@ -4,7 +4,7 @@ Imports System.IO
 ''' What every job test starts from, as a user would: a company registered through the registration screen,
 ''' chosen on Select Company and signed in through login, with the program's default form instances.
 ''' </summary>
-Public Module Session
+Friend Module Session
     Public ReadOnly Stamp As String = (DateTime.Now.Ticks Mod 100000000).ToString
     Public ReadOnly DbDir As String = "/tmp/evleto-tests/r" & DateTime.Now.Ticks
     Public Const Database3 As String = "Data Source=.;Initial Catalog=DATABASE3;Integrated Security=True"
