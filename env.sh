@@ -5,7 +5,7 @@ for i in $(seq 50); do lpstat -r 2>/dev/null | grep -q "is running" && break; sl
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
 lpadmin -d PDF 2>/dev/null
 source "$(dirname "${BASH_SOURCE[0]}")/stubs/SqlServer/start.sh"
-export MONO_IOMAP=all
+export MONO_IOMAP=all MONO_WINFORMS_XIM_STYLE=disabled
 export EVLETO_PRINT_DIR=${EVLETO_PRINT_DIR:-/tmp/evleto-prints} EVLETO_EXPORT_DIR=${EVLETO_EXPORT_DIR:-/tmp/evleto-exports}
 # The master database DATABASE3 and the registration fallback CineView, when they don't exist yet (error 1801).
 for f in "$(dirname "${BASH_SOURCE[0]}")"/src/sql/*.sql; do
