@@ -247,6 +247,8 @@ Public Class balancesearch
             Exit Sub
         End If
         Try
+            con1.Open()
+            trans = con1.BeginTransaction
             ' Count - 2 skips the trailing new-row placeholder.
             For i = 0 To dgv.Rows.Count - 2
                 If dgv.Rows(i).Cells(0).Value = True Then
@@ -281,6 +283,7 @@ Public Class balancesearch
                         Dim j As Integer = cash.cashstatuscheck(com.fetch_company, con1, trans)
                         If j = 0 Then
                             MsgBox("please do the cashinhand entry", MsgBoxStyle.Information, "cash in hand entry")
+                            trans.Rollback() : con1.Close()
                             Exit Sub
                         Else
                             cash.addcashinhand(com.fetch_company, dgv.Rows(i).Cells("colamount").Value, con1, trans)
@@ -292,6 +295,8 @@ Public Class balancesearch
                     End If
                 End If
             Next
+            trans.Commit()
+            con1.Close()
             ' cc holds only the last sundry update's result, so success is reported from the final
             ' processed row.
             If cc > 0 Then
@@ -299,6 +304,7 @@ Public Class balancesearch
                 balancesearch_Load(sender, e)
             End If
         Catch ex As Exception
+            If con1.State = ConnectionState.Open Then trans.Rollback() : con1.Close()
             MsgBox("Please enter payment amount if any")
         End Try
 
