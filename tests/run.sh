@@ -6,9 +6,10 @@ cd "$(dirname "$0")/.."
 dotnet build tests/evleto.Tests/evleto.Tests.vbproj -v q -nologo -clp:ErrorsOnly
 OUT=tests/evleto.Tests/bin/Debug/net48
 cp -u ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/* "$OUT"/
+args=("$@"); set --
 source env.sh
 set +e
-(cd "$OUT" && xvfb-run -a mono xunit.console.exe evleto.Tests.dll -parallel none -noshadow -nologo -xml /tmp/evleto-tests.xml "$@") 
+(cd "$OUT" && xvfb-run -a mono xunit.console.exe evleto.Tests.dll -parallel none -noshadow -nologo -xml /tmp/evleto-tests.xml "${args[@]}") 
 rc=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET

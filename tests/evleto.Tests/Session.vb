@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 
 ''' <summary>
 ''' What every job test starts from, as a user would: a company registered through the registration screen,
@@ -40,8 +41,43 @@ Friend Module Session
         End Using
     End Function
 
-    ''' <summary>Fills the registration screen as a new user would and submits it.</summary>
-    Public Sub Register(company As String)
+    ''' <summary>Runs statements on the signed-in company's database (or another connection).</summary>
+    Public Sub Exec(ParamArray sqls() As String)
+        ExecOn(File.ReadAllText(Application.StartupPath & "/connectiond.txt"), sqls)
+    End Sub
+
+    Public Sub ExecOn(constr As String, ParamArray sqls() As String)
+        Using c As New SqlConnection(constr)
+            c.Open()
+            For Each q In sqls
+                Using cmd As New SqlCommand(q, c) : cmd.ExecuteNonQuery() : End Using
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>Clicks a grid cell's content (a Select, Pass or Cancel button) as the user does.</summary>
+    Public Sub ClickCell(grid As DataGridView, column As String, row As Integer)
+        grid.CurrentCell = grid.Rows(row).Cells(column)
+        GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(grid.Columns(column).Index, row)})
+    End Sub
+
+    ''' <summary>The index of the first grid row whose cell in the column shows the value, or -1.</summary>
+    Public Function RowOf(grid As DataGridView, column As String, value As String) As Integer
+        For Each r As DataGridViewRow In grid.Rows
+            If Not r.IsNewRow AndAlso (r.Cells(column).Value & "") = value Then Return r.Index
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>A financial year around today, as a new user enters before any job, when the signed-in company has none.</summary>
+    Public Sub FinancialYear()
+        If CInt(Scalar("select count(*) from Financialyearsettings where status=0 and state=1")) = 0 Then
+            Exec("insert into Financialyearsettings(fyear,tyear,status,state) values('" & New Date(Today.Year - 1, 4, 1).ToString("yyyy-MM-dd") & "','" & New Date(Today.Year + 1, 3, 31).ToString("yyyy-MM-dd") & "',0,1)")
+        End If
+    End Sub
+
+    ''' <summary>Fills the registration screen as a new user would and submits it (Full Pack, or Stamping).</summary>
+    Public Sub Register(company As String, Optional fullPack As Boolean = True)
         Directory.CreateDirectory(DbDir)
         F.companyregistrationmaster.Dispose()
         With F.companyregistrationmaster
@@ -57,16 +93,21 @@ Friend Module Session
             .txtState.Text = "KERALA"
             .txtscode.Text = "32"
             .txtdbpath.Text = DbDir
-            .opt1.Checked = True
+            .opt1.Checked = fullPack
+            .opt2.Checked = Not fullPack
             .bntsubmit.PerformClick()
         End With
         registered.Add(company)
     End Sub
 
-    ''' <summary>Go on Select Company for the company, then sign in.</summary>
+    ''' <summary>
+    ''' Go on Select Company for the company, then sign in. Select Company is shown within selectcom_name,
+    ''' which Go hides, as Log Out and Exit show them again.
+    ''' </summary>
     Public Sub SelectAndSignIn(company As String, user As String, password As String)
         F.master1.Dispose()
         F.ContolPanel.Dispose()
+        F.selectcom_name.Show()
         F.SelectCompany.Show()
         F.SelectCompany.cmbcompany.Text = company
         F.SelectCompany.btnapply.PerformClick()

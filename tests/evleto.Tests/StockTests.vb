@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-
 ''' <summary>
 ''' Machine master, opening stock, manufacturing and spares transfers (issue 10), tried as a new
 ''' user would: signed into the company of this run, each job is opened from its menu and driven
@@ -20,15 +17,6 @@ Public Class StockTests
         Return Session.Scalar(sql)
     End Function
 
-    Private Shared Sub Exec(ParamArray sqls() As String)
-        Using c As New SqlConnection(File.ReadAllText(Application.StartupPath & "/connectiond.txt"))
-            c.Open()
-            For Each q In sqls
-                Using cmd As New SqlCommand(q, c) : cmd.ExecuteNonQuery() : End Using
-            Next
-        End Using
-    End Sub
-
     ''' <summary>
     ''' Signs in (master1, or master2 for the spares jobs). The first time, what a new user enters
     ''' before these jobs: a financial year, two engineers and two spares with opening stock.
@@ -37,9 +25,7 @@ Public Class StockTests
         Ui.Answer = DialogResult.Yes
         Ui.Run(Sub() Session.SignInTo("SK", spares))
         If Not seeded Then
-            If CInt(Scalar("select count(*) from Financialyearsettings where status=0 and state=1")) = 0 Then
-                Exec("insert into Financialyearsettings(fyear,tyear,status,state) values('" & New Date(Today.Year - 1, 4, 1).ToString("yyyy-MM-dd") & "','" & New Date(Today.Year + 1, 3, 31).ToString("yyyy-MM-dd") & "',0,1)")
-            End If
+            FinancialYear()
             Exec("insert into SERVICE_ENGINEER_DETAILS(empCode,EmpName,status) values('E1','RAVI',0)",
                  "insert into SERVICE_ENGINEER_DETAILS(empCode,EmpName,status) values('E2','MANU',0)")
             For Each it In {"LOADCELL", "DISPLAY"}
@@ -50,18 +36,6 @@ Public Class StockTests
         End If
         Ui.ClearMessages()
     End Sub
-
-    Private Shared Sub ClickCell(grid As DataGridView, column As String, row As Integer)
-        grid.CurrentCell = grid.Rows(row).Cells(column)
-        GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(grid.Columns(column).Index, row)})
-    End Sub
-
-    Private Shared Function RowOf(grid As DataGridView, column As String, value As String) As Integer
-        For Each r As DataGridViewRow In grid.Rows
-            If Not r.IsNewRow AndAlso (r.Cells(column).Value & "") = value Then Return r.Index
-        Next
-        Return -1
-    End Function
 
     Private Shared Sub Machine(make As String, model As String)
         Exec("insert into mechine_details(mecode,company,model,capacity,capacitymeasure,status) values('" & make & model & "','" & make & "','" & model & "','30','KG',0)")
