@@ -385,7 +385,7 @@ Public Class StockReport
         releaseObject(xlApp)
         releaseObject(xlWorkBook)
         releaseObject(xlWorkSheet)
-        Process.Start("D:\StockValue-" & DateTime.Now.ToShortDateString() & " .xlsx")
+        Try : Process.Start("D:\StockValue-" & DateTime.Now.ToShortDateString() & " .xlsx") : Catch : End Try
         MsgBox("You can find the file D:\StockValue-" & DateTime.Now.ToShortDateString() & " .xlsx")
     End Sub
     ''' <summary>

@@ -164,7 +164,7 @@ Public Class Taxsearch
         releaseObject(excelApp)
         releaseObject(workbook)
         releaseObject(excel)
-        System.Diagnostics.Process.Start("D:\PurchaseTax.xlsx")
+        Try : System.Diagnostics.Process.Start("D:\PurchaseTax.xlsx") : Catch : End Try
         MsgBox("You can find the file D:\PurchaseTax.xlsx")
 
     End Sub

@@ -245,7 +245,7 @@ Partial Public Class gstBilltaxrepo
         releaseObject(m_xlWorksheet1)
 
         ' This opens the saved file with whatever program Windows associates with its extension.
-        Process.Start(Path)
+        Try : Process.Start(Path) : Catch : End Try
 
         ' Fills the progress bar to its maximum so that "Completed..." is shown.
         For i = pb1.Value To pb1.Maximum

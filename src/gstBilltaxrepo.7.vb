@@ -257,7 +257,7 @@ Partial Public Class gstBilltaxrepo
         Dim strarr As String() = Split(xsc, "\")
 
         xltx = Strings.Left(xsc, Len(xsc) - Len(strarr(strarr.Length - 1))) & "\" & strarr(strarr.Length - 1)
-        System.Diagnostics.Process.Start(xltx)
+        Try : System.Diagnostics.Process.Start(xltx) : Catch : End Try
         MsgBox("You can find the file " & xltx)
     End Sub
     Private Sub cmbinvty_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbinvty.SelectedIndexChanged

@@ -166,7 +166,7 @@ Public Class saletax
         releaseObject(xlWorkBook)
         releaseObject(xlWorkSheet)
 
-        System.Diagnostics.Process.Start("D:\vbexcel.xls")
+        Try : System.Diagnostics.Process.Start("D:\vbexcel.xls") : Catch : End Try
         MsgBox("You can find the file D:\vbexcel.xls")
 
     End Sub

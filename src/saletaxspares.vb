@@ -201,7 +201,7 @@ alfa:   count = count + 1
         releaseObject(xlWorkbook)
         releaseObject(xlworksheet)
 
-        System.Diagnostics.Process.Start("D:\PurchaseTax.xlsx")
+        Try : System.Diagnostics.Process.Start("D:\PurchaseTax.xlsx") : Catch : End Try
         MsgBox("You can find the file D:\PurchaseTax.xlsx")
     End Sub
     Private Sub releaseObject(ByVal obj As Object)

@@ -98,7 +98,7 @@ Public Class sparetax
         releaseObject(oBook)
         releaseObject(oSheet)
 
-        Process.Start("D:\PurchaseTax.xlsx")
+        Try : Process.Start("D:\PurchaseTax.xlsx") : Catch : End Try
         MsgBox("You can find the file D:\PurchaseTax.xlsx")
     End Sub
     Private Sub releaseObject(ByVal obj As Object)

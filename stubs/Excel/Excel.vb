@@ -1,6 +1,7 @@
 ' Stand-in for Microsoft Excel through Microsoft.Office.Interop.Excel (a host program that can't be had here).
 ' A worksheet keeps the cells the program sets; SaveAs writes them as tab-separated rows into $EVLETO_EXPORT_DIR
-' (default: <temp>/exports), under the file name the program gives (Windows folders dropped, "/" and ":" made "-").
+' (default: <temp>/exports), under the file name the program gives (Windows folders dropped, "/" and ":" made "-");
+' a path of this system (from the save dialog) is written where it names.
 ' Workbooks.Open reads such a file back.
 Imports System.Collections.Generic
 Imports System.IO
@@ -199,6 +200,7 @@ Namespace Microsoft.Office.Interop.Excel
 
         ''' <summary>Where a Windows path such as D:\SalesTax 12/14/2026.xlsx is written here.</summary>
         Friend Shared Function ExportPath(windowsPath As String) As String
+            If windowsPath.StartsWith("/") Then Return windowsPath
             Dim folder = Environment.GetEnvironmentVariable("EVLETO_EXPORT_DIR")
             If String.IsNullOrEmpty(folder) Then folder = Path.Combine(Path.GetTempPath(), "exports")
             Directory.CreateDirectory(folder)

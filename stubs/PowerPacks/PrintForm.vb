@@ -37,7 +37,10 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
             Dim area = Form.ClientSize
             Using picture As New Bitmap(Math.Max(1, area.Width), Math.Max(1, area.Height))
                 Using g = Graphics.FromImage(picture)
-                    g.CopyFromScreen(Form.PointToScreen(Point.Empty), Point.Empty, area)
+                    ' Only the part of the form that is on the screen can be read from it.
+                    Dim origin = Form.PointToScreen(Point.Empty)
+                    Dim shown = Rectangle.Intersect(New Rectangle(origin, area), Screen.FromControl(Form).Bounds)
+                    If shown.Width > 0 AndAlso shown.Height > 0 Then g.CopyFromScreen(shown.Location, New Point(shown.X - origin.X, shown.Y - origin.Y), shown.Size)
                 End Using
                 Dim target = PrintFileName
                 If String.IsNullOrEmpty(target) Then
