@@ -59,6 +59,7 @@ Public Class StartTests
                    Dim company = "STSEL" & Stamp
                    Register(company)
                    F.login.Hide()
+                   F.selectcom_name.Show()
                    F.SelectCompany.Show()
                    Ui.ClearMessages()
                    F.SelectCompany.cmbcompany.Text = "NOSUCH" & Stamp
