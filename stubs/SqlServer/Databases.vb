@@ -9,15 +9,45 @@ Public Module Databases
     Public AutoCreate As Boolean = False
     Private ReadOnly SetupDone As New ConcurrentDictionary(Of String, Boolean)
     Private ReadOnly Lock As New Object()
+    Private ReadOnly Dropped As New HashSet(Of String)
     Public ReadOnly CaseMaps As New ConcurrentDictionary(Of String, Dictionary(Of String, String))
     Private ReadOnly TableMaps As New ConcurrentDictionary(Of String, Dictionary(Of String, Dictionary(Of String, String)))
+
+    Private ReadOnly TypeMaps As New ConcurrentDictionary(Of String, Dictionary(Of String, Dictionary(Of String, String)))
 
     Public Sub ForgetCase(pgdb As String)
         Dim a As Dictionary(Of String, String) = Nothing
         Dim b As Dictionary(Of String, Dictionary(Of String, String)) = Nothing
         CaseMaps.TryRemove(pgdb, a)
         TableMaps.TryRemove(pgdb, b)
+        TypeMaps.TryRemove(pgdb, b)
     End Sub
+
+    ''' <summary>table -> column -> SQL Server type name, read on the given connection.</summary>
+    Public Function LoadTypes(c As NpgsqlConnection, Optional tx As NpgsqlTransaction = Nothing) As Dictionary(Of String, Dictionary(Of String, String))
+        Dim tm As New Dictionary(Of String, Dictionary(Of String, String))
+        Using cmd As New NpgsqlCommand("SELECT tbl, col, coalesce(sqltype, '') FROM tds_columns", c, tx)
+            Using r = cmd.ExecuteReader()
+                While r.Read()
+                    Dim d As Dictionary(Of String, String) = Nothing
+                    If Not tm.TryGetValue(r.GetString(0), d) Then d = New Dictionary(Of String, String) : tm(r.GetString(0)) = d
+                    d(r.GetString(1)) = r.GetString(2)
+                End While
+            End Using
+        End Using
+        Return tm
+    End Function
+
+    ''' <summary>The committed column types of a database (cached until the next DDL).</summary>
+    Public Function TypeMap(pgdb As String) As Dictionary(Of String, Dictionary(Of String, String))
+        Dim tm As Dictionary(Of String, Dictionary(Of String, String)) = Nothing
+        If TypeMaps.TryGetValue(pgdb, tm) Then Return tm
+        Using c = Open(pgdb)
+            tm = LoadTypes(c)
+        End Using
+        TypeMaps(pgdb) = tm
+        Return tm
+    End Function
 
     ' Column-name map for a query: columns of its tables first, then of any table.
     Public Function CaseMapFor(c As NpgsqlConnection, pgdb As String, tables As List(Of String)) As Dictionary(Of String, String)
@@ -53,7 +83,7 @@ Public Module Databases
     End Function
 
     Public Function ConnString(pgdb As String) As String
-        Return BaseConn & ";Database=" & pgdb & ";Maximum Pool Size=40;Connection Idle Lifetime=20;Timeout=20;Command Timeout=0;No Reset On Close=true"
+        Return BaseConn & ";Database=" & pgdb & ";Maximum Pool Size=40;Connection Idle Lifetime=20;Timeout=20;Command Timeout=0;No Reset On Close=true;Search Path=public,pg_catalog"
     End Function
 
     Public Function Open(pgdb As String) As NpgsqlConnection
@@ -171,7 +201,7 @@ Public Module Databases
                 Do
                     Using cmd As New NpgsqlCommand("SELECT 1 FROM pg_database WHERE datname=@d", c)
                         cmd.Parameters.AddWithValue("d", pg)
-                        If cmd.ExecuteScalar() Is Nothing Then Exit Do
+                        If cmd.ExecuteScalar() Is Nothing AndAlso Not Dropped.Contains(pg) Then Exit Do
                     End Using
                     n += 1 : pg = basePg & "_" & n
                 Loop
@@ -219,6 +249,8 @@ Public Module Databases
             End Using
             Dim dummy As Boolean
             SetupDone.TryRemove(pg, dummy)
+            ForgetCase(pg)
+            Dropped.Add(pg) ' Npgsql keeps the type numbers it read per database name: a new database takes a new name
         End SyncLock
     End Sub
 
@@ -253,17 +285,50 @@ CREATE OR REPLACE FUNCTION tsql_cat(text, text) RETURNS text LANGUAGE sql IMMUTA
 CREATE OR REPLACE FUNCTION tsql_cicat(citext, citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$SELECT ($1::text || $2::text)::citext$$;
 CREATE OR REPLACE FUNCTION tsql_tsadd(timestamp, numeric) RETURNS timestamp LANGUAGE sql IMMUTABLE AS $$SELECT $1 + $2 * interval '1 day'$$;
 CREATE OR REPLACE FUNCTION tsql_tssub(timestamp, numeric) RETURNS timestamp LANGUAGE sql IMMUTABLE AS $$SELECT $1 - $2 * interval '1 day'$$;
+CREATE OR REPLACE FUNCTION tsql_numdiv(numeric, numeric) RETURNS numeric LANGUAGE sql IMMUTABLE AS $$SELECT round($1 OPERATOR(pg_catalog./) $2, 4)$$;
+CREATE OR REPLACE FUNCTION tsql_bpeq(character, character) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$SELECT lower($1::text) = lower($2::text)$$;
+CREATE OR REPLACE FUNCTION tsql_bpne(character, character) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$SELECT lower($1::text) <> lower($2::text)$$;
+CREATE OR REPLACE FUNCTION tsql_bplt(character, character) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$SELECT lower($1::text) < lower($2::text)$$;
+CREATE OR REPLACE FUNCTION tsql_bple(character, character) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$SELECT lower($1::text) <= lower($2::text)$$;
+CREATE OR REPLACE FUNCTION tsql_bpgt(character, character) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$SELECT lower($1::text) > lower($2::text)$$;
+CREATE OR REPLACE FUNCTION tsql_bpge(character, character) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$SELECT lower($1::text) >= lower($2::text)$$;
+CREATE OR REPLACE FUNCTION tsql_bplike(character, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$SELECT $1::text ILIKE $2$$;
+CREATE OR REPLACE FUNCTION tsql_bpnlike(character, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$SELECT $1::text NOT ILIKE $2$$;
+CREATE OR REPLACE FUNCTION tsql_num(text) RETURNS numeric LANGUAGE sql IMMUTABLE AS $$SELECT CASE WHEN btrim($1) = '' THEN 0 ELSE btrim($1)::numeric END$$;
+CREATE OR REPLACE FUNCTION tsql_sadd8(citext, bigint) RETURNS bigint LANGUAGE sql IMMUTABLE AS $$SELECT (CASE WHEN btrim($1::text) = '' THEN 0 ELSE btrim($1::text)::bigint END) + $2$$;
+CREATE OR REPLACE FUNCTION tsql_add8s(bigint, citext) RETURNS bigint LANGUAGE sql IMMUTABLE AS $$SELECT $1 + (CASE WHEN btrim($2::text) = '' THEN 0 ELSE btrim($2::text)::bigint END)$$;
+CREATE OR REPLACE FUNCTION tsql_sadd4(citext, integer) RETURNS integer LANGUAGE sql IMMUTABLE AS $$SELECT (CASE WHEN btrim($1::text) = '' THEN 0 ELSE btrim($1::text)::integer END) + $2$$;
+CREATE OR REPLACE FUNCTION tsql_add4s(integer, citext) RETURNS integer LANGUAGE sql IMMUTABLE AS $$SELECT $1 + (CASE WHEN btrim($2::text) = '' THEN 0 ELSE btrim($2::text)::integer END)$$;
+CREATE OR REPLACE FUNCTION tsql_saddn(citext, numeric) RETURNS numeric LANGUAGE sql IMMUTABLE AS $$SELECT tsql_num($1::text) + $2$$;
+CREATE OR REPLACE FUNCTION tsql_addns(numeric, citext) RETURNS numeric LANGUAGE sql IMMUTABLE AS $$SELECT $1 + tsql_num($2::text)$$;
+CREATE OR REPLACE FUNCTION tsql_saddf(citext, double precision) RETURNS double precision LANGUAGE sql IMMUTABLE AS $$SELECT tsql_num($1::text)::double precision + $2$$;
+CREATE OR REPLACE FUNCTION tsql_addfs(double precision, citext) RETURNS double precision LANGUAGE sql IMMUTABLE AS $$SELECT $1 + tsql_num($2::text)::double precision$$;
+CREATE OR REPLACE FUNCTION tsql_sum_i2(integer, smallint) RETURNS integer LANGUAGE sql IMMUTABLE AS $$SELECT CASE WHEN $2 IS NULL THEN $1 ELSE coalesce($1, 0) + $2 END$$;
+CREATE OR REPLACE AGGREGATE tsql_sum(bigint) (SFUNC = int8pl, STYPE = bigint);
+CREATE OR REPLACE AGGREGATE tsql_sum(integer) (SFUNC = int4pl, STYPE = integer);
+CREATE OR REPLACE AGGREGATE tsql_sum(smallint) (SFUNC = tsql_sum_i2, STYPE = integer);
+CREATE OR REPLACE AGGREGATE tsql_sum(numeric) (SFUNC = numeric_add, STYPE = numeric);
+CREATE OR REPLACE AGGREGATE tsql_sum(double precision) (SFUNC = float8pl, STYPE = double precision);
 DO $do$
 DECLARE ops text[][] := ARRAY[
   ['=','boolean','integer','tsql_beqi'], ['<>','boolean','integer','tsql_bnei'],
   ['=','integer','boolean','tsql_ieqb'], ['<>','integer','boolean','tsql_ineb'],
   ['=','boolean','numeric','tsql_beqn'], ['<>','boolean','numeric','tsql_bnen'],
   ['+','text','text','tsql_cat'], ['+','citext','citext','tsql_cicat'],
-  ['+','timestamp without time zone','numeric','tsql_tsadd'], ['-','timestamp without time zone','numeric','tsql_tssub']];
+  ['+','timestamp without time zone','numeric','tsql_tsadd'], ['-','timestamp without time zone','numeric','tsql_tssub'],
+  ['/','numeric','numeric','tsql_numdiv'],
+  ['=','character','character','tsql_bpeq'], ['<>','character','character','tsql_bpne'],
+  ['<','character','character','tsql_bplt'], ['<=','character','character','tsql_bple'],
+  ['>','character','character','tsql_bpgt'], ['>=','character','character','tsql_bpge'],
+  ['~~','character','text','tsql_bplike'], ['!~~','character','text','tsql_bpnlike'],
+  ['+','citext','bigint','tsql_sadd8'], ['+','bigint','citext','tsql_add8s'],
+  ['+','citext','integer','tsql_sadd4'], ['+','integer','citext','tsql_add4s'],
+  ['+','citext','numeric','tsql_saddn'], ['+','numeric','citext','tsql_addns'],
+  ['+','citext','double precision','tsql_saddf'], ['+','double precision','citext','tsql_addfs']];
   o text[];
 BEGIN
   FOREACH o SLICE 1 IN ARRAY ops LOOP
-    IF NOT EXISTS (SELECT 1 FROM pg_operator WHERE oprname=o[1] AND oprleft=o[2]::regtype AND oprright=o[3]::regtype) THEN
+    IF NOT EXISTS (SELECT 1 FROM pg_operator WHERE oprname=o[1] AND oprleft=o[2]::regtype AND oprright=o[3]::regtype AND oprnamespace='public'::regnamespace) THEN
       EXECUTE format('CREATE OPERATOR %s (LEFTARG = %s, RIGHTARG = %s, FUNCTION = %s)', o[1], o[2], o[3], o[4]);
     END IF;
   END LOOP;

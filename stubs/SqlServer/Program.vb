@@ -30,14 +30,11 @@ Module Program
             End Try
         Loop
 
-        Dim bth As New Thread(Sub() Browser(instances)) With {.IsBackground = True}
-        bth.Start()
-        UserInstance.Start()
-
         Dim listeners As New List(Of TcpListener) From {New TcpListener(IPAddress.Loopback, Port)}
         If Socket.OSSupportsIPv6 Then listeners.Add(New TcpListener(IPAddress.IPv6Loopback, Port))
         For Each l In listeners.ToList()
             Try
+                SharePort(l.Server)
                 l.Start(512)
                 Dim th As New Thread(Sub() AcceptLoop(l)) With {.IsBackground = True}
                 th.Start()
@@ -45,13 +42,60 @@ Module Program
                 If l.LocalEndpoint.AddressFamily = AddressFamily.InterNetwork Then Session.Log("cannot listen on port " & Port & ": " & ex.Message) : Environment.Exit(3)
             End Try
         Next
+        Dim bth As New Thread(Sub() Browser(instances)) With {.IsBackground = True}
+        bth.Start()
+        UserInstance.Start()
         Session.Log("SQL Server stand-in listening on 127.0.0.1:" & Port & " (PostgreSQL: " & Databases.BaseConn & ")")
+        ' SIGTERM hands over to a newer server on the same port: stop taking connections, serve the open ones out
+        Dim term = Runtime.InteropServices.PosixSignalRegistration.Create(Runtime.InteropServices.PosixSignal.SIGTERM,
+            Sub(ctx)
+                ctx.Cancel = True
+                Session.Log("handing over: no new connections, " & Session.Live & " open")
+                For Each l In listeners
+                    Try : l.Stop() : Catch : End Try
+                Next
+                Try : BrowserSocket?.Close() : Catch : End Try
+                UserInstance.StopListening()
+                Dim t As New Thread(
+                    Sub()
+                        Dim until = DateTime.Now.AddMinutes(15)
+                        While Session.Live > 0 AndAlso DateTime.Now < until
+                            Thread.Sleep(500)
+                        End While
+                        Environment.Exit(0)
+                    End Sub) With {.IsBackground = True}
+                t.Start()
+            End Sub)
+        Dim ready = Environment.GetEnvironmentVariable("EVLETO_TDS_READY")
+        If Not String.IsNullOrEmpty(ready) Then IO.File.WriteAllText(ready, Environment.ProcessId.ToString())
         Thread.Sleep(Timeout.Infinite)
+        GC.KeepAlive(term)
     End Sub
+
+    ''' <summary>Lets a newer server bind the same port while this one serves its open connections (SO_REUSEPORT).</summary>
+    Private Sub SharePort(s As Socket)
+        s.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
+        Try
+            s.SetRawSocketOption(1, 15, BitConverter.GetBytes(1)) ' SOL_SOCKET, SO_REUSEPORT (Linux)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private BrowserSocket As UdpClient
 
     Private Sub AcceptLoop(l As TcpListener)
         Do
-            Dim s = l.AcceptSocket()
+            Dim s As Socket
+            Try
+                s = l.AcceptSocket()
+            Catch ex As ObjectDisposedException
+                Return
+            Catch ex As Exception
+                If Not l.Server.IsBound Then Return
+                Session.Log("accept: " & ex.Message)
+                Thread.Sleep(200)
+                Continue Do
+            End Try
             s.NoDelay = True
             Dim th As New Thread(Sub() Call New Session(New NetworkStream(s, True), s).Run(), 256 * 1024) With {.IsBackground = True}
             th.Start()
@@ -62,7 +106,10 @@ Module Program
     Private Sub Browser(instances As List(Of String))
         Dim udp As UdpClient
         Try
-            udp = New UdpClient(New IPEndPoint(IPAddress.Loopback, 1434))
+            udp = New UdpClient(AddressFamily.InterNetwork)
+            SharePort(udp.Client)
+            udp.Client.Bind(New IPEndPoint(IPAddress.Loopback, 1434))
+            BrowserSocket = udp
         Catch ex As Exception
             Session.Log("SQL Browser (UDP 1434) not started: " & ex.Message)
             Return
@@ -70,7 +117,12 @@ Module Program
         Do
             Try
                 Dim ep As New IPEndPoint(IPAddress.Any, 0)
-                Dim data = udp.Receive(ep)
+                Dim data As Byte()
+                Try
+                    data = udp.Receive(ep)
+                Catch ex As ObjectDisposedException
+                    Return
+                End Try
                 If data.Length = 0 Then Continue Do
                 Dim names As New List(Of String)
                 If data(0) = 4 AndAlso data.Length > 1 Then

@@ -34,7 +34,11 @@ Public Class Session
         End SyncLock
     End Sub
 
+    ''' <summary>Sessions open now (a server handing over to a newer one waits for them to end).</summary>
+    Public Shared Live As Integer
+
     Public Sub Run()
+        Interlocked.Increment(Live)
         Try
             Do
                 Dim m = Io.ReadMessage()
@@ -64,6 +68,7 @@ Public Class Session
         Catch ex As Exception
             Log("session ended: " & ex.ToString())
         Finally
+            Interlocked.Decrement(Live)
             DropTx()
             Try
                 Conn.Dispose()
@@ -73,7 +78,28 @@ Public Class Session
         End Try
     End Sub
 
+    Private TxTypes As Dictionary(Of String, Dictionary(Of String, String))
+    Private TxDdl As Boolean
+
+    ''' <summary>SQL Server type of a column as this session sees it (its open transaction included).</summary>
+    Private Function ColTypeOf(tbl As String, col As String) As String
+        Dim m As Dictionary(Of String, Dictionary(Of String, String))
+        If Tx IsNot Nothing Then
+            If TxTypes Is Nothing Then TxTypes = Databases.LoadTypes(TxConn, Tx)
+            m = TxTypes
+        Else
+            m = Databases.TypeMap(PgDb)
+        End If
+        Dim d As Dictionary(Of String, String) = Nothing
+        Dim t As String = Nothing
+        If m.TryGetValue(tbl, d) AndAlso d.TryGetValue(col, t) Then Return t
+        Return Nothing
+    End Function
+
     Private Sub DropTx()
+        TxTypes = Nothing
+        If TxDdl Then Databases.ForgetCase(PgDb)
+        TxDdl = False
         Try
             If Tx IsNot Nothing Then Tx.Rollback()
         Catch
@@ -235,7 +261,7 @@ Public Class Session
                     Dim stmt = Convert.ToString(ps(0).Value)
                     Dim dict As New Dictionary(Of String, ParamVal)
                     For k = 2 To ps.Count - 1
-                        Dim key = ps(k).Name.ToLowerInvariant()
+                        Dim key = ps(k).Name.Trim().ToLowerInvariant()
                         If Not key.StartsWith("@") Then key = "@" & key
                         dict(key) = ps(k)
                     Next
@@ -348,7 +374,8 @@ Public Class Session
         Dim moreBit = If(more, 1, 0)
         Dim st As PgStmt = Nothing
         Try
-            st = New Translator(toks, params, Tx IsNot Nothing).Translate()
+            Dim tr As New Translator(toks, params, Tx IsNot Nothing) With {.CurrentDb = Db, .ColType = AddressOf ColTypeOf}
+            st = tr.Translate()
             Select Case st.Kind
                 Case StmtKind.Noop
                     tw.Done(doneTok, moreBit, 0, 0)
@@ -415,6 +442,9 @@ Public Class Session
             Case "42883", "42804" : Return (206, "Operand type clash: " & msg)
             Case "42702" : Return (209, "Ambiguous column name '" & obj & "'.")
             Case "42803" : Return (8120, msg)
+            Case "23514"
+                If If(ex.ConstraintName, "").StartsWith("tsql_len_") Then Return (8152, "String or binary data would be truncated.")
+                Return (547, "The statement conflicted with the CHECK constraint """ & ex.ConstraintName & """.")
         End Select
         Return (50000, msg)
     End Function
@@ -472,6 +502,8 @@ Public Class Session
             Loop
             If st.DdlChange OrElse st.Meta.Count > 0 Then
                 Databases.ForgetCase(PgDb)
+                TxTypes = Nothing
+                If Tx IsNot Nothing Then TxDdl = True
             End If
             If cols IsNot Nothing Then
                 FinishKinds(cols, rows)
@@ -554,11 +586,11 @@ Public Class Session
         Dim isDate = typ.Contains("time") OrElse typ.Contains("date") OrElse ex.SqlState <> "22P02"
         Dim v = lit.Value.Trim()
         Dim repl As String = Nothing
-        If v = "" Then
-            repl = If(isDate, "1900-01-01", "0")
+        If v = "" OrElse ((v = "-" OrElse v = "+") AndAlso typ.Contains("int")) Then
+            repl = If(isDate, "1900-01-01", "0") ' SQL Server reads '' (and '-', '+' as an integer) as 0
         ElseIf isDate Then
             Dim dt As DateTime
-            If DateTime.TryParse(v, CultureInfo.GetCultureInfo("en-US"), DateTimeStyles.AllowWhiteSpaces, dt) Then repl = dt.ToString("yyyy-MM-dd HH:mm:ss.fff", CultureInfo.InvariantCulture)
+            If DateTime.TryParse(v, CultureInfo.InvariantCulture, DateTimeStyles.AllowWhiteSpaces, dt) Then repl = dt.ToString("yyyy-MM-dd HH:mm:ss.fff", CultureInfo.InvariantCulture)
         Else
             Dim dv As Double
             If Double.TryParse(v.Replace(",", ""), NumberStyles.Float, CultureInfo.InvariantCulture, dv) AndAlso (typ.Contains("int")) Then
@@ -617,7 +649,7 @@ Public Class Session
                             Dim nm = rdr.GetName(k)
                             Dim orig As String = Nothing
                             If caseMap.TryGetValue(nm, orig) Then Return orig
-                            If nm = "?column?" OrElse nm = "coalesce" OrElse nm = "count" OrElse nm = "sum" OrElse nm = "max" OrElse nm = "min" Then Return ""
+                            If nm = "?column?" OrElse nm = "coalesce" OrElse nm = "count" OrElse nm = "sum" OrElse nm = "tsql_sum" OrElse nm = "max" OrElse nm = "min" Then Return ""
                             Return nm
                         End Function
         If names IsNot Nothing Then
@@ -670,6 +702,7 @@ Public Class Session
                     Return rdr.GetValue(k)
             End Select
         Catch ex As Exception
+            Log("value of column " & rdr.GetName(k) & " (" & rdr.GetDataTypeName(k) & ") not read: " & ex.Message)
             Return DBNull.Value
         End Try
     End Function

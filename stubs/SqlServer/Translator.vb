@@ -70,6 +70,13 @@ Public Class Translator
     Private ReadOnly Tt As List(Of Tok)
     Private ReadOnly Prm As Dictionary(Of String, ParamVal)
     Private ReadOnly InTx As Boolean
+    ''' <summary>The session's database (SQL Server name), for db_name().</summary>
+    Public CurrentDb As String
+    ''' <summary>SQL Server type name (lower case) of a table's column, or Nothing: lets a value written into a
+    ''' varchar column take SQL Server's text form.</summary>
+    Public ColType As Func(Of String, String, String)
+    Private ReadOnly TextTargets As New HashSet(Of Integer)
+    Private Shared ReadOnly TextTypes As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {"varchar", "nvarchar", "char", "nchar", "text", "ntext", "sysname"}
     Private sb As New StringBuilder()
     Private lits As New List(Of LitSpan)
     Private Shared ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
@@ -130,6 +137,7 @@ Public Class Translator
         Dim nextOp = At(i + 1).Kind = TK.Op AndAlso "+-*/%".Contains(At(i + 1).Text)
         Dim typed = prevOp OrElse nextOp
         If v Is Nothing OrElse TypeOf v Is DBNull Then W("NULL") : Return
+        If TextTargets.Contains(i) Then WLit(TextForm(p)) : Return
         Select Case True
             Case TypeOf v Is String : WLit(CStr(v))
             Case TypeOf v Is Boolean : WLit(If(CBool(v), "1", "0"))
@@ -158,6 +166,95 @@ Public Class Translator
         End Select
     End Sub
 
+    ''' <summary>A parameter's value as SQL Server converts it to varchar (style 0).</summary>
+    Public Shared Function TextForm(p As ParamVal) As String
+        Dim v = p.Value
+        If TypeOf v Is DateTime Then
+            Dim d = CDate(v)
+            Dim h = d.Hour Mod 12
+            If h = 0 Then h = 12
+            Return d.ToString("MMM", Inv) & " " & d.Day.ToString(Inv).PadLeft(2) & " " & d.Year.ToString(Inv) & " " &
+                   h.ToString(Inv).PadLeft(2) & ":" & d.ToString("mm", Inv) & If(d.Hour < 12, "AM", "PM")
+        End If
+        If TypeOf v Is Double OrElse TypeOf v Is Single Then Return FloatText(CDbl(v))
+        If TypeOf v Is Decimal AndAlso (p.TdsType = &H6E OrElse p.TdsType = &H3C OrElse p.TdsType = &H7A) Then
+            Return Math.Round(CDec(v), 2, MidpointRounding.AwayFromZero).ToString("0.00", Inv)
+        End If
+        If TypeOf v Is Boolean Then Return If(CBool(v), "1", "0")
+        If TypeOf v Is Decimal Then Return CDec(v).ToString(Inv)
+        Return Convert.ToString(v, Inv)
+    End Function
+
+    ''' <summary>float as SQL Server writes it to varchar: at most 6 significant digits, e+nnn beyond 1e6.</summary>
+    Public Shared Function FloatText(x As Double) As String
+        If x = 0 OrElse Double.IsNaN(x) OrElse Double.IsInfinity(x) Then Return "0"
+        Dim r = Double.Parse(x.ToString("E5", Inv), Inv)
+        Dim e = CInt(Math.Floor(Math.Log10(Math.Abs(r))))
+        If e < -4 OrElse e >= 6 Then
+            Dim s = r.ToString("E5", Inv)
+            Dim mant = s.Substring(0, s.IndexOf("E"c))
+            If mant.Contains("."c) Then mant = mant.TrimEnd("0"c).TrimEnd("."c)
+            Return mant & "e" & s.Substring(s.IndexOf("E"c) + 1)
+        End If
+        Dim f = r.ToString("F" & Math.Max(0, 5 - e).ToString(Inv), Inv)
+        If f.Contains("."c) Then f = f.TrimEnd("0"c).TrimEnd("."c)
+        Return f
+    End Function
+
+    ''' <summary>Notes a parameter that is the whole value written into a varchar column.</summary>
+    Private Sub MarkTextTarget(tbl As String, colTok As Integer, valA As Integer, valB As Integer)
+        Dim x = valA, y = valB
+        While y - x >= 3 AndAlso Tt(x).Kind = TK.LParen AndAlso MatchParen(Tt, x, y) = y - 1
+            x += 1 : y -= 1
+        End While
+        If y - x <> 1 OrElse Tt(x).Kind <> TK.Param OrElse ColType Is Nothing OrElse Prm Is Nothing OrElse Not Tt(colTok).IsName Then Return
+        Dim p As ParamVal = Nothing
+        If Not Prm.TryGetValue(Tt(x).Low, p) Then Return
+        Dim v = p.Value
+        If Not (TypeOf v Is DateTime OrElse TypeOf v Is Double OrElse TypeOf v Is Single OrElse TypeOf v Is Decimal) Then Return
+        Dim ty = ColType(tbl, Tt(colTok).Text.Trim().ToLowerInvariant())
+        If ty IsNot Nothing AndAlso TextTypes.Contains(ty) Then TextTargets.Add(x)
+    End Sub
+
+    Private Sub MarkInsertTargets(tbl As String, listAt As Integer)
+        If listAt >= Tt.Count OrElse Tt(listAt).Kind <> TK.LParen Then Return
+        Dim close = MatchParen(Tt, listAt)
+        If Not At(close + 1).IsWord("values") OrElse At(close + 2).Kind <> TK.LParen Then Return
+        Dim vclose = MatchParen(Tt, close + 2)
+        Dim cols = SplitTop(Tt, listAt + 1, close)
+        Dim vals = SplitTop(Tt, close + 3, vclose)
+        If cols.Count <> vals.Count Then Return
+        For k = 0 To cols.Count - 1
+            If cols(k).Item2 > cols(k).Item1 Then MarkTextTarget(tbl, cols(k).Item2 - 1, vals(k).Item1, vals(k).Item2)
+        Next
+    End Sub
+
+    Private Sub MarkUpdateTargets()
+        Dim setAt = -1, d = 0
+        For k = 1 To Tt.Count - 1
+            If Tt(k).Kind = TK.LParen Then d += 1
+            If Tt(k).Kind = TK.RParen Then d -= 1
+            If d = 0 AndAlso Tt(k).IsWord("set") Then setAt = k : Exit For
+        Next
+        If setAt < 2 OrElse Not Tt(setAt - 1).IsName Then Return
+        Dim tbl = Tt(setAt - 1).Text.Trim().ToLowerInvariant()
+        Dim e = setAt + 1
+        d = 0
+        While e < Tt.Count
+            If Tt(e).Kind = TK.LParen Then d += 1
+            If Tt(e).Kind = TK.RParen Then d -= 1
+            If d = 0 AndAlso (Tt(e).IsWord("where") OrElse Tt(e).IsWord("from") OrElse Tt(e).IsWord("output")) Then Exit While
+            e += 1
+        End While
+        For Each a In SplitTop(Tt, setAt + 1, e)
+            Dim eq = -1
+            For k = a.Item1 To a.Item2 - 1
+                If Tt(k).Kind = TK.Op AndAlso Tt(k).Text = "=" Then eq = k : Exit For
+            Next
+            If eq > a.Item1 Then MarkTextTarget(tbl, eq - 1, eq + 1, a.Item2)
+        Next
+    End Sub
+
     ' ---------- generic expression/statement emitter ----------
     Private Class Frame
         Public InOrder As Boolean
@@ -178,7 +275,7 @@ Public Class Translator
     End Sub
 
     Private Shared ReadOnly Specials As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
-        "isnull", "count", "cast", "convert", "datediff", "dateadd", "datepart", "datename", "iif", "try_cast", "try_convert"}
+        "isnull", "count", "cast", "convert", "datediff", "dateadd", "datepart", "datename", "iif", "try_cast", "try_convert", "db_name"}
 
     Public Sub EmitRange(a As Integer, b As Integer)
         Dim frames As New Stack(Of Frame)
@@ -285,6 +382,10 @@ Public Class Translator
                 EmitSpecial(low, i + 2, j)
                 i = j + 1 : Continue While
             End If
+            If low = "sum" AndAlso At(i + 1).Kind = TK.LParen AndAlso At(i - 1).Kind <> TK.Dot Then
+                ' sum keeps the argument's integer type, as in SQL Server (PostgreSQL widens it)
+                W("tsql_sum") : i += 1 : Continue While
+            End If
             If PgOnlyReserved.Contains(low) AndAlso At(i + 1).Kind <> TK.LParen Then
                 W(QuoteName(low)) : i += 1 : Continue While
             End If
@@ -387,6 +488,8 @@ Public Class Translator
         Select Case name
             Case "isnull"
                 W("coalesce(") : EmitRange(a, b) : W(")")
+            Case "db_name"
+                If b > a Then W("NULL") Else WLit(If(CurrentDb, "master"))
             Case "count"
                 W("(count(") : EmitRange(a, b) : W("))::int")
             Case "iif"
@@ -552,6 +655,7 @@ Public Class Translator
                 End While
                 EmitRange(i, nameEnd)
                 Dim tbl = If(nameEnd > i, Tt(nameEnd - 1).Text.Trim().ToLowerInvariant(), "")
+                MarkInsertTargets(tbl, nameEnd)
                 Dim r As PgStmt
                 If nameEnd < Tt.Count AndAlso (Tt(nameEnd).IsWord("values") OrElse Tt(nameEnd).IsWord("select")) Then
                     Dim at = sb.Length
@@ -564,6 +668,7 @@ Public Class Translator
                 End If
                 Return r
             Case "update"
+                MarkUpdateTargets()
                 EmitRange(0, Tt.Count)
                 Return Done(StmtKind.Dml, &HC5)
             Case "delete"
@@ -642,7 +747,10 @@ Public Class Translator
         ' reads [db].[dbo].[name] forms; returns the last part
         Dim name = ""
         While i < Tt.Count AndAlso (Tt(i).IsName OrElse Tt(i).Kind = TK.Dot)
-            If Tt(i).IsName Then name = Tt(i).Text.Trim()
+            If Tt(i).IsName Then
+                If name <> "" AndAlso Tt(i - 1).Kind <> TK.Dot Then Exit While
+                name = Tt(i).Text.Trim()
+            End If
             i += 1
         End While
         Return name
@@ -698,6 +806,7 @@ Public Class Translator
         If te < b AndAlso Tt(te).Kind = TK.LParen Then te = MatchParen(Tt, te, b) + 1
         Dim ty = TypeText(k, te)
         W(MapType(ty.Item1, ty.Item3, m))
+        W(LengthCheck(m))
         k = te
         While k < b
             Dim t = Tt(k)
@@ -747,6 +856,18 @@ Public Class Translator
             EmitRange(k, k + 1) : k += 1
         End While
         Return m
+    End Function
+
+    ''' <summary>varchar(n) becomes citext: a CHECK keeps SQL Server's "String or binary data would be truncated".</summary>
+    Private Shared Function LengthCheck(m As ColMeta) As String
+        If m Is Nothing OrElse Not m.MaxLen.HasValue OrElse m.MaxLen.Value <= 0 OrElse m.MaxLen.Value >= 8000 Then Return ""
+        If m.SqlType <> "varchar" AndAlso m.SqlType <> "nvarchar" Then Return ""
+        Return "CONSTRAINT " & QuoteName(LenCheckName(m.Col)) & " CHECK (length(" & QuoteName(m.Col) & "::text) <= " & m.MaxLen.Value & ")"
+    End Function
+
+    Public Shared Function LenCheckName(col As String) As String
+        Dim n = "tsql_len_" & col.Trim().ToLowerInvariant()
+        Return If(n.Length > 63, n.Substring(0, 63), n)
     End Function
 
     Private Shared Function Join(Tt As List(Of Tok), r As (Integer, Integer)) As String
@@ -834,7 +955,9 @@ Public Class Translator
             If te < Tt.Count AndAlso Tt(te).Kind = TK.LParen Then te = MatchParen(Tt, te) + 1
             Dim ty = TypeText(i + 1, te)
             Dim pg = MapType(ty.Item1, ty.Item3, m)
-            W("ALTER COLUMN " & QuoteName(col) & " TYPE " & pg & " USING " & QuoteName(col) & "::" & pg)
+            W("DROP CONSTRAINT IF EXISTS " & QuoteName(LenCheckName(col)) & ", ALTER COLUMN " & QuoteName(col) & " TYPE " & pg & " USING " & QuoteName(col) & "::" & pg)
+            Dim chk = LengthCheck(m)
+            If chk <> "" Then W(", ADD " & chk)
             If te < Tt.Count AndAlso Tt(te).IsWord("not") Then
                 W(", ALTER COLUMN " & QuoteName(col) & " SET NOT NULL")
             ElseIf te < Tt.Count AndAlso Tt(te).IsWord("null") Then

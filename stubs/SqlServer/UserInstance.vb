@@ -17,17 +17,36 @@ Public Module UserInstance
         End Get
     End Property
 
+    Private Listener As Socket
+
+    Public Sub StopListening()
+        Try
+            If Listener IsNot Nothing Then Listener.Close()
+        Catch
+        End Try
+    End Sub
+
     Public Sub Start()
         Try
             If File.Exists(SocketPath) Then File.Delete(SocketPath)
             Dim l As New Socket(AddressFamily.Unix, SocketType.Stream, ProtocolType.Unspecified)
             l.Bind(New UnixDomainSocketEndPoint(SocketPath))
             l.Listen(512)
+            Listener = l
             File.SetUnixFileMode(SocketPath, CType(&H1FF, UnixFileMode))
             Dim th As New Thread(
                 Sub()
                     Do
-                        Dim s = l.Accept()
+                        Dim s As Socket
+                        Try
+                            s = l.Accept()
+                        Catch ex As ObjectDisposedException
+                            Return
+                        Catch ex As SocketException
+                            If Listener Is Nothing OrElse Not l.IsBound Then Return
+                            Thread.Sleep(200)
+                            Continue Do
+                        End Try
                         Dim w As New Thread(Sub() Call New Session(New NetworkStream(s, True), s).Run(), 256 * 1024) With {.IsBackground = True}
                         w.Start()
                     Loop

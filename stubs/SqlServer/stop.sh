@@ -2,8 +2,11 @@
 # A stand-in for SQL Server: stops the TDS server and the PostgreSQL cluster started by start.sh.
 pgdir="${1:-${EVLETO_PG_DIR:-/tmp/evleto-pg}}"
 if [ -f "$pgdir/tds.pid" ]; then
-  kill "$(cat "$pgdir/tds.pid")" 2>/dev/null
-  rm -f "$pgdir/tds.pid"
+  pid="$(cat "$pgdir/tds.pid")"
+  kill -INT "$pid" 2>/dev/null   # SIGTERM would hand over (serve open connections out); SIGINT stops at once
+  for i in $(seq 1 20); do kill -0 "$pid" 2>/dev/null || break; sleep 0.25; done
+  kill -KILL "$pid" 2>/dev/null
+  rm -f "$pgdir/tds.pid" "$pgdir/tds.stamp"
 fi
 if [ -f "$pgdir/data/PG_VERSION" ]; then
   if [ "$(id -u)" = 0 ]; then
