@@ -95,8 +95,9 @@ Partial Public Class SelectCompany
         End If
         lbldbpath.Text = dt.Rows(0)("dbpath")
         ' The same string registration used to build the company tables (con1str): the database
-        ' file is <folder>\<COMPANY>.mdf.
-        Dim constr As String = "Data Source=.\SQLEXPRESS;Integrated Security=True;Connect Timeout=30;User Instance=True;AttachDbFilename=" & lbldbpath.Text & "\" & company & ".mdf"
+        ' file is <folder>\<COMPANY>.mdf. The forms leave their connections open, so the pool is
+        ' as large as DATABASE3's (selectcom_name).
+        Dim constr As String = "Data Source=.\SQLEXPRESS;Integrated Security=True;Connect Timeout=30;User Instance=True;Max Pool Size=9999;AttachDbFilename=" & lbldbpath.Text & "\" & company & ".mdf"
         For Each file As String In New String() {"connectiond.txt", "connection.txt", "connectionduplicate.txt"}
             Dim sw As New System.IO.StreamWriter(Application.StartupPath & "\\" & file)
             sw.Write(constr)

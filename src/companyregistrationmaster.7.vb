@@ -401,7 +401,7 @@ Partial Public Class companyregistrationmaster
     Public Function insert() As Integer
         Dim company As String = txtcompany.Text.Trim.ToUpper
         Dim package As String = IIf(opt1.Checked = True, "FULL PACK", "STAMPING")
-        Dim cmd As New SqlCommand("insert into COMPANYMASTER(Company,Databasename,Address,Phone,Mobile,Email,Tin,Cst,gst_no,state,state_code,PACKAGE) values(@Company,@Databasename,@Address,@Phone,@Mobile,@Email,@Tin,@Cst,@gst_no,@state,@state_code,@PACKAGE)", con1, tabletrans)
+        Dim cmd As New SqlCommand("insert into COMPANYMASTER(Company,Databasename,Address,Phone,Mobile,Email,Tin,Cst,gst_no,state,state_code,PACKAGE,bill_type) values(@Company,@Databasename,@Address,@Phone,@Mobile,@Email,@Tin,@Cst,@gst_no,@state,@state_code,@PACKAGE,@bill_type)", con1, tabletrans)
         cmd.Parameters.Add("@Company", SqlDbType.VarChar, 200).Value = company
         cmd.Parameters.Add("@Databasename", SqlDbType.VarChar, 200).Value = company
         cmd.Parameters.Add("@Address", SqlDbType.VarChar, 550).Value = txtaddress.Text.Trim
@@ -414,6 +414,8 @@ Partial Public Class companyregistrationmaster
         cmd.Parameters.Add("@state", SqlDbType.VarChar, 250).Value = txtState.Text.Trim.ToUpper
         cmd.Parameters.Add("@state_code", SqlDbType.VarChar, 250).Value = txtscode.Text.Trim
         cmd.Parameters.Add("@PACKAGE", SqlDbType.VarChar, 50).Value = package
+        ' The sales and service bills read bill_type; Company Settings changes it, like its 'NO' siblings.
+        cmd.Parameters.Add("@bill_type", SqlDbType.VarChar, 250).Value = "NO"
         Dim ival As Integer = cmd.ExecuteNonQuery()
         Dim cmd1 As New SqlCommand("insert into company_master(company,address,phone,mobile,email,tin,cst,PACKAGE) values(@company,@address,@phone,@mobile,@email,@tin,@cst,@PACKAGE)", con1, tabletrans)
         cmd1.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company

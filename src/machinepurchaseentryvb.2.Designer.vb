@@ -61,5 +61,11 @@ Partial Class machinepurchaseentryvb
     Friend WithEvents txtQty As System.Windows.Forms.TextBox
     Friend WithEvents lblMachineID As System.Windows.Forms.Label
     Friend WithEvents colMachineCode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colCGSTp As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colcgstamtp As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colSGSTp As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colsgstamt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colCGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colSGST As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents txtcgst As System.Windows.Forms.TextBox
 End Class

@@ -336,6 +336,14 @@ Partial Public Class machinepurchaseentryvb
 
                     dgv.Rows(existind).Cells("colSprice").Value = txtSPrice.Text.Trim
                     dgv.Rows(existind).Cells("colStax").Value = txtStax.Text.Trim
+                    ' This form takes the purchase tax as one rate, so the purchase CGST/SGST split
+                    ' is 0; the sale split is the CGST/SGST boxes.
+                    dgv.Rows(existind).Cells("colCGSTp").Value = 0
+                    dgv.Rows(existind).Cells("colcgstamtp").Value = 0
+                    dgv.Rows(existind).Cells("colSGSTp").Value = 0
+                    dgv.Rows(existind).Cells("colsgstamt").Value = 0
+                    dgv.Rows(existind).Cells("colCGST").Value = Val(txtcgst.Text)
+                    dgv.Rows(existind).Cells("colSGST").Value = Val(txtsgst.Text)
 
                 Next
 
@@ -346,6 +354,8 @@ Partial Public Class machinepurchaseentryvb
                 txtNetTax.Text = 0
                 txtGtotal.Text = 0
                 txtFright.Text = 0
+                txttcgst.Text = 0
+                txttsgst.Text = 0
 
                 For i = 0 To dgv.Rows.Count - 2
 

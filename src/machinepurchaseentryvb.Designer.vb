@@ -35,6 +35,12 @@ Partial Class machinepurchaseentryvb
         Me.colSprice = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colStax = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colMachineCode = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colCGSTp = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colcgstamtp = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colSGSTp = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colsgstamt = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colCGST = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colSGST = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.txtsearch = New System.Windows.Forms.TextBox()
@@ -246,7 +252,7 @@ Partial Class machinepurchaseentryvb
         Me.dgv.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle3
         Me.dgv.BackgroundColor = System.Drawing.SystemColors.Control
         Me.dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.btnRemove, Me.colItemSlno, Me.colManufacturar, Me.col, Me.colSlno, Me.colPrice, Me.coltaxamt, Me.colchoice, Me.colstate, Me.colSprice, Me.colStax, Me.colMachineCode})
+        Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.btnRemove, Me.colItemSlno, Me.colManufacturar, Me.col, Me.colSlno, Me.colPrice, Me.coltaxamt, Me.colchoice, Me.colstate, Me.colSprice, Me.colStax, Me.colMachineCode, Me.colCGSTp, Me.colcgstamtp, Me.colSGSTp, Me.colsgstamt, Me.colCGST, Me.colSGST})
         Me.dgv.Location = New System.Drawing.Point(1, 183)
         Me.dgv.Name = "dgv"
         Me.dgv.ReadOnly = True
@@ -355,6 +361,48 @@ Partial Class machinepurchaseentryvb
         Me.colMachineCode.HeaderText = "colMachineCode"
         Me.colMachineCode.Name = "colMachineCode"
         Me.colMachineCode.ReadOnly = True
+        '
+        'colCGSTp
+        '
+        Me.colCGSTp.HeaderText = "P CGST %"
+        Me.colCGSTp.Name = "colCGSTp"
+        Me.colCGSTp.ReadOnly = True
+        Me.colCGSTp.Visible = False
+        '
+        'colcgstamtp
+        '
+        Me.colcgstamtp.HeaderText = "P CGST Amt"
+        Me.colcgstamtp.Name = "colcgstamtp"
+        Me.colcgstamtp.ReadOnly = True
+        Me.colcgstamtp.Visible = False
+        '
+        'colSGSTp
+        '
+        Me.colSGSTp.HeaderText = "P SGST %"
+        Me.colSGSTp.Name = "colSGSTp"
+        Me.colSGSTp.ReadOnly = True
+        Me.colSGSTp.Visible = False
+        '
+        'colsgstamt
+        '
+        Me.colsgstamt.HeaderText = "P SGST Amt"
+        Me.colsgstamt.Name = "colsgstamt"
+        Me.colsgstamt.ReadOnly = True
+        Me.colsgstamt.Visible = False
+        '
+        'colCGST
+        '
+        Me.colCGST.HeaderText = "S CGST %"
+        Me.colCGST.Name = "colCGST"
+        Me.colCGST.ReadOnly = True
+        Me.colCGST.Visible = False
+        '
+        'colSGST
+        '
+        Me.colSGST.HeaderText = "S SGST %"
+        Me.colSGST.Name = "colSGST"
+        Me.colSGST.ReadOnly = True
+        Me.colSGST.Visible = False
         '
         'GroupBox2
         '

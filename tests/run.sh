@@ -9,7 +9,8 @@ cp -u ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/* "$OUT"/
 args=("$@"); set --
 source env.sh
 set +e
-(cd "$OUT" && xvfb-run -a mono xunit.console.exe evleto.Tests.dll -parallel none -noshadow -nologo -xml /tmp/evleto-tests.xml "${args[@]}") 
+rm -f /tmp/evleto-tests.xml
+(cd "$OUT" && xvfb-run -a mono xunit.console.exe evleto.Tests.dll -parallel none -appdomains denied -noshadow -nologo -xml /tmp/evleto-tests.xml "${args[@]}") 
 rc=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
@@ -18,5 +19,7 @@ try:
     print(f"{a.get('passed')} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed")
 except Exception as e:
     print("0 passed, 1 failed")
+    raise SystemExit(1)
 PY
+[ $? -eq 0 ] || exit 1
 exit $rc

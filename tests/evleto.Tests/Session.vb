@@ -21,7 +21,7 @@ Friend Module Session
 
     ''' <summary>The connection string Select Company writes for a company of this run.</summary>
     Public Function Con(company As String) As String
-        Return "Data Source=.\SQLEXPRESS;Integrated Security=True;Connect Timeout=30;User Instance=True;AttachDbFilename=" & DbDir & "\" & company & ".mdf"
+        Return "Data Source=.\SQLEXPRESS;Integrated Security=True;Connect Timeout=30;User Instance=True;Max Pool Size=9999;AttachDbFilename=" & DbDir & "\" & company & ".mdf"
     End Function
 
     ''' <summary>The first value a query gives on the signed-in company's database (or another connection).</summary>

@@ -8,6 +8,7 @@ Imports System.Threading
 Public Module Ui
     Private ReadOnly started As New ManualResetEvent(False)
     Private marshal As Control
+    Private unhandled As Exception
     Private ReadOnly shown As New List(Of String)
 
     ''' <summary>The button that closes the message boxes (Yes answers the program's confirmations).</summary>
@@ -40,6 +41,7 @@ Public Module Ui
                                                  failure = ex
                                              End Try
                                          End Sub))
+        If failure Is Nothing Then failure = Interlocked.Exchange(unhandled, Nothing)
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
@@ -55,6 +57,8 @@ Public Module Ui
     End Sub
 
     Private Sub Loop_()
+        ' An error the program leaves unhandled in its message loop fails the test that caused it.
+        AddHandler Application.ThreadException, Sub(sender, e) unhandled = e.Exception
         marshal = New Control()
         marshal.CreateControl()
         Dim closer As New Windows.Forms.Timer With {.Interval = 50}

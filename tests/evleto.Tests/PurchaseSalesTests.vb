@@ -1,0 +1,332 @@
+''' <summary>
+''' Issue 9, machine and spares purchase and sales (jobs.md §6.3, §6.6, §6.11), each job opened from its menu in the
+''' jobs company (JobsTest): purchase entry with and without serial numbers, purchase return, sales entry with GST and
+''' with the Form 8 invoice, sales return, DC accounts, spares purchase and spares sales.
+''' </summary>
+<Collection("program")>
+Public Class PurchaseSalesTests
+    Inherits JobsTest
+
+    Public Sub New()
+        Jobs()
+    End Sub
+
+    Private Shared Function Num(sql As String) As Double
+        Dim o = Scalar(sql)
+        If o Is Nothing OrElse IsDBNull(o) Then Return 0
+        Return CDbl(o)
+    End Function
+
+    ''' <summary>The GST switch of the company (companymaster.gst_status); no form a user reaches writes it.</summary>
+    Private Shared Sub Gst(yes As Boolean)
+        Exec("update companymaster set gst_status='" & If(yes, "YES", "NO") & "'")
+    End Sub
+
+    ''' <summary>Company Settings as the user sets them: purchase without serial numbers, bill type.</summary>
+    Private Shared Sub Settings(withoutSlNo As Boolean, Optional billtype As String = "NO")
+        With F.CompanySettings
+            .Show()
+            .cmbSlNO.Text = If(withoutSlNo, "TRUE", "FALSE")
+            .cbobilltype.Text = billtype
+            .btnSubmit.PerformClick()
+            .Close()
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub J19_PurchaseWithSerialNumbersIsSavedSearchedAndModified()
+        Dim cash0 As Double = Num("select cashinhand from cashstatus")
+        Dim pno As String = ""
+        Ui.Run(Sub()
+                   Menu(F.master1.EntryToolStripMenuItem)
+                   With F.machinepurchaseentryvbOld
+                       pno = .lblPNo.Text
+                       .txtInvoiceNo.Text = "P19" : .txtDistributer.Text = "ACME SCALES" : .txtplace.Text = "KOCHI"
+                       .txtSalesman.Text = "ROAD" : .txtRemarks.Text = "NA"
+                       For Each sl In {"P19-1", "P19-2"}
+                           .cbocompany.Text = "USHA" : .cbomodel.Text = "XL200" : .txtSLNo.Text = sl
+                           .txtPPrice.Text = "8000" : .txttax.Text = "18" : .txtSPrice.Text = "10000" : .txtStax.Text = "18"
+                           Idle() : .btnAdd.PerformClick()
+                       Next
+                       .rb1.Checked = True
+                       .txtPAmt.Text = "5000"
+                       Idle() : .btnPurchase.PerformClick()
+                       Assert.Contains("Purchase Entered sucessfully to the database", Ui.Messages)
+                   End With
+               End Sub)
+        Assert.Equal(2.0, Num("select count(*) from machine_stock where status=0 and soldstatus=0 and meslno in ('P19-1','P19-2')"))
+        Assert.Equal(cash0 - 5000, Num("select cashinhand from cashstatus"))
+        Ui.Run(Sub()
+                   With F.machinepurchaseentryvbOld
+                       Idle()
+                       .txtsearch.Text = pno
+                       .btnsearch.PerformClick()
+                       Assert.Equal("P19", .txtInvoiceNo.Text)
+                       .rb2.Checked = True
+                       .cbobank.Text = "SBI" : .cbobranch.Text = "TVM" : .cboaccno.Text = "1111"
+                       .txtcno.Text = "C1901" : .txtchamt.Text = "5000"
+                       Idle() : .btnmodify.PerformClick()
+                       Assert.Contains("Purchase modified sucessfully to the database", Ui.Messages)
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(cash0, Num("select cashinhand from cashstatus"))
+        Assert.Equal(1.0, Num("select count(*) from bank_detailsnew where status=0 and chno='C1901'"))
+        Assert.Equal(2.0, Num("select count(*) from machine_stock where status=0 and meslno in ('P19-1','P19-2')"))
+    End Sub
+
+    <Fact>
+    Public Sub J19_PurchaseWithoutSerialNumbersMakesTheQuantityInStock()
+        Dim before As Double = Num("select count(*) from machine_stock where status=0")
+        Ui.Run(Sub()
+                   Settings(True)
+                   Menu(F.master1.EntryToolStripMenuItem)
+                   With F.machinepurchaseentryvb
+                       Assert.True(.Visible)
+                       Dim pno = .lblPNo.Text
+                       .txtInvoiceNo.Text = "Q19" : .txtDistributer.Text = "ACME SCALES" : .txtplace.Text = "KOCHI"
+                       .txtSalesman.Text = "ROAD" : .txtRemarks.Text = "NA"
+                       .cbocompany.Text = "USHA" : .cbomodel.Text = "XL200" : .txtQty.Text = "2"
+                       .txtPPrice.Text = "7000" : .txttax.Text = "18" : .txtSPrice.Text = "9000" : .txtStax.Text = "18"
+                       Idle() : .btnAdd.PerformClick()
+                       Assert.Equal(3, .dgv.Rows.Count)
+                       .rb1.Checked = True
+                       .txtPAmt.Text = "2000"
+                       Idle() : .btnPurchase.PerformClick()
+                       Assert.Contains("Purchase Entered sucessfully to the database", Ui.Messages)
+                       Idle()
+                       .txtsearch.Text = pno
+                       .btnsearch.PerformClick()
+                       Assert.Equal("Q19", .txtInvoiceNo.Text)
+                       Assert.Equal(3, .dgv.Rows.Count)
+                       .txtPAmt.Text = "3000"
+                       Idle() : .btnmodify.PerformClick()
+                       Assert.Contains("Purchase modified sucessfully to the database", Ui.Messages)
+                       .Close()
+                   End With
+                   Settings(False)
+               End Sub)
+        Assert.Equal(before + 2, Num("select count(*) from machine_stock where status=0"))
+    End Sub
+
+    <Fact>
+    Public Sub J22_PurchaseReturnTakesTheMachinesOutOfStock()
+        Buy("P22", "P22-1", "P22-2")
+        Dim pno As String = Num("select max(purchaseno) from mechine_purchase_master").ToString
+        Ui.Run(Sub()
+                   Menu(F.master1.PurchaseReturnToolStripMenuItem)
+                   With F.PurchaseReturn
+                       .txtno.Text = pno
+                       GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(.txtno, {New KeyEventArgs(Keys.Enter)})
+                       Idle() : .btnReturn.PerformClick()
+                       Assert.Contains("Purchase returned", Ui.Messages)
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(0.0, Num("select count(*) from machine_stock where status=0 and meslno in ('P22-1','P22-2')"))
+    End Sub
+
+    ''' <summary>Fills the sales entry with a customer, the serials and the cash paid.</summary>
+    Private Shared Sub FillSale(saletype As String, paid As String, ParamArray serials() As String)
+        FillGstSale(saletype, paid, "", serials)
+    End Sub
+
+    ''' <summary>As FillSale, with the CGST and SGST rate of each machine (the GST bill).</summary>
+    Private Shared Sub FillGstSale(saletype As String, paid As String, gstrate As String, ParamArray serials() As String)
+        With F.machinesalesentry
+            Idle()
+            .cboSaleType.Text = saletype : .txtName.Text = "RAVI STORES" : .txtaddress.Text = "MARKET ROAD"
+            .txtplace.Text = "KOLLAM" : .txtPhone.Text = "9847111111" : .cboexecutive.Text = "OFFICE"
+            For Each sl In serials
+                .cboCompany.Text = "USHA" : .cboModel.Text = "XL200" : .cbomeslno.Text = sl : .txtPrice.Text = "10000"
+                If gstrate <> "" Then .txtcgst.Text = gstrate : .txtsgst.Text = gstrate
+                Idle() : .btnAdd.PerformClick()
+            Next
+            .cbomode.SelectedIndex = 1
+            .rb1.Checked = True
+            .txtPaidAmt.Text = paid
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub J41_SaleWithGstIsSavedAndPrintedAndWrongBillsAreRefused()
+        Buy("P41", "S41-1", "S41-2")
+        Gst(True)
+        Dim cash0 As Double = Num("select cashinhand from cashstatus")
+        Dim inv As String = ""
+        Try
+            Ui.Run(Sub()
+                       Settings(False)
+                       Menu(F.master1.ToolStripMenuItem2)
+                       With F.machinesalesentry
+                           .btnSubmit.PerformClick()
+                           Assert.Contains("Please enter customer name /shop name !", Ui.Messages)
+                           FillSale("Domestic", "0", "NOSUCH-9")
+                           Assert.Contains("Invalid machine model", Ui.Messages)
+                           Idle() : .btnSubmit.PerformClick()
+                           Assert.Contains("Please Add a mechine for Sale !", Ui.Messages)
+                           Ui.ClearMessages()
+                           FillGstSale("Domestic", "11800", "9", "S41-1")
+                           inv = .txtInvoiceNo.Text
+                           Idle() : .btnSubmit.PerformClick()
+                           Assert.Contains("Sales added successfully to the database", Ui.Messages)
+                           Idle() : .btnprint.PerformClick()
+                           .Close()
+                       End With
+                       Assert.True(F.gstbill.Visible)
+                       Assert.NotNull(F.gstbill.CrystalReportViewer1.ReportSource)
+                       F.gstbill.Close()
+                   End Sub)
+        Finally
+            Gst(False)
+        End Try
+        Assert.Equal(1.0, Num("select count(*) from machine_sale_master where status=0 and invoiceno='" & inv & "'"))
+        Assert.Equal(1.0, Num("select count(*) from machine_stock where meslno='S41-1' and soldstatus=1"))
+        Assert.Equal(0.0, Num("select count(*) from machine_stock where meslno='S41-2' and soldstatus=1"))
+        Assert.Equal(cash0 + 11800, Num("select cashinhand from cashstatus"))
+        Assert.Equal(1.0, Num("select count(*) from form8bilmaster where invoiceno='" & inv & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub J46_SalesReturnBringsTheMachineBackAndTheCashOut()
+        Buy("P46", "S46-1")
+        Dim inv As String = ""
+        Ui.Run(Sub()
+                   Menu(F.master1.ToolStripMenuItem2)
+                   With F.machinesalesentry
+                       FillSale("Domestic", "5000", "S46-1")
+                       inv = .txtInvoiceNo.Text
+                       Idle() : .btnSubmit.PerformClick()
+                       Assert.Contains("Sales added successfully to the database", Ui.Messages)
+                       ' Without GST the bill prints on the Form 8 or Form 8B layout.
+                       Idle() : .btnprint.PerformClick()
+                       Assert.True(F.PrintWithOutBranch8Lazer.Visible Or F.PrintWithOurBranch8bLazer.Visible)
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(1.0, Num("select count(*) from machine_stock where meslno='S46-1' and soldstatus=1"))
+        Dim cash0 As Double = Num("select cashinhand from cashstatus")
+        Ui.Run(Sub()
+                   Menu(F.master1.SalesReturnToolStripMenuItem)
+                   With F.MachineSalesReturn
+                       .txtInvoiceNo.Text = inv
+                       .btnSearch.PerformClick()
+                       Assert.Equal(1, .dgv.Rows.Count)
+                       Assert.Equal("5000", .txtretamt.Text)
+                       Idle() : .btnReturn.PerformClick()
+                       Assert.Contains("Sales returned", Ui.Messages)
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(0.0, Num("select count(*) from machine_stock where meslno='S46-1' and soldstatus=1"))
+        Assert.Equal(1.0, Num("select count(*) from machine_sale_master where status=1 and invoiceno='" & inv & "'"))
+        Assert.Equal(cash0 - 5000, Num("select cashinhand from cashstatus"))
+    End Sub
+
+    <Fact>
+    Public Sub J45_DcIsEnteredAndAccounted()
+        Buy("P45", "D45-1")
+        Dim inv As String = ""
+        Ui.Run(Sub()
+                   Menu(F.master1.ToolStripMenuItem2)
+                   With F.machinesalesentry
+                       FillSale("DC", "2000", "D45-1")
+                       inv = .txtInvoiceNo.Text
+                       Idle() : .btnSubmit.PerformClick()
+                       Assert.Contains("Sales added successfully to the database", Ui.Messages)
+                       .Close()
+                   End With
+                   Menu(F.master1.DcAccountsToolStripMenuItem)
+                   With F.dcaccounts
+                       .txtinvoice.Text = inv
+                       Assert.Equal(1, .dgv.Rows.Count)
+                       Assert.Equal("D45-1", .dgv.Rows(0).Cells("colMeslno").Value)
+                       Assert.Equal(2000.0, CDbl(.txttotal.Text))
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(1.0, Num("select count(*) from dcqueuemaster where status=0 and invoiceno='" & inv & "'"))
+        Assert.Equal(1.0, Num("select count(*) from machine_stock where meslno='D45-1' and soldstatus=1"))
+    End Sub
+
+    ''' <summary>Spares WEIGHT and HOOK in the master (category PARTS, subcategory METAL).</summary>
+    Private Shared Sub SparesMaster()
+        If Num("select count(*) from sparesmaster where itemname='HOOK'") > 0 Then Return
+        Ui.Run(Sub()
+                   Menu(F.master2.LmoToolStripMenuItem)
+                   With F.sparesmaster
+                       For Each n In {"WEIGHT", "HOOK"}
+                           .txtCategory.Text = "PARTS" : .txtSubCategory.Text = "METAL" : .txtItemname.Text = n
+                           .txtPurchaseprice.Text = "100" : .txtSalesprice.Text = "150" : .txtTax.Text = "18" : .txthsn.Text = "7326"
+                           Idle() : .bntAdd.PerformClick()
+                       Next
+                       .Close()
+                   End With
+               End Sub)
+    End Sub
+
+    ''' <summary>Buys 10 of each spare (batch SP1) for cash on the spares purchase entry.</summary>
+    Private Shared Sub BuySpares()
+        Ui.Run(Sub()
+                   Menu(F.master2.EntryToolStripMenuItem)
+                   With F.SPARESPURCHASEENTRY
+                       .txtInvoiceNo.Text = "SP89" : .txtDistributer.Text = "PARTS HOUSE" : .txtplace.Text = "KOCHI"
+                       .txtSalesman.Text = "ROAD" : .txtRemarks.Text = "NA"
+                       For Each n In {"WEIGHT", "HOOK"}
+                           .cmbCategory.Text = "PARTS" : .cmbSubcategory.Text = "METAL" : .cmbItemname.Text = n
+                           .txtbcode.Text = "SP1" : .txtQuantity.Text = "10" : .txtup.Text = "100" : .txttax.Text = "18"
+                           .txtSalesprice.Text = "150" : .txtSaletax.Text = "18"
+                           Idle() : .bntAdd.PerformClick()
+                       Next
+                       .rb1.Checked = True
+                       .txtpaidamount.Text = "1000"
+                       Idle() : .btnPurchase.PerformClick()
+                       .Close()
+                   End With
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J89_SparesPurchaseOfTwoItemsIsSaved()
+        Jobs(spares:=True)
+        SparesMaster()
+        Dim before As Double = Num("select coalesce(sum(quantity),0) from spares_stock where status=0 and batchcode='SP1'")
+        BuySpares()
+        Assert.Contains("Purchase added successfully to the database", Ui.Messages)
+        Assert.Equal(before + 20, Num("select sum(quantity) from spares_stock where status=0 and batchcode='SP1'"))
+    End Sub
+
+    <Fact>
+    Public Sub J98_SparesSaleOfTwoItemsIsSavedAndPrinted()
+        Jobs(spares:=True)
+        SparesMaster()
+        BuySpares()
+        Dim before As Double = Num("select sum(quantity) from spares_stock where status=0 and batchcode='SP1'")
+        Dim inv As String = ""
+        Ui.Run(Sub()
+                   Settings(False)
+                   Menu(F.master2.ToolStripMenuItem2)
+                   With F.sparessalesentry
+                       inv = .txtInvoiceNo.Text
+                       .txtDistributer.Text = "MANI TRADERS" : .txtplace.Text = "KOLLAM"
+                       For Each n In {"WEIGHT", "HOOK"}
+                           .cmbCategory.Text = "PARTS" : .cmbSubcategory.Text = "METAL" : .cmbItemname.Text = n
+                           ' Leaving the item box lists its batches; picking one fills the price and tax.
+                           GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(.cmbItemname, {EventArgs.Empty})
+                           .cbobcode.SelectedItem = "SP1"
+                           .txtQuantity.Text = "2"
+                           Idle() : .bntAdd.PerformClick()
+                       Next
+                       .rb1.Checked = True
+                       .txtpaidamount.Text = "300"
+                       Idle() : .btnPurchase.PerformClick()
+                       Assert.Contains("Sales added successfully to the database", Ui.Messages)
+                       Idle() : .btnprint.PerformClick()
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(before - 4, Num("select sum(quantity) from spares_stock where status=0 and batchcode='SP1'"))
+        Assert.Equal(2.0, Num("select count(*) from spares_sales_details where status=0 and purchaseno='" & inv & "'"))
+        Assert.Equal(2.0, Num("select count(*) from All_Bill_Master1 where bill_no='" & inv & "'") + Num("select count(*) from All_Bill_Master where bill_no='" & inv & "'"))
+    End Sub
+End Class

@@ -1,0 +1,411 @@
+Imports System.Reflection
+
+''' <summary>
+''' AMC, complaints and service (issue 8), tried as a new user would: signed into the company of this
+''' run, each job is driven through its form from master1's Services menu, with each value of the
+''' company setting Machine_Wise_Service where the menu chooses between a form and its Old twin. Before
+''' them, what a new user enters first: the company details, a financial year, the cash in hand, the
+''' bill type, a machine model, an engineer and a sales executive, and a spare the engineer holds.
+''' </summary>
+<Collection("program")>
+Public Class ServiceTests
+    Private Shared seeded As Boolean
+
+    Private Shared Sub Prepare(machineWise As Boolean)
+        Ui.Answer = DialogResult.Yes
+        Ui.Run(Sub() Session.SignInTo("SVC"))
+        If Not seeded Then
+            FinancialYear()
+            Exec("update company_master set regaddress='MAIN ROAD',regphone='0471',regmobile='9847000000',regemail='svc@example.com',dealershipno='D1',repairno='R1',issuedate='2024-04-01',t1='',t2='',t3='',t4='',t5='',wmmlno='W1',idno='ID1'",
+                 "delete from cashstatus",
+                 "insert into cashstatus(company,cashinhand,cashstatus,status) select company,10000,1,0 from companymaster where status=0",
+                 "update companymaster set bill_type='No'",
+                 "insert into mechine_details(mecode,company,model,capacity,capacitymeasure,sensitivity,sensmeasure,minvalue,minunit,maxvalue,maxunit,class,stampingcharge,status) values('ME1','ESSAE','DS-215','30','KG','5','G','100','G','30','KG','III',250,0)",
+                 "insert into SERVICE_ENGINEER_DETAILS(empCode,dateofjoining,EmpName,Address,Phone,Mob,designation) values('E1','2024-04-01','RAVI','TOWN','0471','9847','ENGINEER')",
+                 "insert into SERVICE_ENGINEER_DETAILS(empCode,dateofjoining,EmpName,Address,Phone,Mob,designation) values('E2','2024-04-01','MANU','TOWN','0471','9847','Sales Executive')",
+                 "insert into sparesmaster(itemcode,itemname,purchaseprice,salesprice,tax,CATEGORY,SUBCATEGORY,status,hsn) values('SP1','DISPLAY BOARD',300,400,18,'PCB','MAIN',0,'8473')",
+                 "insert into spares_stock(itemname,itemcode,quantity,code,status,batchcode,pprice,sprice,stax,CATEGORY,SUBCATEGORY,tax,cgst,sgst) values('DISPLAY BOARD','SP1',5,'SP1',0,'B1',300,400,18,'PCB','MAIN',18,9,9)",
+                 "insert into eng_stock(category,subcategory,itemname,batchcode,EngName,trn_qty,used_qty) values('PCB','MAIN','DISPLAY BOARD','B1','RAVI',5,0)")
+            seeded = True
+        End If
+        Exec("update companymaster set Machine_Wise_Service=" & If(machineWise, 1, 0))
+        Ui.ClearMessages()
+    End Sub
+
+    ' A customer's machine as a sale or the old-customer entry leaves it.
+    Private Shared Sub CustomerMachine(name As String, slno As String, machineID As String)
+        Exec("insert into customer_records(name,address,place,phone,company,model,meslno,customertype,CustID,Machine_ID,status) values('" & name & "','SHOP ROAD','KOLLAM','9847222222','ESSAE','DS-215','" & slno & "','Sales','-','" & machineID & "',0)")
+    End Sub
+
+    ' Registers a complaint of a new customer from the Services menu and returns its number.
+    Private Shared Function RegisterComplaint(machineWise As Boolean, name As String, slno As String) As String
+        Dim cno As String = Nothing
+        Ui.Run(Sub()
+                   F.master1.RegistrationToolStripMenuItem1.PerformClick()
+                   Dim frm As Form = If(machineWise, CType(F.complaintregisterOld, Form), F.complaintregister)
+                   Dim c = Function(n As String) frm.Controls.Find(n, True)(0)
+                   CType(c("Rbnew"), RadioButton).Checked = True
+                   c("txtcnamem").Text = name
+                   c("txtaddress").Text = "SHOP ROAD"
+                   c("txtplace").Text = "KOLLAM"
+                   c("txtphone").Text = "9847333333"
+                   c("txtcompanym").Text = "ESSAE"
+                   c("txtmodelm").Text = "DS-215"
+                   c("txtslnom").Text = slno
+                   c("txtcomplaint").Text = "DISPLAY NOT WORKING"
+                   Raise(c("txtcomplaint"), "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                   cno = c("txtComplaintRegno").Text.Trim
+                   CType(c("Btnregister"), Button).PerformClick()
+                   frm.Close()
+                   F.PrintWithOutBranch8Lazer.Close()
+               End Sub)
+        Return cno
+    End Function
+
+    ' Gives the complaint to the engineer on the Assign Work screen.
+    Private Shared Sub AssignWork(cno As String, engineer As String)
+        Ui.Run(Sub()
+                   F.master1.AssignWorkToolStripMenuItem.PerformClick()
+                   With F.engineerassignwork
+                       .cboEngineer.Text = engineer
+                       .dgvComplaints.Rows(RowOf(.dgvComplaints, "colcno", cno)).Cells("colSelect").Value = True
+                       .btnAssign.PerformClick()
+                       .btnClose.PerformClick()
+                   End With
+               End Sub)
+    End Sub
+
+    ' Completes the assigned complaint on the service entry screen: the machine, one spare from
+    ' the engineer's stock, service type and a service charge of 200.
+    Private Shared Sub CompleteService(machineWise As Boolean, cno As String, slno As String)
+        Ui.Run(Sub()
+                   F.master1.ServiceDetailsToolStripMenuItem1.PerformClick()
+                   Dim frm As Form = If(machineWise, CType(F.servicedetailsOld, Form), F.servicedetails)
+                   Dim c = Function(n As String) frm.Controls.Find(n, True)(0)
+                   Dim machines = CType(c("dgviewspare"), DataGridView)
+                   If machineWise Then
+                       ClickCell(machines, "btnselect", RowOf(machines, "colcno", cno))
+                   Else
+                       Dim complaints = CType(c("dgvcmp"), DataGridView)
+                       ClickCell(complaints, complaints.Columns(0).Name, RowOf(complaints, complaints.Columns(1).Name, cno))
+                       c("cboCompany").Text = "ESSAE"
+                       c("cboModel").Text = "DS-215"
+                       c("txtSlNo").Text = slno
+                       CType(c("btnAmcAdd"), Button).PerformClick()
+                       machines.CurrentCell = machines.Rows(0).Cells("colsname")
+                       GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(machines, New Object() {New DataGridViewCellEventArgs(2, 0)})
+                   End If
+                   CType(c("rbyes"), RadioButton).Checked = True
+                   Dim spare = CType(c("cmbspare"), ComboBox)
+                   spare.SelectedIndex = spare.FindStringExact("DISPLAY BOARD")
+                   c("txtquantity").Text = "1"
+                   CType(c("bntadd"), Button).PerformClick()
+                   CType(c("rb1"), RadioButton).Checked = True
+                   c("txtservicecharge").Text = "200"
+                   CType(c("bntcompleted"), Button).PerformClick()
+                   frm.Close()
+               End Sub)
+    End Sub
+
+    ' A running AMC contract for a customer's machine, as the AMC entry leaves it.
+    Private Shared Sub AmcContract(customer As String, slno As String, fromdate As Date)
+        Exec("insert into amc_details(company,model,meslno,customer,place,phone,fromdate,todate,amcamount,withspare,amcstatus,address,CustID,amc_no,Total_Amt,status) values('ESSAE','DS-215','" & slno & "','" & customer & "','KOLLAM','9847555555','" & fromdate.ToString("yyyy-MM-dd") & "','" & fromdate.AddDays(365).ToString("yyyy-MM-dd") & "',1000,'No','With Amc','SHOP ROAD','-','" & slno & "',1000,0)")
+    End Sub
+
+    Private Shared Function CashInHand() As Double
+        Return CDbl(Scalar("select cashinhand from cashstatus where status=0"))
+    End Function
+
+    ''' <summary>Raises a control's event as the user's click or key does.</summary>
+    Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(c, New Object() {e})
+    End Sub
+
+
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub AmcEntry_creates_renews_and_removes_a_contract_for_two_machines(machineWise As Boolean)
+        Prepare(machineWise)
+        Dim cash0 = CashInHand()
+        If machineWise Then
+            AmcEntryMachineWise(cash0)
+            Return
+        End If
+        Ui.Run(Sub()
+                   F.master1.AmcEntryRenewToolStripMenuItem.PerformClick()
+                   With F.amccreation
+                       .Rbnew.Checked = True
+                       .txtcnamem.Text = "ANIL"
+                       .txtAddress.Text = "SHOP ROAD"
+                       .txtplace.Text = "KOLLAM"
+                       .txtphone.Text = "9847111111"
+                       For Each sl In {"A100", "A101"}
+                           .txtcompanym.Text = "ESSAE"
+                           .txtmodelm.Text = "DS-215"
+                           .txtslnom.Text = sl
+                           .BtnAdd.PerformClick()
+                       Next
+                       .txtamount.Text = "3000"
+                       .rb1.Checked = True
+                       .btnrenew.PerformClick()
+                   End With
+               End Sub)
+        Assert.Contains("Amc Done Successfully", Ui.Messages)
+        Assert.Equal(2, CInt(Scalar("select count(*) from amc_details where status=0 and customer='ANIL'")))
+        Assert.Equal(2, CInt(Scalar("select count(*) from customer_records where status=0 and name='ANIL'")))
+        Assert.Equal(cash0 + 3000, CashInHand())
+        Dim amcNo = CStr(Scalar("select max(amc_no) from amc_details where status=0 and customer='ANIL'"))
+
+        ' Renewal a year later: the AMC customer is picked from the search, then both machines.
+        Ui.ClearMessages()
+        Ui.Run(Sub()
+                   With F.amccreation
+                       .rbold.Checked = True
+                       Raise(.Label2, "OnClick", EventArgs.Empty)
+                       .txtcname.Text = "ANIL"
+                       ClickCell(.dgv, "bntselect1", RowOf(.dgv, "coplcustomer", "ANIL"))
+                       .dtpdate.Value = Today.AddDays(400)
+                       For Each sl In {"A100", "A101"}
+                           .txtcompanym.Text = "ESSAE"
+                           .txtmodelm.Text = "DS-215"
+                           .txtslnom.Text = sl
+                           .BtnAdd.PerformClick()
+                       Next
+                       .txtamount.Text = "3500"
+                       .btnrenew.PerformClick()
+                   End With
+               End Sub)
+        Assert.Contains("Amc Done Successfully", Ui.Messages)
+        Assert.Equal(Today.AddDays(400), CDate(Scalar("select min(fromdate) from amc_details where status=0 and customer='ANIL'")))
+        Assert.Equal(cash0 + 6500, CashInHand())
+
+        ' Removal: the contract is found with Ctrl+F and removed; its cash goes back out.
+        Ui.ClearMessages()
+        Ui.Run(Sub()
+                   With F.amccreation
+                       Raise(F.amccreation, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.F))
+                       .cmbSearch.SelectedIndex = .cmbSearch.FindStringExact(amcNo)
+                       .btnRemove.PerformClick()
+                   End With
+               End Sub)
+        Assert.Contains("Amc removed Successfully", Ui.Messages)
+        Assert.Equal(0, CInt(Scalar("select count(*) from amc_details where status=0 and customer='ANIL'")))
+        Assert.Equal(cash0 + 3500, CashInHand())
+    End Sub
+
+    ' The machine-wise form takes one machine of a known customer at a time, picked from the
+    ' customer search.
+    Private Sub AmcEntryMachineWise(cash0 As Double)
+        CustomerMachine("BINU", "B200", "M9001")
+        CustomerMachine("BINU", "B201", "M9002")
+        Dim submit = Sub(sl As String, amount As String, day As Date)
+                         Ui.Run(Sub()
+                                    F.master1.AmcEntryRenewToolStripMenuItem.PerformClick()
+                                    With F.amccreationOld
+                                        .rbold.Checked = True
+                                        Raise(.Label18, "OnClick", EventArgs.Empty)
+                                        .txtcnameall.Text = ""
+                                        .txtcnameall.Text = "BINU"
+                                        ClickCell(.dgv, "bntselect1", RowOf(.dgv, "colslno", sl))
+                                        .dtpdate.Value = day
+                                        .txtamount.Text = amount
+                                        .rb1.Checked = True
+                                        .btnrenew.PerformClick()
+                                    End With
+                                End Sub)
+                     End Sub
+        submit("B200", "1500", Today)
+        submit("B201", "1500", Today)
+        Assert.Equal(2, Ui.Messages.Where(Function(m) m = "Amc Done Successfully").Count)
+        Assert.Equal(2, CInt(Scalar("select count(*) from amc_details where status=0 and customer='BINU'")))
+        Assert.Equal(cash0 + 3000, CashInHand())
+
+        ' Removal of the second machine's contract.
+        Ui.ClearMessages()
+        Ui.Run(Sub()
+                   With F.amccreationOld
+                       Raise(.Label2, "OnClick", EventArgs.Empty)
+                       .txtcname.Text = ""
+                       .txtcname.Text = "BINU"
+                       ClickCell(.dgv, "bntselect1", RowOf(.dgv, "colslno", "B201"))
+                       .btnRemove.PerformClick()
+                   End With
+               End Sub)
+        Assert.Contains("Amc removed Successfully", Ui.Messages)
+        Assert.Equal(0, CInt(Scalar("select count(*) from amc_details where status=0 and meslno='B201'")))
+        Assert.Equal(cash0 + 1500, CashInHand())
+
+        ' This form refuses a second contract while one runs; the lapsed machine is renewed a
+        ' year later.
+        Ui.ClearMessages()
+        submit("B201", "1800", Today.AddDays(400))
+        Assert.Contains("Amc Done Successfully", Ui.Messages)
+        Assert.Equal(Today.AddDays(400), CDate(Scalar("select fromdate from amc_details where status=0 and meslno='B201'")))
+        Assert.Equal(cash0 + 3300, CashInHand())
+    End Sub
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub ComplaintRegister_registers_a_complaint_and_prints_it(machineWise As Boolean)
+        Prepare(machineWise)
+        Dim cno = RegisterComplaint(machineWise, If(machineWise, "CHANDRAN", "CHITRA"), "C300")
+        Assert.Contains("Complaint Registered", Ui.Messages)
+        Assert.Equal("No", CStr(Scalar("select state from complaint_records where status=0 and cno='" & cno & "'")))
+    End Sub
+
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub AssignWork_gives_a_registered_complaint_to_an_engineer(machineWise As Boolean)
+        Prepare(machineWise)
+        Dim cno = RegisterComplaint(machineWise, If(machineWise, "DEVAN", "DEEPA"), "D400")
+        Ui.ClearMessages()
+        Ui.Run(Sub()
+                   F.master1.AssignWorkToolStripMenuItem.PerformClick()
+                   With F.engineerassignwork
+                       .cboEngineer.Text = "RAVI"
+                       .dgvComplaints.Rows(RowOf(.dgvComplaints, "colcno", cno)).Cells("colSelect").Value = True
+                       .btnAssign.PerformClick()
+                       Assert.Equal("RAVI", CStr(.dgvAssigned.Rows(RowOf(.dgvAssigned, "colcno2", cno)).Cells("colengineer").Value))
+                       .btnClose.PerformClick()
+                   End With
+               End Sub)
+        Assert.Contains("Work assigned successfully", Ui.Messages)
+        Assert.Equal("RAVI", CStr(Scalar("select engname from service_details where status=0 and completed='no' and cno='" & cno & "'")))
+        Assert.True(CBool(Scalar("select assigned from complaint_records where status=0 and cno='" & cno & "'")))
+    End Sub
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub ServiceEntry_completes_an_assigned_complaint_with_a_spare_and_charges(machineWise As Boolean)
+        Prepare(machineWise)
+        Dim cno = RegisterComplaint(machineWise, If(machineWise, "FAIZAL", "FATHIMA"), "F600")
+        AssignWork(cno, "RAVI")
+        Dim cash0 = CashInHand()
+        Dim used0 = CInt(Scalar("select used_qty from eng_stock where engname='RAVI'"))
+        Ui.ClearMessages()
+        CompleteService(machineWise, cno, "F600")
+        Assert.Contains(Ui.Messages, Function(m) m.StartsWith("The work has been completed"))
+        Assert.Equal("yes", CStr(Scalar("select completed from service_details where status=0 and cno='" & cno & "'")).Trim)
+        Assert.Equal(used0 + 1, CInt(Scalar("select used_qty from eng_stock where engname='RAVI'")))
+        Assert.Equal(cash0 + 672, CashInHand())
+    End Sub
+
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub ServiceWorkReport_lists_the_completed_service_of_the_engineer(machineWise As Boolean)
+        Prepare(machineWise)
+        Dim name = If(machineWise, "GIRISH", "GEETHA")
+        Dim cno = RegisterComplaint(machineWise, name, "G700")
+        AssignWork(cno, "RAVI")
+        CompleteService(machineWise, cno, "G700")
+        Ui.Run(Sub()
+                   F.master1.ServiceToolStripMenuItem.PerformClick()
+                   Dim frm As Form = If(machineWise, CType(F.serviceworkreportOld, Form), F.serviceworkreport)
+                   Dim c = Function(n As String) frm.Controls.Find(n, True)(0)
+                   Dim engineer = CType(c("cboengineer"), ComboBox)
+                   engineer.SelectedIndex = engineer.FindStringExact("RAVI")
+                   Dim grid = CType(c("dgviewdetails"), DataGridView)
+                   Dim row = RowOf(grid, "col", name)
+                   Assert.Equal(672.0, Val(CStr(grid.Rows(row).Cells("coltot").Value)))
+                   If machineWise Then Assert.Equal("G700", CStr(grid.Rows(row).Cells("coplMeSlno").Value))
+                   Try
+                       CType(c("btnPrint"), Button).PerformClick()
+                       Assert.True(F.PrintPriview.Visible)
+                   Finally
+                       F.PrintPriview.Close()
+                       frm.Close()
+                   End Try
+               End Sub)
+    End Sub
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub PendingComplaints_lists_and_prints_the_engineer_s_open_complaints(machineWise As Boolean)
+        Prepare(machineWise)
+        Dim name = If(machineWise, "HARI", "HEMA")
+        Dim cno = RegisterComplaint(machineWise, name, "H800")
+        AssignWork(cno, "RAVI")
+        Ui.Run(Sub()
+                   F.master1.ComplaintRegisterToolStripMenuItem.PerformClick()
+                   With F.ComplaintReg_print
+                       .cboengineer.SelectedIndex = .cboengineer.FindStringExact("RAVI")
+                       Dim row = RowOf(.dgviewdetails, "colslno", cno)
+                       Assert.Equal(name, CStr(.dgviewdetails.Rows(row).Cells("col").Value))
+                       Assert.Equal(.dgviewdetails.Columns("colcompany").Visible, machineWise)
+                       .btnprint.PerformClick()
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(1, CInt(Scalar("select count(*) from serviceprint where name='" & name & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub SalesExecutiveReport_lists_the_machines_the_executive_sold()
+        Prepare(False)
+        Exec("insert into machine_sale_master(invoiceno,executive,customer,address,place,phone,mobile,saledate,granttotal,status) values('S900','MANU','IQBAL','MARKET ROAD','KOLLAM','0474','9847444444','" & Today.ToString("yyyy-MM-dd") & "',12000,0)")
+        Exec("insert into machine_sale_details(invoiceno,ItemSlno,Company,Model,MeSlno,Price,status) values('S900',1,'ESSAE','DS-215','I900',12000,0)")
+        Ui.Run(Sub()
+                   F.master1.SalesToolStripMenuItem.PerformClick()
+                   With F.salesexecutivereport
+                       .cboexecutive.SelectedIndex = .cboexecutive.FindStringExact("MANU")
+                       Dim row = RowOf(.dgv, .dgv.Columns(0).Name, "S900")
+                       Assert.Equal("IQBAL", CStr(.dgv.Rows(row).Cells(1).Value))
+                       Assert.Equal("I900", CStr(.dgv.Rows(row).Cells(8).Value))
+                       .Close()
+                   End With
+               End Sub)
+    End Sub
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub AmcVisit_is_entered_for_a_machine_under_contract(machineWise As Boolean)
+        Prepare(machineWise)
+        Dim customer = If(machineWise, "JOSEPH", "JOSE"), slno = If(machineWise, "J1001", "J1000")
+        AmcContract(customer, slno, Today.AddDays(-30))
+        Ui.Run(Sub()
+                   F.master1.VisitingEntryToolStripMenuItem.PerformClick()
+                   If machineWise Then
+                       With F.AmcVisitingEntryOld
+                           ClickCell(.dgviewmachine, "colbtnSelect", RowOf(.dgviewmachine, "colslno", slno))
+                           .txtPurpose.Text = "ROUTINE CHECK"
+                           .btnSubmit.PerformClick()
+                           .Close()
+                       End With
+                   Else
+                       With F.AmcVisitingEntry
+                           .txtsearchCust.SelectedIndex = .txtsearchCust.FindStringExact(customer & "-KOLLAM")
+                           .dgviewmachine.Rows(RowOf(.dgviewmachine, "colslno", slno)).Cells("colbtnSelect").Value = True
+                           .txtPurpose.Text = "ROUTINE CHECK"
+                           .cboengineer.SelectedIndex = .cboengineer.FindStringExact("RAVI")
+                           .btnSubmit.PerformClick()
+                           .Close()
+                       End With
+                   End If
+               End Sub)
+        Assert.Contains("Details Entered Successfully", Ui.Messages)
+        Assert.Equal("ROUTINE CHECK", CStr(Scalar("select purpose from amcvisitingentry where status=0 and meslno='" & slno & "'")))
+        Assert.True(CBool(Scalar("select visitingstatus from amc_details where status=0 and meslno='" & slno & "'")))
+    End Sub
+
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub EmptyCustomer_is_refused_with_the_form_s_message(machineWise As Boolean)
+        Prepare(machineWise)
+        Dim before = CInt(Scalar("select count(*) from complaint_records"))
+        RegisterComplaint(machineWise, "", "L1200")
+        Assert.Contains("Please enter customer name", Ui.Messages)
+        Assert.Equal(before, CInt(Scalar("select count(*) from complaint_records")))
+    End Sub
+    <Fact>
+    Public Sub CustomerAddress_from_the_machine_history_updates_the_shipping_address()
+        Prepare(False)
+        CustomerMachine("MOHAN", "M1300", "M9100")
+        Ui.Run(Sub()
+                   F.master1.MachineHistoryToolStripMenuItem.PerformClick()
+                   With F.customerhistory
+                       .txtName.Text = "MOHAN"
+                       .txtcompany.Text = "ESSAE"
+                       .txtmodel.Text = "DS-215"
+                       .cbomeslno.Text = "M1300"
+                       .btnmodify.PerformClick()
+                       .Close()
+                   End With
+                   With F.CustomerAddress
+                       Assert.Equal("9847222222", .txtphone.Text)
+                       .txtShipaddress.Text = "GODOWN ROAD"
+                       .btnUpdate.PerformClick()
+                       .btnClose.PerformClick()
+                   End With
+               End Sub)
+        Assert.Contains("Address updated successfully", Ui.Messages)
+        Assert.Equal("GODOWN ROAD", CStr(Scalar("select Shipaddress from customer_records where status=0 and name='MOHAN'")))
+    End Sub
+End Class
