@@ -3,9 +3,7 @@
 pgdir="${1:-${EVLETO_PG_DIR:-/tmp/evleto-pg}}"
 if [ -f "$pgdir/tds.pid" ]; then
   pid="$(cat "$pgdir/tds.pid")"
-  kill -INT "$pid" 2>/dev/null   # SIGTERM would hand over (serve open connections out); SIGINT stops at once
-  for i in $(seq 1 20); do kill -0 "$pid" 2>/dev/null || break; sleep 0.25; done
-  kill -KILL "$pid" 2>/dev/null
+  kill -KILL "$pid" 2>/dev/null   # SIGTERM would hand over (serve the open connections out, for start.sh)
   rm -f "$pgdir/tds.pid" "$pgdir/tds.stamp"
 fi
 if [ -f "$pgdir/data/PG_VERSION" ]; then
