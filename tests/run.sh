@@ -9,13 +9,14 @@ cp -u ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/* "$OUT"/
 args=("$@"); set --
 source env.sh
 set +e
-rm -f /tmp/evleto-tests.xml
-(cd "$OUT" && xvfb-run -a mono xunit.console.exe evleto.Tests.dll -parallel none -appdomains denied -noshadow -nologo -xml /tmp/evleto-tests.xml "${args[@]}") 
+XML=${EVLETO_TEST_XML:-/tmp/evleto-tests.xml}; export XML
+rm -f "$XML"
+(cd "$OUT" && xvfb-run -a mono xunit.console.exe evleto.Tests.dll -parallel none -appdomains denied -noshadow -nologo -xml "$XML" "${args[@]}") 
 rc=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
 try:
-    a = ET.parse('/tmp/evleto-tests.xml').getroot().find('assembly')
+    a = ET.parse(__import__('os').environ['XML']).getroot().find('assembly')
     print(f"{a.get('passed')} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed")
 except Exception as e:
     print("0 passed, 1 failed")
