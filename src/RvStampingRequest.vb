@@ -411,7 +411,6 @@ Partial Public Class RvStampingRequest
         txtConveyance.Enabled = True
     End Sub
     Dim cash As New cashclass
-    Dim com As New companyregisteration
     Dim oe As New otherexpensesclass
     Dim amc As New amcentryclass
     Dim User As New clsUserRights
@@ -458,13 +457,7 @@ Partial Public Class RvStampingRequest
         btnEdit.Visible = False
         fetchreqid()
         loadreqid()
-        Dim al As ArrayList = st.loadpanchayath()
-        cbopanchayath.Items.Clear()
-        For i As Integer = 0 To al.Count - 1
-            If Not IsDBNull(al(i)) AndAlso Not cbopanchayath.Items.Contains(al(i)) Then
-                cbopanchayath.Items.Add(al(i))
-            End If
-        Next
+        StampingRequest.loadpanchayath(cbopanchayath)
         Dim companies As AutoCompleteStringCollection = amc.autocompletecompany
         cboCompany.Items.Clear()
         For i As Integer = 0 To companies.Count - 1
@@ -607,8 +600,8 @@ Partial Public Class RvStampingRequest
         Try
             con1.Open()
             trans = con1.BeginTransaction
-            If cash.checkcashstate(com.fetch_company, con1, trans) = 0 Then
-                cash.changecashstate(com.fetch_company, con1, trans)
+            If cash.checkcashstate(co.fetch_company, con1, trans) = 0 Then
+                cash.changecashstate(co.fetch_company, con1, trans)
             End If
             Dim res1 As Integer = insertstampingRequestMaster(dgv.Rows.Count - 1, cbopanchayath.Text.Trim.ToUpper, txtCircle.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, dtpReqDate.Value.ToShortDateString, "R", con1, trans)
             If res1 > 0 Then
@@ -621,20 +614,20 @@ Partial Public Class RvStampingRequest
                     res1 = insertstampingRequest(CStr(dt.Rows(0).Item(0)), 1, dgv.Rows(i).Cells("colCompany").Value, dgv.Rows(i).Cells("colModel").Value, dgv.Rows(i).Cells("colSlno").Value, Val(dgv.Rows(i).Cells("colFee").Value), cbopanchayath.Text.Trim.ToUpper, txtCircle.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, dgv.Rows(i).Cells("colMin").Value, dgv.Rows(i).Cells("colMax").Value, dgv.Rows(i).Cells("colSensitivity").Value, txtAtsite.Text.Trim.ToUpper, "-", dtpReqDate.Value.ToShortDateString, CStr(dt.Rows(0).Item(11)), CStr(dt.Rows(0).Item(12)), CStr(dt.Rows(0).Item(1)), CStr(dt.Rows(0).Item(10)), CStr(dt.Rows(0).Item(11)), CStr(dgv.Rows(i).Cells("colClass").Value), Val(dgv.Rows(i).Cells("colCAmt").Value), dgv.Rows(i).Cells("colCUstID").Value, dgv.Rows(i).Cells("colRange").Value, machineID, con1, trans)
                 Next
             End If
-            oe.insertotherexpenseswithidduplicate(lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, CDbl(txtConveyance.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping Conveyance fee by cash", "Debit", "Stamping Request", 0, "ca" & generate_otherexp_Id(con1, trans), txtfyear.Text.Trim, con1, trans)
-            res1 = oe.insertotherexpenseswithidduplicate("C" & lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, Val(txtTotcollection.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping fee Collected by cash", "Credit", "Stamping Request", 0, "ca" & generate_otherexp_Id(con1, trans), txtfyear.Text.Trim, con1, trans)
+            oe.insertotherexpenseswithidduplicate(lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, CDbl(txtConveyance.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping Conveyance fee by cash", "Debit", "Stamping Request", 0, "ca" & oe.generate_otherexp_Id("Stamping Request", con1, trans), txtfyear.Text.Trim, con1, trans)
+            res1 = oe.insertotherexpenseswithidduplicate("C" & lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, Val(txtTotcollection.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping fee Collected by cash", "Credit", "Stamping Request", 0, "ca" & oe.generate_otherexp_Id("Stamping Request", con1, trans), txtfyear.Text.Trim, con1, trans)
             If res1 > 0 Then
-                If cash.cashstatuscheck(com.fetch_company, con1, trans) = 0 Then
+                If cash.cashstatuscheck(co.fetch_company, con1, trans) = 0 Then
                     trans.Rollback()
                     con1.Close()
                     MsgBox("please do the cashinhand entry", MsgBoxStyle.Information, "cash in hand entry")
                     Exit Sub
                 End If
-                cash.subtractcashinhand(com.fetch_company, txtTotal.Text, con1, trans)
+                cash.subtractcashinhand(co.fetch_company, txtTotal.Text, con1, trans)
                 cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpReqDate.Value.ToShortDateString, 0, txtTotal.Text.Trim, lblid.Text.Trim.ToUpper & "C", txtlmo.Text.Trim.ToUpper & "-Stamping Request", txtfyear.Text.Trim, con1, trans)
-                cash.addcashinhand(com.fetch_company, Val(txtTotcollection.Text), con1, trans)
+                cash.addcashinhand(co.fetch_company, Val(txtTotcollection.Text), con1, trans)
                 cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpReqDate.Value.ToShortDateString, Val(txtTotcollection.Text), 0, lblid.Text.Trim.ToUpper & "D", txtlmo.Text.Trim.ToUpper & "-Stamping Request Collection", txtfyear.Text.Trim, con1, trans)
-                If cash.CheckNegativeCash(com.fetch_company, CDbl(txtTotal.Text), con1, trans) < 0 Then
+                If cash.CheckNegativeCash(co.fetch_company, CDbl(txtTotal.Text), con1, trans) < 0 Then
                     trans.Rollback()
                     con1.Close()
                     MsgBox("Negative Cash Balance", MsgBoxStyle.Critical)
@@ -655,12 +648,4 @@ Partial Public Class RvStampingRequest
             MsgBox(ex.Message & " Failed...!")
         End Try
     End Sub
-    Function generate_otherexp_Id(ByVal con1 As SqlClient.SqlConnection, ByVal trans As SqlClient.SqlTransaction) As String
-        Dim cmd3 As New SqlClient.SqlCommand("select max(slno) from other_expenses where type='Stamping Request'", con1, trans)
-        Dim obje As Object = cmd3.ExecuteScalar
-        If obje Is System.DBNull.Value Then
-            Return "1"
-        End If
-        Return CStr(CStr(obje) + 1)
-    End Function
 End Class

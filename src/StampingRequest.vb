@@ -348,15 +348,15 @@ Partial Public Class StampingRequest
         btnEdit.Visible = False
         fetchreqid()
         loadreqid()
-        loadpanchayath()
+        loadpanchayath(cbopanchayath)
         LoadCompanyfornonstamping()
     End Sub
-    Sub loadpanchayath()
-        Dim al As ArrayList = st.loadpanchayath()
-        cbopanchayath.Items.Clear()
+    Shared Sub loadpanchayath(ByVal cbo As ComboBox)
+        Dim al As ArrayList = New stampingclass().loadpanchayath()
+        cbo.Items.Clear()
         For i As Integer = 0 To al.Count - 1
-            If Not IsDBNull(al(i)) AndAlso Not cbopanchayath.Items.Contains(al(i)) Then
-                cbopanchayath.Items.Add(al(i))
+            If Not IsDBNull(al(i)) AndAlso Not cbo.Items.Contains(al(i)) Then
+                cbo.Items.Add(al(i))
             End If
         Next
     End Sub
@@ -372,12 +372,7 @@ Partial Public Class StampingRequest
         End Try
     End Sub
     Function generate_otherexp_Id(ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As String
-        Dim cmd3 As New SqlCommand("select max(slno) from other_expenses where type='Stamping Request'", con1, trans)
-        Dim obje As Object = cmd3.ExecuteScalar
-        If obje Is System.DBNull.Value Then
-            Return "1"
-        End If
-        Return CStr(CStr(obje) + 1)
+        Return oe.generate_otherexp_Id("Stamping Request", con1, trans)
     End Function
 
     Private Sub cbopanchayath_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbopanchayath.SelectedIndexChanged
