@@ -23,8 +23,6 @@ Public Class AlterTable
         {"machine_sale_details", "cess", "money", "0"},
         {"spares_sales_master", "cess", "money", "0"},
         {"spares_sales_details", "cess", "money", "0"},
-        {"spares_sales_details", "DISTRIBUTER", "varchar(500)", ""},
-        {"SPARES_PURCHASE_DETAILS", "DISTRIBUTER", "varchar(500)", ""},
         {"form8bilmaster", "STATE", "varchar(300)", ""},
         {"form8bilmaster", "STATE_CODE", "varchar(50)", ""},
         {"stamping_details", "new_lmo", "varchar(500)", ""},

@@ -348,7 +348,7 @@ Partial Public Class companyregistrationmaster
  "[tax] [float] NULL," & _
  "[PDATE] [datetime] NULL," & _
 "[CATEGORY] [varchar](500) NULL,[SUBCATEGORY] [varchar](500) NULL,[CGSTper] [float] NOT NULL CONSTRAINT [DF_SPARES_PURCHASE_DETAILS _CGSTper] DEFAULT (0),[SGSTper] [float] NOT NULL CONSTRAINT [DF_SPARES_PURCHASE_DETAILS _SGSTper] DEFAULT (0),[CGSTamt] [money] NOT NULL CONSTRAINT [DF_SPARES_PURCHASE_DETAILS _CGSTamt]  DEFAULT (0),[SGSTamt] [money] NOT NULL CONSTRAINT [DF_SPARES_PURCHASE_DETAILS _SGSTamt]  DEFAULT (0)" & _
- ",[DISTRIBUTER] [varchar](500) NULL) ON [PRIMARY]", con1, tabletrans)
+ ") ON [PRIMARY]", con1, tabletrans)
         i = cmd1.ExecuteNonQuery()
         Return i
     End Function
@@ -420,7 +420,7 @@ vbTab & "[adv] [varchar](50) NULL" & _
  "[SALEDATE] [datetime] NULL," & _
 "[CATEGORY] [varchar](500) NULL,[SUBCATEGORY] [varchar](500) NULL," & _
 "[CGSTper] [float] NOT NULL CONSTRAINT [DF_spares_sales_details _CGSTper] DEFAULT (0),[SGSTper] [float] NOT NULL CONSTRAINT [DF_spares_sales_details _SGSTper] DEFAULT (0),[CGSTamt] [money] NOT NULL CONSTRAINT [DF_spares_sales_details _CGSTamt]  DEFAULT (0),[SGSTamt] [money] NOT NULL CONSTRAINT [DF_spares_sales_details _SGSTamt]  DEFAULT (0)" & _
- ",[cess] [money] NULL,[DISTRIBUTER] [varchar](500) NULL) ON [PRIMARY]", con1, tabletrans)
+ ",[cess] [money] NULL) ON [PRIMARY]", con1, tabletrans)
         i = cmd1.ExecuteNonQuery()
         Return i
     End Function

@@ -105,8 +105,8 @@ Friend Module Session
     ''' which Go hides, as Log Out and Exit show them again.
     ''' </summary>
     Public Sub SelectAndSignIn(company As String, user As String, password As String)
-        F.master1.Dispose()
-        F.ContolPanel.Dispose()
+        F.master1 = Nothing
+        F.ContolPanel = Nothing
         F.selectcom_name.Show()
         F.SelectCompany.Show()
         F.SelectCompany.cmbcompany.Text = company
