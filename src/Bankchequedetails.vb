@@ -1,30 +1,20 @@
 ''' <summary>
 ''' Cheque register of one bank account (Transaction > Cheque Details): the sales, purchase,
-''' payment and receipt cheques drawn on or paid into it, by cheque date and status. Pending rows
-''' can be passed or cancelled as in chequedetails.
+''' payment and receipt cheques drawn on or paid into it, by cheque date and status. It is
+''' chequedetails (year, dates, rights, Pass and Cancel) with a bank, branch, account and status
+''' to choose, and all four modes in one grid.
 ''' </summary>
 Public Class Bankchequedetails
     Dim chq As New chequeclass
     Dim bank As New bankdetailsclass
-    Dim fc As New Finantialclass
-    Dim User As New clsUserRights
 
     Private Sub Bankchequedetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim dt As New DataTable
-        dt = fc.fetch_fina_year
-        Try
-            txtfyear.Text = dt.Rows(0).Item(0) & "/" & dt.Rows(0).Item(1)
-            dtp1.Value = dt.Rows(0).Item(0)
-            dtp2.Value = dt.Rows(0).Item(1)
-        Catch ex As Exception
-        End Try
         cbostate.SelectedIndex = 0
         cbobank.Items.Clear()
-        dt = bank.getbankname1_dupe
+        Dim dt As DataTable = bank.getbankname1_dupe
         For i As Integer = 0 To dt.Rows.Count - 1
             cbobank.Items.Add(dt.Rows(i).Item(0))
         Next
-        User.SetUserRights(master1.lblUser.Text.Trim)
     End Sub
 
     Private Sub cbobank_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbobank.SelectedIndexChanged
@@ -61,7 +51,9 @@ Public Class Bankchequedetails
         End If
     End Sub
 
-    Sub loadgrid()
+    ''' <summary>Lists nothing until a bank is chosen.</summary>
+    Public Overrides Sub loadgrid()
+        If cbobank.Text.Trim = "" Then Exit Sub
         Dim modes() As String = {"0", "1", "2", "3"}
         Dim types() As String = {"Sales", "Purchase", "Payment", "Receipt"}
         dgv.Rows.Clear()
@@ -87,29 +79,7 @@ Public Class Bankchequedetails
         Next
     End Sub
 
-    Private Sub dgv_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellContentClick
-        If e.RowIndex < 0 Then Exit Sub
-        Dim colname As String = dgv.Columns(e.ColumnIndex).Name
-        If colname <> "colpass" And colname <> "colcancel" Then Exit Sub
-        If User.Right_To_Mod_Trn = False Then
-            MsgBox("You Have No Right To Modify Transaction", MsgBoxStyle.Critical)
-            Exit Sub
-        End If
-        Dim mode As String = dgv.Rows(e.RowIndex).Cells("colmode").Value
-        Dim slno As Long = dgv.Rows(e.RowIndex).Cells("colslno").Value
-        Try
-            If colname = "colpass" Then
-                If chq.passcheque(mode, slno, txtfyear.Text.Trim) > 0 Then
-                    MsgBox("Cheque passed successfully!", MsgBoxStyle.Information)
-                End If
-            Else
-                If chq.cancelcheque(mode, slno) > 0 Then
-                    MsgBox("Cheque cancelled successfully!", MsgBoxStyle.Information)
-                End If
-            End If
-        Catch ex As Exception
-            MsgBox(ex.Message)
-        End Try
-        loadgrid()
-    End Sub
+    Protected Overrides Function RowMode(ByVal row As Integer) As String
+        Return dgv.Rows(row).Cells("colmode").Value
+    End Function
 End Class

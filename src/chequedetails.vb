@@ -27,7 +27,7 @@ Public Class chequedetails
         loadgrid()
     End Sub
 
-    Sub loadgrid()
+    Overridable Sub loadgrid()
         If lblstatus.Text = "0" Then
             Label7.Text = "Sales Cheque Details"
         ElseIf lblstatus.Text = "1" Then
@@ -69,14 +69,15 @@ Public Class chequedetails
             MsgBox("You Have No Right To Modify Transaction", MsgBoxStyle.Critical)
             Exit Sub
         End If
+        Dim mode As String = RowMode(e.RowIndex)
         Dim slno As Long = dgv.Rows(e.RowIndex).Cells("colslno").Value
         Try
             If colname = "colpass" Then
-                If chq.passcheque(lblstatus.Text, slno, txtfyear.Text.Trim) > 0 Then
+                If chq.passcheque(mode, slno, txtfyear.Text.Trim) > 0 Then
                     MsgBox("Cheque passed successfully!", MsgBoxStyle.Information)
                 End If
             Else
-                If chq.cancelcheque(lblstatus.Text, slno) > 0 Then
+                If chq.cancelcheque(mode, slno) > 0 Then
                     MsgBox("Cheque cancelled successfully!", MsgBoxStyle.Information)
                 End If
             End If
@@ -85,4 +86,9 @@ Public Class chequedetails
         End Try
         loadgrid()
     End Sub
+
+    ''' <summary>The mode of a row's cheque: here the one mode the menu chose.</summary>
+    Protected Overridable Function RowMode(ByVal row As Integer) As String
+        Return lblstatus.Text
+    End Function
 End Class
