@@ -120,10 +120,11 @@ Partial Public Class Form1
         End Try
     End Function
     ''' <summary>
-    ''' Same flow as UpdateDataTypes, but the equal-count branch compares column defaults. No value
-    ''' is set before the Try, so on error the result is the Integer default of 0.
+    ''' Same flow as UpdateDataTypes, but the equal-count branch compares column defaults (or the
+    ''' information_schema column named by Compared). No value is set before the Try, so on error
+    ''' the result is the Integer default of 0.
     ''' </summary>
-    Private Function UpdateDefaultValues(ByVal TableName As String) As Integer
+    Private Function UpdateDefaultValues(ByVal TableName As String, Optional ByVal Compared As String = "column_default") As Integer
         Try
             txtTbl.Text = TableName
             Dim adp1, adp2 As SqlDataAdapter
@@ -173,11 +174,11 @@ Partial Public Class Form1
 
                 ' column_default holds the default definition text and is null for columns without
                 ' one. The comparison below is on that text.
-                Adp6 = New SqlDataAdapter("select column_name,data_type,column_default from information_schema.columns where table_name=@table_name order by column_name ", con1str)
+                Adp6 = New SqlDataAdapter("select column_name,data_type," & Compared & " from information_schema.columns where table_name=@table_name order by column_name ", con1str)
                 Adp6.SelectCommand.Parameters.Add("@table_name", SqlDbType.VarChar, 500).Value = TableName
                 Adp6.Fill(dt2)
                 Dim Adp7 As SqlDataAdapter
-                Adp7 = New SqlDataAdapter("select column_name,data_type,column_default from information_schema.columns where table_name=@table_name order by column_name ", con2str)
+                Adp7 = New SqlDataAdapter("select column_name,data_type," & Compared & " from information_schema.columns where table_name=@table_name order by column_name ", con2str)
                 Adp7.SelectCommand.Parameters.Add("@table_name", SqlDbType.VarChar, 500).Value = TableName
                 Adp7.Fill(Dt6)
 
@@ -208,89 +209,9 @@ Partial Public Class Form1
         End Try
     End Function
     ''' <summary>
-    ''' Same flow as UpdateDefaultValues, but the equal-count branch compares whether each column
-    ''' allows NULL (is_nullable).
+    ''' UpdateDefaultValues' flow, comparing whether each column allows NULL (is_nullable).
     ''' </summary>
     Private Function UpdateNullValues(ByVal TableName As String) As Integer
-        Try
-            txtTbl.Text = TableName
-            Dim adp1, adp2 As SqlDataAdapter
-            Dim dt1 As DataTable = New DataTable()
-            Dim dt2 As DataTable = New DataTable()
-            Dim dt4 As DataTable = New DataTable()
-            adp1 = New SqlDataAdapter("select column_name,data_type from information_schema.columns where table_name=@table_name order by ordinal_position ", con1str)
-            adp1.SelectCommand.Parameters.Add("@table_name", SqlDbType.VarChar, 500).Value = TableName
-            adp1.Fill(dt1)
-            adp2 = New SqlDataAdapter("select column_name,data_type from information_schema.columns where table_name=@table_name order by ordinal_position", con2str)
-            adp2.SelectCommand.Parameters.Add("@table_name", SqlDbType.VarChar, 500).Value = TableName
-            adp2.Fill(dt2)
-            Dim FlgCh As Integer = 0
-            Dim ColStrList As String = ""
-            If dt1.Rows.Count <> dt2.Rows.Count Then
-                Dim iUp As Integer
-                For iUp = 0 To dt1.Rows.Count - 1
-                    lst1.Items.Add(UCase(dt1.Rows(iUp)(0)))
-                Next
-                For iDw = 0 To dt2.Rows.Count - 1
-                    lst2.Items.Add(UCase(dt2.Rows(iDw)(0)))
-                    ColStrList += "'" & dt2.Rows(iDw)(0).ToString().Replace("'", "''") & "',"
-                Next
-                MsgBox("following Columns does not exist in " & TableName & " Please Add all columns ")
-                FlgCh = 1
-                lst3.Items.Clear()
-                lst4.Items.Clear()
-                ColStrList = ColStrList.Trim
-                ColStrList = Mid(ColStrList, 1, Len(ColStrList) - 1)
-                txtTbl.Text = TableName
-                Dim AdpChkMis As SqlDataAdapter = New SqlDataAdapter("select column_name from information_schema.columns where table_name=@table_name and column_name not in (" & ColStrList & ") order by 1", con1str)
-                AdpChkMis.SelectCommand.Parameters.Add("@table_name", SqlDbType.VarChar, 500).Value = TableName
-                AdpChkMis.Fill(dt4)
-                For i As Integer = 0 To dt4.Rows.Count - 1
-                    lst3.Items.Add(UCase(dt4.Rows(i)(0)))
-                Next
-
-            Else
-                lst1.Items.Clear()
-                lst2.Items.Clear()
-                lst3.Items.Clear()
-                lst4.Items.Clear()
-                Dim Dt6 As DataTable = New DataTable()
-                Dim Adp6 As SqlDataAdapter
-                dt2.Rows.Clear()
-                dt2.Columns.Clear()
-
-                Adp6 = New SqlDataAdapter("select column_name,data_type,is_nullable from information_schema.columns where table_name=@table_name order by column_name ", con1str)
-                Adp6.SelectCommand.Parameters.Add("@table_name", SqlDbType.VarChar, 500).Value = TableName
-                Adp6.Fill(dt2)
-                Dim Adp7 As SqlDataAdapter
-                Adp7 = New SqlDataAdapter("select column_name,data_type,is_nullable from information_schema.columns where table_name=@table_name order by column_name ", con2str)
-                Adp7.SelectCommand.Parameters.Add("@table_name", SqlDbType.VarChar, 500).Value = TableName
-                Adp7.Fill(Dt6)
-
-                For iUp As Integer = 0 To dt2.Rows.Count - 1
-                    lst1.Items.Add(dt2.Rows(iUp)(0) & "," & dt2.Rows(iUp)(1) & "," & dt2.Rows(iUp)(2))
-                Next
-                For iDw As Integer = 0 To Dt6.Rows.Count - 1
-                    lst2.Items.Add(Dt6.Rows(iDw)(0) & "," & Dt6.Rows(iDw)(1) & "," & Dt6.Rows(iDw)(2))
-                Next
-                lst3.Items.Clear()
-                lst4.Items.Clear()
-                For icm As Integer = 0 To lst1.Items.Count - 1
-                    If UCase(lst1.Items(icm)) <> UCase(lst2.Items(icm)) Then
-                        lst3.Items.Add(UCase(lst1.Items(icm)))
-                    Else
-
-                    End If
-                Next
-
-            End If
-            If lst3.Items.Count > 0 Then
-                UpdateNullValues = 1
-            Else
-                UpdateNullValues = 0
-            End If
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Information)
-        End Try
+        Return UpdateDefaultValues(TableName, "is_nullable")
     End Function
 End Class

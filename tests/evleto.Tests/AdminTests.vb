@@ -58,7 +58,7 @@ Public Class AdminTests
     End Sub
 
     ''' <summary>A Stamping package company whose database has no company master row yet, as an older one.</summary>
-    <Fact(Skip:="Fails when run after the other classes (the registered package reads FULL PACK); to be mended next session")>
+    <Fact>
     Public Sub CompanyMasterIsEnteredWithTheRegisteredPackageAndModified()
         Ui.Run(Sub()
                    Register("ADMCM" & Stamp, fullPack:=False)
