@@ -55,7 +55,8 @@ Module Program
                     Try : l.Stop() : Catch : End Try
                 Next
                 Try : BrowserSocket?.Close() : Catch : End Try
-                UserInstance.StopListening()
+                ' the user-instance socket is left open: the newer server has bound a new one at its path, which closing
+                ' this one would unlink
                 Dim t As New Thread(
                     Sub()
                         Dim until = DateTime.Now.AddMinutes(15)

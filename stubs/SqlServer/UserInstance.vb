@@ -19,13 +19,6 @@ Public Module UserInstance
 
     Private Listener As Socket
 
-    Public Sub StopListening()
-        Try
-            If Listener IsNot Nothing Then Listener.Close()
-        Catch
-        End Try
-    End Sub
-
     Public Sub Start()
         Try
             If File.Exists(SocketPath) Then File.Delete(SocketPath)
