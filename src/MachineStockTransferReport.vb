@@ -5,7 +5,7 @@ Public Class MachineStockTransferReport
     Private Sub btnsearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsearch.Click
         loadgrid()
     End Sub
-    Function loadstocktransferdetails(ByVal fromdate As Date, ByVal todate As Date) As DataTable
+    Overridable Function loadstocktransferdetails(ByVal fromdate As Date, ByVal todate As Date) As DataTable
         Dim dt As New DataTable
         Dim da As New SqlDataAdapter("SELECT   purpose, Name, Transdate, make, model,  meslno  FROM STOCKTRANSFER_DETAILS where transdate between @from and @to and status=0 and type='ST'", con.sqlcon)
         da.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime, 500).Value = fromdate

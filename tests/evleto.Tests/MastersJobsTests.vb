@@ -1,0 +1,155 @@
+''' <summary>
+''' Issue 14, masters and settings (jobs.md §6.1-6.3, §6.8): company settings, LMO and state masters, staff,
+''' price list, bank accounts, sundry creditors/debtors and expense/income ledgers, each opened from master1's menu.
+''' </summary>
+<Collection("program")>
+Public Class MastersJobsTests
+    Inherits JobsTest
+    Public Sub New()
+        Jobs()
+    End Sub
+
+    <Fact>
+    Public Sub J3_CompanySettingsAreSaved()
+        Act(Sub()
+                   Menu(F.master1.CompanySettingsToolStripMenuItem)
+                   F.CompanySettings.txtPrintName.Text = "acme scales"
+                   F.CompanySettings.txt8D.Text = "101"
+                   F.CompanySettings.btnSubmit.PerformClick()
+                   Assert.Contains("Successfully updated the settings", Ui.Messages)
+                   F.CompanySettings.Close()
+               End Sub)
+        Assert.Equal("ACME SCALES", Scalar("select PrintName from companymaster where status=0"))
+        Assert.Equal(101L, CLng(Scalar("select form8invoicestart from companymaster where status=0")))
+    End Sub
+
+    <Fact>
+    Public Sub J10_LmoAndStatesAreEnteredAndModified()
+        Act(Sub()
+                   Menu(F.master1.LmoToolStripMenuItem)
+                   With F.LmoMaster
+                       .btnEnter.PerformClick()
+                       Assert.Contains("Please enter Lmo", Ui.Messages)
+                       For Each n In {"LMO NORTH", "LMO SOUTH"}
+                           .txtLmo.Text = n : .txtLmoRegion.Text = "CIRCLE" : .txtpanchayath.Text = "PANCH" : .txtlmoaddress.Text = "ADDR" : .txtPhone.Text = "12345"
+                           .btnEnter.PerformClick()
+                       Next
+                       Click(.dgv, RowOf(.dgv, "lmonme", "LMO SOUTH"), "colbtnSelect")
+                       .txtPhone.Text = "999"
+                       .btnModify.PerformClick()
+                       Assert.Contains("Lmo details modified sucessfully to the database!", Ui.Messages)
+                       .btnstateadd.PerformClick()
+                   End With
+                   With F.AddState
+                       .btnAdd.PerformClick()
+                       Assert.Contains("Please Enter state name ", Ui.Messages)
+                       .txtstate.Text = "goa" : .txtstatecode.Text = "30"
+                       .btnAdd.PerformClick()
+                       Assert.True(RowOf(.dgv, "colcategory", "GOA") >= 0)
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(2, CInt(Scalar("select count(*) from lmo_details where status=0 and lmo like 'LMO %'")))
+        Assert.Equal("999", Scalar("select phone from lmo_details where lmo='LMO SOUTH'"))
+        Assert.Equal("30", Scalar("select state_code from statemaster where state='GOA' and status=0"))
+    End Sub
+
+    <Fact>
+    Public Sub J12_StaffAreEnteredAndModified()
+        Act(Sub()
+                   Menu(F.master1.StaffToolStripMenuItem)
+                   With F.engineermaster
+                       .bntAdd.PerformClick()
+                       Assert.Contains("please enter name ", Ui.Messages)
+                       For Each n In {"ANIL", "BINU"}
+                           .txtName.Text = n : .txtphone.Text = "9847" : .txtdesignation.SelectedIndex = 1 : .txtaddress.Text = "ADDR"
+                           .bntAdd.PerformClick()
+                       Next
+                       Click(.dgv, RowOf(.dgv, "colcomn", "BINU"), "colbtnSelect")
+                       .txtaddress.Text = "NEW ADDR"
+                       .bntModify.PerformClick()
+                       Assert.Contains("Data modified successfully", Ui.Messages)
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(2, CInt(Scalar("select count(*) from service_engineer_details where status=0 and empname in ('ANIL','BINU')")))
+        Assert.Equal("NEW ADDR", Scalar("select address from service_engineer_details where empname='BINU'"))
+    End Sub
+
+    <Fact>
+    Public Sub J17_BankAccountsAreSavedAndModified()
+        Act(Sub()
+                   Menu(F.master1.BankCreationToolStripMenuItem)
+                   With F.Bankcreation
+                       .btnadd.PerformClick()
+                       Assert.Contains("Please enter the bank name!", Ui.Messages)
+                       For Each n In {"CANARA", "FEDERAL"}
+                           .txtbname.Text = n : .txtplace.Text = "KOCHI" : .txtaccno.Text = n & "-1" : .txtiamt.Text = "5000"
+                           .btnadd.PerformClick()
+                       Next
+                       Click(.dgv, RowOf(.dgv, "colbank", "FEDERAL"), "colselect")
+                       .txtiamt.Text = "7000"
+                       .btnmodify.PerformClick()
+                       Assert.Contains("Records modified successfully!", Ui.Messages)
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(2, CInt(Scalar("select count(*) from bankcreation where status=0 and bname in ('CANARA','FEDERAL')")))
+        Assert.Equal(7000.0, CDbl(Scalar("select iamt from bankcreation where bname='FEDERAL' and status=0")))
+    End Sub
+
+    <Fact>
+    Public Sub J21_SundryCreditorsAndDebtorsAreEnteredAndListed()
+        Act(Sub()
+                   Menu(F.master1.SundryCreditorsToolStripMenuItem)
+                   With F.sundrydetailsOld
+                       .bnEnter.PerformClick()
+                       Assert.Contains("Please enter name", Ui.Messages)
+                       For Each n In {"KAY DISTRIBUTORS", "JAY AGENCIES"}
+                           .txtname.Text = n : .txtBalance.Text = "1500" : .txtCreditLimit.Text = "0"
+                           .bnEnter.PerformClick()
+                       Next
+                       Assert.True(RowOf(.dgvdebitor, "colname", "JAY AGENCIES") >= 0)
+                   End With
+                   Menu(F.master1.ToolStripMenuItem5)
+                   With F.sundrydetailsOld
+                       For Each n In {"RAVI", "RAJU"}
+                           .txtname.Text = n : .txtBalance.Text = "200" : .txtCreditLimit.Text = "1000"
+                           .bnEnter.PerformClick()
+                       Next
+                       .txtsearch.Text = "RAV"
+                       Assert.Equal(1, .dgvcreditor.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(2, CInt(Scalar("select count(*) from sundry_details where type='Creditor' and name in ('KAY DISTRIBUTORS','JAY AGENCIES')")))
+        Assert.Equal(1000.0, CDbl(Scalar("select creditlimit from sundry_details where type='Debtor' and name='RAJU'")))
+    End Sub
+
+    <Fact>
+    Public Sub J63_ExpenseAndIncomeLedgersAreCreatedAndSearched()
+        Act(Sub()
+                   Menu(F.master1.CreditorToolStripMenuItem)
+                   With F.sundrydetails
+                       .bnEnter.PerformClick()
+                       Assert.Contains("Please enter name", Ui.Messages)
+                       For Each n In {"RENT", "POWER"}
+                           .txtname.Text = n : .txtBalance.Text = "100" : .txtCreditLimit.Text = "0"
+                           .bnEnter.PerformClick()
+                       Next
+                   End With
+                   Menu(F.master1.DebtorToolStripMenuItem)
+                   With F.sundrydetails
+                       For Each n In {"COMMISSION", "INTEREST"}
+                           .txtname.Text = n : .txtBalance.Text = "50" : .txtCreditLimit.Text = "0"
+                           .bnEnter.PerformClick()
+                       Next
+                       .txtsearch.Text = "COM"
+                       Assert.Equal({"COMMISSION"}, .dgvcreditor.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(2, CInt(Scalar("select count(*) from sundry_details where type='Pmt_Creditor' and name in ('RENT','POWER')")))
+        Assert.Equal(2, CInt(Scalar("select count(*) from salesaccounts where typ=1 and distributer in ('COMMISSION','INTEREST')")))
+    End Sub
+End Class
