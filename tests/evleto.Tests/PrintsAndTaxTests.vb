@@ -12,7 +12,7 @@ Public Class PrintsAndTaxTests
     End Sub
 
     ''' <summary>A column of the first table a report viewer (CrystalReportViewer1) shows.</summary>
-    Private Shared Function Report(viewer As Control, column As String) As String()
+    Friend Shared Function Report(viewer As Control, column As String) As String()
         Dim grid = viewer.Controls.OfType(Of TabControl).First.TabPages(0).Controls.OfType(Of DataGridView).First
         Return CType(grid.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(column) & "")).ToArray()
     End Function
@@ -25,7 +25,7 @@ Public Class PrintsAndTaxTests
     End Function
 
     ''' <summary>The TSV lines of the newest print of the report class, written since the given time.</summary>
-    Private Shared Function Printed(report As String, since As DateTime) As String()
+    Friend Shared Function Printed(report As String, since As DateTime) As String()
         Dim f = New IO.DirectoryInfo(Environment.GetEnvironmentVariable("EVLETO_PRINT_DIR")).GetFiles(report & "-*").OrderBy(Function(x) x.LastWriteTime).Last()
         Assert.True(f.LastWriteTime >= since.AddSeconds(-1), f.Name)
         Return IO.File.ReadAllLines(f.FullName)

@@ -174,7 +174,10 @@ Public Class PurchaseSalesTests
                            .Close()
                        End With
                        Assert.True(F.gstbill.Visible)
-                       Assert.NotNull(F.gstbill.CrystalReportViewer1.ReportSource)
+                       Dim v = F.gstbill.CrystalReportViewer1
+                       Assert.Equal({"S41-1"}, PrintsAndTaxTests.Report(v, "meslno"))
+                       Assert.Equal({10000.0}, PrintsAndTaxTests.Report(v, "price").Select(Function(x) Val(x)))
+                       Assert.Equal({900.0}, PrintsAndTaxTests.Report(v, "cgstamt").Select(Function(x) Val(x)))
                        F.gstbill.Close()
                    End Sub)
         Finally
@@ -302,7 +305,7 @@ Public Class PurchaseSalesTests
         SparesMaster()
         BuySpares()
         Dim before As Double = Num("select sum(quantity) from spares_stock where status=0 and batchcode='SP1'")
-        Dim inv As String = ""
+        Dim inv As String = "", t0 = DateTime.Now
         Ui.Run(Sub()
                    Settings(False)
                    Menu(F.master2.ToolStripMenuItem2)
@@ -327,6 +330,10 @@ Public Class PurchaseSalesTests
                End Sub)
         Assert.Equal(before - 4, Num("select sum(quantity) from spares_stock where status=0 and batchcode='SP1'"))
         Assert.Equal(2.0, Num("select count(*) from spares_sales_details where status=0 and purchaseno='" & inv & "'"))
-        Assert.Equal(2.0, Num("select count(*) from All_Bill_Master1 where bill_no='" & inv & "'") + Num("select count(*) from All_Bill_Master where bill_no='" & inv & "'"))
+        ' The Form 8B invoice (rbopt2, the form's default) as PrintToPrinter wrote it: bill, item, quantity, unit price.
+        Dim lines = PrintsAndTaxTests.Printed("sparesform8b", t0)
+        Dim head = Array.FindIndex(lines, Function(l) l.Contains(vbTab & "Item_Name" & vbTab))
+        Dim c = lines(head).Split(ControlChars.Tab).ToList
+        Assert.Equal({inv & " WEIGHT 2 150", inv & " HOOK 2 150"}, lines.Skip(head + 1).TakeWhile(Function(l) l <> "").Select(Function(l) l.Split(ControlChars.Tab)).Select(Function(r) r(c.IndexOf("Bill_No")) & " " & r(c.IndexOf("Item_Name")) & " " & r(c.IndexOf("Qty")) & " " & Val(r(c.IndexOf("Unit_Price")))))
     End Sub
 End Class

@@ -116,7 +116,10 @@ Public Class StampingTests
                    Assert.Equal(cash0 - 400 + 500, CDec(Scalar("select cashinhand from cashstatus where status=0")))
                    Assert.Equal(150D, CDec(Scalar("select conveyance from stampingrequestmaster where reqid='" & reqid & "'")))
                    fm.btnPrint.PerformClick()
-                   Assert.Equal("SR1", Scalar("select meslno from stampingRequestBillmaster"))
+                   Dim v = F.stamprequestprint.CrystalReportViewer1
+                   Assert.Equal({"SR1"}, PrintsAndTaxTests.Report(v, "meslno"))
+                   Assert.Equal({1.0}, PrintsAndTaxTests.Report(v, "qty").Select(Function(x) Val(x)))
+                   Assert.Equal({250.0}, PrintsAndTaxTests.Report(v, "fees").Select(Function(x) Val(x)))
                    F.stamprequestprint.Close()
                    fm.Close()
                End Sub)
