@@ -1,0 +1,137 @@
+''' <summary>
+''' Issue 14, the spares module (jobs.md §6.11), each job opened from master2's menu: spares master, opening stock,
+''' stock report, purchase and sales lists (StockTests has the transfer reports J95/J97).
+''' </summary>
+<Collection("program")>
+Public Class SparesJobsTests
+    Inherits JobsTest
+    Public Sub New()
+        Jobs(spares:=True)
+    End Sub
+
+    ''' <summary>Spares LOAD CELL and DISPLAY in the master, 5 of each in opening stock (batches B9OP, B7OP).</summary>
+    Private Shared Sub Spares()
+        If CInt(Scalar("select count(*) from spares_stock where itemname='DISPLAY'")) > 0 Then Return
+        Act(Sub()
+                   Menu(F.master2.LmoToolStripMenuItem)
+                   With F.sparesmaster
+                       For Each n In {"LOAD CELL", "DISPLAY"}
+                           .txtCategory.Text = "PARTS" : .txtSubCategory.Text = "ELECTRONIC" : .txtItemname.Text = n
+                           .txtPurchaseprice.Text = "100" : .txtSalesprice.Text = "150" : .txtTax.Text = "18" : .txthsn.Text = "9031"
+                           .bntAdd.PerformClick()
+                       Next
+                       .Close()
+                   End With
+                   Menu(F.master2.OpeningStockToolStripMenuItem)
+                   With F.openingStockSpares
+                       For Each n In {"LOAD CELL", "DISPLAY"}
+                           Click(.dgv, RowOf(.dgv, "colitem", n), "btnselect")
+                           .txtPurchaseprice.Text = "100" : .txtSalesprice.Text = "150" : .txtbcode.Text = "B" & n.Length : .txtQuantity.Text = "5" : .txtTax.Text = "18"
+                           .bntAdd.PerformClick()
+                       Next
+                       .Close()
+                   End With
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J87_SparesAreEnteredAndModified()
+        Act(Sub()
+                   Menu(F.master2.LmoToolStripMenuItem)
+                   With F.sparesmaster
+                       .bntAdd.PerformClick()
+                       Assert.Contains("please enter item name ", Ui.Messages)
+                       For Each n In {"PAN", "BATTERY"}
+                           .txtCategory.Text = "ACCESSORY" : .txtSubCategory.Text = "GENERAL" : .txtItemname.Text = n
+                           .txtPurchaseprice.Text = "40" : .txtSalesprice.Text = "60" : .txtTax.Text = "18" : .txthsn.Text = "8423"
+                           .bntAdd.PerformClick()
+                       Next
+                       Click(.dgv, RowOf(.dgv, "colitem", "BATTERY"), "btnselect")
+                       .txtSalesprice.Text = "75"
+                       .bntModify.PerformClick()
+                       Assert.Contains("Data modified successfully", Ui.Messages)
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(2, CInt(Scalar("select count(*) from sparesmaster where status=0 and category='ACCESSORY'")))
+        Assert.Equal(75.0, CDbl(Scalar("select salesprice from sparesmaster where itemname='BATTERY'")))
+    End Sub
+
+    <Fact>
+    Public Sub J88_OpeningStockIsEntered()
+        Act(Sub()
+                   Menu(F.master2.OpeningStockToolStripMenuItem)
+                   F.openingStockSpares.bntAdd.PerformClick()
+                   Assert.Contains("Please choose an item", Ui.Messages)
+                   F.openingStockSpares.Close()
+               End Sub)
+        Spares()
+        Assert.Equal(2, CInt(Scalar("select count(*) from spares_stock where status=0 and batchcode in ('B9OP','B7OP') and pprice=100")))
+        Assert.Equal("B7OP", Scalar("select batchcode from spares_stock where itemname='DISPLAY'"))
+    End Sub
+
+    <Fact>
+    Public Sub J93_StockReportListsAndPrintsTheSpares()
+        Spares()
+        Act(Sub()
+                   Menu(F.master2.ReportToolStripMenuItem)
+                   With F.SPARESSTOCKREPORT
+                       Assert.True(RowOf(.dgviewStock, "colitemname", "LOAD CELL") >= 0)
+                       .txtItem.Text = "DIS"
+                       Assert.Equal(1, .dgviewStock.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+                       Assert.Equal(CDbl(Scalar("select sum(quantity*pprice) from spares_stock where status=0 and itemname='DISPLAY'")), CDbl(.lblStockValue.Text))
+                       .Btnprnt.PerformClick()
+                       .Close()
+                   End With
+                   Assert.True(F.sparesstockprint.Visible)
+                   F.sparesstockprint.Close()
+               End Sub)
+    End Sub
+    Private Shared Function Shown(grid As DataGridView, column As String) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(column).Value & "")).ToArray()
+    End Function
+
+    ''' <summary>A spares bill (purchase or sales master with its item lines) as the spares entry forms leave it.</summary>
+    Private Shared Sub Bill(table As String, no As Integer, party As String, ParamArray items() As String)
+        Exec("insert into spares_" & table & "_master(purchaseno,billno,pdate,distributer,place,actualprice,discount,modeofpayment,checqueno,chdate,camt,nettaxamt,paidamount,balamount,remarks,salesman,status) values(" & no & ",'SB" & no & "','" & Today.ToString("yyyy-MM-dd") & "','" & party & "','KOCHI',1000,0,'Cash','','" & Today.ToString("yyyy-MM-dd") & "',0,180,1000,0,'NA','ROAD',0)")
+        For k = 0 To items.Length - 1
+            Exec("insert into spares_" & table & "_details(purchaseno,itemcode,itemname,quantity,purchaseprice,category,subcategory" & If(table = "sales", ",itemslno,batchcode", "") & ",status) values(" & no & ",'1','" & items(k) & "',2,100,'PARTS','ELECTRONIC'" & If(table = "sales", "," & k + 1 & ",'B9OP'", "") & ",0)")
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub J90_PurchaseListShowsTheBillsAndTheirItems()
+        Bill("purchase", 9001, "SPARE HOUSE", "LOAD CELL", "DISPLAY")
+        Bill("purchase", 9002, "PARTS MART", "DISPLAY")
+        Act(Sub()
+                Menu(F.master2.PurchaseListToolStripMenuItem1)
+                With F.sparespurchasesearch
+                    .dtpFrom.Value = Today.AddDays(-1) : .dtpTo.Value = Today.AddDays(1)
+                    .cboDistributer.Text = "All"
+                    .btnSearch.PerformClick()
+                    Assert.True(RowOf(.dgv, "colbillno", "SB9002") >= 0)
+                    Click(.dgv, RowOf(.dgv, "colbillno", "SB9001"), "colSelect")
+                    Assert.Equal({"DISPLAY", "LOAD CELL"}, Shown(.dgv1, "colitemname").OrderBy(Function(x) x).ToArray())
+                    .Close()
+                End With
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J99_SalesListShowsTheBillsAndTheirItems()
+        Bill("sales", 9101, "SCALE SHOP", "LOAD CELL", "DISPLAY")
+        Bill("sales", 9102, "WEIGH HOUSE", "DISPLAY")
+        Act(Sub()
+                Menu(F.master2.SalesListToolStripMenuItem1)
+                With F.sparessalessearch
+                    .dtpFrom.Value = Today.AddDays(-1) : .dtpTo.Value = Today.AddDays(1)
+                    .cboDistributer.Text = "All"
+                    .btnSearch.PerformClick()
+                    Assert.True(RowOf(.dgv, "colbillno", "SB9102") >= 0)
+                    Click(.dgv, RowOf(.dgv, "colbillno", "SB9101"), "colSelect")
+                    Assert.Equal({"DISPLAY", "LOAD CELL"}, Shown(.dgv1, "colitemname").OrderBy(Function(x) x).ToArray())
+                    .Close()
+                End With
+            End Sub)
+    End Sub
+End Class
