@@ -103,6 +103,8 @@ Partial Public Class amccreation
         End If
     End Sub
     Private Sub amccreation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The sales entry may have made this form, unshown, for an AMC number while another company was open.
+        If con1.State = ConnectionState.Closed Then con1.ConnectionString = con.dupconstr
         Try
             lblServiceStatus.Visible = False
             autocompletecompany()

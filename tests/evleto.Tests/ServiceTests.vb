@@ -17,8 +17,6 @@ Public Class ServiceTests
         If Not seeded Then
             FinancialYear()
             Exec("update company_master set regaddress='MAIN ROAD',regphone='0471',regmobile='9847000000',regemail='svc@example.com',dealershipno='D1',repairno='R1',issuedate='2024-04-01',t1='',t2='',t3='',t4='',t5='',wmmlno='W1',idno='ID1'",
-                 "delete from cashstatus",
-                 "insert into cashstatus(company,cashinhand,cashstatus,status) select company,10000,1,0 from companymaster where status=0",
                  "update companymaster set bill_type='No'",
                  "insert into mechine_details(mecode,company,model,capacity,capacitymeasure,sensitivity,sensmeasure,minvalue,minunit,maxvalue,maxunit,class,stampingcharge,status) values('ME1','ESSAE','DS-215','30','KG','5','G','100','G','30','KG','III',250,0)",
                  "insert into SERVICE_ENGINEER_DETAILS(empCode,dateofjoining,EmpName,Address,Phone,Mob,designation) values('E1','2024-04-01','RAVI','TOWN','0471','9847','ENGINEER')",
@@ -26,6 +24,12 @@ Public Class ServiceTests
                  "insert into sparesmaster(itemcode,itemname,purchaseprice,salesprice,tax,CATEGORY,SUBCATEGORY,status,hsn) values('SP1','DISPLAY BOARD',300,400,18,'PCB','MAIN',0,'8473')",
                  "insert into spares_stock(itemname,itemcode,quantity,code,status,batchcode,pprice,sprice,stax,CATEGORY,SUBCATEGORY,tax,cgst,sgst) values('DISPLAY BOARD','SP1',5,'SP1',0,'B1',300,400,18,'PCB','MAIN',18,9,9)",
                  "insert into eng_stock(category,subcategory,itemname,batchcode,EngName,trn_qty,used_qty) values('PCB','MAIN','DISPLAY BOARD','B1','RAVI',5,0)")
+            Ui.Run(Sub()
+                       F.master1.CashInHandToolStripMenuItem.PerformClick()
+                       F.cashinhand.txtAmount.Text = "10000"
+                       F.cashinhand.btnSave.PerformClick()
+                       F.cashinhand.Close()
+                   End Sub)
             seeded = True
         End If
         Exec("update companymaster set Machine_Wise_Service=" & If(machineWise, 1, 0))
@@ -62,13 +66,15 @@ Public Class ServiceTests
         Return cno
     End Function
 
-    ' Gives the complaint to the engineer on the Assign Work screen.
-    Private Shared Sub AssignWork(cno As String, engineer As String)
+    ' Gives the complaints to the engineer on the Assign Work screen.
+    Private Shared Sub AssignWork(engineer As String, ParamArray cnos() As String)
         Ui.Run(Sub()
                    F.master1.AssignWorkToolStripMenuItem.PerformClick()
                    With F.engineerassignwork
                        .cboEngineer.Text = engineer
-                       .dgvComplaints.Rows(RowOf(.dgvComplaints, "colcno", cno)).Cells("colSelect").Value = True
+                       For Each cno In cnos
+                           .dgvComplaints.Rows(RowOf(.dgvComplaints, "colcno", cno)).Cells("colSelect").Value = True
+                       Next
                        .btnAssign.PerformClick()
                        .btnClose.PerformClick()
                    End With
@@ -107,9 +113,9 @@ Public Class ServiceTests
                End Sub)
     End Sub
 
-    ' A running AMC contract for a customer's machine, as the AMC entry leaves it.
+    ' A running AMC contract for a customer's machine, as the AMC entry leaves it (numbered by the serial's digits).
     Private Shared Sub AmcContract(customer As String, slno As String, fromdate As Date)
-        Exec("insert into amc_details(company,model,meslno,customer,place,phone,fromdate,todate,amcamount,withspare,amcstatus,address,CustID,amc_no,Total_Amt,status) values('ESSAE','DS-215','" & slno & "','" & customer & "','KOLLAM','9847555555','" & fromdate.ToString("yyyy-MM-dd") & "','" & fromdate.AddDays(365).ToString("yyyy-MM-dd") & "',1000,'No','With Amc','SHOP ROAD','-','" & slno & "',1000,0)")
+        Exec("insert into amc_details(company,model,meslno,customer,place,phone,fromdate,todate,amcamount,withspare,amcstatus,address,CustID,amc_no,Total_Amt,status) values('ESSAE','DS-215','" & slno & "','" & customer & "','KOLLAM','9847555555','" & fromdate.ToString("yyyy-MM-dd") & "','" & fromdate.AddDays(365).ToString("yyyy-MM-dd") & "',1000,'No','With Amc','SHOP ROAD','-','" & slno.Substring(1) & "',1000,0)")
     End Sub
 
     Private Shared Function CashInHand() As Double
@@ -122,7 +128,7 @@ Public Class ServiceTests
     End Sub
 
 
-    <Theory, InlineData(False, Skip:="Fails in the full run: the company has no cash in hand entry yet; to be mended next session"), InlineData(True)>
+    <Theory, InlineData(False), InlineData(True)>
     Public Sub AmcEntry_creates_renews_and_removes_a_contract_for_two_machines(machineWise As Boolean)
         Prepare(machineWise)
         Dim cash0 = CashInHand()
@@ -273,7 +279,7 @@ Public Class ServiceTests
     Public Sub ServiceEntry_completes_an_assigned_complaint_with_a_spare_and_charges(machineWise As Boolean)
         Prepare(machineWise)
         Dim cno = RegisterComplaint(machineWise, If(machineWise, "FAIZAL", "FATHIMA"), "F600")
-        AssignWork(cno, "RAVI")
+        AssignWork("RAVI", cno)
         Dim cash0 = CashInHand()
         Dim used0 = CInt(Scalar("select used_qty from eng_stock where engname='RAVI'"))
         Ui.ClearMessages()
@@ -289,7 +295,7 @@ Public Class ServiceTests
         Prepare(machineWise)
         Dim name = If(machineWise, "GIRISH", "GEETHA")
         Dim cno = RegisterComplaint(machineWise, name, "G700")
-        AssignWork(cno, "RAVI")
+        AssignWork("RAVI", cno)
         CompleteService(machineWise, cno, "G700")
         Ui.Run(Sub()
                    F.master1.ServiceToolStripMenuItem.PerformClick()
@@ -313,21 +319,22 @@ Public Class ServiceTests
     <Theory, InlineData(False), InlineData(True)>
     Public Sub PendingComplaints_lists_and_prints_the_engineer_s_open_complaints(machineWise As Boolean)
         Prepare(machineWise)
-        Dim name = If(machineWise, "HARI", "HEMA")
-        Dim cno = RegisterComplaint(machineWise, name, "H800")
-        AssignWork(cno, "RAVI")
+        Dim names = If(machineWise, {"HARI", "HARSHA"}, {"HEMA", "HIMA"})
+        Dim cnos = {RegisterComplaint(machineWise, names(0), "H800"), RegisterComplaint(machineWise, names(1), "H801")}
+        AssignWork("RAVI", cnos)
         Ui.Run(Sub()
                    F.master1.ComplaintRegisterToolStripMenuItem.PerformClick()
                    With F.ComplaintReg_print
                        .cboengineer.SelectedIndex = .cboengineer.FindStringExact("RAVI")
-                       Dim row = RowOf(.dgviewdetails, "colslno", cno)
-                       Assert.Equal(name, CStr(.dgviewdetails.Rows(row).Cells("col").Value))
+                       For i = 0 To 1
+                           Assert.Equal(names(i), CStr(.dgviewdetails.Rows(RowOf(.dgviewdetails, "colslno", cnos(i))).Cells("col").Value))
+                       Next
                        Assert.Equal(.dgviewdetails.Columns("colcompany").Visible, machineWise)
                        .btnprint.PerformClick()
                        .Close()
                    End With
                End Sub)
-        Assert.Equal(1, CInt(Scalar("select count(*) from serviceprint where name='" & name & "'")))
+        Assert.Equal(2, CInt(Scalar("select count(*) from serviceprint where name in (@p0,@p1)", names(0), names(1))))
     End Sub
 
     <Fact>
@@ -347,33 +354,44 @@ Public Class ServiceTests
                End Sub)
     End Sub
     <Theory, InlineData(False), InlineData(True)>
-    Public Sub AmcVisit_is_entered_for_a_machine_under_contract(machineWise As Boolean)
+    Public Sub AmcVisit_is_entered_for_two_machines_under_contract(machineWise As Boolean)
         Prepare(machineWise)
-        Dim customer = If(machineWise, "JOSEPH", "JOSE"), slno = If(machineWise, "J1001", "J1000")
-        AmcContract(customer, slno, Today.AddDays(-30))
+        Dim customer = If(machineWise, "JOSEPH", "JOSE"), sl = If(machineWise, {"J1001", "J1002"}, {"J1000", "J1003"})
+        For Each s In sl
+            AmcContract(customer, s, Today.AddDays(-30))
+        Next
+        ' Each form first refuses the visit without a purpose.
         Ui.Run(Sub()
                    F.master1.VisitingEntryToolStripMenuItem.PerformClick()
                    If machineWise Then
                        With F.AmcVisitingEntryOld
-                           ClickCell(.dgviewmachine, "colbtnSelect", RowOf(.dgviewmachine, "colslno", slno))
-                           .txtPurpose.Text = "ROUTINE CHECK"
-                           .btnSubmit.PerformClick()
+                           For Each s In sl
+                               ClickCell(.dgviewmachine, "colbtnSelect", RowOf(.dgviewmachine, "colslno", s))
+                               .txtPurpose.Text = ""
+                               .btnSubmit.PerformClick()
+                               .txtPurpose.Text = "ROUTINE CHECK"
+                               .btnSubmit.PerformClick()
+                           Next
                            .Close()
                        End With
                    Else
                        With F.AmcVisitingEntry
                            .txtsearchCust.SelectedIndex = .txtsearchCust.FindStringExact(customer & "-KOLLAM")
-                           .dgviewmachine.Rows(RowOf(.dgviewmachine, "colslno", slno)).Cells("colbtnSelect").Value = True
-                           .txtPurpose.Text = "ROUTINE CHECK"
+                           For Each s In sl
+                               .dgviewmachine.Rows(RowOf(.dgviewmachine, "colslno", s)).Cells("colbtnSelect").Value = True
+                           Next
                            .cboengineer.SelectedIndex = .cboengineer.FindStringExact("RAVI")
+                           .btnSubmit.PerformClick()
+                           .txtPurpose.Text = "ROUTINE CHECK"
                            .btnSubmit.PerformClick()
                            .Close()
                        End With
                    End If
                End Sub)
+        Assert.Contains("Please enter the purpose", Ui.Messages)
         Assert.Contains("Details Entered Successfully", Ui.Messages)
-        Assert.Equal("ROUTINE CHECK", CStr(Scalar("select purpose from amcvisitingentry where status=0 and meslno='" & slno & "'")))
-        Assert.True(CBool(Scalar("select visitingstatus from amc_details where status=0 and meslno='" & slno & "'")))
+        Assert.Equal(2, CInt(Scalar("select count(*) from amcvisitingentry where status=0 and purpose='ROUTINE CHECK' and meslno in (@p0,@p1)", sl(0), sl(1))))
+        Assert.Equal(2, CInt(Scalar("select count(*) from amc_details where status=0 and visitingstatus=1 and meslno in (@p0,@p1)", sl(0), sl(1))))
     End Sub
 
     <Theory, InlineData(False), InlineData(True)>
