@@ -21,6 +21,13 @@ Public Class MastersJobsTests
                End Sub)
         Assert.Equal("ACME SCALES", Scalar("select PrintName from companymaster where status=0"))
         Assert.Equal(101L, CLng(Scalar("select form8invoicestart from companymaster where status=0")))
+        ' A print name sends the sales invoices to the pre-printed layouts; the jobs company prints on plain paper.
+        Act(Sub()
+                   Menu(F.master1.CompanySettingsToolStripMenuItem)
+                   F.CompanySettings.txtPrintName.Text = ""
+                   F.CompanySettings.btnSubmit.PerformClick()
+                   F.CompanySettings.Close()
+               End Sub)
     End Sub
 
     <Fact>
