@@ -36,7 +36,7 @@ Public Class custmachine
         ShowReport(dt, "salessearch")
     End Sub
 
-    Private Sub ShowReport(ByVal dt As DataTable, ByVal tableName As String)
+    Protected Sub ShowReport(ByVal dt As DataTable, ByVal tableName As String)
         Dim report As New ReportDocument
         report.Database.Tables(tableName).SetDataSource(dt)
         Me.CrystalReportViewer1.ReportSource = report
