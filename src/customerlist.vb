@@ -1,20 +1,11 @@
-Imports CrystalDecisions.CrystalReports.Engine
-
 ''' <summary>
-''' Viewer for the customer list.
-''' Each method takes the rows its caller built and hands them to the report table of the
-''' typed DataSet stamp whose columns they carry, then shows the report.
+''' Viewer for the customer list: the machine lists' viewer (custmachine), whose ShowReport hands
+''' the rows its caller built to the report table of the typed DataSet stamp.
 ''' </summary>
 Public Class customerlist
+    Inherits custmachine
 
     Public Sub customerreport(ByVal dt As DataTable)
         ShowReport(dt, "customer")
-    End Sub
-
-    Private Sub ShowReport(ByVal dt As DataTable, ByVal tableName As String)
-        Dim report As New ReportDocument
-        report.Database.Tables(tableName).SetDataSource(dt)
-        Me.CrystalReportViewer1.ReportSource = report
-        Me.CrystalReportViewer1.RefreshReport()
     End Sub
 End Class

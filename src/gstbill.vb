@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Viewer for the GST machine invoice: machinesalesentry puts the report in CrystalReportViewer1
-''' itself and shows the form.
+''' itself and shows the form; the form is the machine lists' viewer (custmachine).
 ''' </summary>
 Public Class gstbill
+    Inherits custmachine
 End Class
