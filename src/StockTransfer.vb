@@ -2,19 +2,22 @@ Imports System.Data.SqlClient
 ''' <summary>
 ''' Spares stock transfer: a StockTransferMaster header (typ 0) with Stocktransferdetails lines,
 ''' whose quantities leave SPARES_STOCK. StkTransferToEngg is this form with typ 1: the purpose
-''' is the engineer, who receives the quantities in eng_stock.
+''' is the engineer, who receives the quantities in eng_stock. StkTransferToOther overrides the
+''' Protected Overridable members to move spares between engineers.
 ''' </summary>
 Public Class StockTransfer
-    Dim tc As New Transferclass
-    Dim op As New operations
-    Dim sp As New sparespurchaseentryclass
+    Protected tc As New Transferclass
+    Protected op As New operations
+    Protected sp As New sparespurchaseentryclass
     Dim fc As New Finantialclass
-    Dim con As New connectionclass
+    Protected con As New connectionclass
     Dim User As New clsUserRights
     ''' <summary>
-    ''' Id of the transfer loaded by Search; Modify rewrites it.
+    ''' The transfer loaded by Search: its id, purpose and lines, used by Modify.
     ''' </summary>
-    Dim editid As String = ""
+    Protected editid As String = ""
+    Protected oldpurpose As String = ""
+    Protected olddetails As New DataTable
 
     Protected Overridable ReadOnly Property Typ() As Integer
         Get
@@ -35,17 +38,9 @@ Public Class StockTransfer
                 txtfyear.Text = dt.Rows(0).Item(0) & "/" & dt.Rows(0).Item(1)
             Catch ex As IndexOutOfRangeException
             End Try
-            txtid.Text = tc.fetch_id(Typ, Prefix)
+            txtid.Text = NewId()
             btnModify.Enabled = False
-            cbopurpose.Items.Clear()
-            If Typ = 1 Then
-                lblpurpose.Text = "Engineer"
-                For Each r As DataRow In New engineermasterclass().fetchdetailsengineerforloadgrid.Rows
-                    cbopurpose.Items.Add(r("empname"))
-                Next
-            End If
-            cboCategory.Items.Clear()
-            cboCategory.Items.AddRange(sp.LoadCategory.ToArray)
+            LoadLists()
             User.SetUserRights(master2.lblUser.Text.Trim)
         Catch ex As SqlException
             Me.Close()
@@ -53,19 +48,50 @@ Public Class StockTransfer
         End Try
     End Sub
 
+    Protected Overridable Function NewId() As String
+        Return tc.fetch_id(Typ, Prefix)
+    End Function
+
+    ''' <summary>
+    ''' The engineers (typ 1) and the categories in stock.
+    ''' </summary>
+    Protected Overridable Sub LoadLists()
+        cbopurpose.Items.Clear()
+        If Typ = 1 Then
+            lblpurpose.Text = "Engineer"
+            For Each r As DataRow In New engineermasterclass().fetchdetailsengineerforloadgrid.Rows
+                cbopurpose.Items.Add(r("empname"))
+            Next
+        End If
+        cboCategory.Items.Clear()
+        cboCategory.Items.AddRange(sp.LoadCategory.ToArray)
+    End Sub
+
     Private Sub cboCategory_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboCategory.SelectedIndexChanged
         cboSubCategory.Items.Clear()
-        cboSubCategory.Items.AddRange(sp.LoadSubCategory(cboCategory.Text.Trim).ToArray)
+        cboSubCategory.Items.AddRange(SubCategories(cboCategory.Text.Trim))
     End Sub
+
+    Protected Overridable Function SubCategories(ByVal cat As String) As Object()
+        Return sp.LoadSubCategory(cat).ToArray
+    End Function
 
     Private Sub cboSubCategory_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSubCategory.SelectedIndexChanged
         cboItem.Items.Clear()
-        cboItem.Items.AddRange(sp.LoadProductSubCat_Wise(cboCategory.Text.Trim, cboSubCategory.Text.Trim).ToArray)
+        cboItem.Items.AddRange(Items(cboCategory.Text.Trim, cboSubCategory.Text.Trim))
     End Sub
+
+    Protected Overridable Function Items(ByVal cat As String, ByVal subcat As String) As Object()
+        Return sp.LoadProductSubCat_Wise(cat, subcat).ToArray
+    End Function
+
+    Protected Overridable Function BatchCommand() As SqlCommand
+        Return New SqlCommand("select batchcode from spares_stock where itemname=@item and status=0 and quantity>0 and category=@category and subcategory=@subcategory", con.sqlcon)
+    End Function
 
     Private Sub cboItem_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboItem.SelectedIndexChanged
         cboBatch.Items.Clear()
-        Dim cmd As New SqlCommand("select batchcode from spares_stock where itemname=@item and status=0 and quantity>0 and category=@category and subcategory=@subcategory", con.sqlcon)
+        Dim cmd As SqlCommand = BatchCommand()
         cmd.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = cboItem.Text.Trim
         cmd.Parameters.Add("@category", SqlDbType.VarChar, 500).Value = cboCategory.Text.Trim
         cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 500).Value = cboSubCategory.Text.Trim
@@ -82,12 +108,19 @@ Public Class StockTransfer
     End Sub
 
     ''' <summary>
-    ''' Stock of the batch, plus what the searched transfer took of it, less what the grid already
-    ''' takes.
+    ''' Stock of the batch, plus what the searched transfer took of it.
     ''' </summary>
-    Private Function available(ByVal cat As String, ByVal subcat As String, ByVal item As String, ByVal batch As String) As Double
+    Protected Overridable Function Stock(ByVal cat As String, ByVal subcat As String, ByVal item As String, ByVal batch As String) As Double
         Dim q As Double = op.fetchquantity(cat, subcat, item, batch)
         If editid <> "" Then q += op.gettransferqtyduplicate(cat, subcat, item, batch, editid, Typ)
+        Return q
+    End Function
+
+    ''' <summary>
+    ''' Stock less what the grid already takes.
+    ''' </summary>
+    Private Function available(ByVal cat As String, ByVal subcat As String, ByVal item As String, ByVal batch As String) As Double
+        Dim q As Double = Stock(cat, subcat, item, batch)
         For Each r As DataGridViewRow In dgv.Rows
             If r.Cells("colCategory").Value = cat And r.Cells("colSubCategory").Value = subcat And r.Cells("colItem").Value = item And r.Cells("colBatch").Value = batch Then q -= r.Cells("colQty").Value
         Next
@@ -118,7 +151,7 @@ Public Class StockTransfer
         If e.RowIndex >= 0 AndAlso dgv.Columns(e.ColumnIndex).Name = "btnRemove" Then dgv.Rows.RemoveAt(e.RowIndex)
     End Sub
 
-    Private Function checkentry() As Boolean
+    Protected Overridable Function checkentry() As Boolean
         If cbopurpose.Text.Trim = "" Then
             MsgBox(IIf(Typ = 0, "Please enter the purpose", "Please select an engineer"), MsgBoxStyle.Information, Me.Text)
             cbopurpose.Focus()
@@ -135,7 +168,7 @@ Public Class StockTransfer
     ''' One line: the detail row, the spares stock it leaves and, for typ 1, the engineer's stock
     ''' it joins.
     ''' </summary>
-    Private Sub savedetail(ByVal id As String, ByVal r As DataGridViewRow)
+    Protected Overridable Sub savedetail(ByVal id As String, ByVal r As DataGridViewRow)
         Dim cat As String = r.Cells("colCategory").Value
         Dim subcat As String = r.Cells("colSubCategory").Value
         Dim item As String = r.Cells("colItem").Value
@@ -143,14 +176,20 @@ Public Class StockTransfer
         Dim qty As Double = r.Cells("colQty").Value
         tc.insertdetails(id, "", item, batch, r.Cells("colRack").Value, dtpdate.Value.Date, qty, txtfyear.Text.Trim, cat, subcat)
         op.reducestock(cat, subcat, item, qty, batch)
-        If Typ = 1 Then
-            If tc.StockAlreadyExist(cat, subcat, item, batch, cbopurpose.Text.Trim) Then
-                tc.AddStock(cat, subcat, item, batch, cbopurpose.Text.Trim, qty)
-            Else
-                tc.InsertStock(cat, subcat, item, batch, cbopurpose.Text.Trim, qty)
-            End If
+        If Typ = 1 Then ToEngineer(cat, subcat, item, batch, cbopurpose.Text.Trim, qty)
+    End Sub
+
+    Protected Sub ToEngineer(ByVal cat As String, ByVal subcat As String, ByVal item As String, ByVal batch As String, ByVal eng As String, ByVal qty As Double)
+        If tc.StockAlreadyExist(cat, subcat, item, batch, eng) Then
+            tc.AddStock(cat, subcat, item, batch, eng, qty)
+        Else
+            tc.InsertStock(cat, subcat, item, batch, eng, qty)
         End If
     End Sub
+
+    Protected Overridable Function savemaster() As Integer
+        Return tc.insertmaster(txtid.Text, cbopurpose.Text.Trim, dtpdate.Value.Date, txtfyear.Text.Trim, Typ)
+    End Function
 
     Private Sub btnSubmit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmit.Click
         If User.Right_To_Add_Trn = False Then
@@ -159,8 +198,8 @@ Public Class StockTransfer
         End If
         If Not checkentry() Then Exit Sub
         Try
-            txtid.Text = tc.fetch_id(Typ, Prefix)
-            If tc.insertmaster(txtid.Text, cbopurpose.Text.Trim, dtpdate.Value.Date, txtfyear.Text.Trim, Typ) = 1 Then
+            txtid.Text = NewId()
+            If savemaster() = 1 Then
                 For Each r As DataGridViewRow In dgv.Rows
                     savedetail(txtid.Text, r)
                 Next
@@ -173,19 +212,29 @@ Public Class StockTransfer
         End Try
     End Sub
 
+    Protected Overridable Function fetchmaster(ByVal id As String) As DataTable
+        Return tc.fetch_detals_master(id)
+    End Function
+
+    Protected Overridable Function fetchdetails(ByVal id As String) As DataTable
+        Return tc.fetch_detals(id)
+    End Function
+
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
-        Dim m As DataTable = tc.fetch_detals_master(txtsearch.Text.Trim)
+        Dim m As DataTable = fetchmaster(txtsearch.Text.Trim)
         If m.Rows.Count = 0 Then
             MsgBox("No such transfer", MsgBoxStyle.Information, Me.Text)
             txtsearch.Focus()
             Exit Sub
         End If
         editid = txtsearch.Text.Trim
+        oldpurpose = m.Rows(0)("purpose")
+        olddetails = fetchdetails(editid)
         txtid.Text = editid
-        cbopurpose.Text = m.Rows(0)("purpose")
+        cbopurpose.Text = oldpurpose
         dtpdate.Value = m.Rows(0)("trans_date")
         dgv.Rows.Clear()
-        For Each d As DataRow In tc.fetch_detals(editid).Rows
+        For Each d As DataRow In olddetails.Rows
             dgv.Rows.Add(d("Category"), d("subcategory"), d("item"), d("bcode"), d("rack"), d("qty"))
         Next
         btnSubmit.Enabled = False
@@ -194,7 +243,19 @@ Public Class StockTransfer
 
     ''' <summary>
     ''' Gives the searched transfer's quantities back (to SPARES_STOCK, and off the engineer for
-    ''' typ 1), then saves the grid again under the same id.
+    ''' typ 1) and drops its lines; the header takes the form's purpose and date.
+    ''' </summary>
+    Protected Overridable Sub undo()
+        For Each o As DataRow In olddetails.Rows
+            op.updatestock(o("item"), o("qty"), o("bcode"), o("Category"), o("subcategory"))
+            If Typ = 1 Then tc.ReduceStock(o("Category"), o("subcategory"), o("item"), o("bcode"), oldpurpose, o("qty"))
+        Next
+        tc.deleteTransferdetails(editid)
+        tc.updatemaster(editid, cbopurpose.Text.Trim, dtpdate.Value.Date)
+    End Sub
+
+    ''' <summary>
+    ''' Undoes the searched transfer, then saves the grid again under the same id.
     ''' </summary>
     Private Sub btnModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModify.Click
         If User.Right_To_Mod_Trn = False Then
@@ -203,16 +264,10 @@ Public Class StockTransfer
         End If
         If Not checkentry() Then Exit Sub
         Try
-            Dim oldpurpose As String = tc.fetch_detals_master(editid).Rows(0)("purpose")
-            For Each o As DataRow In tc.fetch_detals(editid).Rows
-                op.updatestock(o("item"), o("qty"), o("bcode"), o("Category"), o("subcategory"))
-                If Typ = 1 Then tc.ReduceStock(o("Category"), o("subcategory"), o("item"), o("bcode"), oldpurpose, o("qty"))
-            Next
-            tc.deleteTransferdetails(editid)
+            undo()
             For Each r As DataGridViewRow In dgv.Rows
                 savedetail(editid, r)
             Next
-            tc.updatemaster(editid, cbopurpose.Text.Trim, dtpdate.Value.Date)
             MsgBox("Transfer modified successfully", MsgBoxStyle.Information, Me.Text)
             btnRefresh_Click(sender, e)
         Catch ex As SqlException
@@ -223,6 +278,8 @@ Public Class StockTransfer
 
     Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
         editid = ""
+        oldpurpose = ""
+        olddetails = New DataTable
         dgv.Rows.Clear()
         For Each c As Control In Me.Controls
             If TypeOf c Is TextBox Or TypeOf c Is ComboBox Then c.Text = ""
