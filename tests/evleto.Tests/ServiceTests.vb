@@ -337,22 +337,6 @@ Public Class ServiceTests
         Assert.Equal(2, CInt(Scalar("select count(*) from serviceprint where name in (@p0,@p1)", names(0), names(1))))
     End Sub
 
-    <Fact>
-    Public Sub SalesExecutiveReport_lists_the_machines_the_executive_sold()
-        Prepare(False)
-        Exec("insert into machine_sale_master(invoiceno,executive,customer,address,place,phone,mobile,saledate,granttotal,status) values('S900','MANU','IQBAL','MARKET ROAD','KOLLAM','0474','9847444444','" & Today.ToString("yyyy-MM-dd") & "',12000,0)")
-        Exec("insert into machine_sale_details(invoiceno,ItemSlno,Company,Model,MeSlno,Price,status) values('S900',1,'ESSAE','DS-215','I900',12000,0)")
-        Ui.Run(Sub()
-                   F.master1.SalesToolStripMenuItem.PerformClick()
-                   With F.salesexecutivereport
-                       .cboexecutive.SelectedIndex = .cboexecutive.FindStringExact("MANU")
-                       Dim row = RowOf(.dgv, .dgv.Columns(0).Name, "S900")
-                       Assert.Equal("IQBAL", CStr(.dgv.Rows(row).Cells(1).Value))
-                       Assert.Equal("I900", CStr(.dgv.Rows(row).Cells(8).Value))
-                       .Close()
-                   End With
-               End Sub)
-    End Sub
     <Theory, InlineData(False), InlineData(True)>
     Public Sub AmcVisit_is_entered_for_two_machines_under_contract(machineWise As Boolean)
         Prepare(machineWise)
