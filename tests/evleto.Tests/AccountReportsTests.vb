@@ -29,10 +29,6 @@ Public Class AccountReportsTests
             End Sub)
     End Sub
 
-    Private Shared Function Shown(grid As DataGridView, column As String) As String()
-        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(column).Value & "")).ToArray()
-    End Function
-
     Private Shared Sub Receive(purpose As String, amount As String)
         Act(Sub()
                 F.master1.ReceipEntryToolStripMenuItem.PerformClick()

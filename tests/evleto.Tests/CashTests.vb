@@ -8,9 +8,6 @@ Public Class CashTests
     Private Shared seeded As Boolean
     Private Const Bank As String = "SBI", Branch As String = "TOWN", AccNo As String = "111"
 
-    Private Shared Function CashInHand() As Double
-        Return CDbl(Scalar("select cashinhand from cashstatus where status=0"))
-    End Function
     Private Shared Function BankBalance() As Double
         Return CDbl(Scalar("select camt from balance where status=0 and accno=@p0", AccNo))
     End Function

@@ -7,16 +7,6 @@
 Public MustInherit Class JobsTest
     Private Shared ready As Boolean
 
-    Friend Shared ReadOnly Property F As evleto.My.MyProject.MyForms
-        Get
-            Return evleto.My.MyProject.Forms
-        End Get
-    End Property
-
-    Public Shared Function Scalar(sql As String) As Object
-        Return Session.Scalar(sql)
-    End Function
-
     ''' <summary>Signs in to the jobs company (master1, or master2 for spares) with its masters entered once.</summary>
     Public Shared Sub Jobs(Optional spares As Boolean = False)
         GC.Collect() : GC.WaitForPendingFinalizers()
@@ -195,15 +185,4 @@ Public MustInherit Class JobsTest
         Ui.ClearMessages()
         item.PerformClick()
     End Sub
-
-    ''' <summary>A click on a grid cell as the grid raises it (OnCellContentClick unless named).</summary>
-    Public Shared Sub Click(grid As DataGridView, row As Integer, col As Object, Optional handler As String = "OnCellContentClick")
-        Dim c As Integer = If(TypeOf col Is String, grid.Columns(CStr(col)).Index, CInt(col))
-        grid.CurrentCell = grid.Rows(row).Cells(c)
-        GetType(DataGridView).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(c, row)})
-    End Sub
-
-    Public Shared Function RowOf(grid As DataGridView, column As String, value As String) As Integer
-        Return Session.RowOf(grid, column, value)
-    End Function
 End Class

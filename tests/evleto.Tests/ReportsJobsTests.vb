@@ -10,10 +10,6 @@ Public Class ReportsJobsTests
         Jobs()
     End Sub
 
-    Private Shared Function Shown(grid As DataGridView, column As String) As String()
-        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(column).Value & "")).ToArray()
-    End Function
-
     <Fact>
     Public Sub J67_DayBookListsThePurchasePaymentAndPrints()
         Buy("DB1", "DB-1")

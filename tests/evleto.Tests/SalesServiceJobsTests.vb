@@ -11,10 +11,6 @@ Public Class SalesServiceJobsTests
         Jobs()
     End Sub
 
-    Private Shared Function Shown(grid As DataGridView, column As String) As String()
-        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(column).Value & "")).ToArray()
-    End Function
-
     <Fact>
     Public Sub J51_AmcCustomerListShowsTheContractsAndPrints()
         Amc("ANIL", "AM-1", "AM-2")

@@ -118,10 +118,6 @@ Public Class ServiceTests
         Exec("insert into amc_details(company,model,meslno,customer,place,phone,fromdate,todate,amcamount,withspare,amcstatus,address,CustID,amc_no,Total_Amt,status) values('ESSAE','DS-215','" & slno & "','" & customer & "','KOLLAM','9847555555','" & fromdate.ToString("yyyy-MM-dd") & "','" & fromdate.AddDays(365).ToString("yyyy-MM-dd") & "',1000,'No','With Amc','SHOP ROAD','-','" & slno.Substring(1) & "',1000,0)")
     End Sub
 
-    Private Shared Function CashInHand() As Double
-        Return CDbl(Scalar("select cashinhand from cashstatus where status=0"))
-    End Function
-
     ''' <summary>Raises a control's event as the user's click or key does.</summary>
     Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
         GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(c, New Object() {e})

@@ -55,11 +55,27 @@ Friend Module Session
         End Using
     End Sub
 
+    ''' <summary>A click on a grid cell as the grid raises it (OnCellContentClick unless named).</summary>
+    Public Sub Click(grid As DataGridView, row As Integer, col As Object, Optional handler As String = "OnCellContentClick")
+        Dim c As Integer = If(TypeOf col Is String, grid.Columns(CStr(col)).Index, CInt(col))
+        grid.CurrentCell = grid.Rows(row).Cells(c)
+        GetType(DataGridView).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(c, row)})
+    End Sub
+
     ''' <summary>Clicks a grid cell's content (a Select, Pass or Cancel button) as the user does.</summary>
     Public Sub ClickCell(grid As DataGridView, column As String, row As Integer)
-        grid.CurrentCell = grid.Rows(row).Cells(column)
-        GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(grid.Columns(column).Index, row)})
+        Click(grid, row, column)
     End Sub
+
+    ''' <summary>The cells of a grid's rows in the column, as shown.</summary>
+    Public Function Shown(grid As DataGridView, column As String) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(column).Value & "")).ToArray()
+    End Function
+
+    ''' <summary>The signed-in company's cash in hand.</summary>
+    Public Function CashInHand() As Double
+        Return CDbl(Scalar("select cashinhand from cashstatus where status=0"))
+    End Function
 
     ''' <summary>The index of the first grid row whose cell in the column shows the value, or -1.</summary>
     Public Function RowOf(grid As DataGridView, column As String, value As String) As Integer

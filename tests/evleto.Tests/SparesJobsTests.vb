@@ -87,10 +87,6 @@ Public Class SparesJobsTests
                    F.sparesstockprint.Close()
                End Sub)
     End Sub
-    Private Shared Function Shown(grid As DataGridView, column As String) As String()
-        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(column).Value & "")).ToArray()
-    End Function
-
     ''' <summary>A spares bill (purchase or sales master with its item lines) as the spares entry forms leave it.</summary>
     Private Shared Sub Bill(table As String, no As Integer, party As String, ParamArray items() As String)
         Exec("insert into spares_" & table & "_master(purchaseno,billno,pdate,distributer,place,actualprice,discount,modeofpayment,checqueno,chdate,camt,nettaxamt,paidamount,balamount,remarks,salesman,status) values(" & no & ",'SB" & no & "','" & Today.ToString("yyyy-MM-dd") & "','" & party & "','KOCHI',1000,0,'Cash','','" & Today.ToString("yyyy-MM-dd") & "',0,180,1000,0,'NA','ROAD',0)")
