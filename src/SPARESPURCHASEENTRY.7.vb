@@ -175,8 +175,8 @@ Partial Public Class SPARESPURCHASEENTRY
 
                 Label54.Text = "IGST %"
 
-                ' Assigning these texts fires their TextChanged handlers, so txttax and txtSaletax
-                ' are recalculated to 0 as a side effect.
+                ' Assigning these texts fires their TextChanged handlers, so in CGST/SGST mode txttax and
+                ' txtSaletax are recalculated to 0 as a side effect.
                 txtsgstp.Text = 0
                 txtcgstp.Text = 0
                 Label18.Text = "IGST"
@@ -239,7 +239,7 @@ Partial Public Class SPARESPURCHASEENTRY
     Private Sub txtcgst_TextChanged(sender As Object, e As EventArgs) Handles txtcgst.TextChanged
         ' Val reads non-numeric text as 0, so an empty box adds nothing. For example, "9" and
         ' "9.5" give 18.5.
-        txtSaletax.Text = Val(txtcgst.Text) + Val(txtsgst.Text)
+        If Not txtSaletax.Visible Then txtSaletax.Text = Val(txtcgst.Text) + Val(txtsgst.Text)
     End Sub
 
     Private Sub txtsgst_KeyDown(sender As Object, e As KeyEventArgs) Handles txtsgst.KeyDown
@@ -251,7 +251,7 @@ Partial Public Class SPARESPURCHASEENTRY
     End Sub
 
     Private Sub txtsgst_TextChanged(sender As Object, e As EventArgs) Handles txtsgst.TextChanged
-        txtSaletax.Text = Val(txtcgst.Text) + Val(txtsgst.Text)
+        If Not txtSaletax.Visible Then txtSaletax.Text = Val(txtcgst.Text) + Val(txtsgst.Text)
     End Sub
     Private Sub txtgst_KeyDown(sender As Object, e As KeyEventArgs) Handles txtgst.KeyDown
         If e.KeyCode = Keys.Enter Then
@@ -278,7 +278,7 @@ Partial Public Class SPARESPURCHASEENTRY
     Private Sub txtcgstp_TextChanged(sender As Object, e As EventArgs) Handles txtcgstp.TextChanged
         ' Total tax percentage. In integrated-tax mode the second box is held at 0, so for example
         ' 18 + 0 shows 18.
-        txttax.Text = Val(txtcgstp.Text.Trim) + Val(txtsgstp.Text.Trim)
+        If Not txttax.Visible Then txttax.Text = Val(txtcgstp.Text.Trim) + Val(txtsgstp.Text.Trim)
     End Sub
 
     Private Sub txtsgstp_KeyDown(sender As Object, e As KeyEventArgs) Handles txtsgstp.KeyDown
@@ -287,6 +287,6 @@ Partial Public Class SPARESPURCHASEENTRY
         End If
     End Sub
     Private Sub txtsgstp_TextChanged(sender As Object, e As EventArgs) Handles txtsgstp.TextChanged
-        txttax.Text = Val(txtcgstp.Text) + Val(txtsgstp.Text)
+        If Not txttax.Visible Then txttax.Text = Val(txtcgstp.Text) + Val(txtsgstp.Text)
     End Sub
 End Class

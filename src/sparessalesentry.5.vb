@@ -343,7 +343,7 @@ Partial Public Class sparessalesentry
                     txtNetTax.Text = ""
 
 
-                    txtdiscount.Clear()
+                    txtdiscount.Text = 0
                     txttotalamount.Clear()
                     txtcgstt.Text = 0
                     txtsgstt.Text = 0

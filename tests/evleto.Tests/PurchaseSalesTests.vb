@@ -297,10 +297,13 @@ Public Class PurchaseSalesTests
         BuySpares()
         Assert.Contains("Purchase added successfully to the database", Ui.Messages)
         Assert.Equal(before + 20, Num("select sum(quantity) from spares_stock where status=0 and batchcode='SP1'"))
+        ' Tax % 18 in the company's default (single tax box) mode: 10 x 100 x 18% on each line, and the batch's sale tax 18.
+        Assert.Equal(360.0, Num("select nettaxamt from spares_purchase_master where purchaseno=(select max(purchaseno) from spares_purchase_master)"))
+        Assert.Equal(18.0, Num("select min(stax) from spares_stock where batchcode='SP1' and itemname in ('WEIGHT','HOOK')"))
     End Sub
 
     <Fact>
-    Public Sub J98_SparesSaleOfTwoItemsIsSavedAndPrinted()
+    Public Sub J98_SparesSaleWithALineRemovedIsSavedAndPrinted()
         Jobs(spares:=True)
         SparesMaster()
         BuySpares()
@@ -320,6 +323,8 @@ Public Class PurchaseSalesTests
                            .txtQuantity.Text = "2"
                            Idle() : .bntAdd.PerformClick()
                        Next
+                       ' The HOOK line is removed from the grid again (Remove clears the discount box).
+                       Idle() : ClickCell(.dgv, "bntremove", 1)
                        .rb1.Checked = True
                        .txtpaidamount.Text = "300"
                        Idle() : .btnPurchase.PerformClick()
@@ -328,12 +333,12 @@ Public Class PurchaseSalesTests
                        .Close()
                    End With
                End Sub)
-        Assert.Equal(before - 4, Num("select sum(quantity) from spares_stock where status=0 and batchcode='SP1'"))
-        Assert.Equal(2.0, Num("select count(*) from spares_sales_details where status=0 and purchaseno='" & inv & "'"))
+        Assert.Equal(before - 2, Num("select sum(quantity) from spares_stock where status=0 and batchcode='SP1'"))
+        Assert.Equal(1.0, Num("select count(*) from spares_sales_details where status=0 and purchaseno='" & inv & "'"))
         ' The Form 8B invoice (rbopt2, the form's default) as PrintToPrinter wrote it: bill, item, quantity, unit price.
         Dim lines = PrintsAndTaxTests.Printed("sparesform8b", t0)
         Dim head = Array.FindIndex(lines, Function(l) l.Contains(vbTab & "Item_Name" & vbTab))
         Dim c = lines(head).Split(ControlChars.Tab).ToList
-        Assert.Equal({inv & " WEIGHT 2 150", inv & " HOOK 2 150"}, lines.Skip(head + 1).TakeWhile(Function(l) l <> "").Select(Function(l) l.Split(ControlChars.Tab)).Select(Function(r) r(c.IndexOf("Bill_No")) & " " & r(c.IndexOf("Item_Name")) & " " & r(c.IndexOf("Qty")) & " " & Val(r(c.IndexOf("Unit_Price")))))
+        Assert.Equal({inv & " WEIGHT 2 150"}, lines.Skip(head + 1).TakeWhile(Function(l) l <> "").Select(Function(l) l.Split(ControlChars.Tab)).Select(Function(r) r(c.IndexOf("Bill_No")) & " " & r(c.IndexOf("Item_Name")) & " " & r(c.IndexOf("Qty")) & " " & Val(r(c.IndexOf("Unit_Price")))))
     End Sub
 End Class
