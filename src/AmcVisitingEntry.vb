@@ -62,7 +62,7 @@ Public Class AmcVisitingEntry
     '**********************LOAD REPORT**********************
     Public Sub loadreport(ByVal opt As String)
         Try
-            If txtsearchCust.Text.Trim = "" Then
+            If txtsearchCust.Text.Trim = "" And opt <> "ALL" Then
                 Exit Sub
             End If
             Dim dtr As DataTable
@@ -70,7 +70,7 @@ Public Class AmcVisitingEntry
             dtr = New DataTable()
             dtr.Rows.Clear()
             dgviewmachine.Rows.Clear()
-            dtr = loadcustomersreportbycompany()
+            dtr = If(opt = "ALL", loadcustomersreport(), loadcustomersreportbycompany())
             For i As Integer = 0 To dtr.Rows.Count - 1
 
                 dgviewmachine.Rows.Add()

@@ -38,7 +38,7 @@ Partial Public Class servicedetails
             cmdToDbprint.Parameters.Add("@SubCategory", SqlDbType.VarChar, 500).Value = dgviewspares.Rows(i).Cells("colSubCategory").Value
             cmdToDbprint.Parameters.Add("@spare", SqlDbType.VarChar, 500).Value = dgviewspares.Rows(i).Cells("colSpare").Value()
             cmdToDbprint.Parameters.Add("@batchcode", SqlDbType.VarChar, 500).Value = dgviewspares.Rows(i).Cells("colBatchcode").Value()
-            cmdToDbprint.Parameters.Add("@qty", SqlDbType.Float).Value = Val(txtsparecost.Text)
+            cmdToDbprint.Parameters.Add("@qty", SqlDbType.Float).Value = Val(dgviewspares.Rows(i).Cells("colqty").Value)
             cmdToDbprint.Parameters.Add("@unitprice", SqlDbType.Float).Value = Val(dgviewspares.Rows(i).Cells("colup").Value)
             cmdToDbprint.Parameters.Add("@taxamount", SqlDbType.Float).Value = Val(dgviewspares.Rows(i).Cells("coltax").Value)
             cmdToDbprint.Parameters.Add("@totalamt", SqlDbType.Float).Value = Val(dgviewspares.Rows(i).Cells("coltamt").Value)

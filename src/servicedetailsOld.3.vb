@@ -191,7 +191,7 @@ Partial Public Class servicedetailsOld
                     ' checks if there is a duplicate entry in the custome history table------------------except related to services
                     cid = checkduplicatecustomer(dgviewspare.CurrentRow.Cells("cxolComapny").Value, dgviewspare.CurrentRow.Cells("colModel").Value, dgviewspare.CurrentRow.Cells("colslno").Value, con1, trans)
                     If cid <> "exist" Then
-                        ch1 = se1.insertcustomerrecordsService(txtcustname.Text.Trim.ToUpper, txtcustaddress.Text.Trim.ToUpper, txtPlace.Text.Trim.ToUpper, txtphone.Text.Trim.ToUpper, 0, 0, dgviewspare.CurrentRow.Cells(9).Value, dgviewspare.CurrentRow.Cells(10).Value, dgviewspare.CurrentRow.Cells(11).Value, "Service", dgviewspare.CurrentRow.Cells("coladdress").Value, "0", "-", txtPlace.Text.Trim, txtphone.Text.Trim, "-", lblEngg.Text.Trim, dgviewspare.CurrentRow.Cells("colMachineID").Value, con1, trans)
+                        ch1 = se1.insertcustomerrecordsService(txtcustname.Text.Trim.ToUpper, txtcustaddress.Text.Trim.ToUpper, txtPlace.Text.Trim.ToUpper, txtphone.Text.Trim.ToUpper, 0, 0, dgviewspare.CurrentRow.Cells("cxolComapny").Value, dgviewspare.CurrentRow.Cells("colModel").Value, dgviewspare.CurrentRow.Cells("colslno").Value, "Service", dgviewspare.CurrentRow.Cells("coladdress").Value, "0", "-", txtPlace.Text.Trim, txtphone.Text.Trim, "-", lblEngg.Text.Trim, dgviewspare.CurrentRow.Cells("colMachineID").Value, con1, trans)
                     Else
                         ch1 = 1
                     End If

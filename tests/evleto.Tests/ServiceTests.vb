@@ -82,7 +82,7 @@ Public Class ServiceTests
     End Sub
 
     ' Completes the assigned complaint on the service entry screen: the machine, one spare from
-    ' the engineer's stock, service type and a service charge of 200.
+    ' the engineer's stock, service type and a service charge of 200 (servicedetails prints the bill first).
     Private Shared Sub CompleteService(machineWise As Boolean, cno As String, slno As String)
         Ui.Run(Sub()
                    F.master1.ServiceDetailsToolStripMenuItem1.PerformClick()
@@ -108,6 +108,7 @@ Public Class ServiceTests
                    CType(c("bntadd"), Button).PerformClick()
                    CType(c("rb1"), RadioButton).Checked = True
                    c("txtservicecharge").Text = "200"
+                   If Not machineWise Then CType(c("btnprint"), Button).PerformClick()
                    CType(c("bntcompleted"), Button).PerformClick()
                    frm.Close()
                End Sub)
@@ -274,16 +275,19 @@ Public Class ServiceTests
     <Theory, InlineData(False), InlineData(True)>
     Public Sub ServiceEntry_completes_an_assigned_complaint_with_a_spare_and_charges(machineWise As Boolean)
         Prepare(machineWise)
-        Dim cno = RegisterComplaint(machineWise, If(machineWise, "FAIZAL", "FATHIMA"), "F600")
+        Dim name = If(machineWise, "FAIZAL", "FATHIMA"), sl = If(machineWise, "F601", "F600")
+        Dim cno = RegisterComplaint(machineWise, name, sl)
         AssignWork("RAVI", cno)
         Dim cash0 = CashInHand()
         Dim used0 = CInt(Scalar("select used_qty from eng_stock where engname='RAVI'"))
         Ui.ClearMessages()
-        CompleteService(machineWise, cno, "F600")
+        CompleteService(machineWise, cno, sl)
         Assert.Contains(Ui.Messages, Function(m) m.StartsWith("The work has been completed"))
         Assert.Equal("yes", CStr(Scalar("select completed from service_details where status=0 and cno='" & cno & "'")).Trim)
         Assert.Equal(used0 + 1, CInt(Scalar("select used_qty from eng_stock where engname='RAVI'")))
         Assert.Equal(cash0 + 672, CashInHand())
+        Assert.Equal(1, CInt(Scalar("select count(*) from customer_records where status=0 and name=@p0 and company='ESSAE' and model='DS-215' and meslno=@p1", name, sl)))
+        If Not machineWise Then Assert.Equal(1.0, CDbl(Scalar("select qty from printservice where spare='DISPLAY BOARD'")))
     End Sub
 
     <Theory, InlineData(False), InlineData(True)>
@@ -356,6 +360,8 @@ Public Class ServiceTests
                        End With
                    Else
                        With F.AmcVisitingEntry
+                           Raise(.btnloadAll, "OnClick", EventArgs.Empty)
+                           Assert.Empty(sl.Except(Shown(.dgviewmachine, "colslno")))
                            .txtsearchCust.SelectedIndex = .txtsearchCust.FindStringExact(customer & "-KOLLAM")
                            For Each s In sl
                                .dgviewmachine.Rows(RowOf(.dgviewmachine, "colslno", s)).Cells("colbtnSelect").Value = True
