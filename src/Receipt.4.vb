@@ -27,7 +27,7 @@ Partial Public Class Receipt
                 clear()
                 Exit Sub
             Else
-                dtpPaydate.Text = dgv1.CurrentRow.Cells("colPaydate1").Value
+                dtpPaydate.Value = dgv1.CurrentRow.Cells("colPaydate1").Value
                 lblid.Text = dgv1.CurrentRow.Cells("colsid").Value
 
 

@@ -95,11 +95,21 @@ Public Class CashTests
                        .cbostation.Text = "SERVICE" : .txtincharge.Text = "KUMAR" : .rb1.Checked = True : .txtPayment.Text = "700"
                        .btnPay.PerformClick()
                        Assert.Contains("Receipt details Added successfully!", Ui.Messages)
+                       Assert.Equal(cash0 + 700, CashInHand())
+                       Assert.Equal(1, CInt(Scalar("select count(*) from payment where incharge='KUMAR' and paidamt=700 and status=0")))
+                       ClickCell(.dgv1, "btnselect", RowOf(.dgv1, "colincharge", "KUMAR"))
+                       .txtPayment.Text = "450"
+                       .btnmodify.PerformClick()
+                       Assert.Contains(" Payment details Modified successfully!", Ui.Messages)
+                       Assert.Equal(cash0 + 450, CashInHand())
+                       ClickCell(.dgv1, "btnselect", RowOf(.dgv1, "colincharge", "KUMAR"))
+                       .btndelete.PerformClick()
+                       Assert.Contains("Payment details deleted successfully!", Ui.Messages)
                        .Close()
                    End With
                End Sub)
-        Assert.Equal(cash0 + 700, CashInHand())
-        Assert.Equal(1, CInt(Scalar("select count(*) from payment where incharge='KUMAR' and paidamt=700 and status=0")))
+        Assert.Equal(cash0, CashInHand())
+        Assert.Equal(0, CInt(Scalar("select count(*) from payment where incharge='KUMAR' and status=0")))
     End Sub
 
     <Fact>
