@@ -49,7 +49,7 @@ Partial Public Class master1
         StamprequestReport.Location = New Point(0, 0)
         StamprequestReport.WindowState = FormWindowState.Normal
     End Sub
-    Private Sub StampingReportToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StampingReportToolStripMenuItem2.Click
+    Private Sub StampingReportToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StampingReportToolStripMenuItem2.Click, StampingReportToolStripMenuItem.Click
         stampingDetails.MdiParent = Me
         stampingDetails.Show()
         stampingDetails.Location = New Point(0, 0)

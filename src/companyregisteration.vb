@@ -238,10 +238,10 @@ Public Class companyregisteration
         Return n
     End Function
     Public Function updatecompanyregisteration(ByVal company As String, ByVal regaddress As String, ByVal regphone As String, ByVal regmobile As String, ByVal regemail As String, ByVal address As String, ByVal phone As String, ByVal mobile As String, ByVal email As String,
-                                               ByVal tin As String, ByVal cst As String, ByVal dealershipno As String, repairno As String, ByVal issuedate As Date, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal icon As String, ByVal wmmlno As String) As Integer
+                                               ByVal tin As String, ByVal cst As String, ByVal dealershipno As String, repairno As String, ByVal issuedate As Date, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal icon As String, ByVal wmmlno As String, ByVal IDNO As String) As Integer
         ' Every row with status=0 is updated, and the return value is the number of rows changed.
         qry = ("update company_master set company=@company,regaddress=@regaddress,regphone=@regphone,regmobile=@regmobile,regemail=@regemail,address=@address,phone=@phone,mobile=@mobile,email=@email,tin=@tin,cst=@cst " &
-               ",dealershipno=@dealershipno,repairno=@repairno,issuedate=@issuedate,t1=@t1,t2=@t2,t3=@t3,t4=@t4,t5=@t5,companyicon=@companyicon,wmmlno=@wmmlno where status=0")
+               ",dealershipno=@dealershipno,repairno=@repairno,issuedate=@issuedate,t1=@t1,t2=@t2,t3=@t3,t4=@t4,t5=@t5,companyicon=@companyicon,wmmlno=@wmmlno,IDNO=@IDNO where status=0")
         Dim cmd As New SqlCommand(qry, con.sqlcon)
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         cmd.Parameters.Add("@address", SqlDbType.VarChar, 1500).Value = address
@@ -265,6 +265,7 @@ Public Class companyregisteration
         cmd.Parameters.Add("@t5", SqlDbType.VarChar, 500).Value = t5
         cmd.Parameters.Add("@companyicon", SqlDbType.VarChar, 500).Value = icon
         cmd.Parameters.Add("@wmmlno", SqlDbType.VarChar, 500).Value = wmmlno
+        cmd.Parameters.Add("@IDNO", SqlDbType.VarChar, 100).Value = IDNO
         If con.sqlcon.State = ConnectionState.Closed Then
             con.sqlcon.Open()
         End If

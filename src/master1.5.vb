@@ -341,6 +341,19 @@ Partial Public Class master1
         chequedetails.lblstatus.Text = 3
     End Sub
 
+    ''' <summary>
+    ''' The quotation lists every model of the machine master, one of each at its selling price.
+    ''' </summary>
+    Private Sub QuatationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuatationToolStripMenuItem.Click
+        Dim da As New SqlDataAdapter("select company as manufacturer,model,capacity+' '+capacitymeasure as capacity,minvalue+' '+minunit as minvalue,maxvalue+' '+maxunit as maxvalue," &
+                                     "sensitivity+' '+sensmeasure as Sensitivity,1 as qty,sprice as price from mechine_details where status=0", con1)
+        PrintPriview.dtquat = New DataTable
+        da.Fill(PrintPriview.dtquat)
+        PrintPriview.lblprint.Text = 8
+        PrintPriview.MdiParent = Me
+        PrintPriview.Show()
+    End Sub
+
     Private Sub PurchaseTaxSearchToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PurchaseTaxSearchToolStripMenuItem.Click
         ' GST is read again on every click, so a status changed in company settings takes effect
         ' without reopening this window. Any non-empty value selects the GST report; an empty one

@@ -82,7 +82,7 @@ Public Class technocompanyregisteration
             Else
                 i = com.updatecompanyregisteration(txtcompany.Text.Trim, txtregaddress.Text.Trim, txtregphone.Text.Trim, txtregmobile.Text.Trim, txtregemail.Text.Trim, txtaddress.Text.Trim, txtphone.Text.Trim, txtmobile.Text.Trim, txtemail.Text.Trim,
                                                    txttin.Text.Trim, txtcst.Text.Trim, txtdealershipno.Text.Trim, txtrepairno.Text.Trim, dtpissuedate.Value.Date, txtt1.Text.Trim, txtt2.Text.Trim, txtt3.Text.Trim, txtt4.Text.Trim, txtt5.Text.Trim,
-                                                   txticon.Text.Trim, txtwmmlno.Text.Trim)
+                                                   txticon.Text.Trim, txtwmmlno.Text.Trim, txtidno.Text.Trim)
             End If
             If i > 0 Then
                 com.deleteterms(lblcode.Text)

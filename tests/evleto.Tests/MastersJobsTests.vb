@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Issue 14, masters and settings (jobs.md §6.1-6.3, §6.8): company settings, LMO and state masters, staff,
-''' price list, bank accounts, sundry creditors/debtors and expense/income ledgers, each opened from master1's menu.
+''' price list, bank accounts, sundry creditors/debtors and expense/income ledgers, and the quotation of the machine
+''' models, each opened from master1's menu.
 ''' </summary>
 <Collection("program")>
 Public Class MastersJobsTests
@@ -158,5 +159,27 @@ Public Class MastersJobsTests
                End Sub)
         Assert.Equal(2, CInt(Scalar("select count(*) from sundry_details where type='Pmt_Creditor' and name in ('RENT','POWER')")))
         Assert.Equal(2, CInt(Scalar("select count(*) from salesaccounts where typ=1 and distributer in ('COMMISSION','INTEREST')")))
+    End Sub
+
+    <Fact>
+    Public Sub J66_QuotationListsTheMachineModelsAtTheirSellingPrice()
+        Act(Sub()
+                   Menu(F.master1.MachineToolStripMenuItem)
+                   With F.machinemaster
+                       For Each m In {"QT-1", "QT-2"}
+                           .txtcompany.Text = "AVERY" : .txtmodel.Text = m : .txtcapacity.Text = "60" : .txtcapacitymeasure.Text = "KG" : .txtsprice.Text = If(m = "QT-1", "12000", "15000")
+                           .bntAdd.PerformClick()
+                       Next
+                       .Close()
+                   End With
+                   Menu(F.master1.QuatationToolStripMenuItem)
+                   Dim v = F.PrintPriview.CrystalReportViewer1
+                   Dim rows = PrintsAndTaxTests.Report(v, "model").Zip(PrintsAndTaxTests.Report(v, "price"), Function(m, p) m & "=" & Val(p)).ToArray()
+                   Assert.Contains("QT-1=12000", rows)
+                   Assert.Contains("QT-2=15000", rows)
+                   Assert.Contains("60 KG", PrintsAndTaxTests.Report(v, "capacity"))
+                   Assert.All(PrintsAndTaxTests.Report(v, "qty"), Sub(q) Assert.Equal("1", q))
+                   F.PrintPriview.Close()
+               End Sub)
     End Sub
 End Class

@@ -89,6 +89,10 @@ Public Class StampingTests
         StockMachine("SR1", "M901")
         Dim cash0 As Decimal = Scalar("select cashinhand from cashstatus where status=0")
         Ui.Run(Sub()
+                   F.master1.CompanyMasterToolStripMenuItem1.PerformClick()
+                   F.technocompanyregisteration.txtidno.Text = "ID35"
+                   F.technocompanyregisteration.btnSave.PerformClick()
+                   F.technocompanyregisteration.Close()
                    Dim fm = F.StampingRequest
                    fm.TrnType = "ManuFact"
                    fm.Show()
@@ -120,6 +124,7 @@ Public Class StampingTests
                    Assert.Equal({"SR1"}, PrintsAndTaxTests.Report(v, "meslno"))
                    Assert.Equal({1.0}, PrintsAndTaxTests.Report(v, "qty").Select(Function(x) Val(x)))
                    Assert.Equal({250.0}, PrintsAndTaxTests.Report(v, "fees").Select(Function(x) Val(x)))
+                   Assert.Equal({"ID35"}, PrintsAndTaxTests.Report(v, "IDNO"))
                    F.stamprequestprint.Close()
                    fm.Close()
                End Sub)
@@ -228,8 +233,8 @@ Public Class StampingTests
                    fm.txtsearchslno.Text = "US"
                    Assert.Equal(0, fm.dgv1.Rows.Count)
                    fm.Close()
+                   F.master1.StampingReportToolStripMenuItem.PerformClick()
                    Dim r = F.stampingDetails
-                   r.Show()
                    Assert.Contains("USC1", r.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells("colcertno").Value & "")))
                    r.Close()
                End Sub)
