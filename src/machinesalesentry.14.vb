@@ -373,7 +373,7 @@ Partial Public Class machinesalesentry
                     insertamcdetails(dgv.Rows(g).Cells(2).Value, dgv.Rows(g).Cells(3).Value, dgv.Rows(g).Cells(4).Value, name, txtplace.Text.Trim.ToUpper, txtPhone.Text.Trim.ToUpper, 0, dtpPaydate.Value.ToShortDateString(), "Under Warranty", "", dtpPaydate.Value.AddYears(dgv.Rows(g).Cells(6).Value), dgv.Rows(g).Cells(13).Value, txtaddress.Text.Trim.ToUpper, a, dgv.Rows(g).Cells("colMachineID").Value, con1, trans)
                 Next
             Else
-                ' A delivery challan: the DC queue and an open DC account per machine.
+                ' A delivery challan: the DC queue and an open DC account per machine, the paid amount on the first.
                 q = se.dcqueuemasterentry(inv, dtpPaydate.Value.ToShortDateString(), txtName.Text, txtaddress.Text, txtplace.Text, txtPhone.Text, txtPhone.Text, cboSaleType.Text, dgv.Rows.Count - 1, Val(txtTaxAmt.Text), Val(txtCess.Text), Val(txtTotal.Text), Val(txtdiscount.Text), Val(txtGtot.Text), Val(txtPaidAmt.Text), Val(txtTotal.Text), Val(txtBalAmt.Text), cboexecutive.Text.Trim, dtpPaydate.Value.AddYears(dgv.Rows(0).Cells(6).Value), ftype, Val(lblno.Text), paymode, txtcno.Text.Trim, Val(txtcamt.Text), cbobank.Text.Trim, dtpchdate.Value.ToShortDateString(), Val(txtoldbalance.Text), txttin.Text.Trim, txtcst.Text.Trim, txtpanchayath.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, txtlmoregion.Text.Trim.ToUpper, cboexchange.Text.Trim, Val(txtFright.Text), cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper, loc, con1, trans)
                 For g = 0 To dgv.Rows.Count - 2
                     If dgv.Rows(g).Cells(11).Value.ToString = "" Then
@@ -382,7 +382,7 @@ Partial Public Class machinesalesentry
                         Dim sdate As Date = Convert.ToDateTime(dgv.Rows(g).Cells(11).Value.ToString())
                         se.dcqueueentry(inv, dgv.Rows(g).Cells(2).Value, dgv.Rows(g).Cells(3).Value, dgv.Rows(g).Cells(4).Value, dgv.Rows(g).Cells(5).Value, dgv.Rows(g).Cells(6).Value, dtpPaydate.Value.ToShortDateString(), dgv.Rows(g).Cells(7).Value, dgv.Rows(g).Cells(8).Value, dgv.Rows(g).Cells(9).Value, dgv.Rows(g).Cells(1).Value, dgv.Rows(g).Cells(10).Value, sdate, sdate.Year, dgv.Rows(g).Cells(12).Value, dgv.Rows(g).Cells("colmin").Value, dgv.Rows(g).Cells("colmax").Value, dgv.Rows(g).Cells("Colsensi").Value, con1, trans)
                     End If
-                    se.insertdcaccounts(inv, name, Val(txtPaidAmt.Text), dgv.Rows(g).Cells(2).Value, dgv.Rows(g).Cells(3).Value, dgv.Rows(g).Cells(4).Value, con1, trans)
+                    se.insertdcaccounts(inv, name, IIf(g = 0, Val(txtPaidAmt.Text), 0), dgv.Rows(g).Cells(2).Value, dgv.Rows(g).Cells(3).Value, dgv.Rows(g).Cells(4).Value, con1, trans)
                 Next
             End If
             If q <> 1 Then

@@ -244,6 +244,7 @@ Partial Public Class machinesalesentry
         cboModel.Enabled = True
         btnprint.Enabled = False
         btnReprint.Enabled = True
+        btnSubmit.Enabled = True
         cboSaleType.Enabled = True
         btnAdd.Visible = True
         btnAdd.Enabled = True

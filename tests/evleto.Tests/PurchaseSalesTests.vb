@@ -153,7 +153,7 @@ Public Class PurchaseSalesTests
         Buy("P41", "S41-1", "S41-2")
         Gst(True)
         Dim cash0 As Double = Num("select cashinhand from cashstatus")
-        Dim inv As String = ""
+        Dim inv As String = "", inv2 As String = ""
         Try
             Ui.Run(Sub()
                        Settings(False)
@@ -171,6 +171,13 @@ Public Class PurchaseSalesTests
                            Idle() : .btnSubmit.PerformClick()
                            Assert.Contains("Sales added successfully to the database", Ui.Messages)
                            Idle() : .btnprint.PerformClick()
+                           ' A second sale in the same opening of the form, after Clear.
+                           Idle() : .btnclear.PerformClick()
+                           Ui.ClearMessages()
+                           FillGstSale("Domestic", "11800", "9", "S41-2")
+                           inv2 = .txtInvoiceNo.Text
+                           Idle() : .btnSubmit.PerformClick()
+                           Assert.Contains("Sales added successfully to the database", Ui.Messages)
                            .Close()
                        End With
                        Assert.True(F.gstbill.Visible)
@@ -184,9 +191,11 @@ Public Class PurchaseSalesTests
             Gst(False)
         End Try
         Assert.Equal(1.0, Num("select count(*) from machine_sale_master where status=0 and invoiceno='" & inv & "'"))
+        Assert.NotEqual(inv, inv2)
+        Assert.Equal(1.0, Num("select count(*) from machine_sale_master where status=0 and invoiceno='" & inv2 & "'"))
         Assert.Equal(1.0, Num("select count(*) from machine_stock where meslno='S41-1' and soldstatus=1"))
-        Assert.Equal(0.0, Num("select count(*) from machine_stock where meslno='S41-2' and soldstatus=1"))
-        Assert.Equal(cash0 + 11800, Num("select cashinhand from cashstatus"))
+        Assert.Equal(1.0, Num("select count(*) from machine_stock where meslno='S41-2' and soldstatus=1"))
+        Assert.Equal(cash0 + 23600, Num("select cashinhand from cashstatus"))
         Assert.Equal(1.0, Num("select count(*) from form8bilmaster where invoiceno='" & inv & "'"))
     End Sub
 
@@ -228,12 +237,12 @@ Public Class PurchaseSalesTests
 
     <Fact>
     Public Sub J45_DcIsEnteredAndAccounted()
-        Buy("P45", "D45-1")
+        Buy("P45", "D45-1", "D45-2")
         Dim inv As String = ""
         Ui.Run(Sub()
                    Menu(F.master1.ToolStripMenuItem2)
                    With F.machinesalesentry
-                       FillSale("DC", "2000", "D45-1")
+                       FillSale("DC", "2500", "D45-1", "D45-2")
                        inv = .txtInvoiceNo.Text
                        Idle() : .btnSubmit.PerformClick()
                        Assert.Contains("Sales added successfully to the database", Ui.Messages)
@@ -242,14 +251,15 @@ Public Class PurchaseSalesTests
                    Menu(F.master1.DcAccountsToolStripMenuItem)
                    With F.dcaccounts
                        .txtinvoice.Text = inv
-                       Assert.Equal(1, .dgv.Rows.Count)
+                       Assert.Equal(2, .dgv.Rows.Count)
                        Assert.Equal("D45-1", .dgv.Rows(0).Cells("colMeslno").Value)
-                       Assert.Equal(2000.0, CDbl(.txttotal.Text))
+                       ' What was paid, once for the challan, not once per machine.
+                       Assert.Equal(2500.0, CDbl(.txttotal.Text))
                        .Close()
                    End With
                End Sub)
         Assert.Equal(1.0, Num("select count(*) from dcqueuemaster where status=0 and invoiceno='" & inv & "'"))
-        Assert.Equal(1.0, Num("select count(*) from machine_stock where meslno='D45-1' and soldstatus=1"))
+        Assert.Equal(2.0, Num("select count(*) from machine_stock where meslno in ('D45-1','D45-2') and soldstatus=1"))
     End Sub
 
     ''' <summary>Spares WEIGHT and HOOK in the master (category PARTS, subcategory METAL).</summary>
