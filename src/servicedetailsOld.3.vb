@@ -157,9 +157,7 @@ Partial Public Class servicedetailsOld
                     If sprid > 0 Or hs = "no" Then
                         'machine_histoy
                         If rbyes1.Checked = True Then
-                            ' Cells 9, 10 and 11 are read by index, so the column order of the
-                            ' grid must not change.
-                            x = se.insertstampdetails(dgviewspare.CurrentRow.Cells(9).Value, dgviewspare.CurrentRow.Cells(10).Value, dgviewspare.CurrentRow.Cells(11).Value, txtcapacity.Text.Trim.ToUpper, dtpstamp.Value.ToShortDateString, txtpanchayath.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, txtlmoregion.Text.Trim.ToUpper, txtcustname.Text.Trim.ToUpper, txtPlace.Text.Trim.ToUpper, txtphone.Text.Trim, txtStampingQuarter.Text.Trim, dgviewspare.CurrentRow.Cells("colMachineID").Value, con1, trans)
+                            x = se.insertstampdetails(dgviewspare.CurrentRow.Cells("cxolComapny").Value, dgviewspare.CurrentRow.Cells("colModel").Value, dgviewspare.CurrentRow.Cells("colslno").Value, txtcapacity.Text.Trim.ToUpper, dtpstamp.Value.ToShortDateString, txtpanchayath.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, txtlmoregion.Text.Trim.ToUpper, txtcustname.Text.Trim.ToUpper, txtPlace.Text.Trim.ToUpper, txtphone.Text.Trim, txtStampingQuarter.Text.Trim, dgviewspare.CurrentRow.Cells("colMachineID").Value, con1, trans)
 
                         End If
 

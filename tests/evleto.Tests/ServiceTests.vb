@@ -102,6 +102,7 @@ Public Class ServiceTests
                        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(machines, New Object() {New DataGridViewCellEventArgs(2, 0)})
                    End If
                    CType(c("rbyes"), RadioButton).Checked = True
+                   If machineWise Then CType(c("rbyes1"), RadioButton).Checked = True : c("txtcapacity").Text = "30 KG"
                    Dim spare = CType(c("cmbspare"), ComboBox)
                    spare.SelectedIndex = spare.FindStringExact("DISPLAY BOARD")
                    c("txtquantity").Text = "1"
@@ -287,7 +288,7 @@ Public Class ServiceTests
         Assert.Equal(used0 + 1, CInt(Scalar("select used_qty from eng_stock where engname='RAVI'")))
         Assert.Equal(cash0 + 672, CashInHand())
         Assert.Equal(1, CInt(Scalar("select count(*) from customer_records where status=0 and name=@p0 and company='ESSAE' and model='DS-215' and meslno=@p1", name, sl)))
-        If Not machineWise Then Assert.Equal(1.0, CDbl(Scalar("select qty from printservice where spare='DISPLAY BOARD'")))
+        If Not machineWise Then Assert.Equal(1.0, CDbl(Scalar("select qty from printservice where spare='DISPLAY BOARD'"))) Else Assert.Equal(1, CInt(Scalar("select count(*) from stamping_details where company='ESSAE' and model='DS-215' and meslno=@p0", sl)))
     End Sub
 
     <Theory, InlineData(False), InlineData(True)>
