@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Issue 14, final accounts (jobs.md §6.10) from master1's Accounts menu, after a purchase, the opening cash and the
-''' bank account: trial balance, profit and loss account and balance sheet each balance and print.
+''' bank account: trial balance, profit and loss account and balance sheet each balance and print. Issue 18, receipts on
+''' the administrator's older receipt screen (salesaccountsOld): against a customer's sale bill and from a ledger.
 ''' </summary>
 <Collection("program")>
 Public Class AccountsJobsTests
@@ -22,6 +23,97 @@ Public Class AccountsJobsTests
         Dim dir = If(Environment.GetEnvironmentVariable("EVLETO_PRINT_DIR"), IO.Path.Combine(IO.Path.GetTempPath(), "prints"))
         Return If(IO.Directory.Exists(dir), IO.Directory.GetFiles(dir, "*.png").Length, 0)
     End Function
+
+    ''' <summary>Enter in a box, as the user presses it.</summary>
+    Private Shared Sub Enter(box As Control)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    Private Shared Function BankBalance() As Double
+        Return CDbl(Scalar("select camt from balance where status=0 and accno='3333'"))
+    End Function
+
+    ''' <summary>Sales > Accounts: a cash and a bank receipt (to an account of its own) against a sale bill, then the cash one modified.</summary>
+    <Fact>
+    Public Sub J42_ReceiptsAgainstASaleBillAreSavedListedAndModified()
+        Buy("AR1", "AR-1")
+        Sell("LEELA STORES", "3000", "AR-1")
+        Act(Sub()
+                 Menu(F.master1.BankCreationToolStripMenuItem)
+                 With F.Bankcreation
+                     .txtbname.Text = "INDIAN" : .txtplace.Text = "KOLLAM" : .txtaccno.Text = "3333" : .txtiamt.Text = "10000"
+                     .btnadd.PerformClick()
+                     .Close()
+                 End With
+             End Sub)
+        Dim cash0 = CashInHand(), bank0 = BankBalance()
+        Dim bal0 = CDbl(Scalar("select bal from sundry_details where status=0 and type='Debtor' and name='LEELA STORES'"))
+        Act(Sub()
+                 Menu(F.master1.ToolStripMenuItem4)
+                 With F.salesaccountsOld
+                     .cbosuper.Text = "LEELA STORES"
+                     Enter(.cbosuper)
+                     .rb1.Checked = True : .txtPAmt.Text = "1200"
+                     .btnPay.PerformClick()
+                 End With
+             End Sub)
+        Act(Sub()
+                 With F.salesaccountsOld
+                     .rb3.Checked = True : .txtbank.Text = "INDIAN" : .txtbranch.Text = "KOLLAM" : .txtaccno.Text = "3333" : .txtcamt.Text = "800" : .txtPAmt.Text = "0"
+                     .btnPay.PerformClick()
+                     Assert.Equal(2, Ui.Messages.Where(Function(m) m = "Payment added sucessfully to the database").Count)
+                     Dim receipts = .dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) CStr(r.Cells("colpno").Value & "") = "0").ToList()
+                     Assert.Equal({1200.0, 0.0}, receipts.Select(Function(r) CDbl(r.Cells("DataGridViewTextBoxColumn14").Value)))
+                     Assert.Equal({0.0, 800.0}, receipts.Select(Function(r) CDbl(r.Cells("DataGridViewTextBoxColumn12").Value)))
+                 End With
+             End Sub)
+        Assert.Equal(cash0 + 1200, CashInHand())
+        Assert.Equal(bank0 + 800, BankBalance())
+        Assert.Equal(bal0 - 2000, CDbl(Scalar("select bal from sundry_details where status=0 and type='Debtor' and name='LEELA STORES'")))
+        Act(Sub()
+                 With F.salesaccountsOld
+                     ClickCell(.dgv, "colselect", .dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("colpno").Value & "") = "0" AndAlso CDbl(r.Cells("DataGridViewTextBoxColumn14").Value) = 1200).Index)
+                     .txtPAmt.Text = "1500"
+                     .btnmodify.PerformClick()
+                     Assert.Contains("Payment modified sucessfully to the database", Ui.Messages)
+                     .Close()
+                 End With
+             End Sub)
+        Assert.Equal(cash0 + 1500, CashInHand())
+        Assert.Equal(bank0 + 800, BankBalance())
+        Assert.Equal(bal0 - 2300, CDbl(Scalar("select bal from sundry_details where status=0 and type='Debtor' and name='LEELA STORES'")))
+    End Sub
+
+    ''' <summary>Transaction > Voucher Entry > Receipt: refused without a ledger, then a ledger's cash receipt saved, listed and printed.</summary>
+    <Fact>
+    Public Sub J65_LedgerReceiptIsSavedListedAndPrinted()
+        Act(Sub()
+                 Menu(F.master1.DebtorToolStripMenuItem)
+                 F.sundrydetails.txtname.Text = "BROKERAGE" : F.sundrydetails.txtBalance.Text = "100" : F.sundrydetails.txtCreditLimit.Text = "0"
+                 F.sundrydetails.bnEnter.PerformClick()
+                 F.sundrydetails.Close()
+             End Sub)
+        Dim cash0 = CashInHand()
+        Act(Sub()
+                 Menu(F.master1.ReceiptToolStripMenuItem)
+                 With F.salesaccountsOld
+                     .btnPay.PerformClick()
+                     Assert.Equal({"Please enter the ledger name!"}, Ui.Messages)
+                     .cbosuper.Text = "BROKERAGE"
+                     Enter(.cbosuper)
+                     .rb1.Checked = True : .txtPAmt.Text = "900"
+                     .btnPay.PerformClick()
+                     Assert.Contains("Payment added sucessfully to the database", Ui.Messages)
+                     Assert.Equal({"900"}, Shown(.dgv, "DataGridViewTextBoxColumn14").Select(Function(x) CDbl(x).ToString))
+                     .Btnprnt.PerformClick()
+                     .Close()
+                 End With
+                 Assert.Equal({"900"}, PrintsAndTaxTests.Report(F.puraccntprint.CrystalReportViewer1, "Paid").Select(Function(x) CDbl(x).ToString))
+                 F.puraccntprint.Close()
+             End Sub)
+        Assert.Equal(cash0 + 900, CashInHand())
+        Assert.Equal(1, CInt(Scalar("select count(*) from salesaccounts where status=0 and typ=1 and distributer='BROKERAGE' and paidamt=900")))
+    End Sub
 
     <Fact>
     Public Sub J83_TrialBalanceBalancesAndPrints()
