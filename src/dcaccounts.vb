@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 ''' <summary>
 ''' Open DC accounts (menu Sales > Dc Accounts): the machines given on delivery challan that are
-''' neither billed nor returned, with the amount paid on each, filtered by name and invoice, and
+''' neither billed nor returned, with the amount paid on the challan, filtered by name and invoice, and
 ''' their total. Rows are written by the DC sale and closed by the DC return.
 ''' </summary>
 Public Class dcaccounts
