@@ -648,4 +648,100 @@ Partial Public Class RvStampingRequest
             MsgBox(ex.Message & " Failed...!")
         End Try
     End Sub
+    ''' <summary>
+    ''' Opens a searched request for change; Modify then saves it.
+    ''' </summary>
+    Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
+        EnableEditing()
+        btnModify.Enabled = True
+        btnEdit.Enabled = False
+        btnSubmit.Enabled = False
+    End Sub
+    ''' <summary>
+    ''' Rewrites a searched request in one transaction, as StampingRequest's Modify does: the master
+    ''' row (its stamp form stays), its machine rows, both expense entries, and the cash, whose
+    ''' earlier movements (txtmodtot, txtmodcollamt) are reversed before the new ones are booked as
+    ''' Submit books them.
+    ''' </summary>
+    Private Sub btnModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModify.Click
+        If Not User.Right_To_Mod_Trn Then
+            MsgBox("You Have No Right To Modify Transaction", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        lblMachineID.Text = "M" & GenerateMachineID()
+        If cbopanchayath.Text.Trim = "" Then
+            MsgBox("Please enter Panchayath", MsgBoxStyle.Information, Title:="Panjayath")
+            cbopanchayath.Focus()
+            Exit Sub
+        End If
+        If txtlmo.Text.Trim = "" Then
+            MsgBox("Please enter LMO", MsgBoxStyle.Information, Title:="Lmo")
+            txtlmo.Focus()
+            Exit Sub
+        End If
+        If txtCircle.Text.Trim = "" Then
+            MsgBox("Please enter Circle", MsgBoxStyle.Information, Title:="Circle")
+            txtCircle.Focus()
+            Exit Sub
+        End If
+        If Not IsNumeric(txtConveyance.Text.Trim) Then
+            MsgBox("Please enter Coneyance fee", MsgBoxStyle.Information, Title:="conveyance")
+            txtConveyance.Focus()
+            Exit Sub
+        End If
+        If dgv.Rows(0).Cells("colCompany").Value = "" Then
+            MsgBox("Please Add a mechine for request !", MsgBoxStyle.Information, Title:="Add Mechine")
+            cboCompany.Focus()
+            Exit Sub
+        End If
+        Dim dt As DataTable = co.fetchcompanydetails()
+        If dt.Rows.Count = 0 Then
+            MsgBox("Company address is not entered", MsgBoxStyle.Information, Title:="No entry")
+            Exit Sub
+        End If
+        Try
+            con1.Open()
+            trans = con1.BeginTransaction
+            sr.updatestampingRequestMaster(dgv.Rows.Count - 1, cbopanchayath.Text.Trim.ToUpper, txtCircle.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, dtpReqDate.Value.ToShortDateString, txtAtsite.Text.Trim, CDbl(txtConveyance.Text.Trim), CDbl(txtTotal.Text.Trim), lblid.Text.Trim, con1, trans)
+            sr.DeletestampingRequest(lblid.Text.Trim, con1, trans)
+            For i = 0 To dgv.Rows.Count - 2
+                Dim machineID As String = dgv.Rows(i).Cells("colMahineID").Value
+                If machineID = "" Then
+                    machineID = "M" & Val(lblMachineID.Text.Remove(0, 1) + i + 1)
+                    UpdateMachineID()
+                End If
+                insertstampingRequest(CStr(dt.Rows(0).Item(0)), 1, dgv.Rows(i).Cells("colCompany").Value, dgv.Rows(i).Cells("colModel").Value, dgv.Rows(i).Cells("colSlno").Value, Val(dgv.Rows(i).Cells("colFee").Value), cbopanchayath.Text.Trim.ToUpper, txtCircle.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, dgv.Rows(i).Cells("colMin").Value, dgv.Rows(i).Cells("colMax").Value, dgv.Rows(i).Cells("colSensitivity").Value, txtAtsite.Text.Trim.ToUpper, "-", dtpReqDate.Value.ToShortDateString, CStr(dt.Rows(0).Item(11)), CStr(dt.Rows(0).Item(12)), CStr(dt.Rows(0).Item(1)), CStr(dt.Rows(0).Item(10)), CStr(dt.Rows(0).Item(11)), CStr(dgv.Rows(i).Cells("colClass").Value), Val(dgv.Rows(i).Cells("colCAmt").Value), dgv.Rows(i).Cells("colCUstID").Value, dgv.Rows(i).Cells("colRange").Value, machineID, con1, trans)
+            Next
+            oe.deleteotherexpreport(lblid.Text.Trim, con1, trans)
+            oe.deleteotherexpreport("C" & lblid.Text.Trim, con1, trans)
+            oe.insertotherexpenseswithidduplicate(lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, CDbl(txtConveyance.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping Conveyance fee by cash", "Debit", "Stamping Request", 0, "ca" & oe.generate_otherexp_Id("Stamping Request", con1, trans), txtfyear.Text.Trim, con1, trans)
+            oe.insertotherexpenseswithidduplicate("C" & lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, Val(txtTotcollection.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping fee Collected by cash", "Credit", "Stamping Request", 0, "ca" & oe.generate_otherexp_Id("Stamping Request", con1, trans), txtfyear.Text.Trim, con1, trans)
+            ' The cash moved when the request was last saved is put back, with its history rows.
+            cash.addcashinhand(co.fetch_company, Val(txtmodtot.Text), con1, trans)
+            cash.deletecashtrans(cash.getcashid(lblid.Text.Trim.ToUpper & "C", con1, trans), con1, trans)
+            cash.subtractcashinhand(co.fetch_company, Val(txtmodcollamt.Text), con1, trans)
+            cash.deletecashtrans(cash.getcashid(lblid.Text.Trim.ToUpper & "D", con1, trans), con1, trans)
+            cash.subtractcashinhand(co.fetch_company, txtTotal.Text, con1, trans)
+            cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpReqDate.Value.ToShortDateString, 0, txtTotal.Text.Trim, lblid.Text.Trim.ToUpper & "C", txtlmo.Text.Trim.ToUpper & "-Stamping Request", txtfyear.Text.Trim, con1, trans)
+            cash.addcashinhand(co.fetch_company, Val(txtTotcollection.Text), con1, trans)
+            cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpReqDate.Value.ToShortDateString, Val(txtTotcollection.Text), 0, lblid.Text.Trim.ToUpper & "D", txtlmo.Text.Trim.ToUpper & "-Stamping Request Collection", txtfyear.Text.Trim, con1, trans)
+            If cash.CheckNegativeCash(co.fetch_company, CDbl(txtTotal.Text), con1, trans) < 0 Then
+                trans.Rollback()
+                con1.Close()
+                MsgBox("Negative Cash Balance", MsgBoxStyle.Critical)
+                Exit Sub
+            End If
+            trans.Commit()
+            con1.Close()
+            MsgBox("Successfully Modified the Request")
+            txtmodtot.Text = txtTotal.Text
+            txtmodcollamt.Text = txtTotcollection.Text
+            DisableEditing()
+            btnEdit.Enabled = True
+        Catch ex As Exception
+            trans.Rollback()
+            con1.Close()
+            MsgBox(ex.Message & " Failed...!")
+        End Try
+    End Sub
 End Class

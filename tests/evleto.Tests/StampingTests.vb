@@ -155,22 +155,39 @@ Public Class StampingTests
     <Fact>
     Public Sub RvStampingRequest_saves_a_restamping_request_for_a_machine_from_the_due_list()
         CustomerMachine("RV1", "VARMA", Today.AddDays(2), "A Quarter")
+        CustomerMachine("RV2", "KURUP", Today.AddDays(2), "A Quarter")
         Ui.Run(Sub()
                    Dim d = F.stampingremainder
-                   d.Show()
-                   Dim row = d.dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(4).Value & "" = "RV1").Index
-                   ClickCell(d.dgv, "btnselect", row)
                    Dim fm = F.RvStampingRequest
-                   Assert.Equal("RV1", fm.cbomeSlno.Text)
-                   Assert.Equal("CU-RV1", fm.lblCustID.Text)
-                   fm.txtCollectAmt.Text = "300"
-                   fm.btnAdd.PerformClick()
+                   For Each sl In {"RV1", "RV2"}
+                       d.Show()
+                       Dim row = d.dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(4).Value & "" = sl).Index
+                       ClickCell(d.dgv, "btnselect", row)
+                       Assert.Equal(sl, fm.cbomeSlno.Text)
+                       Assert.Equal("CU-" & sl, fm.lblCustID.Text)
+                       fm.txtclass.Text = "III"
+                       fm.txtCollectAmt.Text = "300"
+                       fm.btnAdd.PerformClick()
+                   Next
                    fm.txtAtsite.Text = "AT SITE"
-                   fm.txtConveyance.Text = "50"
+                   fm.txtConveyance.Text = "80"
                    fm.btnSubmit.PerformClick()
                    Assert.Contains("Successfully submitted the Request", Ui.Messages)
-                   Assert.Equal("R", Scalar("select m.StampForm from stampingrequestmaster m inner join stampingrequest r on r.reqid=m.reqid where r.meslno='RV1'"))
                    Assert.Equal("CU-RV1", Scalar("select custid from stampingrequest where meslno='RV1'"))
+                   Dim reqid As String = fm.lblid.Text
+                   Dim cash1 As Decimal = Scalar("select cashinhand from cashstatus where status=0")
+                   fm.cbosearchid.Text = reqid
+                   fm.btnSearch.PerformClick()
+                   fm.btnEdit.PerformClick()
+                   fm.txtConveyance.Text = "90"
+                   fm.btnModify.PerformClick()
+                   Assert.Contains("Successfully Modified the Request", Ui.Messages)
+                   Assert.Equal(90D, CDec(Scalar("select conveyance from stampingrequestmaster where reqid='" & reqid & "'")))
+                   Assert.Equal(2, CInt(Scalar("select count(*) from stampingrequestmaster m inner join stampingrequest r on r.reqid=m.reqid where m.StampForm='R' and m.reqid='" & reqid & "'")))
+                   Assert.Equal(cash1 - 10, CDec(Scalar("select cashinhand from cashstatus where status=0")))
+                   fm.btnPrint.PerformClick()
+                   Assert.Equal({"RV1", "RV2"}, PrintsAndTaxTests.Report(F.stamprequestprint.CrystalReportViewer1, "meslno"))
+                   F.stamprequestprint.Close()
                    fm.Close()
                    d.Close()
                End Sub)
