@@ -115,6 +115,51 @@ Public Class AccountsJobsTests
         Assert.Equal(1, CInt(Scalar("select count(*) from salesaccounts where status=0 and typ=1 and distributer='BROKERAGE' and paidamt=900")))
     End Sub
 
+    ''' <summary>Transaction > Voucher Entry > Receipt for a staff user without Purchase (the newer salesaccounts): a ledger's cash receipt modified.</summary>
+    <Fact>
+    Public Sub J65_StaffModifiesALedgerReceipt()
+        Act(Sub()
+                 Menu(F.master1.DebtorToolStripMenuItem)
+                 F.sundrydetails.txtname.Text = "COMMISSION" : F.sundrydetails.txtBalance.Text = "0" : F.sundrydetails.txtCreditLimit.Text = "0"
+                 F.sundrydetails.bnEnter.PerformClick()
+                 F.sundrydetails.Close()
+                 Menu(F.master1.CreateUserToolStripMenuItem1)
+                 With F.UserRights
+                     .txtUserName.Text = "RCPT1" : .txtPassword.Text = "pw1" : .chkTrnAdd.Checked = True : .chkTrnMod.Checked = True
+                     For Each row As DataGridViewRow In .dgvMenus.Rows
+                         Dim name = Scalar("select menu_name from user_menus where master_form=1 and menu_id=@p0", row.Cells(1).Value) & ""
+                         If {"TransactionToolStripMenuItem", "VoucherEntryToolStripMenuItem", "ReceiptToolStripMenuItem"}.Contains(name) Then row.Cells(0).Value = True
+                     Next
+                     .btnSave.PerformClick()
+                     .Close()
+                 End With
+                 SelectAndSignIn("JOBS" & Stamp, "RCPT1", "pw1")
+                 F.master.rb1.Checked = True
+                 F.master.btngo.PerformClick()
+             End Sub)
+        Dim cash0 = CashInHand()
+        Act(Sub()
+                 Menu(F.master1.ReceiptToolStripMenuItem)
+                 With F.salesaccounts
+                     .txtGroup.Text = "OFFICE" : .cbosuper.Text = "COMMISSION"
+                     Enter(.cbosuper)
+                     .rb1.Checked = True : .txtPAmt.Text = "700"
+                     .btnPay.PerformClick()
+                 End With
+             End Sub)
+        Act(Sub()
+                 With F.salesaccounts
+                     ClickCell(.dgv, "colselect", Array.FindIndex(Shown(.dgv, "DataGridViewTextBoxColumn14"), Function(x) Val(x) = 700))
+                     .txtPAmt.Text = "800"
+                     .btnmodify.PerformClick()
+                     Assert.Contains("Payment modified sucessfully to the database", Ui.Messages)
+                     .Close()
+                 End With
+             End Sub)
+        Assert.Equal(cash0 + 800, CashInHand())
+        Assert.Equal(1, CInt(Scalar("select count(*) from salesaccounts where status=0 and distributer='COMMISSION' and paidamt=800")))
+    End Sub
+
     <Fact>
     Public Sub J83_TrialBalanceBalancesAndPrints()
         Act(Sub()
