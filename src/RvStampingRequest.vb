@@ -605,17 +605,9 @@ Partial Public Class RvStampingRequest
             End If
             Dim res1 As Integer = insertstampingRequestMaster(dgv.Rows.Count - 1, cbopanchayath.Text.Trim.ToUpper, txtCircle.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, dtpReqDate.Value.ToShortDateString, "R", con1, trans)
             If res1 > 0 Then
-                For i = 0 To dgv.Rows.Count - 2
-                    Dim machineID As String = dgv.Rows(i).Cells("colMahineID").Value
-                    If machineID = "" Then
-                        machineID = "M" & Val(lblMachineID.Text.Remove(0, 1) + i + 1)
-                        UpdateMachineID()
-                    End If
-                    res1 = insertstampingRequest(CStr(dt.Rows(0).Item(0)), 1, dgv.Rows(i).Cells("colCompany").Value, dgv.Rows(i).Cells("colModel").Value, dgv.Rows(i).Cells("colSlno").Value, Val(dgv.Rows(i).Cells("colFee").Value), cbopanchayath.Text.Trim.ToUpper, txtCircle.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, dgv.Rows(i).Cells("colMin").Value, dgv.Rows(i).Cells("colMax").Value, dgv.Rows(i).Cells("colSensitivity").Value, txtAtsite.Text.Trim.ToUpper, "-", dtpReqDate.Value.ToShortDateString, CStr(dt.Rows(0).Item(11)), CStr(dt.Rows(0).Item(12)), CStr(dt.Rows(0).Item(1)), CStr(dt.Rows(0).Item(10)), CStr(dt.Rows(0).Item(11)), CStr(dgv.Rows(i).Cells("colClass").Value), Val(dgv.Rows(i).Cells("colCAmt").Value), dgv.Rows(i).Cells("colCUstID").Value, dgv.Rows(i).Cells("colRange").Value, machineID, con1, trans)
-                Next
+                insertlines(dt, con1, trans)
             End If
-            oe.insertotherexpenseswithidduplicate(lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, CDbl(txtConveyance.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping Conveyance fee by cash", "Debit", "Stamping Request", 0, "ca" & oe.generate_otherexp_Id("Stamping Request", con1, trans), txtfyear.Text.Trim, con1, trans)
-            res1 = oe.insertotherexpenseswithidduplicate("C" & lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, Val(txtTotcollection.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping fee Collected by cash", "Credit", "Stamping Request", 0, "ca" & oe.generate_otherexp_Id("Stamping Request", con1, trans), txtfyear.Text.Trim, con1, trans)
+            res1 = insertexpenses(con1, trans)
             If res1 > 0 Then
                 If cash.cashstatuscheck(co.fetch_company, con1, trans) = 0 Then
                     trans.Rollback()
@@ -623,10 +615,7 @@ Partial Public Class RvStampingRequest
                     MsgBox("please do the cashinhand entry", MsgBoxStyle.Information, "cash in hand entry")
                     Exit Sub
                 End If
-                cash.subtractcashinhand(co.fetch_company, txtTotal.Text, con1, trans)
-                cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpReqDate.Value.ToShortDateString, 0, txtTotal.Text.Trim, lblid.Text.Trim.ToUpper & "C", txtlmo.Text.Trim.ToUpper & "-Stamping Request", txtfyear.Text.Trim, con1, trans)
-                cash.addcashinhand(co.fetch_company, Val(txtTotcollection.Text), con1, trans)
-                cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpReqDate.Value.ToShortDateString, Val(txtTotcollection.Text), 0, lblid.Text.Trim.ToUpper & "D", txtlmo.Text.Trim.ToUpper & "-Stamping Request Collection", txtfyear.Text.Trim, con1, trans)
+                bookcash(con1, trans)
                 If cash.CheckNegativeCash(co.fetch_company, CDbl(txtTotal.Text), con1, trans) < 0 Then
                     trans.Rollback()
                     con1.Close()
@@ -704,27 +693,16 @@ Partial Public Class RvStampingRequest
             trans = con1.BeginTransaction
             sr.updatestampingRequestMaster(dgv.Rows.Count - 1, cbopanchayath.Text.Trim.ToUpper, txtCircle.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, dtpReqDate.Value.ToShortDateString, txtAtsite.Text.Trim, CDbl(txtConveyance.Text.Trim), CDbl(txtTotal.Text.Trim), lblid.Text.Trim, con1, trans)
             sr.DeletestampingRequest(lblid.Text.Trim, con1, trans)
-            For i = 0 To dgv.Rows.Count - 2
-                Dim machineID As String = dgv.Rows(i).Cells("colMahineID").Value
-                If machineID = "" Then
-                    machineID = "M" & Val(lblMachineID.Text.Remove(0, 1) + i + 1)
-                    UpdateMachineID()
-                End If
-                insertstampingRequest(CStr(dt.Rows(0).Item(0)), 1, dgv.Rows(i).Cells("colCompany").Value, dgv.Rows(i).Cells("colModel").Value, dgv.Rows(i).Cells("colSlno").Value, Val(dgv.Rows(i).Cells("colFee").Value), cbopanchayath.Text.Trim.ToUpper, txtCircle.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, dgv.Rows(i).Cells("colMin").Value, dgv.Rows(i).Cells("colMax").Value, dgv.Rows(i).Cells("colSensitivity").Value, txtAtsite.Text.Trim.ToUpper, "-", dtpReqDate.Value.ToShortDateString, CStr(dt.Rows(0).Item(11)), CStr(dt.Rows(0).Item(12)), CStr(dt.Rows(0).Item(1)), CStr(dt.Rows(0).Item(10)), CStr(dt.Rows(0).Item(11)), CStr(dgv.Rows(i).Cells("colClass").Value), Val(dgv.Rows(i).Cells("colCAmt").Value), dgv.Rows(i).Cells("colCUstID").Value, dgv.Rows(i).Cells("colRange").Value, machineID, con1, trans)
-            Next
+            insertlines(dt, con1, trans)
             oe.deleteotherexpreport(lblid.Text.Trim, con1, trans)
             oe.deleteotherexpreport("C" & lblid.Text.Trim, con1, trans)
-            oe.insertotherexpenseswithidduplicate(lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, CDbl(txtConveyance.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping Conveyance fee by cash", "Debit", "Stamping Request", 0, "ca" & oe.generate_otherexp_Id("Stamping Request", con1, trans), txtfyear.Text.Trim, con1, trans)
-            oe.insertotherexpenseswithidduplicate("C" & lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, Val(txtTotcollection.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping fee Collected by cash", "Credit", "Stamping Request", 0, "ca" & oe.generate_otherexp_Id("Stamping Request", con1, trans), txtfyear.Text.Trim, con1, trans)
+            insertexpenses(con1, trans)
             ' The cash moved when the request was last saved is put back, with its history rows.
             cash.addcashinhand(co.fetch_company, Val(txtmodtot.Text), con1, trans)
             cash.deletecashtrans(cash.getcashid(lblid.Text.Trim.ToUpper & "C", con1, trans), con1, trans)
             cash.subtractcashinhand(co.fetch_company, Val(txtmodcollamt.Text), con1, trans)
             cash.deletecashtrans(cash.getcashid(lblid.Text.Trim.ToUpper & "D", con1, trans), con1, trans)
-            cash.subtractcashinhand(co.fetch_company, txtTotal.Text, con1, trans)
-            cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpReqDate.Value.ToShortDateString, 0, txtTotal.Text.Trim, lblid.Text.Trim.ToUpper & "C", txtlmo.Text.Trim.ToUpper & "-Stamping Request", txtfyear.Text.Trim, con1, trans)
-            cash.addcashinhand(co.fetch_company, Val(txtTotcollection.Text), con1, trans)
-            cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpReqDate.Value.ToShortDateString, Val(txtTotcollection.Text), 0, lblid.Text.Trim.ToUpper & "D", txtlmo.Text.Trim.ToUpper & "-Stamping Request Collection", txtfyear.Text.Trim, con1, trans)
+            bookcash(con1, trans)
             If cash.CheckNegativeCash(co.fetch_company, CDbl(txtTotal.Text), con1, trans) < 0 Then
                 trans.Rollback()
                 con1.Close()
@@ -743,5 +721,34 @@ Partial Public Class RvStampingRequest
             con1.Close()
             MsgBox(ex.Message & " Failed...!")
         End Try
+    End Sub
+    ''' <summary>
+    ''' Writes one row per machine in the grid; a machine without an id takes the next one.
+    ''' </summary>
+    Private Sub insertlines(ByVal dt As DataTable, ByVal con1 As SqlClient.SqlConnection, ByVal trans As SqlClient.SqlTransaction)
+        For i = 0 To dgv.Rows.Count - 2
+            Dim machineID As String = dgv.Rows(i).Cells("colMahineID").Value
+            If machineID = "" Then
+                machineID = "M" & Val(lblMachineID.Text.Remove(0, 1) + i + 1)
+                UpdateMachineID()
+            End If
+            insertstampingRequest(CStr(dt.Rows(0).Item(0)), 1, dgv.Rows(i).Cells("colCompany").Value, dgv.Rows(i).Cells("colModel").Value, dgv.Rows(i).Cells("colSlno").Value, Val(dgv.Rows(i).Cells("colFee").Value), cbopanchayath.Text.Trim.ToUpper, txtCircle.Text.Trim.ToUpper, txtlmo.Text.Trim.ToUpper, dgv.Rows(i).Cells("colMin").Value, dgv.Rows(i).Cells("colMax").Value, dgv.Rows(i).Cells("colSensitivity").Value, txtAtsite.Text.Trim.ToUpper, "-", dtpReqDate.Value.ToShortDateString, CStr(dt.Rows(0).Item(11)), CStr(dt.Rows(0).Item(12)), CStr(dt.Rows(0).Item(1)), CStr(dt.Rows(0).Item(10)), CStr(dt.Rows(0).Item(11)), CStr(dgv.Rows(i).Cells("colClass").Value), Val(dgv.Rows(i).Cells("colCAmt").Value), dgv.Rows(i).Cells("colCUstID").Value, dgv.Rows(i).Cells("colRange").Value, machineID, con1, trans)
+        Next
+    End Sub
+    ''' <summary>
+    ''' The conveyance (Debit) and the collection (Credit) as other expenses; returns the second's result.
+    ''' </summary>
+    Private Function insertexpenses(ByVal con1 As SqlClient.SqlConnection, ByVal trans As SqlClient.SqlTransaction) As Integer
+        oe.insertotherexpenseswithidduplicate(lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, CDbl(txtConveyance.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping Conveyance fee by cash", "Debit", "Stamping Request", 0, "ca" & oe.generate_otherexp_Id("Stamping Request", con1, trans), txtfyear.Text.Trim, con1, trans)
+        Return oe.insertotherexpenseswithidduplicate("C" & lblid.Text.Trim, dtpReqDate.Value.ToShortDateString, Val(txtTotcollection.Text.Trim), cbopanchayath.Text.Trim.ToUpper & " Stamping fee Collected by cash", "Credit", "Stamping Request", 0, "ca" & oe.generate_otherexp_Id("Stamping Request", con1, trans), txtfyear.Text.Trim, con1, trans)
+    End Function
+    ''' <summary>
+    ''' The total leaves cash in hand and the collection comes in, each with its history row.
+    ''' </summary>
+    Private Sub bookcash(ByVal con1 As SqlClient.SqlConnection, ByVal trans As SqlClient.SqlTransaction)
+        cash.subtractcashinhand(co.fetch_company, txtTotal.Text, con1, trans)
+        cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpReqDate.Value.ToShortDateString, 0, txtTotal.Text.Trim, lblid.Text.Trim.ToUpper & "C", txtlmo.Text.Trim.ToUpper & "-Stamping Request", txtfyear.Text.Trim, con1, trans)
+        cash.addcashinhand(co.fetch_company, Val(txtTotcollection.Text), con1, trans)
+        cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpReqDate.Value.ToShortDateString, Val(txtTotcollection.Text), 0, lblid.Text.Trim.ToUpper & "D", txtlmo.Text.Trim.ToUpper & "-Stamping Request Collection", txtfyear.Text.Trim, con1, trans)
     End Sub
 End Class
