@@ -120,7 +120,7 @@ Friend Class Activation1
         ' Starting from an empty string means callers never get Nothing. The result is empty when
         ' no row is found or an error occurs, and NO when gst is NULL.
         Dim namee As String = ""
-        Dim company As String
+        Dim company As String = SelectCompany.cmbcompany.Text.Trim.ToUpper
         Try
             Dim da As SqlDataAdapter
             da = New SqlDataAdapter("select gst from regtable where uid=@uid ", con.onlinecon)
