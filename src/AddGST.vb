@@ -19,13 +19,16 @@ Public Class AddGST
         Try
             Dim state As String = ""
             state = fetchcompanystate()
+            If state Is Nothing Then state = ""
             loadCat()
             loadCompanyItemSubCat()
 
 
             ' Index 0 is "-All-" whenever any make exists. Setting it fires
             ' cmbmake_SelectedIndexChanged, which reloads the full item list.
-            cmbmake.SelectedIndex = 0
+            If cmbmake.Items.Count > 0 Then
+                cmbmake.SelectedIndex = 0
+            End If
             fetchstate()
             ' With a DropDownList, setting Text selects the matching state and fires
             ' cmbstate_SelectedIndexChanged, which sets the rate boxes and the dgv1 columns.
@@ -72,7 +75,8 @@ Public Class AddGST
         While rd.Read
             If rd(0) Is System.DBNull.Value Then
                 MsgBox("Company GST No is not inserted", MsgBoxStyle.Information)
-                Exit Function
+                rd.Close()
+                Return Nothing
             End If
             str = rd(0)
         End While
@@ -96,8 +100,7 @@ Public Class AddGST
         End If
     End Function
     ''' <summary>
-    ''' A SqlException is swallowed here, so the caller gets an empty table and the state list stays
-    ''' empty.
+    ''' A SqlException is passed on to the caller.
     ''' </summary>
     Function fetch_stateall() As DataTable
         Dim dt As New DataTable
@@ -109,7 +112,7 @@ Public Class AddGST
             da.Fill(dt)
             con.sqlcon.Close()
         Catch ex As SqlException
-
+            Throw
         End Try
         Return dt
     End Function
@@ -239,9 +242,9 @@ Public Class AddGST
             Dim i, r As Integer
 
             For i = 0 To dgv1.Rows.Count - 2
-                ' The "company,model" text is passed, not the code. r keeps only the last row's
-                ' count, so the success message depends on the last update alone.
-                r = updateGST(dgv1.Rows(i).Cells(1).Value, dgv1.Rows(i).Cells(2).Value, dgv1.Rows(i).Cells(3).Value, cmbstate.Text)
+                ' The "company,model" text is passed, not the code. r sums the counts of all rows,
+                ' so the success message shows when any update changed a row.
+                r = r + updateGST(dgv1.Rows(i).Cells(1).Value, dgv1.Rows(i).Cells(2).Value, dgv1.Rows(i).Cells(3).Value, cmbstate.Text)
             Next
             If r > 0 Then
                 MsgBox("Updated Successfully", MsgBoxStyle.Information, "Assign Data")
@@ -402,6 +405,7 @@ Public Class AddGST
     Private Sub cmbstate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbstate.SelectedIndexChanged
         Dim state As String = ""
         state = fetchcompanystate()
+        If state Is Nothing Then state = ""
         ' A match with the company state means an intra-state sale, entered as CGST plus SGST.
         ' Otherwise a single IGST rate is entered in the CGST box.
         If state.Trim.ToUpper = cmbstate.Text.Trim.ToUpper Then
@@ -445,6 +449,9 @@ Public Class AddGST
                 dgv.Columns("colsgst1").Visible = False
                 dgv.Columns("coligst1").Visible = False
             End If
+        End If
+        If lblflag.Text = "1" Then
+            cmbmake_SelectedIndexChanged(cmbmake, EventArgs.Empty)
         End If
         txtcgst1.Focus()
     End Sub
