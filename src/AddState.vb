@@ -8,11 +8,12 @@ Public Class AddState
     Dim op As New operations
     Dim con As New connectionclass
     Dim fc As New Finantialclass
+    Dim selslno As Integer
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Dim x As Integer
         Dim al As String
         ' The caption of btnAdd is the form's mode. "Save" inserts a new state. Any other caption,
-        ' set to "Delete" by Select or Search, soft-deletes the current grid row.
+        ' set to "Delete" by Select or Search, soft-deletes the selected state.
         If btnAdd.Text = "Save" Then
             If txtstate.Text = "" Then
                 MsgBox("Please Enter state name ", MsgBoxStyle.Information, "state")
@@ -34,7 +35,7 @@ Public Class AddState
                 x = Insert(txtstate.Text.Trim.ToUpper, txtstatecode.Text.Trim.ToUpper)
             End If
         Else
-            x = delete(dgv.CurrentRow.Cells(4).Value)
+            x = delete(selslno)
         End If
 
         ' x stays 0 when a duplicate was found, so no success message or reset follows.
@@ -148,8 +149,6 @@ Public Class AddState
     End Sub
 
     Private Sub btnsearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsearch.Click
-        btnAdd.Text = "Delete"
-        btnmodify.Enabled = True
         cmbcode.Visible = True
         Dim idarr As New ArrayList
         idarr = autocompleteaddressoriginal()
@@ -212,17 +211,15 @@ Public Class AddState
                 txtstatecode.Focus()
 
             Else
-                ' The id comes from the grid's current row. The edit therefore applies to
-                ' whichever row is current when Modify is clicked, not necessarily the one chosen
-                ' with Select.
-                al = checkalremo(txtstate.Text.Trim.ToUpper, dgv.CurrentRow.Cells(4).Value)
+                ' The id is the one last chosen with Select or the Search combo box.
+                al = checkalremo(txtstate.Text.Trim.ToUpper, selslno)
                 If al = "Exist" Then
                     MsgBox("Already Exist", MsgBoxStyle.Information, "Code")
                     txtstate.Text = ""
                     txtstate.Focus()
 
                 Else
-                    x = modify(txtstate.Text.Trim.ToUpper, txtstatecode.Text.Trim.ToUpper, dgv.CurrentRow.Cells(4).Value)
+                    x = modify(txtstate.Text.Trim.ToUpper, txtstatecode.Text.Trim.ToUpper, selslno)
                 End If
                 If x > 0 Then
                     MsgBox("Completed Successfully")
@@ -286,6 +283,16 @@ Public Class AddState
             If Not IsDBNull(dtd.Rows(0).Item(0)) Then
                 txtstate.Text = dtd.Rows(0).Item(0)
                 txtstatecode.Text = dtd.Rows(0).Item(1)
+                selslno = CInt(cmbcode.Text.Trim)
+                If alreadyused(txtstate.Text, selslno) = "Exist" Then
+                    MsgBox("You can't able to modify,Already Used", MsgBoxStyle.Information, "State")
+                    selslno = 0
+                    btnAdd.Text = "Save"
+                    btnmodify.Enabled = False
+                Else
+                    btnAdd.Text = "Delete"
+                    btnmodify.Enabled = True
+                End If
             End If
         End If
     End Sub
@@ -315,6 +322,7 @@ Public Class AddState
                     txtstatecode.Text = dgv.CurrentRow.Cells(3).Value
                     ' When cmbcode holds this id, setting its Text selects that item. Its
                     ' SelectedIndexChanged handler then reloads both text boxes from the database.
+                    selslno = dgv.CurrentRow.Cells(4).Value
                     cmbcode.Text = dgv.CurrentRow.Cells(4).Value
                 End If
 
