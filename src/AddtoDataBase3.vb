@@ -49,7 +49,7 @@ Public Class AddtoDataBase3
                         If dgv1.Rows(i).Cells(0).Value = True Then
                             If MsgBox("Do you want to add row?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                                 Dim affectedrowcount As Integer
-                                Dim con As New SqlConnection(con2str)
+                                Using con As New SqlConnection(con2str)
                                 ' Only four columns are copied and the rest take the target
                                 ' table's defaults. The new row appears in dgv2 only if its stored
                                 ' status ends up 0.
@@ -70,6 +70,7 @@ Public Class AddtoDataBase3
                                     Button3_Click(sender, e)
                                     Exit Sub
                                 End If
+                                End Using
                             End If
                         End If
                     Next
@@ -152,7 +153,7 @@ Public Class AddtoDataBase3
     End Sub
 
     Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click
-        If txtdbpath.Text.Trim = "" And txtddbpath.Text.Trim = "" Then
+        If txtddbpath.Text.Trim = "" Then
             MsgBox("Please add each paths", MsgBoxStyle.Information)
         ElseIf dgv2.Rows.Count = 0 Then
             MsgBox("No records to delete", MsgBoxStyle.Information)
@@ -171,7 +172,7 @@ Public Class AddtoDataBase3
                 If MsgBox("Do you want to delete " & rowcount & "  row(s) ", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     ' A single connection is opened at the first ticked row and reused for every
                     ' delete.
-                    Dim con As New SqlConnection(con2str)
+                    Using con As New SqlConnection(con2str)
                     Dim affectedrowcount As Integer
                     For i As Integer = 0 To dgv2.Rows.Count - 1
                         If dgv2.Rows(i).Cells(0).Value = True Then
@@ -181,7 +182,7 @@ Public Class AddtoDataBase3
                             If con.State = ConnectionState.Closed Then
                                 con.Open()
                             End If
-                            affectedrowcount = cmd.ExecuteNonQuery
+                            affectedrowcount += cmd.ExecuteNonQuery
                         End If
                     Next
                     If affectedrowcount > 0 Then
@@ -191,6 +192,7 @@ Public Class AddtoDataBase3
                         Button3_Click(sender, e)
                     Else
                     End If
+                    End Using
                 Else
                 End If
             End If
