@@ -192,6 +192,7 @@ Public Class AdjustmentEntry
         Catch ex As Exception
             Trans.Rollback()
             con1.Close()
+            MsgBox(ex.Message + "  Save", MsgBoxStyle.Information)
         End Try
     End Sub
     Public Function insertpurchaseaccountPMT(ByVal purchase_no As String, ByVal paydate As Date, ByVal distributer As String, ByVal actualamt As Double, ByVal mode As String, ByVal camt As Double, ByVal cno As String, ByVal chdate As Date, ByVal paidamt As Double, ByVal bank As String, ByVal pid As String, ByVal branch As String, ByVal accno As String, ByVal checkstate As Integer, ByVal GroupName As String, ByVal Ledger As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
@@ -405,7 +406,7 @@ Public Class AdjustmentEntry
         Catch ex As Exception
             Trans.Rollback()
             con1.Close()
-
+            MsgBox(ex.Message + "  Delete", MsgBoxStyle.Information)
         End Try
     End Sub
 
