@@ -37,7 +37,7 @@ Public Class AmcRemainder
                 btnrefresh.Rows(n).Cells(9).Value = dt.Rows(i)(7)
             Next
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "AMC Reminder", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
