@@ -112,7 +112,7 @@ Public Class AmcVisitingEntry
 
             dap.Fill(dt)
             If dt.Rows(0)(0) Is DBNull.Value Then
-                Exit Try
+                Return dt
             End If
             con.sqlcon.Close()
             Return dt
@@ -138,7 +138,7 @@ Public Class AmcVisitingEntry
             ' With no matching contract, Rows(0) throws, the Catch swallows it and Nothing is
             ' returned. loadreport's own Catch then leaves the grid empty.
             If dt.Rows(0)(0) Is DBNull.Value Then
-                Exit Try
+                Return dt
             End If
             con.sqlcon.Close()
             Return dt
@@ -181,8 +181,8 @@ Public Class AmcVisitingEntry
             Exit Sub
         End If
         Try
-            ' Customer list entries are "customer-place" strings. Only the part before the first
-            ' hyphen is stored as the customer name.
+            ' Customer list entries are "customer-place" strings. The customer name stored is
+            ' taken from each machine row of the grid.
             Dim arr() As String = Split(txtsearchCust.Text.Trim, "-")
             Dim no As Integer
             ' The number is read again here rather than taken from lblid. Every ticked machine is
@@ -198,7 +198,7 @@ Public Class AmcVisitingEntry
                 If dgviewmachine.Rows(i).Cells("colbtnSelect").Value = True Then
                     ' The short date string converts back to a Date with no time of day, so the
                     ' stored visiting date is at midnight.
-                    no = insertVisitingdetails(Trim(dgviewmachine.Rows(i).Cells("colComany").Value), Trim(dgviewmachine.Rows(i).Cells("colmodel").Value), Trim(dgviewmachine.Rows(i).Cells("colslno").Value), dtpVdate.Value.ToShortDateString, arr(0), txtPurpose.Text.Trim, vid, con1, trans)
+                    no = insertVisitingdetails(Trim(dgviewmachine.Rows(i).Cells("colComany").Value), Trim(dgviewmachine.Rows(i).Cells("colmodel").Value), Trim(dgviewmachine.Rows(i).Cells("colslno").Value), dtpVdate.Value.ToShortDateString, Trim(dgviewmachine.Rows(i).Cells("colcustc").Value), txtPurpose.Text.Trim, vid, con1, trans)
                     updateamcvisitingstatus(Trim(dgviewmachine.Rows(i).Cells("colComany").Value), Trim(dgviewmachine.Rows(i).Cells("colmodel").Value), Trim(dgviewmachine.Rows(i).Cells("colslno").Value), con1, trans)
                 End If
             Next
@@ -218,7 +218,9 @@ Public Class AmcVisitingEntry
                 MsgBox("Please select atleast one machine", MsgBoxStyle.Information)
             End If
         Catch ex As Exception
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
             con1.Close()
             MsgBox("Failed", MsgBoxStyle.Information)
         End Try
@@ -445,7 +447,9 @@ Public Class AmcVisitingEntry
                 btnRefresh_Click(sender, e)
             End If
         Catch ex As Exception
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
             con1.Close()
             MsgBox("Failed", MsgBoxStyle.Information)
             btnRefresh_Click(sender, e)
