@@ -61,7 +61,7 @@ Public Class AmcVisitingEntryOld
             sqlda.Fill(dtpc)
             ' On an empty result Rows(0) throws, and the Catch returns Nothing to loadreport.
             If (dtpc.Rows(0)(0) Is DBNull.Value) Then
-                GoTo z
+                Return dtpc
             End If
             con.sqlcon.Close()
             Return dtpc
@@ -86,7 +86,7 @@ z:
             End If
             sqlda.Fill(dtpc)
             If (dtpc.Rows(0)(0) Is DBNull.Value) Then
-                GoTo z
+                Return dtpc
             End If
             con.sqlcon.Close()
             Return dtpc
@@ -153,7 +153,7 @@ z:
         ElseIf txtPurpose.Text.Trim = "" Then
             MsgBox("Please enter the purpose", MsgBoxStyle.Information, "purpose")
             txtPurpose.Focus()
-        ElseIf dtpVdate.Value > Convert.ToDateTime(lbltodate.Text) Or dtpVdate.Value < Convert.ToDateTime(lblFrom.Text.Trim) Then
+        ElseIf dtpVdate.Value.Date > Convert.ToDateTime(lbltodate.Text) Or dtpVdate.Value < Convert.ToDateTime(lblFrom.Text.Trim) Then
             MsgBox("The Amc period Was Expired or date chosen is not Between the Amc period", MsgBoxStyle.Information, "Date")
             dtpVdate.Focus()
         Else
