@@ -21,13 +21,16 @@ Public Class Bankcreation
         Try
             ' If any step in this Try fails, id stays Nothing and txtid is left empty. Save,
             ' Modify and Delete then stop with the refresh message.
+            User.SetUserRights(master1.lblUser.Text.Trim)
             bc.con1.Open()
             bc.trans = bc.con1.BeginTransaction
             id = bc.generateid()
             bc.trans.Commit()
             bc.con1.Close()
-            User.SetUserRights(master1.lblUser.Text.Trim)
         Catch ex As Exception
+            If bc.con1.State <> ConnectionState.Closed Then
+                bc.con1.Close()
+            End If
         End Try
 
         txtid.Text = id
@@ -96,7 +99,7 @@ Public Class Bankcreation
         ' Stops at Count - 2 to skip the empty new-row placeholder at the end of the grid. A
         ' duplicate needs both the bank name and the account number to match.
         For i As Integer = 0 To dgv.Rows.Count - 2
-            f = (dgv.Rows(i).Cells("colbank").Value = txtbname.Text.Trim.ToUpper) And (dgv.Rows(i).Cells("colaccount").Value = txtaccno.Text.Trim.ToUpper)
+            f = (dgv.Rows(i).Cells("colbank").Value = txtbname.Text.Trim.ToUpper) And (UCase(dgv.Rows(i).Cells("colaccount").Value) = txtaccno.Text.Trim.ToUpper)
 
             If f = True Then
                 MsgBox("Bank details already entered!", MsgBoxStyle.Information)
@@ -109,10 +112,10 @@ Public Class Bankcreation
         Try
             bc.con1.Open()
             bc.trans = bc.con1.BeginTransaction
-            ' The bank row gets a freshly generated id. The balance and transaction rows below use
-            ' txtid.Text, so all three share a key only while generateid still returns the id
-            ' shown at load.
-            td = bc.insertbank(bc.generateid(), txtbname.Text.ToUpper.Trim, txtaccno.Text.Trim, CDate(accdate.Value.ToShortDateString), CDate(pdate.Value.ToShortDateString), txtiamt.Text.Trim, cboCD.Text, txtplace.Text.ToUpper.Trim, "", txtfyear.Text.Trim)
+            ' The bank row gets a freshly generated id, shown in txtid. The balance and transaction
+            ' rows below use txtid.Text, so all three share one key.
+            txtid.Text = bc.generateid()
+            td = bc.insertbank(txtid.Text, txtbname.Text.ToUpper.Trim, txtaccno.Text.Trim, CDate(accdate.Value.ToShortDateString), CDate(pdate.Value.ToShortDateString), txtiamt.Text.Trim, cboCD.Text, txtplace.Text.ToUpper.Trim, "", txtfyear.Text.Trim)
             If td > 0 Then
                 If cboCD.Text = "Credit" Then
                     k = bc.insertintobalance(txtid.Text, txtbname.Text.ToUpper.Trim, txtaccno.Text.Trim, txtplace.Text.ToUpper.Trim, "Nil", txtiamt.Text, 0, cboCD.Text, "", txtfyear.Text.Trim)
@@ -134,6 +137,7 @@ Public Class Bankcreation
             bc.con1.Close()
         Catch ex As Exception
             MsgBox("Failed to Add the Records!..." & ex.Message, MsgBoxStyle.OkOnly)
+            k = 0
             bc.trans.Rollback()
             bc.con1.Close()
         End Try
@@ -275,6 +279,7 @@ Public Class Bankcreation
             bc.trans.Commit()
             bc.con1.Close()
         Catch ex As Exception
+            k = 0
             bc.trans.Rollback()
             bc.con1.Close()
             MsgBox(ex.Message, MsgBoxStyle.OkOnly)
@@ -348,6 +353,7 @@ Public Class Bankcreation
             bc.trans.Commit()
             bc.con1.Close()
         Catch ex As Exception
+            p = 0
             bc.trans.Rollback()
             bc.con1.Close()
         End Try
