@@ -173,8 +173,8 @@ Public Class bankdetails
 
             End If
             If MsgBox("Are you sure to Modify Payment", MsgBoxStyle.YesNo, "Other Expenses") = MsgBoxResult.Yes Then
-                ' Val is safe here because IsNumeric has already rejected non-numeric text.
-                a = oe.modifydetails(Label2.Text, CDate(dtp.Value.ToShortDateString), txtpurpose.Text.Trim, Val(txtamount.Text.Trim), cboCD.Text.Trim)
+                ' CDbl reads the whole amount, including group separators that IsNumeric accepts.
+                a = oe.modifydetails(Label2.Text, CDate(dtp.Value.ToShortDateString), txtpurpose.Text.Trim, CDbl(txtamount.Text.Trim), cboCD.Text.Trim)
 
 
                 If a = 1 Then
@@ -250,7 +250,8 @@ Public Class bankdetails
             Next
 
         Catch ex As Exception
-
+            If TypeOf ex Is SqlException Then Throw
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Other Expenses")
         End Try
     End Sub
 
@@ -324,7 +325,8 @@ Public Class bankdetails
                 End If
             Next
         Catch ex As Exception
-
+            If TypeOf ex Is SqlException Then Throw
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Other Expenses")
         End Try
     End Sub
 
