@@ -99,6 +99,7 @@ Public Class CompanyProfile
             If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
                 trans.Rollback()
             End If
+            con1.Close()
             Return False
         End Try
     End Function
