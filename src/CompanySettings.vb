@@ -58,7 +58,12 @@ Public Class CompanySettings
         If con.sqlcon.State = ConnectionState.Closed Then
             con.sqlcon.Open()
         End If
-        cnt = cmd.ExecuteNonQuery()
+        Try
+            cnt = cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         ' When no row matches, no message is shown.
         If cnt > 0 Then
             MsgBox("Successfully updated the settings")
@@ -92,7 +97,7 @@ Public Class CompanySettings
             cmbPrint.Text = IIf(dt.Rows(0)(6) = 0, "FALSE", "TRUE")
             cmbIncentive.Text = IIf(dt.Rows(0)(7) = 0, "FALSE", "TRUE")
             cmbSlNO.Text = IIf(dt.Rows(0)(8) = 0, "FALSE", "TRUE")
-            txtPrintName.Text = dt.Rows(0)(9)
+            txtPrintName.Text = IIf(IsDBNull(dt.Rows(0)(9)), "", dt.Rows(0)(9))
             cmbService.Text = IIf(dt.Rows(0)(10) = 0, "FALSE", "TRUE")
             cmbModel.Text = IIf(dt.Rows(0)(11) = 0, "FALSE", "TRUE")
             cmbEngineer.Text = IIf(dt.Rows(0)(12) = 0, "FALSE", "TRUE")
@@ -102,11 +107,11 @@ Public Class CompanySettings
             Else
                 cboprintpro.Text = "NO"
             End If
-            txt18.Text = dt.Rows(0)("machine")
-            txt28.Text = dt.Rows(0)("spare")
-            txtonlinecon.Text = dt.Rows(0)("onlinecon")
-            cboone_inv.Text = dt.Rows(0)("one_inv")
-            txtstart_inv.Text = dt.Rows(0)("start_inv")
+            txt18.Text = IIf(IsDBNull(dt.Rows(0)("machine")), "", dt.Rows(0)("machine"))
+            txt28.Text = IIf(IsDBNull(dt.Rows(0)("spare")), "", dt.Rows(0)("spare"))
+            txtonlinecon.Text = IIf(IsDBNull(dt.Rows(0)("onlinecon")), "", dt.Rows(0)("onlinecon"))
+            cboone_inv.Text = IIf(IsDBNull(dt.Rows(0)("one_inv")), "", dt.Rows(0)("one_inv"))
+            txtstart_inv.Text = IIf(IsDBNull(dt.Rows(0)("start_inv")), "", dt.Rows(0)("start_inv"))
 
         Catch ex As Exception
             ' Fields filled before the error keep their new values.
