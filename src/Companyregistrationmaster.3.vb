@@ -24,11 +24,11 @@ Partial Public Class companyregistrationmaster
         ' database file exists.
         con1 = New SqlClient.SqlConnection(con1str)
 
+        ' Connects to the local SQLEXPRESS user instance without naming a database, so CREATE
+        ' DATABASE runs against the server's default context. con1 is only opened later,
+        ' against the new file.
+        Dim SLQserver As New SqlConnection("Data Source=.\SQLEXPRESS;Integrated Security=True;Connect Timeout=30;User Instance=True")
         Try
-            ' Connects to the local SQLEXPRESS user instance without naming a database, so CREATE
-            ' DATABASE runs against the server's default context. con1 is only opened later,
-            ' against the new file.
-            Dim SLQserver As New SqlConnection("Data Source=.\SQLEXPRESS;Integrated Security=True;Connect Timeout=30;User Instance=True")
 
             SLQserver.Open()
             ' The trimmed, upper-cased name is used both as the database name and as the base name
@@ -59,13 +59,19 @@ Partial Public Class companyregistrationmaster
             ' Any SqlException from opening the server or creating the database ends the method
             ' here. This happens before the online record, the dbpath row or any table is written.
             ' The company box is cleared so a new name can be typed.
-            MsgBox("Already exist this company !!! Please enter another one", MsgBoxStyle.Information)
+            SLQserver.Dispose()
+            If ex.Number = 1801 Then
+                MsgBox("Already exist this company !!! Please enter another one", MsgBoxStyle.Information)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+            End If
             txtcompany.Clear()
             txtcompany.Focus()
             Return
         End Try
 
         If i = -1 Then
+            Try
             ' cononline may already be open from earlier use, so it is opened only when closed.
             If cononline.State = ConnectionState.Closed Then
                 cononline.Open()
@@ -703,7 +709,7 @@ Partial Public Class companyregistrationmaster
                 End If
 
                 If Create_StateMaster() = -1 Then
-                    If pb.Value = 93 Then lblStatus.Text = "StateMaster Created successfully"
+                    If pb.Value = 92 Then lblStatus.Text = "StateMaster Created successfully"
                 End If
 
                 ' Tables that live jobs read and no step above creates; they add no step.
@@ -751,12 +757,18 @@ Partial Public Class companyregistrationmaster
                     pb.Increment(1)
                     cou = pb.Value
                 Next
+            Else
+                RollbackAll()
             End If
 
             ' Clearing the folder box does not affect con1, whose connection string was fixed at
             ' the start.
             txtdbpath.Clear()
             txtdbpath.Clear()
+            Catch ex As Exception
+                RollbackAll()
+                Throw
+            End Try
         End If
 
     End Sub
@@ -768,7 +780,7 @@ Partial Public Class companyregistrationmaster
     Function con1str() As String
         Dim dbpath As String
         dbpath = txtdbpath.Text + "\"
-        con1str = "Data Source=.\SQLEXPRESS;Integrated Security=True;Connect Timeout=30;User Instance=True;AttachDbFilename=" & dbpath & txtcompany.Text + ".mdf"
+        con1str = "Data Source=.\SQLEXPRESS;Integrated Security=True;Connect Timeout=30;User Instance=True;AttachDbFilename=" & dbpath & txtcompany.Text.Trim.ToUpper + ".mdf"
     End Function
 
     ''' <summary>
@@ -786,5 +798,14 @@ Partial Public Class companyregistrationmaster
         Dim all_CMD As New SqlClient.SqlCommand("CREATE TABLE [dbo].[COMPANYMASTER]([SLNO] [bigint] IDENTITY(1,1) NOT NULL,[Company] [varchar](200) NULL,[Databasename] [varchar](200) NULL,[Address] [varchar](550) NULL,[Phone] [varchar](150) NULL,[Mobile] [varchar](150) NULL,[Email] [varchar](250) NULL,[Tin] [varchar](250) NULL,[Cst] [varchar](250) NULL,[STATUS] [bit] NULL CONSTRAINT [DF_ATTENDENCE_STATUS]  DEFAULT ((0)),[fina_year] [varchar](500) NULL,[formtype] [varchar](500) NULL,[Print_size8] [float] NULL,[topmargin8] [float] NULL,[leftmargin8] [float] NULL,[rightmargin8] [float] NULL,[bottommargin8] [float] NULL,[Print_size8b] [float] NULL,[topmargin8b] [float] NULL,[leftmargin8b] [float] NULL,[rightmargin8b] [float] NULL,[bottommargin8b] [float] NULL,[Print_size8d] [float] NULL,[topmargin8d] [float] NULL,[leftmargin8d] [float] NULL,[rightmargin8d] [float] NULL,[bottommargin8d] [float] NULL,[Print_sizeest] [float] NULL,[topmarginest] [float] NULL,[leftmarginest] [float] NULL,[rightmarginest] [float] NULL,[bottommarginest] [float] NULL,[defaultformtype] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_defaultformtype]  DEFAULT ('Form8'),[distype8] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_distype8]  DEFAULT ('Itemwise'),[distype8b] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_distype8b]  DEFAULT ('Itemwise'),[distype8d] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_distype8d]  DEFAULT ('Itemwise'),[distype8h] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_distype8h]  DEFAULT ('Itemwise'),[distypepurchase] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_distypepurchase]  DEFAULT ('Percentage'),[printingoption] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_printingoption]  DEFAULT ('Direct'),[salesnativeplace] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_salesnativeplace]  DEFAULT ('Kerala'),[Print_sizeH] [float] NULL,[topmarginH] [float] NULL,[leftmarginH] [float] NULL,[rightmarginH] [float] NULL,[bottommarginH] [float] NULL,[setestimate] [varchar](150) NULL CONSTRAINT [DF_COMPANYMASTER_setestimate]  DEFAULT ('NO'),[purchasenativeplace] [varchar](150) NULL CONSTRAINT [DF_COMPANYMASTER_purchasenativeplace]  DEFAULT ('Kerala'),[form8invoicestart] [bigint] NULL CONSTRAINT [DF_COMPANYMASTER_form8invoicestart]  DEFAULT (0),[form8binvoicestart] [bigint] NULL CONSTRAINT [DF_COMPANYMASTER_form8binvoicestart]  DEFAULT (0),[form8dinvoicestart] [bigint] NULL CONSTRAINT [DF_COMPANYMASTER_form8dinvoicestart]  DEFAULT (0),[form8hinvoicestart] [bigint] NULL CONSTRAINT [DF_COMPANYMASTER_form8hinvoicestart]  DEFAULT (0),[print8withspace] [varchar](250) NULL,[print8bwithspace] [varchar](250) NULL,[print8dwithspace] [varchar](250) NULL,[print8hwithspace] [varchar](250) NULL,[auto_cmp_no][Bit] NULL CONSTRAINT [DF_Auto_Cmp_No]  DEFAULT (1),[Print_Without_CmpName][Bit] NULL CONSTRAINT [DF_Print_Without_CmpName]  DEFAULT (0),[Show_Incentive][Bit] NULL CONSTRAINT [DF_Show_Incentive]  DEFAULT (0),[Purch_Without_Slno][Bit] NULL CONSTRAINT [DF_Purch_Without_Slno]  DEFAULT (0),[PrintName] [Varchar](500) DEFAULT (''),[PACKAGE] [varchar](50) null,[Machine_Wise_Service][Bit] NULL CONSTRAINT [DF_CompnayMaster_Machine_Wise_Service]  DEFAULT (0) , [UPdate_model][Bit] NULL CONSTRAINT [DF_CompanyMaster_UPdate_model]  DEFAULT (0),[mf_engineer_wise] [bit] default(0),[gst_no] [varchar](250) NULL,[gst_status] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_gst_status]  DEFAULT ('NO'),[state] [varchar](250) NULL,[state_code] [varchar](250) NULL,[bill_type] [varchar](250) NULL,[slno_based_print] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_slno_based_print]  DEFAULT ('NO'),[onlinecon] [varchar](250) NULL DEFAULT (''),[machine] [int] NULL DEFAULT (0),[spare] [int] NULL DEFAULT (0),[one_inv] [varchar](100) NULL DEFAULT ('NO'),[start_inv] [float] NULL DEFAULT (0),[NEWCONNECTION] [varchar](2200) NULL) ON [PRIMARY]", con1, tabletrans)
         CreateTable = all_CMD.ExecuteNonQuery()
     End Function
+
+    Private Sub RollbackAll()
+        If onlinetrans IsNot Nothing AndAlso onlinetrans.Connection IsNot Nothing Then onlinetrans.Rollback()
+        If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
+        If tabletrans IsNot Nothing AndAlso tabletrans.Connection IsNot Nothing Then tabletrans.Rollback()
+        cononline.Close()
+        cn.Close()
+        con1.Close()
+    End Sub
 
 End Class
