@@ -24,8 +24,10 @@ Public Class ComplaintReg_print
                 dgviewdetails.Rows(newrow).Cells("coplMeSlno").Value = dtcomplete.Rows(i).Item(6)
                 dgviewdetails.Rows(newrow).Cells("colcomplaint").Value = dtcomplete.Rows(i).Item(7)
             Next
+        Catch ex As SqlClient.SqlException
+            Throw
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Function
     Function GetCompleteReport()
@@ -46,8 +48,10 @@ Public Class ComplaintReg_print
                 dgviewdetails.Rows(newrow).Cells("coplMeSlno").Value = dtcomplete.Rows(i).Item(6)
                 dgviewdetails.Rows(newrow).Cells("colcomplaint").Value = dtcomplete.Rows(i).Item(7)
             Next
+        Catch ex As SqlClient.SqlException
+            Throw
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Function
     Sub loadengineer()
@@ -134,13 +138,13 @@ Public Class ComplaintReg_print
             ' Rows.Count - 2 stops before the grid's trailing new-row placeholder, so only loaded
             ' rows are copied.
             For i = 0 To dgviewdetails.Rows.Count - 2
-                If dgviewdetails.Rows(0).Cells("col").Value = "" Then
+                If dgviewdetails.Rows(i).Cells("col").Value = "" Then
                     MsgBox("There is no record to print", MsgBoxStyle.Information)
                 Else
                     ' A new command is built for each row, so its parameters never carry over from
                     ' the previous row.
                     Dim cmdserver As New SqlClient.SqlCommand("INSERT INTO serviceprint (slno, name, address, place, phone, brand, model, meslno, complaint) VALUES (@slno, @name, @address, @place, @phone, @brand, @model, @meslno, @complaint)  ", con.sqlcon)
-                    cmdserver.Parameters.Add("@slno", SqlDbType.BigInt, 50).Value = dgviewdetails.Rows(i).Cells("colslno").Value
+                    cmdserver.Parameters.Add("@slno", SqlDbType.BigInt, 50).Value = IIf(dgviewdetails.Rows(i).Cells("colslno").Value.ToString = "", DBNull.Value, dgviewdetails.Rows(i).Cells("colslno").Value)
                     cmdserver.Parameters.Add("@name", SqlDbType.VarChar, 500).Value = dgviewdetails.Rows(i).Cells("col").Value
                     cmdserver.Parameters.Add("@address", SqlDbType.VarChar, 500).Value = dgviewdetails.Rows(i).Cells("coaddress").Value
                     cmdserver.Parameters.Add("@place", SqlDbType.VarChar, 500).Value = dgviewdetails.Rows(i).Cells("colplace").Value
@@ -169,9 +173,9 @@ Public Class ComplaintReg_print
 
     Sub complaintprint()
         Dim dtcomplaintprint As New DataTable
-        Dim objreportdocumentprint As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim objreportdocumentprint As CrystalDecisions.CrystalReports.Engine.ReportDocument
         Dim STR_COMPLAINT_PRINT As String
-        Dim adcomplaintprint As New SqlClient.SqlDataAdapter
+        Dim adcomplaintprint As SqlClient.SqlDataAdapter
 
 
         STR_COMPLAINT_PRINT = "select * from serviceprint"
@@ -181,9 +185,11 @@ Public Class ComplaintReg_print
         objreportdocumentprint = New Engineersreport()
         ' The filled table replaces the data source of the report's first table.
         objreportdocumentprint.Database.Tables(0).SetDataSource(dtcomplaintprint)
-        ' This prints one copy, uncollated, from page 1 to page 1, so only the first page is sent
-        ' to the printer.
-        objreportdocumentprint.PrintToPrinter(1, False, 1, 1)
+        ' This prints one copy, uncollated, of all pages.
+        objreportdocumentprint.PrintToPrinter(1, False, 0, 0)
+        objreportdocumentprint.Close()
+        objreportdocumentprint.Dispose()
+        adcomplaintprint.Dispose()
     End Sub
 
 End Class

@@ -68,6 +68,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
             IO.File.WriteAllText(file, sb.ToString(), New UTF8Encoding(False))
         End Sub
 
+        ''' <summary>Lets go of the report's data: the tables handed to it are dropped.</summary>
+        Public Sub Close()
+            _database.Tables.All().Clear()
+        End Sub
+
         ''' <summary>The report's data as text: name, paper size, texts, then each table as TSV with a header row.</summary>
         Friend Function ToText() As String
             Dim sb As New StringBuilder()
