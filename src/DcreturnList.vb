@@ -69,7 +69,7 @@ Public Class DcreturnList
             If dgviewmachine.Columns(e.ColumnIndex).Name = "bntselect" Then
                 ' Cell 1 is the customer column. An empty customer value ends the handler before
                 ' any update runs.
-                If dgviewmachine.CurrentRow.Cells(1).Value.ToString = "" Then
+                If Convert.ToString(dgviewmachine.CurrentRow.Cells(1).Value) = "" Then
                     con1.Close()
                     Return
                 End If
@@ -145,10 +145,15 @@ Public Class DcreturnList
                 Else
                     con1.Close()
                 End If
+            Else
+                con1.Close()
             End If
         Catch ex As SqlException
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
             con1.Close()
+            MsgBox("Failed to return", MsgBoxStyle.Information, "DC Return")
         End Try
 
     End Sub
@@ -250,7 +255,7 @@ Public Class DcreturnList
 
             Next
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
