@@ -120,15 +120,20 @@ Public Class Dealer_Register
         Dim dt As New DataTable
         Dim da As SqlDataAdapter
         Dim dsql As String
-        Dim cr As New ReportDocument
+        Dim cr As ReportDocument
         da = New SqlDataAdapter
         dsql = "select * from dealerreg_print1"
         da = New SqlDataAdapter(dsql, con.sqlcon)
         dt = New DataTable
         da.Fill(dt)
         cr = New Dealer_reg_print
-        cr.Database.Tables(0).SetDataSource(dt)
-        cr.PrintToPrinter(1, False, 1, 1)
+        Try
+            cr.Database.Tables(0).SetDataSource(dt)
+            cr.PrintToPrinter(1, False, 1, 1)
+        Finally
+            cr.Close()
+            cr.Dispose()
+        End Try
 
     End Sub
 
