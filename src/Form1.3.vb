@@ -86,7 +86,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Function AddTable(ByVal TableName As String) As Integer
 
-
+        Dim con1 As SqlConnection = Nothing
+        Dim con2 As SqlConnection = Nothing
         Try
 
             Dim constr As String = ""
@@ -94,8 +95,8 @@ Partial Public Class Form1
             Dim colname, coltype, Nullable As String
             Dim PrimaryKey As String
             Dim collen, numericprecision, numericscale As String
-            Dim con1 As SqlConnection = New SqlConnection(con1str)
-            Dim con2 As SqlConnection = New SqlConnection(con2str)
+            con1 = New SqlConnection(con1str)
+            con2 = New SqlConnection(con2str)
             Dim sno, IsIDentity As Object
 
             con1.Open()
@@ -120,8 +121,8 @@ Partial Public Class Form1
                 Select Case coltype
                     Case "char"
                         Nullable = "char" & " " & "(" & collen & ")" & ","
-                    Case "varchar"
-                        Nullable = "varchar" & " " & "(" & collen & ")" & ","
+                    Case "varchar", "nvarchar"
+                        Nullable = coltype & " " & "(" & If(collen = "-1", "max", collen) & ")" & ","
                     Case "numeric"
                         Nullable = "numeric" & "(" & numericprecision & "," & numericscale & ")" & ","
 
@@ -202,6 +203,9 @@ Partial Public Class Form1
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
 
+        Finally
+            If con2 IsNot Nothing Then con2.Dispose()
+            If con1 IsNot Nothing Then con1.Dispose()
         End Try
 
 
@@ -221,8 +225,8 @@ Partial Public Class Form1
             If dt.Rows.Count = 0 Then Return 0
             Dim coltype As String = dt.Rows(0).Item(0).ToString
             Select Case coltype
-                Case "char", "varchar"
-                    coltype = coltype & "(" & Val(dt.Rows(0).Item(1).ToString) & ")"
+                Case "char", "varchar", "nvarchar"
+                    coltype = coltype & "(" & If(Val(dt.Rows(0).Item(1).ToString) = -1, "max", Val(dt.Rows(0).Item(1).ToString)) & ")"
                 Case "numeric", "decimal"
                     coltype = coltype & "(" & Val(dt.Rows(0).Item(2).ToString) & "," & Val(dt.Rows(0).Item(3).ToString) & ")"
             End Select
