@@ -33,6 +33,8 @@ Partial Public Class Form1
             Dim ColStrList As String = ""
             If dt1.Rows.Count <> dt2.Rows.Count Then
                 Dim iUp As Integer
+                lst1.Items.Clear()
+                lst2.Items.Clear()
                 For iUp = 0 To dt1.Rows.Count - 1
                     lst1.Items.Add(UCase(dt1.Rows(iUp)(0)))
                 Next
@@ -141,6 +143,8 @@ Partial Public Class Form1
             Dim ColStrList As String = ""
             If dt1.Rows.Count <> dt2.Rows.Count Then
                 Dim iUp As Integer
+                lst1.Items.Clear()
+                lst2.Items.Clear()
                 For iUp = 0 To dt1.Rows.Count - 1
                     lst1.Items.Add(UCase(dt1.Rows(iUp)(0)))
                 Next
