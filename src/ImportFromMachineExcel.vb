@@ -27,8 +27,11 @@ Public Class ImportFromMachineExcel
             If con.State = ConnectionState.Closed Then
                 con.Open()
             End If
-            da.Fill(dt)
-            con.Close()
+            Try
+                da.Fill(dt)
+            Finally
+                con.Close()
+            End Try
             dgv.DataSource = dt
         End If
 
