@@ -107,7 +107,7 @@ Public Class LmoMaster
                 dgv.Rows(i).Cells(5).Value = dt1.Rows(i)(4)
                 dgv.Rows(i).Cells(6).Value = dt1.Rows(i)(5)
             Next
-        Catch ex As Exception
+        Catch ex As Exception When Not TypeOf ex Is SqlException
         End Try
     End Sub
 
@@ -244,6 +244,7 @@ Public Class LmoMaster
         ' The dependent tables store the office's name, circle and stamping office, not its code.
         ' So the code is first turned into those three values. If the code matches no row, every
         ' check below is skipped and removal goes straight to the confirmation prompt.
+        Try
         Dim T As New DataTable
         T = GetRecords(cbolmocode.Text.Trim)
 
@@ -279,7 +280,6 @@ Public Class LmoMaster
                 Exit Sub
             End If
         End If
-        Try
             If cbolmocode.Text = "" Then
                 MsgBox("Please select an lmo to remove", MsgBoxStyle.Information, "Select Lmo")
             Else
@@ -300,6 +300,8 @@ Public Class LmoMaster
         Catch ex As SqlException
             Me.Close()
             login.Show()
+        Catch ex As InvalidCastException
+            MsgBox("Failed to remove", MsgBoxStyle.Information, "Failed")
         End Try
     End Sub
     Private Sub dgv_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellContentClick
