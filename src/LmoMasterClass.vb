@@ -82,7 +82,7 @@ Public Class lmomasterclass
                 If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
                 sqlada.Fill(dt)
             Catch exm As Exception
-                If dt.Rows(0).Item(0) Is DBNull.Value Then
+                If dt.Rows.Count = 0 OrElse dt.Rows(0).Item(0) Is DBNull.Value Then
                     MsgBox("No Lmo's entered", MsgBoxStyle.Information, "No Entry")
                 End If
                 con.sqlcon.Close()
