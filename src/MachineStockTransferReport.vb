@@ -22,9 +22,9 @@ Public Class MachineStockTransferReport
         dgv.Rows.Clear()
         Dim dt As New DataTable
 
-        ' Text holds only the picker's displayed date, so @to is midnight. BETWEEN includes both
-        ' ends, so records later on the end day fall outside the range.
-        dt = loadstocktransferdetails(CDate(dtp1.Text.Trim), CDate(Dtp2.Text.Trim))
+        ' Text holds only the picker's displayed date, so @to is moved to the last datetime tick
+        ' of the end day. BETWEEN includes both ends, so the whole end day falls inside the range.
+        dt = loadstocktransferdetails(CDate(dtp1.Text.Trim), CDate(Dtp2.Text.Trim).AddDays(1).AddMilliseconds(-3))
         For i As Integer = 0 To dt.Rows.Count - 1
             dgv.Rows.Add()
             dgv.Rows(i).Cells("colItemSlno").Value = i + 1
