@@ -57,9 +57,9 @@ Public Class ManufacturedStockReport
         Dim table As New DataTable
         Dim adapt As SqlClient.SqlDataAdapter
         Dim strsql As String
-        ' This filter has no qty > 0 test, unlike the unfiltered load. The "%" makes it a prefix
+        ' This filter has the same qty > 0 test as the unfiltered load. The "%" makes it a prefix
         ' match, so empty text matches every make.
-        strsql = "SELECT  machinecode, machinename, model, capacity, qty,mid FROM MANUFACTURINGMASTER  WHERE     (status = 0)  and machinename like @company And mdate between @from and @to"
+        strsql = "SELECT  machinecode, machinename, model, capacity, qty,mid FROM MANUFACTURINGMASTER  WHERE     (status = 0) AND (qty > 0) and machinename like @company And mdate between @from and @to"
         adapt = New SqlClient.SqlDataAdapter(strsql, con.sqlcon)
         adapt.SelectCommand.Parameters.Add("@company", SqlDbType.VarChar, 250).Value = company & "%"
         adapt.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime).Value = fromdate
@@ -73,7 +73,7 @@ Public Class ManufacturedStockReport
         Dim table As New DataTable
         Dim adapt As SqlClient.SqlDataAdapter
         Dim strsql As String
-        strsql = "SELECT  machinecode, machinename, model, capacity, qty,MID   FROM   MANUFACTURINGMASTER  WHERE     (status = 0)  and model like @model And mdate between @from and @to"
+        strsql = "SELECT  machinecode, machinename, model, capacity, qty,MID   FROM   MANUFACTURINGMASTER  WHERE     (status = 0) AND (qty > 0) and model like @model And mdate between @from and @to"
         adapt = New SqlClient.SqlDataAdapter(strsql, con.sqlcon)
         adapt.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime).Value = fromdate
         adapt.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = todate
