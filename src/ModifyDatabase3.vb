@@ -75,7 +75,8 @@ Public Class ModifyDatabase3
 
             Catch ex As Exception
                 ' Rolling back also restores any active row deleted above.
-                trans.Rollback()
+                If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
+                MsgBox(ex.Message)
 
                 cn.Close()
             End Try
