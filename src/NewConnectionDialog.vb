@@ -2,9 +2,8 @@ Public Class NewConnectionDialog
     Public connection As String
     Dim con As New connectionclass
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        ' Blank input skips saving, yet the dialog still closes with OK; whitespace-only input is
-        ' saved as empty after Trim.
-        If txtConString.Text <> "" Then
+        ' Blank or whitespace-only input skips saving, yet the dialog still closes with OK.
+        If txtConString.Text.Trim <> "" Then
             addConnection(txtConString.Text.Trim)
         End If
        
