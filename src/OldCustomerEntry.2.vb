@@ -95,53 +95,69 @@ Partial Public Class OldCustomerEntry
             If txtcnamem.Text.Trim() = "" Then
                 MsgBox("Enter the customer name")
                 txtcnamem.Focus()
+                Exit Sub
             ElseIf txtaddress.Text.Trim() = "" Then
                 MsgBox("Enter the customer Address")
                 txtaddress.Focus()
+                Exit Sub
             ElseIf txtplace.Text.Trim() = "" Then
                 MsgBox("Enter the customer Place")
                 txtplace.Focus()
+                Exit Sub
             ElseIf txtphone.Text.Trim() = "" Then
                 MsgBox("Enter the customer Phone")
                 txtphone.Focus()
+                Exit Sub
             ElseIf txttin.Text.Trim() = "" Then
                 MsgBox("Enter the customer Tin")
                 txttin.Focus()
+                Exit Sub
             ElseIf txtcst.Text.Trim() = "" Then
                 MsgBox("Enter the customer Cst")
                 txtcst.Focus()
+                Exit Sub
             ElseIf cbocompany.Text.Trim() = "" Then
                 MsgBox("Enter the Machine Brand")
-                txtaddress.Focus()
+                cbocompany.Focus()
+                Exit Sub
             ElseIf cbomodel.Text.Trim() = "" Then
                 MsgBox("Enter the Machine Model")
                 cbomodel.Focus()
+                Exit Sub
             ElseIf txtslnom.Text.Trim() = "" Then
                 MsgBox("Enter the Machine Serial no.")
                 txtslnom.Focus()
+                Exit Sub
             ElseIf cbopanchayath.Text.Trim() = "" Then
                 MsgBox("Enter the panjayath")
                 cbopanchayath.Focus()
+                Exit Sub
             ElseIf txtlmo.Text.Trim() = "" Then
                 MsgBox("Enter the Machine lmo")
                 txtlmo.Focus()
+                Exit Sub
             ElseIf txtlmoregion.Text.Trim() = "" Then
                 MsgBox("Enter the Machine Lmoregion")
                 txtlmoregion.Focus()
+                Exit Sub
             ElseIf txtcerno.Text.Trim() = "" Then
                 MsgBox("Enter the certificate no")
                 txtcerno.Focus()
+                Exit Sub
             ElseIf (CDate(dtpStampDate.Text.Trim()) > Date.Today) Then
                 MsgBox("The stamping Date can not exceed from current date")
                 dtpStampDate.Text = Date.Today
                 dtpStampDate.Focus()
+                Exit Sub
             ElseIf (txtCustID.Text.Trim = "") Then
                 MsgBox("Enter the customer ID")
                 txtCustID.Focus()
+                Exit Sub
             ElseIf ((txtCustID.Text.Trim <> "-") And (CustIDAlreadyExist())) Then
                 MsgBox("This Customer ID Already Exist")
                 txtCustID.Clear()
                 txtCustID.Focus()
+                Exit Sub
 
                 ''Start               CHECK MACHINE IS ALREADY IN AMC OR IN SERVICE OR IN EXEL
 
@@ -315,7 +331,7 @@ Partial Public Class OldCustomerEntry
 
                 End If
                 Dim machisthiscode As Integer
-                If delfromstamp > 0 Then
+                If inscustrec > 0 Then
                     ' getcode and fetchcapacity run on con1 inside trans, before the insert that
                     ' uses their results.
                     machisthiscode = mac.insertstampingwithcode(mac.getcode(cbocompany.Text.Trim().ToUpper(), cbomodel.Text.Trim().ToUpper(), con1, trans), cbocompany.Text.Trim().ToUpper(), cbomodel.Text.Trim().ToUpper(), txtslnom.Text.Trim().ToUpper(), mac.fetchcapacity(cbocompany.Text.Trim(), cbomodel.Text.Trim(), con1, trans), lblMachineID.Text, con1, trans)
@@ -417,7 +433,7 @@ Partial Public Class OldCustomerEntry
             Catch ex As Exception
                 ' Any exception inside the chain rolls back everything done on con1 under trans.
                 MsgBox(ex.Message)
-                trans.Rollback()
+                If trans.Connection IsNot Nothing Then trans.Rollback()
                 con1.Close()
             End Try
         Catch ex As Exception
