@@ -192,12 +192,18 @@ Partial Public Class OldCustomerEntry
                     loadreport("load")
                     clear()
 
+                Else
+                    trans.Rollback()
+                    con1.Close()
                 End If
             Catch ex As Exception
-                ' Any exception undoes all transactional inserts, and no message is shown to the
-                ' user.
-                trans.Rollback()
+                ' Any exception undoes all uncommitted transactional inserts, and the error is shown
+                ' to the user.
+                If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                    trans.Rollback()
+                End If
                 con1.Close()
+                MsgBox(ex.Message)
             End Try
         End If
     End Sub
@@ -444,7 +450,7 @@ Partial Public Class OldCustomerEntry
         sqlda.Fill(dt)
         sqlda.SelectCommand.Connection.Close()
         For i As Integer = 0 To dt.Rows.Count - 1
-            If dt.Rows(i)(0) = company And dt.Rows(i)(1) = model Then
+            If String.Equals(dt.Rows(i)(0).ToString, company, StringComparison.OrdinalIgnoreCase) And String.Equals(dt.Rows(i)(1).ToString, model, StringComparison.OrdinalIgnoreCase) Then
                 msg = "exist"
             End If
         Next
