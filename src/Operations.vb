@@ -475,7 +475,7 @@ Public Class operations
     Public Function updatesalesaccountsduplicate(ByVal pno As String, ByVal dealer As String, ByVal actualamt As Double, ByVal paidamt As Double, ByVal balamt As Double, ByVal camt As Double, ByVal cno As String, ByVal bank As String, ByVal mode As String, ByVal fright As Double, ByVal accno As String, ByVal branch As String, ByVal fyear As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
         ' Updates every active row for this customer and invoice number, and also sets accno,
         ' branch and fina_year. Returns the number of rows changed.
-        Dim cmd As New SqlCommand("update salesaccounts set actualamt=@actualamt,paidamt=@paidamt,balamt=@balamt,camt=@camt,chno=@chno,bankname=@bankname,mode=@mode,fright=@fright,accno=@accno,branch=@branch,fina_year=@fina_year where customer=@dealer and invoiceno=@pno and status=0", con.dupcon)
+        Dim cmd As New SqlCommand("update salesaccounts set actualamt=@actualamt,paidamt=@paidamt,balamt=@balamt,camt=@camt,chno=@chno,bankname=@bankname,mode=@mode,fright=@fright,accno=@accno,branch=@branch,fina_year=@fina_year where customer=@dealer and invoiceno=@pno and status=0", con1, trans)
         Dim i As Integer
         Dim p1 As SqlParameter = cmd.Parameters.Add("@pno", SqlDbType.VarChar, 300)
         p1.Value = pno
@@ -585,7 +585,7 @@ Public Class operations
     Public Shared Function check_null(ByVal str)
         If IsDBNull(str) = True Then
             Return 0
-        ElseIf str = "" Then
+        ElseIf Convert.ToString(str) = "" Then
             Return 0
         End If
         Return str
@@ -1065,7 +1065,7 @@ Public Class operations
             da1 = New SqlDataAdapter("select id,stationname,incharge,bankname,mode,chno,chdate,pdate,paidamt,camt,tobank,accno,checkstate,cashstate,place,bankstate,fina_year from payment where fina_year=@fina_year and pdate between @fdate and @tdate and stationname=@stationname and status=0 and cancelstate=0", con.dupcon)
             da1.SelectCommand.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = fyear
             da1.SelectCommand.Parameters.Add("@fdate", SqlDbType.DateTime, 100).Value = fdate.ToShortDateString
-            da1.SelectCommand.Parameters.Add("@tdate", SqlDbType.DateTime, 100).Value = tdate.ToShortDateString
+            da1.SelectCommand.Parameters.Add("@tdate", SqlDbType.DateTime, 100).Value = tdate
             da1.SelectCommand.Parameters.Add("@stationname", SqlDbType.VarChar, 500).Value = purpose
 
             If con.dupcon.State = ConnectionState.Closed Then
@@ -1571,7 +1571,10 @@ Public Class operations
     End Function
     Public Function checkduplicatecustomer(ByVal company As String, ByVal model As String, ByVal slno As String) As String
         Dim str As String = "notexist"
-        Dim cmd As New SqlCommand("select company,model,meslno from customer_records where status=0", con.sqlcon)
+        Dim cmd As New SqlCommand("select company,model,meslno from customer_records where status=0 and company=@company and model=@model and meslno=@slno", con.sqlcon)
+        cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
+        cmd.Parameters.Add("@model", SqlDbType.VarChar, 500).Value = model
+        cmd.Parameters.Add("@slno", SqlDbType.VarChar, 500).Value = slno
         Dim da As New SqlDataAdapter
         da.SelectCommand = cmd
         Dim dt As New DataTable
