@@ -50,6 +50,9 @@ Partial Public Class PaymentEntry
             con1.Close()
         Catch ex As Exception
             con1.Close()
+            MessageBox.Show(ex.Message)
+            Me.Close()
+            Exit Sub
         End Try
         Me.txtid.Text = cash
         Me.txtamt.Enabled = True
