@@ -277,11 +277,15 @@ Partial Public Class PaymentEntry
 
                 btnrefresh_Click(sender, e)
 
+            Else
+                trans.Rollback()
+                con1.Close()
             End If
         Catch ex As Exception
-            ' Any exception rolls back every step of the save. No message is shown to the user.
-            trans.Rollback()
+            ' Any exception rolls back every step of the save and the error is shown to the user.
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
             con1.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         End Try
 
@@ -351,10 +355,11 @@ Partial Public Class PaymentEntry
         If dr.HasRows = True Then
             While dr.Read
                 If dr(0) = "Nil" Then
+                    dr.Close()
                     Exit Function
                 End If
 
-                If chno = dr(0) And bankname = dr(1) Then
+                If chno = dr(0) And String.Equals(bankname, dr(1).ToString(), StringComparison.OrdinalIgnoreCase) Then
                     temp1 = 1
                 Else
                     temp1 = 0
@@ -393,11 +398,12 @@ Partial Public Class PaymentEntry
                 ' A stored cheque number of "Nil" ends the check at once with the default result
                 ' of 0.
                 If dr(0) = "Nil" Then
+                    dr.Close()
                     Exit Function
                 End If
 
                 ' temp1 is overwritten on every row, so the last row read decides the result.
-                If chno = dr(0) And bankname = dr(1) Then
+                If chno = dr(0) And String.Equals(bankname, dr(1).ToString(), StringComparison.OrdinalIgnoreCase) Then
                     temp1 = 1
                 Else
                     temp1 = 0
