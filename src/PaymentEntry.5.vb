@@ -31,6 +31,8 @@ Partial Public Class PaymentEntry
             txtincharge.AutoCompleteMode = AutoCompleteMode.Append
 
         Catch mysqlexp
+        Finally
+            If myread IsNot Nothing Then myread.Close()
         End Try
     End Sub
 End Class
