@@ -74,8 +74,8 @@ Public Class PrintWithOurBranch8bLazer
 
                     ' Reads the non-public "kind" field instead of the public Kind property, so
                     ' the printer's raw paper number is passed on. If the field is not found,
-                    ' GetField returns Nothing, the call throws, and the empty Catch leaves the
-                    ' viewer blank.
+                    ' GetField returns Nothing, the call throws, and the Catch shows the error in
+                    ' a message box.
                     kind = CInt(pd.PrinterSettings.PaperSizes(i).GetType().GetField("kind", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(pd.PrinterSettings.PaperSizes(i)))
                     Exit For
                 End If
@@ -90,7 +90,7 @@ Public Class PrintWithOurBranch8bLazer
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -132,7 +132,7 @@ Public Class PrintWithOurBranch8bLazer
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -174,12 +174,11 @@ Public Class PrintWithOurBranch8bLazer
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
-    ''' Unlike the other print methods, errors here are reported in a message box instead of being
-    ''' swallowed.
+    ''' As in the other print methods, errors here are reported in a message box.
     ''' </summary>
     Public Sub PrintWelnorio_India_8B()
         Try
@@ -194,7 +193,7 @@ Public Class PrintWithOurBranch8bLazer
             adp.Fill(dt)
 
             rp = New PrintWelnorioIndia_8B
-            rps = New SubPrintWelnorioIndia_8B
+            rps = rp.Subreports(0)
 
             rp.Database.Tables(0).SetDataSource(dt)
             rps.Database.Tables(0).SetDataSource(dt)
