@@ -85,6 +85,7 @@ Public Class PrintWithOutBranch8Lazer
             CrystalReportViewer1.ReportSource = rptdoc
             CrystalReportViewer1.RefreshReport()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Sub PrintCmpRegister(ByVal CmpNO As String)
@@ -126,7 +127,7 @@ Public Class PrintWithOutBranch8Lazer
             Dim dt As New DataTable
             da.Fill(dt)
             rptdoc = New PrintWelnorioIndia_8
-            crp = New SubPrintWelnorioIndia_8
+            crp = rptdoc.Subreports(0)
             rptdoc.Database.Tables(0).SetDataSource(dt)
             crp.Database.Tables(0).SetDataSource(dt)
             Dim pd As New PrintDocument

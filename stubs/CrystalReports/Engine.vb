@@ -19,6 +19,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Private ReadOnly _database As New Database()
         Private ReadOnly _definition As New ReportDefinition()
         Private ReadOnly _printOptions As New PrintOptions()
+        Private ReadOnly _subreports As New Subreports()
         Private Shared _printCount As Integer
 
         Public ReadOnly Property Database As Database
@@ -30,6 +31,12 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Public ReadOnly Property ReportDefinition As ReportDefinition
             Get
                 Return _definition
+            End Get
+        End Property
+
+        Public ReadOnly Property Subreports As Subreports
+            Get
+                Return _subreports
             End Get
         End Property
 
@@ -100,6 +107,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
                     Next
                     sb.AppendLine(String.Join(vbTab, cells))
                 Next
+            Next
+            For Each subreport In _subreports.All()
+                sb.AppendLine()
+                sb.AppendLine("Subreport " & subreport.ReportName & ":")
+                sb.Append(subreport.ToText())
             Next
             Return sb.ToString()
         End Function
@@ -189,6 +201,28 @@ Namespace CrystalDecisions.CrystalReports.Engine
 
         Friend Function FirstData() As DataTable
             Return If(_list.Count = 0, Nothing, _list(0).Data)
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' The report's subreports. With no layout to name them, a subreport comes into being when first asked for by position
+    ''' (Subreports(1) also makes Subreports(0)).
+    ''' </summary>
+    Public Class Subreports
+        Private ReadOnly _list As New List(Of ReportDocument)
+
+        Default Public ReadOnly Property Item(index As Integer) As ReportDocument
+            Get
+                If index < 0 Then Throw New ArgumentOutOfRangeException(NameOf(index))
+                While _list.Count <= index
+                    _list.Add(New ReportDocument())
+                End While
+                Return _list(index)
+            End Get
+        End Property
+
+        Friend Function All() As List(Of ReportDocument)
+            Return _list
         End Function
     End Class
 
