@@ -25,18 +25,19 @@ Public Class ProgressBackgroundForOnline
     ''' finishes or fails.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        ProgressBar1.Value = 0
-        ProgressBar1.Show()
+        Me.Invoke(Sub()
+                      ProgressBar1.Value = 0
+                      ProgressBar1.Show()
+                  End Sub)
         Try
             copyclick()
         Catch ex As Exception
-            ' The exception is caught here, so the tables after the failing one are skipped.
-            ' RunWorkerCompleted still runs and shows the completion message, with e.Error set to
-            ' Nothing.
-            MsgBox("Check connection ...")
-
+            ' The exception is rethrown, so the tables after the failing one are skipped.
+            ' RunWorkerCompleted still runs, with e.Error set to this exception.
+            Throw
+        Finally
+            Thread.Sleep(1000)
         End Try
-        Thread.Sleep(1000)
     End Sub
     Private _customer_records As Boolean = False
     ''' <summary>
@@ -202,8 +203,8 @@ Public Class ProgressBackgroundForOnline
     Private lst As New System.Collections.Generic.List(Of KeyValuePair(Of String, Boolean))
     Private Sub ProgressBackgroundForOnline_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
-        ' DoWork and copyclick set ProgressBar1 and Label5 from the worker thread. This flag turns
-        ' off the cross-thread check that would otherwise throw there.
+        ' DoWork and copyclick set ProgressBar1 and Label5 through Invoke, on the UI thread. This
+        ' flag turns off the cross-thread check.
         Control.CheckForIllegalCrossThreadCalls = False
         ' The list takes the property values once, when the control loads. Changing a table
         ' property after Load does not change which tables are copied. The order of these entries
@@ -234,10 +235,8 @@ Public Class ProgressBackgroundForOnline
     ''' replacing its contents.
     ''' </summary>
     Function onlinecopy(ByVal tablename As String, Optional ByVal whr As String = "") As Integer
-        ' The online table is emptied before the local rows are read, so if the read or the bulk
-        ' copy throws, that table stays empty online until the next successful run.
-        Dim qyry As New SqlCommand("truncate table  " & tablename & " ", con.sqlonlinecon())
-        qyry.ExecuteNonQuery()
+        ' The local rows are read before the online table is emptied, and the truncate and the
+        ' bulk copy share one transaction, so if either throws the online rows are kept.
         ' whr is appended as given after the table name, so a non-empty value must be a full
         ' clause such as a WHERE. The empty default selects every row.
         Dim str As String = "select * from  " & tablename & "  " & whr
@@ -246,23 +245,28 @@ Public Class ProgressBackgroundForOnline
         If con.dupcon().State = ConnectionState.Closed Then con.dupcon().Open()
         oledb.Fill(dt)
         con.dupcon().Close()
-        If dt.Rows.Count > 0 Then
-            ' Only the first column of the first row is tested. If it is DBNull, nothing is
-            ' written and the online table is left empty.
-            If IsDBNull(dt.Rows(0).Item(0)) = False Then
-                ' The online connection is opened here only if the earlier truncate left it
-                ' closed.
-                If con.sqlonlinecon().State = ConnectionState.Closed Then con.sqlonlinecon().Open()
-                Dim bulkCopy As New SqlBulkCopy(con.sqlonlinecon())
+        ' The online connection is opened here only if it is closed.
+        Dim onlinecon As SqlConnection = con.sqlonlinecon()
+        If onlinecon.State = ConnectionState.Closed Then onlinecon.Open()
+        Dim tran As SqlTransaction = onlinecon.BeginTransaction()
+        Try
+            Dim qyry As New SqlCommand("truncate table  " & tablename & " ", onlinecon, tran)
+            qyry.ExecuteNonQuery()
+            If dt.Rows.Count > 0 Then
+                Dim bulkCopy As New SqlBulkCopy(onlinecon, SqlBulkCopyOptions.Default, tran)
                 bulkCopy.DestinationTableName = tablename
                 ' A timeout of 0 lets the bulk copy run without a time limit, however large the
                 ' table.
                 bulkCopy.BulkCopyTimeout = 0
                 bulkCopy.WriteToServer(dt)
                 bulkCopy.Close()
-                con.sqlonlinecon.Close()
             End If
-        End If
+            tran.Commit()
+        Catch
+            tran.Rollback()
+            Throw
+        End Try
+        onlinecon.Close()
         con.dupcon.Close()
         ' This always returns 1, so callers count tables copied, not rows. For example, three
         ' selected tables give cnt2 = 3 whatever their row counts.
@@ -279,7 +283,7 @@ Public Class ProgressBackgroundForOnline
         Dim cnt2 As Integer
         ' Unselected tables are skipped and neither counted nor reported.
         For Each row As KeyValuePair(Of String, Boolean) In lst
-            Label5.Text = "Copying to online Started..."
+            Me.Invoke(Sub() Label5.Text = "Copying to online Started...")
             If row.Value Then
                 i = onlinecopy(row.Key)
                 cnt2 += i
@@ -287,7 +291,7 @@ Public Class ProgressBackgroundForOnline
                 ' this run.
                 cnt += 1
                 BackgroundWorker1.ReportProgress(cnt2)
-                Label5.Text = row.Key + " Records is upto date. Updating..."
+                Me.Invoke(Sub() Label5.Text = row.Key + " Records is upto date. Updating...")
             End If
         Next
 
@@ -308,6 +312,10 @@ Public Class ProgressBackgroundForOnline
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ProgressBar1.Hide()
+        If e.Error IsNot Nothing Then
+            MsgBox("Check connection ...")
+            Return
+        End If
         Label5.Text = "Updates Completed !"
         MsgBox("Updates Completed")
 
