@@ -317,7 +317,9 @@ cashup:
                 End If
             Catch ex As Exception
                 ' Undoes the payment row and every posting made on con1 within trans.
-                trans.Rollback()
+                If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                    trans.Rollback()
+                End If
                 MsgBox(ex.Message)
                 con1.Close()
             End Try
