@@ -125,6 +125,10 @@ Partial Public Class Receipt
                     txt1.Text = dgv1.CurrentRow.Cells("colaccno").Value
                     txt2.Text = Math.Round(dgv1.CurrentRow.Cells("colcamt").Value, 2)
                     txtcheque.Text = dgv1.CurrentRow.Cells("colchno").Value
+                    txtcamt.Enabled = True
+                    txttobank.Enabled = True
+                    cbobranch.Enabled = True
+                    txtaccno.Enabled = True
                     GroupBox5.Enabled = True
 
                 ElseIf dgv1.CurrentRow.Cells("colmode").Value = "Both" Then
@@ -167,8 +171,8 @@ Partial Public Class Receipt
                         cacstatus = getcancelstatus(txttobank.Text.Trim, cbobranch.Text.Trim, txtaccno.Text.Trim, txtcno.Text.Trim)
                         chstatus = getchequestatus1(txttobank.Text.Trim, cbobranch.Text.Trim, txtaccno.Text.Trim, txtcno.Text.Trim)
 
-                        ' In this mode only "True" counts as passed.
-                        If chstatus = "True" Then
+                        ' In this mode either "True" or "1" counts as passed.
+                        If chstatus = "True" Or chstatus = "1" Then
                             ' Unlike the cheque-only case, txtPayment is not disabled here. The
                             ' modify button is still turned off.
                             MsgBox("Passed cheque amount can't be modified!")
