@@ -263,9 +263,8 @@ a:
                     If rb3.Checked = True Then
                         ooor = insertotherexpenseswithidordinary(txtid.Text.Trim, dtpPaydate.Value.ToShortDateString, txtcamt.Text.Trim, "Amt given By" + txtincharge.Text.Trim.ToUpper + "(Cash through Bank)", "Credit", "Receipt", "ca" + generate_otherexp_Id(), txtfyear.Text.Trim)
                     End If
-                    ' Because of the precedence, status "0" triggers this insert even when rb5 is
-                    ' not checked.
-                    If rb5.Checked = True And status = "False" Or status = "0" Then
+                    ' This insert runs only when rb5 is checked and status is "False" or "0".
+                    If rb5.Checked = True And (status = "False" Or status = "0") Then
                         ooor = insertotherexpenseswithidordinary(txtid.Text.Trim, dtpPaydate.Value.ToShortDateString, txtPayment.Text.Trim, "Amt given By" + txtincharge.Text.Trim.ToUpper + "-cheque of amt" + txtcamt.Text.Trim + "dated on:" + dtpcdate.Value.ToShortDateString + "& Cash of amt:" + txtPayment.Text.Trim, "Credit", "Receipt", "ca" + generate_otherexp_Id(), txtfyear.Text.Trim)
                     End If
                     If rb6.Checked = True Then
@@ -347,10 +346,16 @@ a:
                     Else
                         MsgBox("Failed  to modify!", MsgBoxStyle.Information)
                     End If
+                Else
+                    trans.Rollback()
+                    con1.Close()
+                    MsgBox("Failed  to modify!", MsgBoxStyle.Information)
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message)
-                trans.Rollback()
+                If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                    trans.Rollback()
+                End If
                 con1.Close()
                 MsgBox("Failed..")
             End Try
@@ -464,9 +469,15 @@ a:
                             loadgrid()
                             btnrefresh_Click(sender, e)
                         End If
+                    Else
+                        trans.Rollback()
+                        con1.Close()
+                        MsgBox("Failed to delete!", MsgBoxStyle.Information)
                     End If
                 Catch ex As Exception
-                    trans.Rollback()
+                    If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                        trans.Rollback()
+                    End If
                     con1.Close()
                     MsgBox(ex.Message)
                 End Try
