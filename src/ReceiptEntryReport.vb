@@ -5,6 +5,11 @@ Public Class ReceiptEntryReport
     Dim fy As New Finantialclass
     Dim con As New connectionclass
 
+    Private Function AmountOf(ByVal value As Object) As Double
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Return Val(value)
+    End Function
+
     Private Sub loadgrid()
         Try
             Dim tot As Double
@@ -37,27 +42,28 @@ Public Class ReceiptEntryReport
                 dgv1.Rows(n).Cells("colsstate").Value = dt.Rows(i).Item(13)
                 dgv1.Rows(n).Cells("colbranch").Value = dt.Rows(i).Item(14)
 
-                ' Cells are added directly here, so a null amount throws. The empty Catch then
-                ' leaves the rows added so far, and the total boxes keep their old values.
-                tot = tot + dgv1.Rows(n).Cells.Item("colPayment1").Value + dgv1.Rows(n).Cells.Item("colcamt").Value
-                ' Val reads a blank or non-numeric cell as 0. For example, payment 500 and bank
+                ' A null amount counts as 0. If anything else fails, the Catch clears the grid
+                ' and the total boxes and shows the error.
+                tot = tot + AmountOf(dgv1.Rows(n).Cells.Item("colPayment1").Value) + AmountOf(dgv1.Rows(n).Cells.Item("colcamt").Value)
+                ' AmountOf reads a null, blank or non-numeric cell as 0. For example, payment 500 and bank
                 ' 200 give Amount 500, chamt 200 and tot 700.
-                chamt = Val(chamt) + Val(dgv1.Rows(n).Cells.Item("colcamt").Value)
-                Amount = Val(Amount) + Val(dgv1.Rows(n).Cells.Item("colPayment1").Value)
+                chamt = Val(chamt) + AmountOf(dgv1.Rows(n).Cells.Item("colcamt").Value)
+                Amount = Val(Amount) + AmountOf(dgv1.Rows(n).Cells.Item("colPayment1").Value)
             Next
 
             txtTotal.Text = tot
             LBLAMT.Text = Amount
             LBLCHAMT.Text = chamt
         Catch ex As Exception
-
+            dgv1.Rows.Clear()
+            txtTotal.Text = "0"
+            LBLAMT.Text = "0"
+            LBLCHAMT.Text = "0"
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
     Private Sub ReceiptEntry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Selecting "All" raises SelectedIndexChanged, so loadgrid runs here while txtfyear is
-        ' still empty.
-        cboName.SelectedIndex = 0
         Dim dt As New DataTable
         Dim dtn As New DataTable
         Dim dtpurp As New DataTable
@@ -66,6 +72,8 @@ Public Class ReceiptEntryReport
         ' This assumes the fetch returns at least one row. The "a/b" text is also passed as
         ' @fina_year below.
         txtfyear.Text = dt.Rows(0)(0) & "/" & dt.Rows(0)(1)
+        ' Selecting "All" raises SelectedIndexChanged, so loadgrid runs here once txtfyear is set.
+        cboName.SelectedIndex = 0
         da = New SqlClient.SqlDataAdapter("select DISTINCT(stationname) from payment where status=0 and cancelstate=0 and fina_year=@fina_year", con.dupcon)
         da.SelectCommand.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = txtfyear.Text
         ' The connection is shared through con, so it is opened only when closed and is closed
@@ -156,7 +164,7 @@ Public Class ReceiptEntryReport
             dtrecep.Rows(i)("MODE") = dgv1.Rows(i).Cells("colmode").Value
             dtrecep.Rows(i)("AMOUNT") = dgv1.Rows(i).Cells("colPayment1").Value
             dtrecep.Rows(i)("CHEQUENO") = dgv1.Rows(i).Cells("colchno").Value
-            dtrecep.Rows(i)("CHEQUEDATE") = Convert.ToDateTime(dgv1.Rows(i).Cells("colchdate").Value).ToShortDateString
+            dtrecep.Rows(i)("CHEQUEDATE") = If(IsDBNull(dgv1.Rows(i).Cells("colchdate").Value), "", Convert.ToDateTime(dgv1.Rows(i).Cells("colchdate").Value).ToShortDateString)
             dtrecep.Rows(i)("CHEQUEAMOUNT") = dgv1.Rows(i).Cells("colcamt").Value
             dtrecep.Rows(i)("PAYMODE") = dgv1.Rows(i).Cells("coltobank").Value
             ' Val turns the label text back into a number, so a label still showing its designer
