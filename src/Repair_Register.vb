@@ -149,8 +149,8 @@ Public Class Repair_Register
         odata.Fill(Dtab)
         report = New repairer_reg_report
         report.Database.Tables(0).SetDataSource(Dtab)
-        ' Prints one copy, uncollated, of page 1 only.
-        report.PrintToPrinter(1, False, 1, 1)
+        ' Prints one copy, uncollated, of all pages.
+        report.PrintToPrinter(1, False, 0, 0)
 
 
     End Sub
