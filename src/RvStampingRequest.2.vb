@@ -186,6 +186,8 @@ Partial Public Class RvStampingRequest
 
             MsgBox(ex.Message)
 
+        Finally
+            con1.Close()
         End Try
         Return ret
 
