@@ -58,7 +58,7 @@ Partial Public Class RvStampingRequest
         cmd.Parameters.Add("@circle", SqlDbType.VarChar, 300).Value = circle
         cmd.Parameters.Add("@tin", SqlDbType.VarChar, 300).Value = tin
         cmd.Parameters.Add("@meslno", SqlDbType.VarChar, 300).Value = meslno
-        cmd.Parameters.Add("@qty", SqlDbType.BigInt, 8).Value = 1
+        cmd.Parameters.Add("@qty", SqlDbType.BigInt, 8).Value = qty
         cmd.Parameters.Add("@fees", SqlDbType.Money, 8).Value = fees
         cmd.Parameters.Add("@wmdlno", SqlDbType.VarChar, 300).Value = wmdlno
         cmd.Parameters.Add("@wmmlno", SqlDbType.VarChar, 300).Value = wmmlno
@@ -244,6 +244,7 @@ Partial Public Class RvStampingRequest
 
             Return i
         Catch ex As Exception
+            Throw
 
 
         End Try
@@ -260,8 +261,8 @@ Partial Public Class RvStampingRequest
         da.Fill(dt)
         cr = New stampingrequestreport
         cr.Database.Tables(0).SetDataSource(dt)
-        ' Prints one copy, and only page 1 of the report.
-        cr.PrintToPrinter(1, False, 1, 1)
+        ' Prints one copy of every page of the report.
+        cr.PrintToPrinter(1, False, 0, 0)
     End Sub
     Public Sub totalfee()
         Dim j As Integer
@@ -363,10 +364,9 @@ Partial Public Class RvStampingRequest
             Dim TotalSlno As ArrayList
             For j = 0 To dgv.Rows.Count - 1
                 txtSlIFExists = Split(dgv.Rows(j).Cells("colSlno").Value, "-")
-                ' A serial without a '-' range ends the whole handler here, skipping the remaining
-                ' rows and the serial reset below. The grid's blank new-entry row also splits to a
-                ' single part.
-                If txtSlIFExists.Length <= 1 Then Exit Sub
+                ' A serial without a '-' range is not expanded, and its row is skipped here. The
+                ' grid's blank new-entry row also splits to a single part.
+                If txtSlIFExists.Length <= 1 Then Continue For
                 ' A "from-to" serial is expanded to every number in the range, and each one is
                 ' checked, because a single stamped machine blocks editing of the whole request.
                 TotalSlno = AddSlNos(txtSlIFExists(0), txtSlIFExists(1))
