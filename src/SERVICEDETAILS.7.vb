@@ -36,6 +36,7 @@ Partial Public Class servicedetails
                 dgviewspares.Rows(idx).Cells("colSubCategory").Value = reader(9)
             Loop
         End If
+        reader.Close()
 
     End Sub
     Private Sub btnrefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnrefresh.Click
