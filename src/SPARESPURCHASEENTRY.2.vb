@@ -157,6 +157,7 @@ Partial Public Class SPARESPURCHASEENTRY
             sda.Fill(dt)
             con.sqlcon.Close()
         Catch ex As SqlException
+            Throw
         End Try
         Return dt
     End Function
