@@ -159,6 +159,7 @@ Partial Public Class SPARESPURCHASEENTRY
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class
