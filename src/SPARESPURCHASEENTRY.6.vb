@@ -158,7 +158,7 @@ Partial Public Class SPARESPURCHASEENTRY
                 Dim dt As New DataTable
                 dt = cash.getcashinhand(com.fetch_company())
                 txtcashbal.Text = Math.Round(dt.Rows(0)(0))
-                If Val(txtpaidamount.Text.Trim) > Val(txtcashbal.Text.Trim) + Val(txtcashbal.Text) Then
+                If Val(txtpaidamount.Text.Trim) > Val(txtcashbal.Text.Trim) + Val(txtmodpamt.Text.Trim) Then
                     MsgBox("Paid amount should be less than cash balance!", MsgBoxStyle.Information)
                     txtpaidamount.Text = ""
                     txtpaidamount.Focus()
@@ -249,12 +249,16 @@ Loop1:
                 chequedup = bank.duplication_check_origin11(txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, "spu" + txtsearch.Text.Trim, con1, trans)
                 If chequedup = 1 Then
                     MsgBox("Cheque Number already entered!", MsgBoxStyle.Information)
+                    trans.Rollback()
+                    con1.Close()
                     Exit Sub
                 End If
 
                 chequestate = bank.getcancelstate(cbobank.Text.Trim, txtcno.Text.Trim, con1, trans)
                 If chequestate = "True" Then
                     MsgBox("Cancelled cheque No can't be modified!", MsgBoxStyle.Information)
+                    trans.Rollback()
+                    con1.Close()
                     txtcno.Text = ""
                     txtcno.Focus()
                     Exit Sub
@@ -471,12 +475,20 @@ Loop1:
                     MsgBox("Purchase modified sucessfully to the database", MsgBoxStyle.Information, "Purchase entry")
                     ' The form is reset only after a successful commit.
                     btnrefresh_Click(sender, e)
+                Else
+                    trans.Rollback()
+                    con1.Close()
                 End If
             End If
         Catch sqlex
 
             ' Any SqlException closes this form and shows the login form. Other exception types
             ' are not caught here.
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
+            con1.Close()
+            MsgBox(sqlex.Message, MsgBoxStyle.Critical)
             Me.Close()
             login.Show()
         End Try
