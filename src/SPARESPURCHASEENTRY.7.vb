@@ -127,6 +127,7 @@ Partial Public Class SPARESPURCHASEENTRY
             txtplace.Text = ""
             txtSalesman.Text = ""
             txtTIN.Text = ""
+            txtgst.Text = ""
             txtRemarks.Text = "na"
         End If
     End Sub
