@@ -36,7 +36,10 @@ Public Class SPARESSTOCKREPORT
                 ' quantity 4 adds 50.
                 lblStockValue.Text = Val(lblStockValue.Text) + Val(Val(dt.Rows(i)(3)) * Val(dt.Rows(i)(1)))
             Next
+        Catch ex As SqlClient.SqlException
+            Throw
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub Btnprnt_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btnprnt.Click
