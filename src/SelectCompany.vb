@@ -49,12 +49,15 @@ Partial Public Class SelectCompany
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         If cn.State = ConnectionState.Closed Then cn.Open()
         Dim dr As SqlDataReader = cmd.ExecuteReader
-        While dr.Read
-            fetchuid = dr(0)
+        Try
+            While dr.Read
+                fetchuid = dr(0)
 
-        End While
-        dr.Close()
-        cn.Close()
+            End While
+        Finally
+            dr.Close()
+            cn.Close()
+        End Try
     End Function
 
 
