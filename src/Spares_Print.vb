@@ -18,7 +18,7 @@ Public Class Spares_Print
 
     Public Sub Sales8Print()
         Dim scon As New connectionclass
-        Dim rptdocument As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim rptdocument As CrystalDecisions.CrystalReports.Engine.ReportDocument
         Dim da As New SqlDataAdapter
         Dim dt As New DataTable
         Dim cmdstr As String
@@ -45,9 +45,18 @@ Public Class Spares_Print
         End If
     End Sub
 
+    Private Sub Spares_Print_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        CrystalReportViewer1.ReportSource = Nothing
+        If rpt IsNot Nothing Then
+            rpt.Close()
+            rpt.Dispose()
+        End If
+    End Sub
+
     Public Sub Sales8BPrint()
         Dim scon As New connectionclass
-        Dim rptdocument As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim rptdocument As CrystalDecisions.CrystalReports.Engine.ReportDocument
         Dim da As New SqlDataAdapter
         Dim dt As New DataTable
         Dim cmdstr As String
