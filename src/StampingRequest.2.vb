@@ -26,7 +26,7 @@ Partial Public Class StampingRequest
 
     ''' <summary>
     ''' Saves one instrument line of a request bill and returns the rows inserted. Any exception is
-    ''' swallowed, so a failed save returns 0, the Integer default.
+    ''' shown in a message box, and a failed save returns 0, the Integer default.
     ''' </summary>
     Public Function insertstampingRequestBillMaster(ByVal companyname As String, ByVal qty As Integer, ByVal company As String, ByVal model As String, ByVal meslno As String, ByVal fees As Double, ByVal panchayath As String, ByVal circle As String, ByVal lmo As String, ByVal minvalue As String, ByVal maxvalue As String, ByVal sens As String, ByVal atsite As String, ByVal wmmlno As String, ByVal reqdate As Date, ByVal wmdlno As String, ByVal wmrlno As String, ByVal address As String, ByVal tin As String, ByVal cst As String, ByVal class1 As String, ByVal IDNO As String, ByVal pno As String) As Integer
         Try
@@ -59,7 +59,7 @@ Partial Public Class StampingRequest
             ' Only the date part is sent, so any time on the picker is dropped.
             cmd.Parameters.Add("@reqdate", SqlDbType.DateTime, 300).Value = reqdate.ToShortDateString
             ' A Money parameter given the raw text; an empty or non-numeric box fails at execute
-            ' and ends in the silent 0 return.
+            ' and ends in the reported 0 return.
             cmd.Parameters.Add("@conveyance", SqlDbType.Money, 12).Value = txtConveyance.Text.Trim
             cmd.Parameters.Add("@totalamt", SqlDbType.Money, 12).Value = txtTotal.Text.Trim
             cmd.Parameters.Add("@IDNO", SqlDbType.VarChar, 100).Value = IDNO
@@ -72,14 +72,14 @@ Partial Public Class StampingRequest
             con.sqlcon.Close()
             Return i
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
 
     End Function
     ''' <summary>
     ''' Prints every row of the bill table, not just the current request. The call asks for one
-    ''' uncollated copy of page 1 only.
+    ''' uncollated copy of every page.
     ''' </summary>
     Public Sub printstampreq()
         Dim DA As SqlDataAdapter
@@ -95,7 +95,7 @@ Partial Public Class StampingRequest
         DA.Fill(DT)
         rptdoc = New stampingrequestreport
         rptdoc.Database.Tables(0).SetDataSource(DT)
-        rptdoc.PrintToPrinter(1, False, 1, 1)
+        rptdoc.PrintToPrinter(1, False, 0, 0)
     End Sub
     ''' <summary>
     ''' Sums fee and collection over the grid rows. Val turns blank or non-numeric cells into 0. For
@@ -202,13 +202,12 @@ Partial Public Class StampingRequest
 
             For i = 0 To dgv.Rows.Count - 1
                 strslno = Split(CStr(dgv.Rows(i).Cells("colSlno").Value), "-")
-                ' A serial without a dash ends the whole handler, so the serial box reset and the
-                ' model refresh below are skipped.
+                ' A serial without a dash is not checked, and the next row is taken.
                 If strslno.Length <= 1 Then
-                    Exit Sub
+                    Continue For
                 Else
                     arrslno = AddSlNos(CLng(strslno(0)), CLng(strslno(1)))
-                    For n = i To arrslno.Count - 1
+                    For n = 0 To arrslno.Count - 1
                         If IsStamped(CStr(dgv.Rows(i).Cells("colCompany").Value), CStr(dgv.Rows(i).Cells("colModel").Value), CStr(arrslno(n))) = True Then
                             MsgBox("" & dgv.Rows(i).Cells("colCompany").Value & " - " & dgv.Rows(i).Cells("colModel").Value & " - " & arrslno(n) & " Is Stamped, You Can't Modify ", MsgBoxStyle.Critical)
                             dgv.Rows(i).Selected = True
