@@ -81,7 +81,7 @@ Partial Public Class StampingRequest
 
             Return result
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Function
@@ -270,6 +270,8 @@ Partial Public Class StampingRequest
         Catch ex As Exception
             ' On any error the message is shown and False is returned.
             MsgBox(ex.Message)
+        Finally
+            If con1 IsNot Nothing Then con1.Close()
         End Try
         Return Stamped
     End Function
