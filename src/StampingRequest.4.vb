@@ -80,7 +80,7 @@ Partial Public Class StampingRequest
             If totalcount > 1 Then
                 For i As Integer = 0 To dgv.Rows.Count - 1
                     If Not chkIsNumeric.Checked Then
-                        If cboCompany.Text.Trim = dgv.Rows(i).Cells("colCompany").Value And cboModel.Text.Trim = dgv.Rows(i).Cells("colModel").Value And cbomeSlno.Text = dgv.Rows(i).Cells("colSlno").Value Then
+                        If cboCompany.Text.Trim.ToUpper = dgv.Rows(i).Cells("colCompany").Value And cboModel.Text.Trim.ToUpper = dgv.Rows(i).Cells("colModel").Value And cbomeSlno.Text.Trim.ToUpper = dgv.Rows(i).Cells("colSlno").Value Then
                             MsgBox("Item already entered ", MsgBoxStyle.Information, "Duplicate Entry")
                             cboCompany.Focus()
                             Exit Sub
@@ -198,11 +198,11 @@ pp:
                 Dim ssilno As Integer
                 For ssilno = 0 To slnos.Count - 1
 ' Re-entry point after a missing machine is skipped. The bound test is needed because ssilno is
-' advanced by hand and GoTo bypasses the For loop's own end test. Leaving here skips totalfee and
-' the form reset at the end of the method.
+' advanced by hand and GoTo bypasses the For loop's own end test. Leaving here still runs totalfee
+' and the form reset at the end of the method.
 chkslno:
                     If ssilno > slnos.Count - 1 Then
-                        Exit Sub
+                        Exit For
                     End If
                     ' slnochk is shortened in place so that prefix plus number never runs longer
                     ' than the end number. For example, prefix "00", end "0120" (fnlen 4) and
@@ -213,7 +213,7 @@ chkslno:
                     End If
                     'check duplicate
                     For isp As Integer = 0 To dgv.Rows.Count - 1
-                        If cboCompany.Text.Trim = dgv.Rows(isp).Cells("colCompany").Value And cboModel.Text.Trim = dgv.Rows(isp).Cells("colModel").Value And slnochk & slnos(ssilno) = dgv.Rows(isp).Cells("colSlno").Value Then
+                        If cboCompany.Text.Trim.ToUpper = dgv.Rows(isp).Cells("colCompany").Value And cboModel.Text.Trim.ToUpper = dgv.Rows(isp).Cells("colModel").Value And slnochk & slnos(ssilno) = dgv.Rows(isp).Cells("colSlno").Value Then
                             MsgBox("Item already entered ", MsgBoxStyle.Information, "Duplicate Entry")
                             cboCompany.Focus()
                             Exit Sub
@@ -234,11 +234,12 @@ chkslno:
 
                     'for same numeric numeric series
                     refno = ""
-                    refno = load_pno(cboCompany.Text.Trim, cboModel.Text.Trim, slnos(ssilno))
+                    refcheck = ""
+                    refno = load_pno(cboCompany.Text.Trim, cboModel.Text.Trim, slnochk & slnos(ssilno).ToString)
                     If refno <> "" Then
                         refcheck = load_billno(refno)
                     End If
-                    If refcheck = "" Then refcheck = load_RefNo(Me.cboCompany.Text.Trim, Me.cboModel.Text.Trim, Me.cbomeSlno.Text.Trim)
+                    If refcheck = "" Then refcheck = load_RefNo(Me.cboCompany.Text.Trim, Me.cboModel.Text.Trim, slnochk & slnos(ssilno).ToString)
 
                     Dim i As Integer = dgv.NewRowIndex
                     dgv.Rows.Add()
