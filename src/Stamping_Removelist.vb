@@ -28,9 +28,8 @@ Public Class stamping_removelist
         Try
             Call Loadlmo()
             cboquarter.SelectedIndex = 0
-            ' loadreportbydate catches every exception itself, so a SqlException raised inside it
-            ' never reaches the Catch below. Only failures in Loadlmo and loadpanchayath send the
-            ' user back to login.
+            ' loadreportbydate catches every exception itself and handles a SqlException by
+            ' returning to login, so a SqlException raised inside it never reaches the Catch below.
             Call loadreportbydate()
             Call loadpanchayath()
         Catch ex As SqlException
@@ -94,6 +93,9 @@ Public Class stamping_removelist
 
             Next
 
+        Catch ex As SqlException
+            Me.Close()
+            login.Show()
         Catch ex As Exception
 
         End Try
@@ -742,7 +744,7 @@ Public Class stamping_removelist
             report.PrintToPrinter(1, False, 1, report.Rows.Count)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub btncancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncancel.Click
