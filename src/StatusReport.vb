@@ -104,6 +104,7 @@ Public Class StatusReport
                 txtgprofit.Text = Val(txtgprofit.Text.Trim) + (dgv.Rows(j).Cells("colActualSellingPrice").Value - (dgv.Rows(j).Cells("colpprice").Value * dgv.Rows(j).Cells("colsqty").Value))
             Next
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Function fetch_actual_s_price(ByVal model As String, ByVal company As String, ByVal slno As String) As DataTable
