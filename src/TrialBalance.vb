@@ -1222,7 +1222,7 @@ Public Class TrialBalance
         Dim m, l As Integer
         Dim sum1 As Double
         Dim sum2 As Double
-        m = dgv.NewRowIndex
+        m = dgv.Rows.Count
         dgv.Rows.Add(17)
         dgv.Rows(m).Cells("colParticulers").Value = "Opening Balance"
 
@@ -1566,7 +1566,7 @@ Public Class TrialBalance
 
         End While
         dtr2.Close()
-        Return op + op1
+        Return op + op1 + op2
     End Function
 
 End Class
