@@ -104,7 +104,6 @@ Public Class UpdateGst
             txtsgst.Focus()
         Else
 
-            dgv1.Rows.Clear()
             ' Count - 2 leaves out the placeholder row, so every listed machine is queued with the
             ' entered rates.
             For i = 0 To dgv.Rows.Count - 2
@@ -169,8 +168,8 @@ Public Class UpdateGst
                 cgst = dts.Rows(0)(0)
                 sgst = dts.Rows(0)(1)
             Else
-                cgst = txtCST.Text
-                sgst = txtsgst.Text
+                cgst = Val(txtCST.Text)
+                sgst = Val(txtsgst.Text)
             End If
             Dim i = dgv.Rows.Count
             Dim n = dgv.NewRowIndex
@@ -202,9 +201,9 @@ Public Class UpdateGst
         ' Stops at Count - 2 to skip the blank new-row placeholder at the end of the grid.
         For j = 0 To dgv1.Rows.Count - 2
             ' Saves the rates entered for each pending row, not the values from the database.
-            i = updateGST(dgv1.Rows(j).Cells(0).Value, dgv1.Rows(j).Cells(2).Value, dgv1.Rows(j).Cells(3).Value)
+            i += updateGST(dgv1.Rows(j).Cells(0).Value, dgv1.Rows(j).Cells(2).Value, dgv1.Rows(j).Cells(3).Value)
         Next
-        ' Only the count from the last row's update decides whether success is shown and the grids
+        ' The total count of updated rows decides whether success is shown and the grids
         ' reload.
         If i > 0 Then
             MsgBox("Updated Successfully", MsgBoxStyle.Information, "Assign Data")
