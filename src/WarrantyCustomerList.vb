@@ -54,8 +54,8 @@ Public Class WarrantyCustomerList
     End Sub
 
     Private Sub Btnprnt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnprnt.Click
-        ' The placeholder row keeps this count at one or more, so an empty list still prints.
-        If dgviewmachine.Rows.Count > 0 Then
+        ' The placeholder row is not counted, so an empty list does not print.
+        If dgviewmachine.Rows.Count > If(dgviewmachine.AllowUserToAddRows, 1, 0) Then
             dgviewmachine.AllowUserToAddRows = False
             Dim dt As New DataTable
             dt.Columns.Add("Customer")
