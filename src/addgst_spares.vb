@@ -25,8 +25,11 @@ Public Class addgst_spares
             cmbcate.Text = "-All-"
             ' Selecting a state runs cmbstate_SelectedIndexChanged, which sets which tax boxes and
             ' columns are usable.
-            cmbstate.SelectedIndex = 0
+            If cmbstate.Items.Count > 0 Then
+                cmbstate.SelectedIndex = 0
+            End If
         Catch ex As SqlException
+            MsgBox(ex.Message, 64)
         End Try
     End Sub
     Function fetch_stateall() As DataTable
@@ -39,6 +42,7 @@ Public Class addgst_spares
             da.Fill(ds)
             con.sqlcon.Close()
         Catch ex As SqlException
+            MsgBox(ex.Message, 64)
         End Try
         Return ds
     End Function
@@ -64,6 +68,7 @@ Public Class addgst_spares
         Dim da As New SqlDataAdapter(sql, con.dupcon)
         Dim dt As New DataTable
         da.Fill(dt)
+        cmbcate.Items.Clear()
         If dt.Rows.Count > 0 Then
             ' "-All-" is added only when there is at least one category.
             cmbcate.Items.Add("-All-")
@@ -217,7 +222,7 @@ Public Class addgst_spares
             con.dupcon.Open()
         End If
         Dim rd As SqlDataReader
-        Dim gst As String
+        Dim gst As String = ""
 
         rd = cmd.ExecuteReader
         ' If several active company rows exist, the last one read wins. A NULL state stops the
@@ -298,10 +303,10 @@ Public Class addgst_spares
         Else
             Dim result As Integer
             For i As Integer = 0 To dgv1.Rows.Count - 2 Step 1
-                result = updateGST(dgv1.Rows(i).Cells(0).Value, dgv1.Rows(i).Cells(2).Value, dgv1.Rows(i).Cells(3).Value, cmbstate.Text.Trim.ToUpper)
+                result = result + updateGST(dgv1.Rows(i).Cells(0).Value, dgv1.Rows(i).Cells(2).Value, dgv1.Rows(i).Cells(3).Value, cmbstate.Text.Trim.ToUpper)
             Next
-            ' result holds only the count from the last row's update, so that row alone decides
-            ' whether the success message and reload happen.
+            ' result sums the counts of all rows, so the success message and reload happen when
+            ' any update changed a row.
             If result > 0 Then
                 MsgBox("Updated Successfully", 64, "Assign Data")
                 AddGST_Load(sender, e)
@@ -379,6 +384,9 @@ Public Class addgst_spares
                 dgv.Columns("colsgst1").Visible = False
                 dgv.Columns("coligst1").Visible = False
             End If
+        End If
+        If lblflag.Text = "1" Then
+            cmbcate_SelectedIndexChanged(sender, e)
         End If
         txtCST.Focus()
 
