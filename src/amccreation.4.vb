@@ -40,6 +40,8 @@ Partial Public Class amccreation
             Exit Sub
         End If
 
+        txtamount.Text = CDbl(txtamount.Text.Trim).ToString(System.Globalization.CultureInfo.InvariantCulture)
+
         ' IsNumeric alone would accept zero and negative amounts, so this check rejects them.
         If Val(txtamount.Text.Trim) <= 0 Then
             MsgBox("Please enter amc amount", MsgBoxStyle.Information, "Amc Amount")
@@ -107,7 +109,7 @@ Partial Public Class amccreation
 
         For i As Integer = 0 To Dgv1.Rows.Count - 1
             If amc.IsCheckAmcDueDate(txtcnamem.Text.Trim, txtplace.Text.Trim, txtphone.Text.Trim, Dgv1.Rows(i).Cells("colCompany").Value, Dgv1.Rows(i).Cells("colModelm").Value, Dgv1.Rows(i).Cells("colMSl").Value, dtpdate.Value.ToShortDateString, txtAmcNo.Text.Trim) = True Then
-                MsgBox("Amc period not over for (" & txtcompanym.Text.Trim.ToUpper & " - " & txtmodelm.Text.Trim.ToUpper & " - " & txtslnom.Text.Trim.ToUpper & ") !", MsgBoxStyle.Information, "")
+                MsgBox("Amc period not over for (" & Dgv1.Rows(i).Cells("colCompany").Value & " - " & Dgv1.Rows(i).Cells("colModelm").Value & " - " & Dgv1.Rows(i).Cells("colMSl").Value & ") !", MsgBoxStyle.Information, "")
                 Exit Sub
             End If
         Next
@@ -275,9 +277,11 @@ Partial Public Class amccreation
 
                     If expret > 0 Then
                         ' The cash balance and the cash transaction both use the same amount.
-                        ' cashret ends up holding only the result of the transaction insert.
+                        ' The transaction insert runs only if the balance update succeeded.
                         cashret = cash.addcashinhand(com.fetch_companyTrans(con1, trans), txtamount.Text, con1, trans)
-                        cashret = cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpdate.Value.ToShortDateString, txtamount.Text.Trim, 0, 0, txtcnamem.Text.Trim.ToUpper & "-Amc Entry", txtfyear.Text.Trim, con1, trans)
+                        If cashret > 0 Then
+                            cashret = cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpdate.Value.ToShortDateString, txtamount.Text.Trim, 0, 0, txtcnamem.Text.Trim.ToUpper & "-Amc Entry", txtfyear.Text.Trim, con1, trans)
+                        End If
                     End If
 
                     ' The commit happens only here. Any other outcome rolls back every contract,
@@ -304,10 +308,12 @@ Partial Public Class amccreation
                     End If
 
                 Catch ex As Exception
-                    ' Any exception rolls back the whole transaction and closes the connection.
-                    ' The error is shown but not rethrown.
+                    ' Any exception before the commit rolls back the whole transaction and closes
+                    ' the connection. The error is shown but not rethrown.
                     MsgBox(ex.Message)
-                    trans.Rollback()
+                    If trans.Connection IsNot Nothing Then
+                        trans.Rollback()
+                    End If
                     con1.Close()
                 End Try
 
