@@ -305,7 +305,7 @@ Partial Public Class amccreation
     ''' <summary>
     ''' printamc is a scratch table emptied on every print and refilled with one row per machine in
     ''' Dgv1. The truncate runs on con1 and the inserts on con.sqlcon, so they share no transaction.
-    ''' Any exception ends the print without a message.
+    ''' Any exception ends the print and shows its message.
     ''' </summary>
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
         Try
@@ -326,7 +326,7 @@ Partial Public Class amccreation
             Next
             amcprint()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -478,8 +478,9 @@ Partial Public Class amccreation
         If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
         da.Fill(dt)
         ' Returns the table only when the first row's name is non-null. Otherwise the function
-        ' ends without a Return and yields Nothing.
-        If dt.Rows(0)(0) Is DBNull.Value Then
+        ' returns an empty table with the same columns.
+        If dt.Rows.Count = 0 OrElse dt.Rows(0)(0) Is DBNull.Value Then
+            Return dt.Clone()
         Else : Return dt
         End If
     End Function
@@ -513,6 +514,8 @@ Partial Public Class amccreation
             ' Appending "%" makes this a prefix search on the typed name. An empty box therefore
             ' lists every customer the lookup returns for "New".
             dt = cm.getallCustomers(txtcnameall.Text.Trim & "%", "New")
+            ' No match gives Nothing, which leaves the grid empty.
+            If dt Is Nothing Then Exit Sub
 
             For i As Integer = 0 To dt.Rows.Count - 1
                 ' Rows.Add inserts just above the grid's new-row placeholder, so the added row
@@ -535,6 +538,7 @@ Partial Public Class amccreation
             Next
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -129,7 +129,7 @@ Partial Public Class amccreation
         End Try
     End Sub
     ''' <summary>
-    ''' The grid is reloaded on every keystroke, and any error is ignored.
+    ''' The grid is reloaded on every keystroke. loadbyallcustomersname shows its own errors.
     ''' </summary>
     Private Sub txtcnameall_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtcnameall.TextChanged
         Try
