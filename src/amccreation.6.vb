@@ -193,7 +193,7 @@ Partial Public Class amccreation
                 cmbSearch.Items.Add(dt.Rows(i)(0))
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     ''' <summary>
@@ -318,9 +318,9 @@ Partial Public Class amccreation
                             ' in hand.
                             cash.subtractcashinhand(com.fetch_company(), NewAmc, con1, trans)
                             cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpdate.Value.ToShortDateString(), 0, NewAmc, 0, txtcnamem.Text.Trim.ToUpper & "-Amc Cancellation", txtfyear.Text.Trim, con1, trans)
-                            MsgBox("Amc removed Successfully")
                             trans.Commit()
                             con1.Close()
+                            MsgBox("Amc removed Successfully")
                             clear()
                         Else
                             trans.Rollback()
@@ -336,8 +336,10 @@ Partial Public Class amccreation
 
             Catch ex As Exception
                 ' Any exception closes this form and shows the login screen.
+                If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                    trans.Rollback()
+                End If
                 con1.Close()
-                trans.Rollback()
                 login.Show()
                 Me.Close()
 
