@@ -223,10 +223,13 @@ Partial Public Class amccreation
         cmd.Parameters.Add("@model", SqlDbType.VarChar, 500).Value = model
         cmd.Parameters.Add("@slno", SqlDbType.VarChar, 500).Value = slno
         Dim rdr As SqlDataReader = cmd.ExecuteReader
-        While rdr.Read
-            Machineid = rdr.Item(0)
-        End While
-        rdr.Close()
+        Try
+            While rdr.Read
+                Machineid = rdr.Item(0)
+            End While
+        Finally
+            rdr.Close()
+        End Try
         ' Machineid starts as Nothing, and in VB Nothing = "" is True, so the fallback also runs
         ' when the first query returns no rows. The result is Nothing when neither table matches.
         If Machineid = "" Then
