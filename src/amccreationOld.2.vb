@@ -15,7 +15,7 @@ Partial Public Class amccreationOld
     End Sub
     ''' <summary>
     ''' Refills the grid with machines whose customer name starts with the search box text. Any
-    ''' error ends the fill quietly and keeps the rows added so far.
+    ''' error ends the fill, keeps the rows added so far and is passed on to the caller.
     ''' </summary>
     Sub loadbyname()
         Try
@@ -55,6 +55,7 @@ Partial Public Class amccreationOld
                 dgv.Rows(rowindex).Cells("colMachineID").Value = dtname.Rows(i)(13)
             Next
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 #End Region
@@ -99,7 +100,7 @@ Partial Public Class amccreationOld
 
 #Region "Load grid by model"
     ''' <summary>
-    ''' Same fill as the name search, keyed on model, and errors are swallowed the same way.
+    ''' Same fill as the name search, keyed on model. Errors are shown to the user in a message box.
     ''' </summary>
     Sub loadbymodel()
         Try
@@ -132,6 +133,7 @@ Partial Public Class amccreationOld
                 dgv.Rows(rowindex).Cells("colMachineID").Value = dtmodel.Rows(i)(13)
             Next
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
     End Sub
 #End Region
