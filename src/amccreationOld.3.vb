@@ -45,7 +45,7 @@ Partial Public Class amccreationOld
                 dgv.Rows(rowindex).Cells("colMachineID").Value = dt.Rows(i).Item(13)
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Information)
         End Try
     End Sub
 
@@ -83,7 +83,7 @@ Partial Public Class amccreationOld
                 dgv.Rows(rowindex).Cells("colMachineID").Value = dt.Rows(i).Item(13)
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Information)
         End Try
     End Sub
 
@@ -212,6 +212,7 @@ Partial Public Class amccreationOld
             ElseIf amc.IsDupAmc(txtcnamem.Text.Trim, txtplace.Text.Trim, txtphone.Text.Trim, txtcompanym.Text.Trim, txtmodelm.Text.Trim, txtslnom.Text.Trim) Then
                 MsgBox("Customer with this machine amc is already exist", MsgBoxStyle.Critical, "Amc Exist")
             Else
+                txtamount.Text = CDbl(txtamount.Text.Trim).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 Dim Res As Integer
                 Dim duplicate As String
                 Dim rescashstatus As Integer
@@ -322,6 +323,8 @@ Partial Public Class amccreationOld
                     Catch ex As Exception
                         trans.Rollback()
                         con1.Close()
+                        MsgBox(ex.Message, MsgBoxStyle.Information)
+                        Exit Sub
                     End Try
 
                     Dim slno As Integer
@@ -380,6 +383,8 @@ Partial Public Class amccreationOld
 
                             If rescashstatus = 0 Then
                                 MsgBox("please do the cashinhand entry", MsgBoxStyle.Information, "cash in hand entry")
+                                trans.Rollback()
+                                con1.Close()
                                 Exit Sub
                             End If
 
@@ -393,7 +398,8 @@ Partial Public Class amccreationOld
                         Catch ex As Exception
                             trans.Rollback()
                             con1.Close()
-
+                            MsgBox(ex.Message, MsgBoxStyle.Information)
+                            Exit Sub
                         End Try
 
                         MsgBox("Amc Done Successfully", MsgBoxStyle.Information, "Amc")
@@ -425,7 +431,9 @@ Partial Public Class amccreationOld
         Catch ex As SqlException
 
             ' Only SqlException is caught here. Other exception types leave this handler uncaught.
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
             con1.Close()
             MsgBox(ex.Message, MsgBoxStyle.Information)
 
