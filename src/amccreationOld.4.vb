@@ -14,12 +14,12 @@ Partial Public Class amccreationOld
 
                 txtcnamem.Text = dgv.CurrentRow.Cells(1).Value
                 txtplace.Text = dgv.CurrentRow.Cells(2).Value
-                txtphone.Text = dgv.CurrentRow.Cells(3).Value
+                txtphone.Text = Convert.ToString(dgv.CurrentRow.Cells(3).Value)
                 txtcompanym.Text = dgv.CurrentRow.Cells(4).Value
                 txtmodelm.Text = dgv.CurrentRow.Cells(5).Value
                 txtslnom.Text = dgv.CurrentRow.Cells(6).Value
-                txtAddress.Text = dgv.CurrentRow.Cells("colAddress").Value
-                txtSCustID.Text = dgv.CurrentRow.Cells("colCustID").Value
+                txtAddress.Text = Convert.ToString(dgv.CurrentRow.Cells("colAddress").Value)
+                txtSCustID.Text = Convert.ToString(dgv.CurrentRow.Cells("colCustID").Value)
                 ' The ID comes from the chosen record and is locked so it cannot be edited.
                 txtSCustID.Enabled = False
                 txtamount.Text = dgv.CurrentRow.Cells("colAmount").Value
@@ -78,7 +78,7 @@ Partial Public Class amccreationOld
         If e.KeyCode = Keys.Enter Then
             btnrenew.Focus()
         ElseIf e.KeyCode = Keys.Escape Then
-            txtamount.Focus()
+            txtphone.Focus()
         End If
     End Sub
 
@@ -281,7 +281,7 @@ Partial Public Class amccreationOld
     End Sub
 
     ''' <summary>
-    ''' Every error here is swallowed, so a failed print shows no message.
+    ''' Any error ends the print and shows its message.
     ''' </summary>
     Private Sub btnprint_Click(sender As System.Object, e As System.EventArgs) Handles btnprint.Click
         Try
@@ -295,11 +295,12 @@ Partial Public Class amccreationOld
             con1.Close()
             ' companydtl must have at least one row. Columns 0 to 4 are passed in this order:
             ' company name, registered address, phone, mobile and email. With no row the indexer
-            ' throws, the Catch swallows it and nothing prints. Val reads a leading number, so
+            ' throws, the Catch shows it and nothing prints. Val reads a leading number, so
             ' "1500.50" gives 1500.5 and "abc" gives 0.
             insertprintamc(txtcnamem.Text.Trim, txtAddress.Text.Trim, txtplace.Text.Trim, txtphone.Text.Trim, txtcompanym.Text.Trim, txtmodelm.Text.Trim, txtslnom.Text.Trim, Val(txtamount.Text), "amc", dtpdate.Value.ToShortDateString, companydtl.Rows(0)(0), companydtl.Rows(0)(1), companydtl.Rows(0)(2), companydtl.Rows(0)(3), companydtl.Rows(0)(4), lblSlNo.Text, IIf(rb1.Checked = True, "Without Spare Amc", "With Spare Amc"))
             amcprint()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -446,7 +447,7 @@ Partial Public Class amccreationOld
         If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
         dadetails.Fill(dtdetails)
         If dtdetails.Rows(0)(0) Is DBNull.Value Then
-
+            Return dtdetails.Clone()
         Else
             Return dtdetails
         End If
@@ -484,6 +485,8 @@ Partial Public Class amccreationOld
             ' The name box works as a prefix: "abc" searches "abc%", and an empty box matches
             ' every customer.
             dt = cm.getallCustomers(txtcnameall.Text.Trim & "%")
+            ' No match gives Nothing, which leaves the grid empty.
+            If dt Is Nothing Then Exit Sub
             For i As Integer = 0 To dt.Rows.Count - 1
                 ' NewRowIndex is the placeholder row, and Rows.Add inserts just before it, so j
                 ' ends up indexing the row just added. This needs the grid to show its new-row
@@ -506,7 +509,7 @@ Partial Public Class amccreationOld
 
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
