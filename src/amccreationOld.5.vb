@@ -180,8 +180,8 @@ Partial Public Class amccreationOld
 
     ''' <summary>
     ''' Returns "exist" only on an exact match of company, model and meslno against active
-    ''' (status=0) customer records, which are all loaded and compared in memory. If an exception
-    ''' occurs, the function returns Nothing.
+    ''' (status=0) customer records, which are all loaded and compared in memory. A NULL field
+    ''' compares as an empty string. If an exception occurs, it is passed on to the caller.
     ''' </summary>
     Function checkduplicatecustomer(ByVal company As String, ByVal model As String, ByVal slno As String) As String
         Try
@@ -194,12 +194,13 @@ Partial Public Class amccreationOld
             da.Fill(dt)
             con.sqlcon.Close()
             For i As Integer = 0 To dt.Rows.Count - 1
-                If dt.Rows(i)(0) = company And dt.Rows(i)(1) = model And dt.Rows(i)(2) = slno Then
+                If dt.Rows(i)(0).ToString() = company And dt.Rows(i)(1).ToString() = model And dt.Rows(i)(2).ToString() = slno Then
                     checkcompany = "exist"
                 End If
             Next
             Return checkcompany
         Catch ex As Exception
+            Throw
         End Try
     End Function
     Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
@@ -269,6 +270,13 @@ Partial Public Class amccreationOld
                     ' getAmcAmt returns a whole number, so any fraction in amcamount is dropped
                     ' before it reaches the cash book.
                     Dim amcamt As Double = getAmcAmt(txtcompanym.Text.Trim.ToUpper, txtmodelm.Text.Trim.ToUpper, txtslnom.Text.Trim.ToUpper)
+                    con1.Open()
+                    If cash.cashstatuscheck(com.fetch_company(), con1, trans) = 0 Then
+                        MsgBox("please do the cashinhand entry", MsgBoxStyle.Information, "cash in hand entry")
+                        con1.Close()
+                        Exit Sub
+                    End If
+                    con1.Close()
                     rows = removeamc()
                     If rows > 0 Then
                         i = updateamcdetails(txtcompanym.Text.Trim.ToUpper, txtmodelm.Text.Trim.ToUpper, txtslnom.Text.Trim.ToUpper)
@@ -278,10 +286,9 @@ Partial Public Class amccreationOld
                     ' i keeps its initial 0 when removeamc changed no row, so no expense is
                     ' inserted, oid stays 0, and the user sees "Failed".
                     If i > 0 Then
-                        ' The expense entry records the typed amount from txtamount, while the
-                        ' cash-in-hand and cash transaction entries below use amcamt read from
-                        ' amc_details. The two can differ.
-                        oid = oe.insertotherexpenseswithidduplicate("Amc" & 0, dtpdate.Value.ToShortDateString(), Val(txtamount.Text.Trim), txtcnamem.Text.Trim.ToUpper & "-Amc Cancellation", "Debit", "Amc", 0, "ca" & generate_otherexp_Id(), txtfyear.Text.Trim(), con1, trans)
+                        ' The expense entry and the cash-in-hand and cash transaction entries
+                        ' below all use amcamt read from amc_details.
+                        oid = oe.insertotherexpenseswithidduplicate("Amc" & 0, dtpdate.Value.ToShortDateString(), amcamt, txtcnamem.Text.Trim.ToUpper & "-Amc Cancellation", "Debit", "Amc", 0, "ca" & generate_otherexp_Id(), txtfyear.Text.Trim(), con1, trans)
                     End If
                     If oid > 0 Then
                         Dim res As Integer = cash.cashstatuscheck(com.fetch_company(), con1, trans)
@@ -304,8 +311,10 @@ Partial Public Class amccreationOld
                 End If
             End If
         Catch ex As Exception
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
             con1.Close()
-            trans.Rollback()
             login.Show()
             Me.Close()
         End Try
@@ -337,12 +346,12 @@ Partial Public Class amccreationOld
         Return visitingstatus
     End Function
     ''' <summary>
-    ''' NULL or no matching row gives 0. If several rows match, the last one read wins. The row's
-    ''' status is not checked, so a removed contract still returns its amount.
+    ''' NULL or no matching row gives 0. If several rows match, the last one read wins. Only
+    ''' active (status=0) contracts are read, so a removed contract is not used.
     ''' </summary>
     Function getAmcAmt(ByVal company As String, ByVal model As String, ByVal meslno As String) As Integer
         Dim amount As Integer
-        Dim cmd As New SqlCommand("select amcamount from amc_details where company=@company and model=@model and meslno=@meslno", con.sqlcon())
+        Dim cmd As New SqlCommand("select amcamount from amc_details where company=@company and model=@model and meslno=@meslno and status=0", con.sqlcon())
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 300).Value = company
         cmd.Parameters.Add("@model", SqlDbType.VarChar, 300).Value = model
         cmd.Parameters.Add("@meslno", SqlDbType.VarChar, 300).Value = meslno
