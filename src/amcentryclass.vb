@@ -28,13 +28,13 @@ Public Class amcentryclass
             da.SelectCommand.Parameters.Add("@customer", SqlDbType.VarChar, 500).Value = customer
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0).Item(0) IsNot DBNull.Value Then
+            If dt.Rows.Count = 0 OrElse dt.Rows(0).Item(0) IsNot DBNull.Value Then
                 con.sqlcon.Close()
                 Return dt
             End If
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -94,7 +94,7 @@ Public Class amcentryclass
         da.SelectCommand.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
         da.Fill(dt)
-        If dt.Rows(0).Item(0) IsNot DBNull.Value Then
+        If dt.Rows.Count = 0 OrElse dt.Rows(0).Item(0) IsNot DBNull.Value Then
             con.sqlcon.Close()
             Return dt
         End If
@@ -107,7 +107,7 @@ Public Class amcentryclass
             da.SelectCommand.Parameters.Add("@model", SqlDbType.VarChar, 500).Value = model
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0).Item(0) IsNot DBNull.Value Then
+            If dt.Rows.Count = 0 OrElse dt.Rows(0).Item(0) IsNot DBNull.Value Then
                 con.sqlcon.Close()
                 Return dt
             End If
@@ -123,7 +123,7 @@ Public Class amcentryclass
             da.SelectCommand.Parameters.Add("@meslno", SqlDbType.VarChar, 500).Value = meslno
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0).Item(0) IsNot DBNull.Value Then
+            If dt.Rows.Count = 0 OrElse dt.Rows(0).Item(0) IsNot DBNull.Value Then
                 con.sqlcon.Close()
                 Return dt
             End If
@@ -138,7 +138,7 @@ Public Class amcentryclass
             da.SelectCommand.Parameters.Add("@CustID", SqlDbType.VarChar, 500).Value = CustID
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0).Item(0) IsNot DBNull.Value Then
+            If dt.Rows.Count = 0 OrElse dt.Rows(0).Item(0) IsNot DBNull.Value Then
                 con.sqlcon.Close()
                 Return dt
             End If
