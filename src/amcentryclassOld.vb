@@ -16,15 +16,15 @@ Public Class amcentryclassOld
                 con.sqlcon.Open()
             End If
             da.Fill(dt)
-            ' When there are no rows, Rows(0) throws, the Catch swallows it and the function
-            ' returns Nothing. It also returns Nothing when the first row's customer is NULL.
-            If dt.Rows(0).Item(0) Is DBNull.Value Then
+            ' No rows give an empty table. The function returns Nothing when the first row's
+            ' customer is NULL.
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value Then
             Else
                 con.sqlcon.Close()
                 fetchbyname = dt
             End If
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
     Public Function autocompletecompany() As AutoCompleteStringCollection
@@ -79,7 +79,7 @@ Public Class amcentryclassOld
         Return col
     End Function
     ''' <summary>
-    ''' There is no Try here, so an empty result throws to the caller instead of returning Nothing.
+    ''' There is no Try here, so an error throws to the caller. No rows give an empty table.
     ''' </summary>
     Public Function fetchbycompany(ByVal company As String) As DataTable
         Dim dt As New DataTable
@@ -90,7 +90,7 @@ Public Class amcentryclassOld
             con.sqlcon.Open()
         End If
         da.Fill(dt)
-        If dt.Rows(0).Item(0) Is DBNull.Value Then
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value Then
         Else
             con.sqlcon.Close()
             fetchbycompany = dt
@@ -105,14 +105,15 @@ Public Class amcentryclassOld
                 con.sqlcon.Open()
             End If
             da.Fill(dt)
-            ' No rows or a NULL first customer gives Nothing, as in fetchbyname.
-            If dt.Rows(0).Item(0) Is DBNull.Value Then
+            ' No rows give an empty table, and a NULL first customer gives Nothing, as in
+            ' fetchbyname.
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value Then
             Else
                 con.sqlcon.Close()
                 fetchbymodel = dt
             End If
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
     Public Function fetchbymeslno(ByVal meslno As String) As DataTable
@@ -124,14 +125,15 @@ Public Class amcentryclassOld
                 con.sqlcon.Open()
             End If
             da.Fill(dt)
-            ' No rows or a NULL first customer gives Nothing, as in fetchbyname.
-            If dt.Rows(0).Item(0) Is DBNull.Value Then
+            ' No rows give an empty table, and a NULL first customer gives Nothing, as in
+            ' fetchbyname.
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value Then
             Else
                 con.sqlcon.Close()
                 fetchbymeslno = dt
             End If
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
     Public Function fetchbyCustID(ByVal CustID As String) As DataTable
@@ -143,14 +145,15 @@ Public Class amcentryclassOld
                 con.sqlcon.Open()
             End If
             da.Fill(dt)
-            ' No rows or a NULL first customer gives Nothing, as in fetchbyname.
-            If dt.Rows(0).Item(0) Is DBNull.Value Then
+            ' No rows give an empty table, and a NULL first customer gives Nothing, as in
+            ' fetchbyname.
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value Then
             Else
                 con.sqlcon.Close()
                 fetchbyCustID = dt
             End If
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
     ''' <summary>
@@ -337,8 +340,8 @@ Public Class amcentryclassOld
             con.sqlcon.Open()
         End If
         da.Fill(dt)
-        ' An empty result makes Rows(0) throw to the caller. There is no Try here.
-        If dt.Rows(0).Item(0) Is DBNull.Value Then
+        ' An empty result is returned as an empty table.
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value Then
         Else
             con.sqlcon.Close()
             loadremainder = dt
