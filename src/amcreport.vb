@@ -74,7 +74,10 @@ Public Class amcreport
                 dgvH.Rows(i).Cells(10).Value = dt.Rows(j).Item(9)
                 txttotal.Text = Val(txttotal.Text.Trim) + dgvH.Rows(i).Cells(10).Value
             Next
+        Catch ex As System.Data.SqlClient.SqlException
+            Throw
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -85,7 +88,6 @@ Public Class amcreport
             Dim i, j As Integer
             dt.Rows.Clear()
             dgvD.Rows.Clear()
-            txttotal.Text = 0
 
             da = New SqlClient.SqlDataAdapter("select amc_no, company,model,meslno from amc_details where status=0 and amc_no=@amc_no ", con.sqlcon)
             da.SelectCommand.Parameters.Add("@amc_no", SqlDbType.VarChar, 500).Value = AmcNo
@@ -100,15 +102,10 @@ Public Class amcreport
                 dgvD.Rows(i).Cells(2).Value = dt.Rows(j).Item(2)
                 dgvD.Rows(i).Cells(3).Value = dt.Rows(j).Item(3)
                 dgvD.Rows(i).Cells(4).Value = dgvH.CurrentRow.Cells("colamt").Value
-
-                ' The box was reset to zero above and each machine row adds the same contract
-                ' amount. It ends up holding amount times machine count: 3 machines on a 1500.00
-                ' contract give 4500.00, not the grand total from LoadHeader.
-                txttotal.Text = Math.Round(Val(txttotal.Text.Trim) + dgvD.Rows(j).Cells(4).Value, 2)
             Next
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
