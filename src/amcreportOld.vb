@@ -38,6 +38,8 @@ Public Class amcreportOld
                 dgviewmachine.Rows(i).Cells(8).Value = myDT.Rows(k)(8)
                 txttotal.Text = Val(txttotal.Text.Trim) + dgviewmachine.Rows(i).Cells(8).Value
             Next
+        Catch ex As SqlClient.SqlException
+            Throw
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
