@@ -138,6 +138,7 @@ Public Class balancesearch
                 dgv.Rows(index).Cells(6).Value = dt.Rows(rowcount).Item(4)
             Next
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         End Try
     End Sub
@@ -149,8 +150,12 @@ Public Class balancesearch
         colpayday.ReadOnly = True
         colamount.ReadOnly = True
         ' Changing the mode index raises the mode handler, which fills the grid. On a reload where
-        ' the index is already 0, no change event fires.
-        cbomode.SelectedIndex = 0
+        ' the index is already 0, no change event fires, so the handler is called directly.
+        If cbomode.SelectedIndex = 0 Then
+            cbomode_SelectedIndexChanged(cbomode, EventArgs.Empty)
+        Else
+            cbomode.SelectedIndex = 0
+        End If
         btn.Visible = False
         Dim dt As New DataTable
         dt = fc.fetch_fina_year
@@ -252,13 +257,14 @@ Public Class balancesearch
             ' Count - 2 skips the trailing new-row placeholder.
             For i = 0 To dgv.Rows.Count - 2
                 If dgv.Rows(i).Cells(0).Value = True Then
-                    ' Errors from a blank or non-numeric amount are swallowed here, and the row
-                    ' still goes on to be recorded.
+                    ' A row with a blank or non-numeric amount is skipped and not recorded.
                     Try
                         If dgv.Rows(i).Cells(5).Value = "" Then
+                            Continue For
                         Else
                             If dgv.Rows(i).Cells(5).Value > dgv.Rows(i).Cells("coltotalamt").Value Then
                                 MsgBox("payment should be lessthan balance amount")
+                                Continue For
                             Else
                                 balance = bal.fetchbalance(dgv.Rows(i).Cells(2).Value)
                                 ' Cell 3 must hold the new balance before the sundry update below,
@@ -269,7 +275,7 @@ Public Class balancesearch
                             End If
                         End If
                     Catch ex As Exception
-
+                        Continue For
                     End Try
                     ' The cash state is checked and set before the sales entry is written.
                     rr = cash.checkcashstate(com.fetch_company, con1, trans)
@@ -352,7 +358,7 @@ Public Class balancesearch
 
     End Sub
     Sub printbal()
-        Dim cryrpt As New ReportDocument
+        Dim cryrpt As ReportDocument
         Dim sqlda As New SqlDataAdapter
         ' The report reads only rows with status 0.
         Dim sqlstr As String = "select * from balance_printing where status=0"
@@ -360,9 +366,14 @@ Public Class balancesearch
         dt = New DataTable
         sqlda.Fill(dt)
         cryrpt = New balancepayment
-        cryrpt.Database.Tables(0).SetDataSource(dt)
-        ' Prints one copy, uncollated, pages 1 to 1.
-        cryrpt.PrintToPrinter(1, False, 1, 1)
+        Try
+            cryrpt.Database.Tables(0).SetDataSource(dt)
+            ' Prints one copy, uncollated, all pages.
+            cryrpt.PrintToPrinter(1, False, 0, 0)
+        Finally
+            cryrpt.Close()
+            cryrpt.Dispose()
+        End Try
 
     End Sub
     Private Sub ReadFile()
