@@ -216,12 +216,12 @@ Public Class bankbalreport
             sda.Fill(dt)
             con.dupcon.Close()
             ' If no balance row matches, Rows(0) throws IndexOutOfRangeException, which is
-            ' swallowed. txtcbal then keeps the previous account's figure and the function returns
+            ' swallowed. txtcbal is then cleared and the function returns
             ' Nothing. Example: 1234.567 is shown as 1234.57.
             txtcbal.Text = Math.Round(dt.Rows(0).Item(0), 2)
             Return dt
         Catch ex As IndexOutOfRangeException
-
+            txtcbal.Text = ""
         End Try
     End Function
     Public Function getcashinhand(ByVal company As String) As DataTable
