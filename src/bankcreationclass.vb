@@ -57,7 +57,7 @@ Public Class bankcreationclass
             i = cmd.ExecuteNonQuery
             Return i
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Function
