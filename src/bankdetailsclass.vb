@@ -76,7 +76,7 @@ Public Class bankdetailsclass
     ''' Opens and closes con.sqlcon itself, so the insert commits on its own.
     ''' </summary>
     Function insertdetailssales(ByVal id As String, ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String, ByVal bank As String, ByVal chdate As Date, ByVal distributer As String, ByVal cno As String, ByVal type As Integer) As Integer
-        qry = "insert into bank_details(id,pdate,purpose,amount,amounttype,bank,chdate,distributer,cno)values(@id,@pdate,@purpose,@amount,@amounttype,@bank,@chdate,@distributer,@cno)"
+        qry = "insert into bank_details(id,pdate,purpose,amount,amounttype,bank,chdate,distributer,cno,type)values(@id,@pdate,@purpose,@amount,@amounttype,@bank,@chdate,@distributer,@cno,@type)"
         Dim cmd As New SqlClient.SqlCommand(qry, con.sqlcon)
         cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 500).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 500).Value = purpose
@@ -274,7 +274,7 @@ Public Class bankdetailsclass
     End Function
     ''' <summary>
     ''' Returns live rows with a positive amount and chequestatus 1, newest slno first. With no such
-    ''' rows, dt.Rows(0) throws IndexOutOfRangeException to the caller. A NULL slno in the first row
+    ''' rows, an empty table is returned. A NULL slno in the first row
     ''' makes the function return Nothing.
     ''' </summary>
     Function loaddgv() As DataTable
@@ -285,7 +285,7 @@ Public Class bankdetailsclass
             con.sqlcon.Open()
         End If
         da.Fill(dt)
-        If dt.Rows(0).Item(0) Is System.DBNull.Value Then
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is System.DBNull.Value Then
         Else
             con.sqlcon.Close()
             Return dt
@@ -294,7 +294,7 @@ Public Class bankdetailsclass
     Function loaddgvbtdate(ByVal fromdate As Date, ByVal todate As Date) As DataTable
         Dim dt As New DataTable
         ' BETWEEN includes both ends, so a todate at midnight leaves out later times on that day
-        ' when pdate holds a time. An empty result throws at dt.Rows(0) as in loaddgv.
+        ' when pdate holds a time. An empty result gives an empty table as in loaddgv.
         qry = "select slno,pdate,purpose,amount,amounttype from bank_details where status=0 and (pdate between @fromdate and @todate)order by slno desc"
         Dim da As New SqlClient.SqlDataAdapter(qry, con.sqlcon)
         da.SelectCommand.Parameters.Add("@fromdate", SqlDbType.DateTime, 100).Value = fromdate
@@ -303,7 +303,7 @@ Public Class bankdetailsclass
             con.sqlcon.Open()
         End If
         da.Fill(dt)
-        If dt.Rows(0).Item(0) Is System.DBNull.Value Then
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is System.DBNull.Value Then
         Else
             con.sqlcon.Close()
             Return dt
@@ -323,7 +323,7 @@ Public Class bankdetailsclass
                 con.sqlcon.Open()
             End If
             da.Fill(dt)
-            If dt.Rows(0).Item(0) Is System.DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is System.DBNull.Value Then
             Else
                 con.sqlcon.Close()
                 Return dt
@@ -388,8 +388,8 @@ Public Class bankdetailsclass
     End Function
     ''' <summary>
     ''' Totals live Expense rows other than slno. Example: Expense rows of 100, 50 (slno 7) and 30,
-    ''' called with slno 7, give 130. When no other row exists SUM returns NULL, and assigning that
-    ''' DBNull to a Double throws.
+    ''' called with slno 7, give 130. When no other row exists SUM returns NULL, and the result is
+    ''' 0.0.
     ''' </summary>
     Function fetchdebitamountduplicatewithoutslno(ByVal slno As Integer) As Double
         Dim re As Double = 0.0
@@ -404,7 +404,9 @@ Public Class bankdetailsclass
         End If
         dr = cmd.ExecuteReader
         While dr.Read
-            re = dr.Item(0)
+            If dr.Item(0) IsNot System.DBNull.Value Then
+                re = dr.Item(0)
+            End If
 
         End While
         dr.Close()
