@@ -7,14 +7,14 @@ Public Class cashinhandreport
         Dim dtyr As New DataTable
         dtyr = fc.fetch_fina_year
         Try
-            ' Fills the year box before loadgrid1 reads it. If no year row exists, the empty Catch
-            ' skips everything below.
+            ' Fills the year box before loadgrid1 reads it. If no year row exists, the Catch
+            ' skips everything below and shows the error.
             txtfyear.Text = dtyr.Rows(0)(0) & "/" & dtyr.Rows(0)(1)
             loadgrid1()
             getcashinhand(com.fetch_company)
             TextBox1.Text = com.fetch_company
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
