@@ -110,14 +110,19 @@ Public Class clsDataErrors
         If con1.State = ConnectionState.Closed Then
             con1.Open()
         End If
-        Dim CMD As New SqlCommand("select readonly from acc_ledger where acc_id=@acc_id", con1)
-        CMD.Parameters.Add("@acc_id", SqlDbType.VarChar, 550).Value = acc_id
-        Dim DR As SqlDataReader = CMD.ExecuteReader
-        RightToChangeOpening = False
-        While (DR.Read)
-            RightToChangeOpening = DR(0)
-        End While
-        con1.Close()
+        Dim DR As SqlDataReader = Nothing
+        Try
+            Dim CMD As New SqlCommand("select readonly from acc_ledger where acc_id=@acc_id", con1)
+            CMD.Parameters.Add("@acc_id", SqlDbType.VarChar, 550).Value = acc_id
+            DR = CMD.ExecuteReader
+            RightToChangeOpening = False
+            While (DR.Read)
+                RightToChangeOpening = DR(0)
+            End While
+        Finally
+            If DR IsNot Nothing Then DR.Close()
+            con1.Close()
+        End Try
         Return RightToChangeOpening
     End Function
     Function IsDupCheque(ByVal cheqNo As String, ByVal RefNo As String, ByVal BankId As Integer)
