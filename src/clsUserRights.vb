@@ -40,6 +40,7 @@ Public Class clsUserRights
                 Right_To_Del_Trn = DR(8)
                 Right_To_Admin = DR(9)
                 Right_View_ShortCuts = DR(10)
+                SetUserRights = True
             End While
             con1.Close()
         Catch ex As Exception
