@@ -51,6 +51,7 @@ Public Class companyregisteration
         While dr.Read
             If dr(0) Is DBNull.Value Then
                 MsgBox("Company GST No is not inserted", MsgBoxStyle.Information, Nothing)
+                dr.Close()
                 Exit Function
             Else
                 state = dr(0)
@@ -68,9 +69,10 @@ Public Class companyregisteration
             con.sqlcon.Open()
         End If
         dr = cmd.ExecuteReader
+        i = 0
         While dr.Read
-            ' Only the last row read decides the result. With no rows, the class field i keeps
-            ' whatever the previous call on this instance left, or 0 on a new instance.
+            ' Only the last row read decides the result. With no rows, the class field i stays
+            ' at 0, as it is reset before reading.
             If dr(0) Is DBNull.Value Then
                 i = 0
             Else
@@ -182,6 +184,7 @@ Public Class companyregisteration
             i = cmd.ExecuteNonQuery()
             Return i
         Catch ex As SqlException
+            MsgBox(ex.Message)
             MsgBox("The Company already exists!", MsgBoxStyle.Information, "Company Registration")
             technocompanyregisteration.clear()
 
@@ -212,11 +215,12 @@ Public Class companyregisteration
         Dim cmd As New SqlCommand(qry, con.sqlcon)
         dr = cmd.ExecuteReader()
         While dr.Read()
-            If dr Is DBNull.Value Then
+            If dr(0) Is DBNull.Value Then
             Else
                 list.Add(dr(0))
             End If
         End While
+        dr.Close()
         Return list
     End Function
     Public Function getcode() As String
@@ -277,12 +281,12 @@ Public Class companyregisteration
     Public Function fetchcompanydetailsgst() As DataTable
         Dim dt As New DataTable
         qry = ("select gst_no,STATE,STATE_CODE from companymaster where status=0")
-        Dim da As New SqlDataAdapter(qry, con.sqlcon)
-        If con.sqlcon.State = ConnectionState.Closed Then
-            con.sqlcon.Open()
+        Dim da As New SqlDataAdapter(qry, con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
         End If
         da.Fill(dt)
-        con.sqlcon.Close()
+        con.dupcon.Close()
         Return dt
     End Function
 
@@ -325,11 +329,11 @@ Public Class companyregisteration
     End Function
 
     Public Function updateterms(ByVal compid As String, ByVal slno As Integer, ByVal condition As String) As Integer
-        ' compid and slno together pick the row. condition is sent with a size of 200.
+        ' compid and slno together pick the row. condition is sent with a size of 1500.
         qry = ("update terms_and_conditions set condition=@condition where compid=@compid and slno=@slno")
         Dim cmd As New SqlCommand(qry, con.sqlcon)
         cmd.Parameters.Add("@compid", SqlDbType.VarChar, 200).Value = compid
-        cmd.Parameters.Add("@condition", SqlDbType.VarChar, 200).Value = condition
+        cmd.Parameters.Add("@condition", SqlDbType.VarChar, 1500).Value = condition
         ' The Size argument has no effect for BigInt.
         cmd.Parameters.Add("@slno", SqlDbType.BigInt, 200).Value = slno
         If con.sqlcon.State = ConnectionState.Closed Then
