@@ -125,7 +125,7 @@ Partial Public Class complaintregisterOld
             For j As Integer = 0 To dt.Rows.Count - 1
                 ' Take the placeholder row's index before adding, because Rows.Add inserts the new
                 ' row at that index. If the grid has no new-row placeholder, NewRowIndex is -1,
-                ' the first cell write throws, and the Catch below ends the fill quietly.
+                ' the first cell write throws, and the Catch below ends the fill and shows the error.
                 index = Me.dgv.NewRowIndex()
                 dgv.Rows.Add()
                 ' Grid column 0 is never filled here, source fields 0 to 5 go to cells 1 to 6,
@@ -143,6 +143,7 @@ Partial Public Class complaintregisterOld
 
             Next
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -173,6 +174,7 @@ Partial Public Class complaintregisterOld
 
             Next
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
