@@ -211,8 +211,7 @@ Partial Public Class complaintregisterOld
                 End If
             End If
         Catch ex As SqlException
-            Me.Close()
-            login.Show()
+            MsgBox("Complaint not registered: " & ex.Message, MsgBoxStyle.Critical, "Failed")
         End Try
     End Sub
     ''' <summary>
@@ -287,7 +286,7 @@ Partial Public Class complaintregisterOld
             txtmodelm.Focus()
         End If
         If e.KeyCode = Keys.Escape Then
-            txtmodel.Focus()
+            txtphone.Focus()
         End If
     End Sub
 
