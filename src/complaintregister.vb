@@ -1164,7 +1164,7 @@ Public Class complaintregister
 
         For i = 0 To dt.Rows.Count - 1
 
-            If dt.Rows(i)(0) = company And dt.Rows(i)(1) = model Then
+            If String.Equals(dt.Rows(i)(0).ToString, company, StringComparison.OrdinalIgnoreCase) And String.Equals(dt.Rows(i)(1).ToString, model, StringComparison.OrdinalIgnoreCase) Then
 
 
                 msg = "exist"

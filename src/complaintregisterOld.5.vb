@@ -55,7 +55,7 @@ Partial Public Class complaintregisterOld
         da.Fill(dt)
         con.sqlcon.Close()
         For i = 0 To dt.Rows.Count - 1
-            If dt.Rows(i).Item(0) = company And dt.Rows(i).Item(1) = model Then
+            If String.Equals(dt.Rows(i).Item(0).ToString, company, StringComparison.OrdinalIgnoreCase) And String.Equals(dt.Rows(i).Item(1).ToString, model, StringComparison.OrdinalIgnoreCase) Then
                 stex = "exist"
             End If
         Next
@@ -267,7 +267,7 @@ Partial Public Class complaintregisterOld
                 dgv.Rows(A).Cells("colmanchineID").Value = IIf(IsDBNull(dt.Rows(counter).Item(8)), "", dt.Rows(counter).Item(8))
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
