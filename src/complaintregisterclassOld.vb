@@ -36,14 +36,14 @@ Public Class complaintregisterclassOld
             da.SelectCommand.Parameters.Add("@customer", SqlDbType.VarChar, 500).Value = customer
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            ' When no row matches, Rows(0) throws, the empty Catch swallows it, and the function
-            ' returns Nothing rather than an empty table. Callers must test for Nothing before
-            ' binding.
-            If dt.Rows(0)(0) Is DBNull.Value Then Exit Try
-            con.sqlcon.Close()
+            ' When no row matches, the function returns the empty table. A database error is
+            ' passed to the caller.
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then Exit Try
             Return dt
         Catch ex As Exception
-
+            Throw
+        Finally
+            con.sqlcon.Close()
         End Try
     End Function
     Public Function getallCustomers_byplace(ByVal place As String) As DataTable
@@ -54,7 +54,6 @@ Public Class complaintregisterclassOld
             da.SelectCommand.Parameters.Add("@customer", SqlDbType.VarChar, 500).Value = place
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then Exit Try
             con.sqlcon.Close()
             Return dt
         Catch ex As Exception
@@ -116,7 +115,6 @@ Public Class complaintregisterclassOld
             da.SelectCommand.Parameters.Add("@CUstID", SqlDbType.VarChar, 500).Value = CustID
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then Exit Try
             con.sqlcon.Close()
             Return dt
         Catch ex As Exception
