@@ -108,13 +108,16 @@ Public Class composition_tax_report
             xlwksht.Range("A1:I1").EntireColumn.AutoFit()
             ' The workbook is saved and Excel is closed before the ODBC driver opens the same file
             ' to append rows.
-            xlwksht.SaveAs(Path)
-            xlwkbk.Close()
-            xlapp.Quit()
+            Try
+                xlwksht.SaveAs(Path)
+            Finally
+                xlwkbk.Close(False)
+                xlapp.Quit()
 
-            releaseObject(xlapp)
-            releaseObject(xlwkbk)
-            releaseObject(xlwksht)
+                releaseObject(xlapp)
+                releaseObject(xlwkbk)
+                releaseObject(xlwksht)
+            End Try
             printxls_odbc(Path)
             System.Diagnostics.Process.Start(Path)
         Else
@@ -133,6 +136,7 @@ Public Class composition_tax_report
         Dim con As New OdbcConnection(constr)
         Dim i As Integer = 0
         Dim n As Integer
+        Try
         con.Open()
 
         ' Every grid row is written, including the underline row, the totals row and the empty new
@@ -151,8 +155,12 @@ Public Class composition_tax_report
             cmd.Dispose()
 
         Next
-        con.Close()
-        con.Dispose()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            con.Close()
+            con.Dispose()
+        End Try
 
     End Sub
     Public Sub printxlsnew_sales(ByVal path As String)
