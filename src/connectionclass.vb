@@ -31,11 +31,15 @@ Public Class connectionclass
             ' Only the first row with status 0 is used. With no rows or a null value, the function
             ' returns Nothing.
             Dim strg As String = "select onlinecon from COMPANYMASTER where status=0 "
-            ' dupcon is a function, so each use of it here opens and returns a separate
-            ' connection.
-            Dim da As New SqlClient.SqlDataAdapter(strg, dupcon)
-            If dupcon.State = 0 Then
-                dupcon.Open()
+            ' dupcon is a function, so each call of it opens and returns a separate
+            ' connection; it is called once here.
+            Dim con As SqlClient.SqlConnection = dupcon()
+            If con Is Nothing Then
+                Return Nothing
+            End If
+            Dim da As New SqlClient.SqlDataAdapter(strg, con)
+            If con.State = 0 Then
+                con.Open()
             End If
             da.Fill(dt)
             If dt.Rows.Count > 0 Then
@@ -43,7 +47,7 @@ Public Class connectionclass
                     onlycont = dt.Rows(0).Item(0)
                 End If
             End If
-            dupcon.Close()
+            con.Close()
             Return onlycont
         Catch ex As SqlClient.SqlException
             ' After the message, the function returns Nothing.
