@@ -28,8 +28,8 @@ Public Class customerhistory
 
     ''' <summary>
     ''' The list is filtered by whatever txtName and txtplace hold when this runs; at Load that is
-    ''' only what a caller set beforehand. Every error is swallowed here, so the Load handler's
-    ''' catch never sees one.
+    ''' only what a caller set beforehand. A failure while loading the list is passed on to the
+    ''' caller, so the Load handler's catch sees it.
     ''' </summary>
     Sub loadmeslno()
         Try
@@ -48,7 +48,7 @@ Public Class customerhistory
 
             End Try
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
