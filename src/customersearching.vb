@@ -31,6 +31,7 @@ Public Class customersearching
             dgviewmachine.Rows.Clear()
             ' The trimmed text gets a trailing %, so " Ra " is sent as "Ra%".
             dtt = cs.fetchrecordsbyname(txtcname.Text.Trim + "%")
+            If dtt Is Nothing Then Exit Sub
             For i = 0 To dtt.Rows.Count - 1
                 With dgviewmachine
                     ' The new-row index is read before Add because the added row takes that slot
@@ -52,7 +53,7 @@ Public Class customersearching
                 End With
             Next
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -64,6 +65,7 @@ Public Class customersearching
             dtt.Rows.Clear()
             dgviewmachine.Rows.Clear()
             dtt = cs.fetchrecordsbyplace(txtplacesearch.Text.Trim + "%")
+            If dtt Is Nothing Then Exit Sub
             For i = 0 To dtt.Rows.Count - 1
                 With dgviewmachine
                     rownum = dgviewmachine.NewRowIndex
@@ -79,7 +81,7 @@ Public Class customersearching
                 End With
             Next
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     Sub loadreport()
@@ -92,6 +94,7 @@ Public Class customersearching
             dtt.Rows.Clear()
             dgviewmachine.Rows.Clear()
             dtt = cs.loadreport()
+            If dtt Is Nothing Then Exit Sub
             For i = 0 To dtt.Rows.Count - 1
                 With dgviewmachine
                     row = .NewRowIndex
@@ -107,7 +110,7 @@ Public Class customersearching
                 End With
             Next
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -119,6 +122,7 @@ Public Class customersearching
             dtt.Rows.Clear()
             dgviewmachine.Rows.Clear()
             dtt = cs.fetchrecordsbymeslno(txtslno.Text.Trim + "%")
+            If dtt Is Nothing Then Exit Sub
             For i = 0 To dtt.Rows.Count - 1
                 With dgviewmachine
                     row = .NewRowIndex
@@ -134,7 +138,7 @@ Public Class customersearching
                 End With
             Next
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -146,6 +150,7 @@ Public Class customersearching
             dtt.Rows.Clear()
             dgviewmachine.Rows.Clear()
             dtt = cs.fetchrecordsbyCustID(txtCustID.Text.Trim + "%")
+            If dtt Is Nothing Then Exit Sub
             For i = 0 To dtt.Rows.Count - 1
                 With dgviewmachine
                     row = .NewRowIndex
@@ -161,7 +166,7 @@ Public Class customersearching
                 End With
             Next
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
