@@ -239,7 +239,7 @@ Partial Public Class PaymentEntry
                 con1.Close()
             End If
         Catch ex As Exception
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
             con1.Close()
             MsgBox(ex.Message)
         End Try
@@ -264,7 +264,7 @@ Partial Public Class PaymentEntry
                 con1.Close()
             End If
         Catch ex As Exception
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
             con1.Close()
             MsgBox(ex.Message)
         End Try
