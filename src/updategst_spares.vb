@@ -102,9 +102,8 @@ Public Class updategst_spares
             txtsgst.Focus()
             Exit Sub
         End If
-        ' The pending list is rebuilt from every listed item with the entered rates, and the
-        ' source grid is then emptied.
-        dgv1.Rows.Clear()
+        ' Every listed item is added to the pending list with the entered rates, and the source
+        ' grid is then emptied.
         For i As Integer = 0 To dgv.Rows.Count - 2 Step 1
             Dim j As Integer = dgv1.NewRowIndex
             dgv1.Rows.Add()
@@ -174,8 +173,8 @@ Public Class updategst_spares
                     txtc = sdt.Rows(0)(0)
                     txts = sdt.Rows(0)(1)
                 Else
-                    txtc = txtCST.Text
-                    txts = txtsgst.Text
+                    txtc = Val(txtCST.Text)
+                    txts = Val(txtsgst.Text)
                 End If
                 Dim itemadpcount As Integer = dgv.Rows.Count
                 Dim i As Integer = dgv.NewRowIndex
@@ -207,10 +206,10 @@ Public Class updategst_spares
         Dim updaterecord As Integer
         ' Stop at Count - 2 to skip the empty new-row placeholder at the bottom of the grid.
         For i As Integer = 0 To dgv1.Rows.Count - 2 Step 1
-            updaterecord = updateGST(dgv1.Rows(i).Cells(0).Value, dgv1.Rows(i).Cells(2).Value, dgv1.Rows(i).Cells(3).Value)
+            updaterecord += updateGST(dgv1.Rows(i).Cells(0).Value, dgv1.Rows(i).Cells(2).Value, dgv1.Rows(i).Cells(3).Value)
         Next
-        ' Only the count from the last row's update is kept, so the message and the reload depend
-        ' on that row alone.
+        ' The counts of all rows are summed, so the message and the reload follow when any row
+        ' was updated.
         If updaterecord > 0 Then
             MsgBox("Updated Successfully", vbInformation, "Assign Data")
             ' After saving, the grids are reloaded from the database so the list shows the new
