@@ -78,7 +78,7 @@ Partial Public Class amccreation
                     d2 = amc.fromdate(sn)
 
                     If d1 >= dtpdate.Value Then
-                        MsgBox("Amc period not over for(" & txtcompanym.Text.Trim.ToUpper & " - " & txtmodelm.Text.Trim.ToUpper & " - " & txtslnom.Text.Trim.ToUpper & ")  ! AMC renewal date is " & d1, MsgBoxStyle.Information, "Duplicate Entry")
+                        MsgBox("Amc period not over for(" & Dgv1.Rows(i).Cells("colCompany").Value & " - " & Dgv1.Rows(i).Cells("colModelm").Value & " - " & Dgv1.Rows(i).Cells("colMSl").Value & ")  ! AMC renewal date is " & d1, MsgBoxStyle.Information, "Duplicate Entry")
                         Exit Sub
                     End If
                 End If
@@ -116,6 +116,7 @@ Partial Public Class amccreation
                 txtamount.Clear()
                 txtamount.Focus()
             Else
+                txtamount.Text = CDbl(txtamount.Text.Trim).ToString(System.Globalization.CultureInfo.InvariantCulture)
 
                 Dim dt As New DataTable
                 dt.Rows.Clear()
