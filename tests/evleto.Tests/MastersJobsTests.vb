@@ -29,6 +29,15 @@ Public Class MastersJobsTests
                    F.CompanySettings.btnSubmit.PerformClick()
                    F.CompanySettings.Close()
                End Sub)
+        ' An emptied invoice start is refused with a message, and the stored one stays.
+        Act(Sub()
+                   Menu(F.master1.CompanySettingsToolStripMenuItem)
+                   F.CompanySettings.txt8D.Text = ""
+                   F.CompanySettings.btnSubmit.PerformClick()
+                   Assert.DoesNotContain("Successfully updated the settings", Ui.Messages)
+                   F.CompanySettings.Close()
+               End Sub)
+        Assert.Equal(101L, CLng(Scalar("select form8invoicestart from companymaster where status=0")))
     End Sub
 
     <Fact>
@@ -60,6 +69,51 @@ Public Class MastersJobsTests
         Assert.Equal(2, CInt(Scalar("select count(*) from lmo_details where status=0 and lmo like 'LMO %'")))
         Assert.Equal("999", Scalar("select phone from lmo_details where lmo='LMO SOUTH'"))
         Assert.Equal("30", Scalar("select state_code from statemaster where state='GOA' and status=0"))
+    End Sub
+
+    ''' <summary>Delete on the state master removes the state chosen with Select, where the grid's current row went after.</summary>
+    <Fact>
+    Public Sub J10_DeleteRemovesTheSelectedStateNotTheGridsCurrentRow()
+        Dim a = "STA" & Stamp, b = "STB" & Stamp
+        Act(Sub()
+                   Menu(F.master1.LmoToolStripMenuItem)
+                   F.LmoMaster.btnstateadd.PerformClick()
+                   With F.AddState
+                       For Each n In {a, b}
+                           .txtstate.Text = n : .txtstatecode.Text = "99"
+                           .btnAdd.PerformClick()
+                       Next
+                       Click(.dgv, RowOf(.dgv, "colcategory", a), "colbtnSelect")
+                       ' A click on another state's row moves the grid's current row; the boxes still show the selected state.
+                       Click(.dgv, RowOf(.dgv, "colcategory", b), "colcategory")
+                       Assert.Equal(a, .txtstate.Text)
+                       .btnAdd.PerformClick()
+                       .Close()
+                   End With
+                   F.LmoMaster.Close()
+               End Sub)
+        Assert.True(CBool(Scalar("select status from statemaster where state=@p0", a)))
+        Assert.False(CBool(Scalar("select status from statemaster where state=@p0", b)))
+    End Sub
+
+    ''' <summary>Modify GST of the machine master lists the opening stock already taxed for the company's state.</summary>
+    <Fact>
+    Public Sub J11_ModifyGstListsTheTaxedOpeningStockOfTheCompanysState()
+        Exec("insert into machine_stock(code,company,model,status,stocktype,state,CGST,SGST,TAXper) values('GSTM1','GSTMAKE','GM-1',0,'op','KERALA',9,9,18)")
+        Try
+            Act(Sub()
+                       Menu(F.master1.MachineToolStripMenuItem)
+                       F.machinemaster.btngstmodi.PerformClick()
+                       With F.AddGST
+                           Assert.Equal("KERALA", .cmbstate.Text)
+                           Assert.True(RowOf(.dgv, "Column1", "GSTMAKE,GM-1") >= 0)
+                           .Close()
+                       End With
+                       F.machinemaster.Close()
+                   End Sub)
+        Finally
+            Exec("delete from machine_stock where company='GSTMAKE'")
+        End Try
     End Sub
 
     <Fact>
@@ -99,10 +153,17 @@ Public Class MastersJobsTests
                        .txtiamt.Text = "7000"
                        .btnmodify.PerformClick()
                        Assert.Contains("Records modified successfully!", Ui.Messages)
+                       ' An account number typed in small letters is found again when it is entered a second time.
+                       For k = 1 To 2
+                           .txtbname.Text = "SIB" : .txtplace.Text = "KOCHI" : .txtaccno.Text = "sib-1" : .txtiamt.Text = "3000"
+                           .btnadd.PerformClick()
+                       Next
+                       Assert.Contains("Bank details already entered!", Ui.Messages)
                        .Close()
                    End With
                End Sub)
         Assert.Equal(2, CInt(Scalar("select count(*) from bankcreation where status=0 and bname in ('CANARA','FEDERAL')")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from bankcreation where status=0 and bname='SIB'")))
         Assert.Equal(7000.0, CDbl(Scalar("select iamt from bankcreation where bname='FEDERAL' and status=0")))
     End Sub
 

@@ -133,6 +133,17 @@ Public Class PrintsAndTaxTests
                    Dim shown = Report(viewer.Controls.Find("CrystalReportViewer1", True)(0), "meslno")
                    Assert.Equal({"F8-1", "F8-2"}, Sorted(shown))
                    viewer.Close()
+                   ' On Welnorio India stationery the invoice's subreport gets the bill too.
+                   For Each form In {"Form 8", "Form 8B"}
+                       Dim pp As New evleto.PrePrintedFunctions
+                       pp.SelectPrintFunctions("WELNORIO INDIA", form)
+                       viewer = If(form = "Form 8", CType(F.PrintWithOutBranch8Lazer, Form), F.PrintWithOurBranch8bLazer)
+                       Dim tabs = viewer.Controls.Find("CrystalReportViewer1", True)(0).Controls.OfType(Of TabControl).First
+                       Dim text As String = tabs.TabPages(tabs.TabPages.Count - 1).Controls(0).Text
+                       Dim at As Integer = text.IndexOf("Subreport ")
+                       Assert.True(at >= 0 AndAlso text.IndexOf("F8-2", at) > at, text)
+                       viewer.Close()
+                   Next
                End Sub)
     End Sub
 

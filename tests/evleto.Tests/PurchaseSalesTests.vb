@@ -310,6 +310,19 @@ Public Class PurchaseSalesTests
         ' Tax % 18 in the company's default (single tax box) mode: 10 x 100 x 18% on each line, and the batch's sale tax 18.
         Assert.Equal(360.0, Num("select nettaxamt from spares_purchase_master where purchaseno=(select max(purchaseno) from spares_purchase_master)"))
         Assert.Equal(18.0, Num("select min(stax) from spares_stock where batchcode='SP1' and itemname in ('WEIGHT','HOOK')"))
+        ' A known distributer fills in his GST number; a new one after him leaves it blank.
+        Exec("update spares_purchase_master set cu_gst='32AAACP1234A1Z5' where distributer='PARTS HOUSE'")
+        Ui.Run(Sub()
+                   Menu(F.master2.EntryToolStripMenuItem)
+                   With F.SPARESPURCHASEENTRY
+                       For Each d In {"PARTS HOUSE", "NEW PARTS"}
+                           .txtDistributer.Text = d
+                           GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(.txtDistributer, {EventArgs.Empty})
+                           Assert.Equal(If(d = "NEW PARTS", "", "32AAACP1234A1Z5"), .txtgst.Text)
+                       Next
+                       .Close()
+                   End With
+               End Sub)
     End Sub
 
     <Fact>

@@ -20,8 +20,10 @@ Public Class SalesServiceJobsTests
                        .dtpFrom.Value = Today.AddDays(-1) : .dtpTo.Value = Today.AddDays(1)
                        Dim r = RowOf(.dgvH, "colcustc", "ANIL")
                        Assert.True(r >= 0)
+                       Dim total = .txttotal.Text
                        Click(.dgvH, r, "colselect")
                        Assert.Equal({"AM-1", "AM-2"}, Shown(.dgvD, "Column4").OrderBy(Function(x) x).ToArray())
+                       Assert.Equal(total, .txttotal.Text)
                        .Btnprnt.PerformClick()
                        .Close()
                    End With
@@ -126,6 +128,14 @@ Public Class SalesServiceJobsTests
                    End With
                    Assert.True(F.custmachine.Visible)
                    F.custmachine.Close()
+                   ' a range without customers prints nothing
+                   Menu(F.master1.WarrentyCustomersToolStripMenuItem)
+                   With F.WarrantyCustomerList
+                       .dtpFrom.Value = New Date(2001, 1, 1) : .dtpTo.Value = New Date(2001, 1, 31)
+                       .Btnprnt.PerformClick()
+                       .Close()
+                   End With
+                   Assert.False(F.custmachine.Visible)
                    Menu(F.master1.CustomerWithoutAmcToolStripMenuItem)
                    With F.customewithoutAmcAndWarrenty
                        Assert.True(RowOf(.dgviewmachine, "colslno", "WR-2") >= 0)

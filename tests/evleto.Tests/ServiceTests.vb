@@ -246,6 +246,50 @@ Public Class ServiceTests
         Assert.Equal(Today.AddDays(400), CDate(Scalar("select fromdate from amc_details where status=0 and meslno='B201'")))
         Assert.Equal(cash0 + 3300, CashInHand())
     End Sub
+    ' An amount written with a thousands separator, as a user types it: the contract, its income
+    ' entry and the cash in hand all take the whole amount.
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub AmcEntry_takes_an_amount_written_with_a_thousands_separator(machineWise As Boolean)
+        Prepare(machineWise)
+        Dim cash0 = CashInHand()
+        Dim customer = If(machineWise, "NAVEEN", "LATHA")
+        If machineWise Then CustomerMachine(customer, "N500", "M9500")
+        Ui.Run(Sub()
+                   F.master1.AmcEntryRenewToolStripMenuItem.PerformClick()
+                   If machineWise Then
+                       With F.amccreationOld
+                           .rbold.Checked = True
+                           Raise(.Label18, "OnClick", EventArgs.Empty)
+                           .txtcnameall.Text = ""
+                           .txtcnameall.Text = customer
+                           ClickCell(.dgv, "bntselect1", RowOf(.dgv, "colslno", "N500"))
+                           .txtamount.Text = "1,500"
+                           .rb1.Checked = True
+                           .btnrenew.PerformClick()
+                       End With
+                   Else
+                       With F.amccreation
+                           .Rbnew.Checked = True
+                           .txtcnamem.Text = customer
+                           .txtAddress.Text = "SHOP ROAD"
+                           .txtplace.Text = "KOLLAM"
+                           .txtphone.Text = "9847444444"
+                           .txtcompanym.Text = "ESSAE"
+                           .txtmodelm.Text = "DS-215"
+                           .txtslnom.Text = "L500"
+                           .BtnAdd.PerformClick()
+                           .txtamount.Text = "1,500"
+                           .rb1.Checked = True
+                           .btnrenew.PerformClick()
+                       End With
+                   End If
+               End Sub)
+        Assert.Contains("Amc Done Successfully", Ui.Messages)
+        Assert.Equal(1500.0, CDbl(Scalar("select sum(amcamount) from amc_details where status=0 and customer=@p0", customer)))
+        Assert.Equal(1500.0, CDbl(Scalar("select sum(amount) from other_expenses where purpose=@p0", customer & "-Amc by cash")))
+        Assert.Equal(cash0 + 1500, CashInHand())
+    End Sub
+
     <Theory, InlineData(False), InlineData(True)>
     Public Sub ComplaintRegister_registers_a_complaint_and_prints_it(machineWise As Boolean)
         Prepare(machineWise)
@@ -379,6 +423,40 @@ Public Class ServiceTests
         Assert.Contains("Details Entered Successfully", Ui.Messages)
         Assert.Equal(2, CInt(Scalar("select count(*) from amcvisitingentry where status=0 and purpose='ROUTINE CHECK' and meslno in (@p0,@p1)", sl(0), sl(1))))
         Assert.Equal(2, CInt(Scalar("select count(*) from amc_details where status=0 and visitingstatus=1 and meslno in (@p0,@p1)", sl(0), sl(1))))
+    End Sub
+
+    <Fact>
+    Public Sub AmcVisit_keeps_a_hyphenated_customer_name()
+        Prepare(False)
+        AmcContract("ANNE-MARIE", "J1004", Today.AddDays(-30))
+        Ui.Run(Sub()
+                   F.master1.VisitingEntryToolStripMenuItem.PerformClick()
+                   With F.AmcVisitingEntry
+                       .txtsearchCust.SelectedIndex = .txtsearchCust.FindStringExact("ANNE-MARIE-KOLLAM")
+                       .dgviewmachine.Rows(RowOf(.dgviewmachine, "colslno", "J1004")).Cells("colbtnSelect").Value = True
+                       .cboengineer.SelectedIndex = .cboengineer.FindStringExact("RAVI")
+                       .txtPurpose.Text = "ROUTINE CHECK"
+                       .btnSubmit.PerformClick()
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal("ANNE-MARIE", CStr(Scalar("select custname from amcvisitingentry where status=0 and meslno='J1004'")))
+    End Sub
+
+    <Fact>
+    Public Sub AmcVisit_on_the_contract_s_last_day_is_entered()
+        Prepare(True)
+        AmcContract("LEELA", "J1005", Today.AddDays(-365))
+        Ui.Run(Sub()
+                   F.master1.VisitingEntryToolStripMenuItem.PerformClick()
+                   With F.AmcVisitingEntryOld
+                       ClickCell(.dgviewmachine, "colbtnSelect", RowOf(.dgviewmachine, "colslno", "J1005"))
+                       .txtPurpose.Text = "ROUTINE CHECK"
+                       .btnSubmit.PerformClick()
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(1, CInt(Scalar("select count(*) from amcvisitingentry where status=0 and meslno='J1005'")))
     End Sub
 
     <Theory, InlineData(False), InlineData(True)>

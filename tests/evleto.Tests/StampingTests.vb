@@ -76,6 +76,11 @@ Public Class StampingTests
                    fm.btnModify.PerformClick()
                    Assert.Contains("Successfully Modified the customer details", Ui.Messages)
                    Assert.Equal("1111111111", Scalar("select phone from stamping_details where meslno='OC2' and status=0"))
+                   ' a modify with the name emptied stops at its message and keeps the stored name
+                   ClickCell(fm.dgv, "btnselect", RowOf(fm.dgv, "colSlno", "OC2"))
+                   fm.txtcnamem.Text = ""
+                   fm.btnModify.PerformClick()
+                   Assert.Equal("RAMAN", Scalar("select name from stamping_details where meslno='OC2' and status=0"))
                    ClickCell(fm.dgv, "btnselect", RowOf(fm.dgv, "colSlno", "OC1"))
                    fm.btnRemove.PerformClick()
                    Assert.Contains("Removed the customer details", Ui.Messages)
@@ -107,6 +112,13 @@ Public Class StampingTests
                    Assert.Equal(250, Val(fm.txtFees.Text))
                    fm.txtCollectAmt.Text = "500"
                    fm.btnAdd.PerformClick()
+                   ' the same machine typed again in lower case and with a space is a duplicate
+                   fm.cboCompany.Text = "ESSAE"
+                   fm.cboModel.Text = "DS-215"
+                   fm.cbomeSlno.Text = "sr1 "
+                   fm.btnAdd.PerformClick()
+                   Assert.Contains("Item already entered ", Ui.Messages)
+                   Assert.Equal(1, fm.dgv.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
                    fm.btnSubmit.PerformClick()
                    Assert.Contains("Successfully submitted the Request", Ui.Messages)
                    Dim reqid As String = fm.lblid.Text

@@ -54,6 +54,16 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub RegistrationTakesANameTypedWithASpaceAfterIt()
+        Ui.Run(Sub()
+                   Dim company = "STSPC" & Stamp
+                   Register(company & " ")
+                   Assert.Equal("Company Details inserted successfully...", F.companyregistrationmaster.lblStatus.Text)
+                   Assert.Equal(company, ScalarOn(Con(company), "select Company from COMPANYMASTER where status=0"))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SelectCompanyRefusesAnUnknownNameAndOpensLoginForARegisteredOne()
         Ui.Run(Sub()
                    Dim company = "STSEL" & Stamp
