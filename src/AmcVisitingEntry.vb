@@ -181,9 +181,7 @@ Public Class AmcVisitingEntry
             Exit Sub
         End If
         Try
-            ' Customer list entries are "customer-place" strings. The customer name stored is
-            ' taken from each machine row of the grid.
-            Dim arr() As String = Split(txtsearchCust.Text.Trim, "-")
+            ' The customer name stored is taken from each machine row of the grid.
             Dim no As Integer
             ' The number is read again here rather than taken from lblid. Every ticked machine is
             ' saved under this one vid.

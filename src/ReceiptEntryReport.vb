@@ -5,11 +5,6 @@ Public Class ReceiptEntryReport
     Dim fy As New Finantialclass
     Dim con As New connectionclass
 
-    Private Function AmountOf(ByVal value As Object) As Double
-        If value Is Nothing OrElse IsDBNull(value) Then Return 0
-        Return Val(value)
-    End Function
-
     Private Sub loadgrid()
         Try
             Dim tot As Double
@@ -44,11 +39,11 @@ Public Class ReceiptEntryReport
 
                 ' A null amount counts as 0. If anything else fails, the Catch clears the grid
                 ' and the total boxes and shows the error.
-                tot = tot + AmountOf(dgv1.Rows(n).Cells.Item("colPayment1").Value) + AmountOf(dgv1.Rows(n).Cells.Item("colcamt").Value)
-                ' AmountOf reads a null, blank or non-numeric cell as 0. For example, payment 500 and bank
-                ' 200 give Amount 500, chamt 200 and tot 700.
-                chamt = Val(chamt) + AmountOf(dgv1.Rows(n).Cells.Item("colcamt").Value)
-                Amount = Val(Amount) + AmountOf(dgv1.Rows(n).Cells.Item("colPayment1").Value)
+                tot = tot + Val(operations.check_null(dgv1.Rows(n).Cells.Item("colPayment1").Value)) + Val(operations.check_null(dgv1.Rows(n).Cells.Item("colcamt").Value))
+                ' check_null and Val read a null, blank or non-numeric cell as 0. For example, payment
+                ' 500 and bank 200 give Amount 500, chamt 200 and tot 700.
+                chamt = Val(chamt) + Val(operations.check_null(dgv1.Rows(n).Cells.Item("colcamt").Value))
+                Amount = Val(Amount) + Val(operations.check_null(dgv1.Rows(n).Cells.Item("colPayment1").Value))
             Next
 
             txtTotal.Text = tot

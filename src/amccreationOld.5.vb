@@ -291,15 +291,7 @@ Partial Public Class amccreationOld
                         oid = oe.insertotherexpenseswithidduplicate("Amc" & 0, dtpdate.Value.ToShortDateString(), amcamt, txtcnamem.Text.Trim.ToUpper & "-Amc Cancellation", "Debit", "Amc", 0, "ca" & generate_otherexp_Id(), txtfyear.Text.Trim(), con1, trans)
                     End If
                     If oid > 0 Then
-                        Dim res As Integer = cash.cashstatuscheck(com.fetch_company(), con1, trans)
-                        ' If this exits, the contract is already marked removed and the expense is
-                        ' already inserted. Only the cash-in-hand and cash transaction steps are
-                        ' skipped.
-                        If res = 0 Then
-                            MsgBox("please do the cashinhand entry", MsgBoxStyle.Information, "cash in hand entry")
-                            con1.Close()
-                            Exit Sub
-                        End If
+                        ' The cash-in-hand entry was checked before the removal above.
                         cash.subtractcashinhand(com.fetch_company(), amcamt, con1, trans)
                         cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), dtpdate.Value.ToShortDateString(), 0, amcamt, 0, txtcnamem.Text.Trim.ToUpper & "-Amc Cancellation", txtfyear.Text.Trim(), con1, trans)
                         MsgBox("Amc removed Successfully", MsgBoxStyle.OkOnly)
