@@ -33,7 +33,7 @@ Public Class customewithoutAmcAndWarrenty
             dgviewmachine.Rows(i).Cells(3).Value = dtnew.Rows(j)(3)
             dgviewmachine.Rows(i).Cells(4).Value = dtnew.Rows(j)(4)
             dgviewmachine.Rows(i).Cells(5).Value = dtnew.Rows(j)(5)
-            txttotal.Text = Val(txttotal.Text.Trim) + dgviewmachine.Rows(i).Cells(8).Value
+            txttotal.Text = Val(txttotal.Text.Trim) + 1
 nextrow:
         Next
 
