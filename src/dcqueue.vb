@@ -51,7 +51,12 @@ Public Class dcqueue
 
 
     Private Sub txtcname_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtcname.TextChanged
-        loadreportbyname()
+        Try
+            loadreportbyname()
+        Catch ex As SqlException
+            Me.Close()
+            login.Show()
+        End Try
 
     End Sub
 
@@ -177,9 +182,13 @@ Public Class dcqueue
                 con1.Close()
             End If
         Catch ex As SqlException
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
             con1.Close()
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "DC Return")
+        Finally
+            con1.Close()
         End Try
     End Sub
 
@@ -283,7 +292,7 @@ Public Class dcqueue
                 dgviewmachine.Rows(n).Cells("colGtotal").Value = dtm.Rows(i)(14)
             Next
         Catch exp As Exception
-
+            MsgBox(exp.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
