@@ -19,12 +19,12 @@ Public Class dcqueueclass
             con.sqlcon.Open()
         End If
         dadapter.Fill(table)
-        If table.Rows(0)(0) Is DBNull.Value Then
+        If table.Rows.Count = 0 OrElse table.Rows(0)(0) Is DBNull.Value Then
         Else
             con.sqlcon.Close()
             Return table
         End If
-
+        Return table
     End Function
     Public Function loaddcqueuebymeslno(ByVal meslno As String, ByVal status As Integer) As DataTable
         Dim table As New DataTable
@@ -64,12 +64,12 @@ Public Class dcqueueclass
             con.sqlcon.Open()
         End If
         dadapter.Fill(table)
-        If table.Rows(0)(0) Is DBNull.Value Then
+        If table.Rows.Count = 0 OrElse table.Rows(0)(0) Is DBNull.Value Then
         Else
             con.sqlcon.Close()
             Return table
         End If
-
+        Return table
     End Function
     Public Function loaddcqueuebyname(ByVal name As String, ByVal status As Integer) As DataTable
         Dim table As New DataTable
