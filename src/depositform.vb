@@ -29,6 +29,8 @@ Public Class Depositform
         ElseIf cboaccno.Text.Trim = "" Then
             MsgBox("please select the accno!", MsgBoxStyle.Information)
             cboaccno.Focus()
+        ElseIf txtfyear.Text.Trim = "" Then
+            MsgBox("Financial year is not set!", MsgBoxStyle.Information)
         ElseIf Val(txtamt.Text.Trim) > Val(txtcbal.Text.Trim) Then
             MsgBox("Deposit amount should be less than Current cash balance!", MsgBoxStyle.Information)
         Else
@@ -62,6 +64,7 @@ Public Class Depositform
                 End If
 
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
                 login.Show()
                 con.dupcon.Close()
                 Me.Close()
@@ -239,6 +242,7 @@ Public Class Depositform
                     
                 End If
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
                 con.dupcon.Close()
                 login.Show()
                 Me.Close()
@@ -299,10 +303,10 @@ Public Class Depositform
             Try
                 i = cc.delete_depost(lbldeid.Text.Trim)
                 If i > 0 Then
-                    j = cc.modifybalance(cboaccno.Text.Trim, CType(txtamt.Text.Trim, Double))
+                    j = cc.modifybalance(accno, amt)
                   
-                    ' amt is the amount captured at selection, while 723 uses the amount currently
-                    ' in txtamt. The two differ if the user edited the box before deleting.
+                    ' accno and amt are the values captured at selection, so edits to the boxes
+                    ' before deleting do not change what is reversed.
                     y = cc.updatecashstatus(cmp.fetch_company, amt)
                     If j > 0 And y > 0 Then
                         ' History rows are removed only after both balance calls report rows.
@@ -349,7 +353,7 @@ Public Class Depositform
         dt = fc.fetch_fina_year
         Try
             ' Year is shown as first column "/" second column. With no year row the box is left
-            ' blank, and that blank is stored with every save.
+            ' blank, and saving is refused while it is blank.
             txtfyear.Text = dt.Rows(0).Item(0) & "/" & dt.Rows(0).Item(1)
         Catch ex As System.IndexOutOfRangeException
 
