@@ -86,10 +86,14 @@ Public Class engineermaster
                                             ProgressBackgroundForOnline1.onlinecopy("SERVICE_ENGINEER_DETAILS", " Where slno=(Select MAX(Slno) from SERVICE_ENGINEER_DETAILS)")
                                             ProgressBackgroundForOnline1.ProgressBar1.Value = 0
                                             ' RunWorkerAsync throws InvalidOperationException if
-                                            ' the worker is still busy, so a second save before
-                                            ' the last copy ends fails here. The bar is reset
-                                            ' first so the new run starts from zero.
-                                            ProgressBackgroundForOnline1.BackgroundWorker1.RunWorkerAsync()
+                                            ' the worker is still busy, so it is only started when
+                                            ' the last copy has ended. The bar is reset first so
+                                            ' the new run starts from zero.
+                                            If ProgressBackgroundForOnline1.BackgroundWorker1.IsBusy Then
+                                                MsgBox("Data added. Online copy is still running, please try again later", vbInformation, "Added")
+                                            Else
+                                                ProgressBackgroundForOnline1.BackgroundWorker1.RunWorkerAsync()
+                                            End If
 
                                         Else
                                             MsgBox("Data added successfully", vbInformation, "Added")
@@ -153,7 +157,11 @@ Public Class engineermaster
                                                 ' the SQL literal; O'Neil becomes O''Neil.
                                                 ProgressBackgroundForOnline1.onlinecopy("SERVICE_ENGINEER_DETAILS", " Where EmpCode='" & cmbcode.Text.Replace("'", "''") & "'")
                                                 ProgressBackgroundForOnline1.ProgressBar1.Value = 0
-                                                ProgressBackgroundForOnline1.BackgroundWorker1.RunWorkerAsync()
+                                                If ProgressBackgroundForOnline1.BackgroundWorker1.IsBusy Then
+                                                    MsgBox("Data modified. Online copy is still running, please try again later", vbInformation, "Updated")
+                                                Else
+                                                    ProgressBackgroundForOnline1.BackgroundWorker1.RunWorkerAsync()
+                                                End If
 
                                             Else
                                                 MsgBox("Data modified successfully", vbInformation, "Updated")
@@ -197,7 +205,11 @@ Public Class engineermaster
                                     ProgressBackgroundForOnline1.Label5.Text = "Online Connection attained!.. removing started.."
                                     ProgressBackgroundForOnline1.onlinecopy("SERVICE_ENGINEER_DETAILS", " Where slno=(Select MAX(Slno) from SERVICE_ENGINEER_DETAILS)")
                                     ProgressBackgroundForOnline1.ProgressBar1.Value = 0
-                                    ProgressBackgroundForOnline1.BackgroundWorker1.RunWorkerAsync()
+                                    If ProgressBackgroundForOnline1.BackgroundWorker1.IsBusy Then
+                                        MsgBox("Data deleted. Online copy is still running, please try again later", vbInformation, "Deleted")
+                                    Else
+                                        ProgressBackgroundForOnline1.BackgroundWorker1.RunWorkerAsync()
+                                    End If
 
                                 Else
                                     MsgBox("Data deleted successfully", vbInformation, "Deleted")
