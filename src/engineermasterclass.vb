@@ -127,7 +127,7 @@ Public Class engineermasterclass
                 con.sqlcon.Open()
             End If
             cmd.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count = 0 OrElse dt.Rows(0)(0) Is DBNull.Value Then
                 MsgBox("No Engineers entered", MsgBoxStyle.Information, "No Entry")
             End If
             con.sqlcon.Close()
