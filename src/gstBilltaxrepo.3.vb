@@ -75,13 +75,14 @@ Partial Public Class gstBilltaxrepo
 
             p.Fill(tp)
             con1.Close()
-            ' This is declared outside the loop and never reset, so a row with a null cu_state
-            ' keeps the previous row's label. On the first row the label is Nothing, which matches
-            ' neither branch at 122, so that row takes the intra-state columns.
+            ' This is declared outside the loop and reset for each row, so a row with a null
+            ' cu_state has the label Nothing, which matches neither branch at 122, so that row
+            ' takes the intra-state columns.
             Dim tmustate As String
 
             Dgv.Rows.Clear()
             For i As Integer = 0 To tp.Rows.Count - 1
+                tmustate = Nothing
                 If Not IsDBNull(tp.Rows(i)(13)) Then
                     If tp.Rows(i)(13) = state Then
                         tmustate = "Intra State"
@@ -245,6 +246,7 @@ Partial Public Class gstBilltaxrepo
             Dim tmustate As String
             Dgv.Rows.Clear()
             For i As Integer = 0 To tp.Rows.Count - 1
+                tmustate = Nothing
                 If Not IsDBNull(tp.Rows(i)(12)) Then
                     If tp.Rows(i)(12) = state Then
                         tmustate = "Intra State"
@@ -258,7 +260,7 @@ Partial Public Class gstBilltaxrepo
                 Dgv.Rows(i).Cells(2).Value = tp.Rows(i)(1)
                 ' The placeholder rule is the same as in Purchase, folded into one IIf. Both
                 ' conditions are evaluated even for a null tin.
-                Dgv.Rows(i).Cells(3).Value = IIf(Len(tp.Rows(i)(2)) < 11 Or IsDBNull(tp.Rows(i)(2)), "99999999999", tp.Rows(i)(2))
+                Dgv.Rows(i).Cells(3).Value = IIf(Len(tp.Rows(i)(2).ToString) < 11 Or IsDBNull(tp.Rows(i)(2)), "99999999999", tp.Rows(i)(2))
                 Dgv.Rows(i).Cells(4).Value = tp.Rows(i)(3)
                 Dgv.Rows(i).Cells(5).Value = tp.Rows(i)(4)
 
