@@ -67,6 +67,7 @@ Partial Public Class gstBilltaxrepo
             ' Grid rows are addressed by i. This only holds because the grid was cleared just
             ' before and exactly one row is added per result row.
             For i = 0 To dt.Rows.Count - 1
+                st = ""
                 If Not IsDBNull(dt.Rows(i).Item(16)) Then
                     If dt.Rows(i).Item(16) = state Then
                         st = "Intra State"
@@ -85,7 +86,7 @@ Partial Public Class gstBilltaxrepo
                     dgv.Rows(i).Cells(2).Value = dt.Rows(i).Item(1)
                     ' A tin shorter than 11 characters, or a null tin, is shown as the
                     ' eleven-nines filler.
-                    dgv.Rows(i).Cells(3).Value = IIf(Len(dt.Rows(i).Item(2)) < 11 Or IsDBNull(dt.Rows(i).Item(2)) = True, "99999999999", dt.Rows(i).Item(2))
+                    dgv.Rows(i).Cells(3).Value = IIf(Len(dt.Rows(i).Item(2).ToString) < 11 Or IsDBNull(dt.Rows(i).Item(2)) = True, "99999999999", dt.Rows(i).Item(2))
                     dgv.Rows(i).Cells(4).Value = dt.Rows(i).Item(3)
                     dgv.Rows(i).Cells(5).Value = dt.Rows(i).Item(4)
                     dgv.Rows(i).Cells("colnet1").Value = dt.Rows(i).Item(8)
@@ -232,6 +233,7 @@ Partial Public Class gstBilltaxrepo
             Dim totfright As Double
             For i = 0 To dt.Rows.Count - 1
                 dgv.Rows.Add()
+                st = ""
                 If Not IsDBNull(dt.Rows(i).Item(17)) Then
                     If dt.Rows(i).Item(17) = state Then
                         st = "Intra State"
