@@ -24,8 +24,8 @@ Partial Public Class gstBilltaxrepo
 
             dt = op.selecttype(com.fetch_company)
             ' bill_type decides btncompo for every Trn_Type, overriding the hide in the branch
-            ' above; with no company row this throws and the empty Catch skips the rest of the
-            ' setup.
+            ' above; with no company row this throws and the Catch shows the error and skips the
+            ' rest of the setup.
             If dt.Rows(0).Item("bill_type") = "YES" Then
                 btncompo.Visible = True
             Else
@@ -67,7 +67,7 @@ Partial Public Class gstBilltaxrepo
             btnPrintNew.Visible = True
             btnpri1.Visible = False
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -122,23 +122,28 @@ Partial Public Class gstBilltaxrepo
     ''' </summary>
     Function fetchcompanystate() As String
         Dim cmd As New SqlCommand("select state from companymaster where status=0", con.dupcon)
-        Dim dr As SqlDataReader
+        Dim dr As SqlDataReader = Nothing
         If con.dupcon.State = ConnectionState.Closed Then
             con.dupcon.Open()
         End If
-        dr = cmd.ExecuteReader
         Dim value As String
-        While dr.Read
+        Try
+            dr = cmd.ExecuteReader
+            While dr.Read
 
-            If dr(0) Is DBNull.Value Then
-                MsgBox("Company GST No is not inserted", MsgBoxStyle.Information)
-                Exit Function
+                If dr(0) Is DBNull.Value Then
+                    MsgBox("Company GST No is not inserted", MsgBoxStyle.Information)
+                    Exit Function
+                End If
+                value = dr(0)
+
+            End While
+        Finally
+            If dr IsNot Nothing Then
+                dr.Close()
             End If
-            value = dr(0)
-
-        End While
-        dr.Close()
-        con.dupcon.Close()
+            cmd.Connection.Close()
+        End Try
         Return value
     End Function
 
@@ -351,7 +356,7 @@ Partial Public Class gstBilltaxrepo
                 index = dgv1.NewRowIndex
                 dgv1.Rows.Add()
 
-                Dim ty As String
+                Dim ty As String = ""
 
                 If IsDBNull(dt.Rows(index)(14)) = False Then
                     If dt.Rows(index)(14) = state Then
@@ -363,7 +368,7 @@ Partial Public Class gstBilltaxrepo
                 End If
 
 
-                Dim dasr As New SqlDataAdapter("SELECT h.subtotal AS taxable,h.taxamt, h.subtotal+h.taxamt as netvalue, h.discount , h.fright AS freight,h.roundoff, h.granttotal AS netvalue FROM creditnote_header AS h WHERE (h.status = 0) AND (h.invoiceno = @invoiceno) ", con.dupcon)
+                Dim dasr As New SqlDataAdapter("SELECT sum(h.subtotal) AS taxable,sum(h.taxamt), sum(h.subtotal+h.taxamt) as netvalue, sum(h.discount) , sum(h.fright) AS freight,sum(h.roundoff), sum(h.granttotal) AS netvalue FROM creditnote_header AS h WHERE (h.status = 0) AND (h.invoiceno = @invoiceno) ", con.dupcon)
                 dasr.SelectCommand.Parameters.Add("@invoiceno", SqlDbType.VarChar, 500).Value = dt.Rows(index)(1)
                 ' dtsr lives outside the loop and Fill appends rows, so it is cleared first;
                 ' otherwise Rows(0) would still hold an earlier invoice's credit note.
@@ -400,8 +405,8 @@ Partial Public Class gstBilltaxrepo
                         Else
                             ' A null CGST shows 0; otherwise the summed credit-note CGST is
                             ' deducted, e.g. 90 less 18 gives 72.
-                            dgv1.Rows(index).Cells(8).Value = IIf(IsDBNull(dt.Rows(index)(12)) = True, 0, dt.Rows(index)(12) - loadcgstsales(dt.Rows(index)(1)))
-                            dgv1.Rows(index).Cells(9).Value = IIf(IsDBNull(dt.Rows(index)(13)) = True, 0, dt.Rows(index)(13) - loadsgstsales(dt.Rows(index)(1)))
+                            dgv1.Rows(index).Cells(8).Value = If(IsDBNull(dt.Rows(index)(12)) = True, 0, dt.Rows(index)(12) - loadcgstsales(dt.Rows(index)(1)))
+                            dgv1.Rows(index).Cells(9).Value = If(IsDBNull(dt.Rows(index)(13)) = True, 0, dt.Rows(index)(13) - loadsgstsales(dt.Rows(index)(1)))
                             dgv1.Rows(index).Cells(10).Value = 0.0
                         End If
                     Else
