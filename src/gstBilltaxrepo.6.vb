@@ -76,7 +76,8 @@ Partial Public Class gstBilltaxrepo
             dta = New System.Data.DataTable
             For j = 0 To dt.Rows.Count - 1
                 ' The supply type comes from comparing the customer state with the company state.
-                ' When cu_state is null, dtb keeps the previous row's value.
+                ' When cu_state is null, dtb stays empty and the bill's own CGST and SGST are shown.
+                dtb = ""
                 If Not IsDBNull(dt.Rows(j)(15)) Then
                     If dt.Rows(j)(15) = state Then
                         dtb = "Intra State"
@@ -103,6 +104,7 @@ Partial Public Class gstBilltaxrepo
                 ' 180 display as "-1180.00".
                 Dgv.Rows(j).Cells("colnet").Value = "-" & Format(dt.Rows(j)(8), "0.00")
                 Dgv.Rows(j).Cells("coldis23").Value = Format(dt.Rows(j)(9), "0.00")
+                Dgv.Rows(j).Cells("colfri").Value = Format(dt.Rows(j)(10), "0.00")
                 ' For inter-state supply the whole tax goes to IGST. Otherwise the bill's own CGST
                 ' and SGST amounts are shown.
                 If dtb = "Inter State" Then
@@ -159,7 +161,7 @@ Partial Public Class gstBilltaxrepo
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         lblStatus.Text = ""
         Dim strPath As String
-        SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*" 'sets the wild card for what files will be listed inthe dialog box
+        SaveFileDialog1.Filter = "(Excel)|*.xls|All files (*.*)|*.*" 'sets the wild card for what files will be listed inthe dialog box
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then 'does the dialog box and checks to see if the user clicked the ok or cancel button
             strPath = SaveFileDialog1.FileName.Trim
         Else
@@ -236,13 +238,16 @@ Partial Public Class gstBilltaxrepo
 
         m_xlWorksheet1.Rows.AutoFit()
         m_xlWorksheet1.Columns.AutoFit()
-        m_xlWorksheet1.SaveAs(Path)
-        m_xlBook.Close()
-        m_xlApp.Quit()
-        ' Quit comes before release so that the Excel process can end.
-        releaseObject(m_xlApp) 'releases the excel.exe process from mid memory
-        releaseObject(m_xlBook)
-        releaseObject(m_xlWorksheet1)
+        Try
+            m_xlWorksheet1.SaveAs(Path)
+        Finally
+            m_xlBook.Close(False)
+            m_xlApp.Quit()
+            ' Quit comes before release so that the Excel process can end.
+            releaseObject(m_xlApp) 'releases the excel.exe process from mid memory
+            releaseObject(m_xlBook)
+            releaseObject(m_xlWorksheet1)
+        End Try
 
         ' This opens the saved file with whatever program Windows associates with its extension.
         Try : Process.Start(Path) : Catch : End Try
@@ -273,7 +278,7 @@ Partial Public Class gstBilltaxrepo
     End Sub
 
     Private Sub btnPrintNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintNew.Click
-        SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*"
+        SaveFileDialog1.Filter = "(Excel)|*.xls|All files (*.*)|*.*"
         Dim strPath As String
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then 'does the dialog box and checks to see if the user clicked the ok or cancel button
             strPath = SaveFileDialog1.FileName.Trim
@@ -296,6 +301,7 @@ Partial Public Class gstBilltaxrepo
         m_xlBook = m_xlApp.Workbooks.Add(misValue)
         m_xlWorksheet1 = CType(m_xlBook.Sheets("sheet1"), Excel.Worksheet)
 
+        Try
         sstyle = m_xlApp.ActiveWorkbook.Styles.Add("NewStyle") ' define style for the header row
         Dim xlCol As Integer
         If CheckBox1.Checked = False Then
@@ -327,12 +333,14 @@ Partial Public Class gstBilltaxrepo
         End If
 
         m_xlWorksheet1.SaveAs(strPath)
-        m_xlBook.Close()
-        m_xlApp.Quit()
-        releaseObject(m_xlApp) 'releases the excel.exe process from mid memory
+        Finally
+            m_xlBook.Close(False)
+            m_xlApp.Quit()
+            releaseObject(m_xlApp) 'releases the excel.exe process from mid memory
 
-        releaseObject(m_xlBook)
-        releaseObject(m_xlWorksheet1)
+            releaseObject(m_xlBook)
+            releaseObject(m_xlWorksheet1)
+        End Try
 
         ' This runs only after the workbook has been saved, closed and released.
         printxls_odbc(strPath)
