@@ -23,11 +23,11 @@ Partial Public Class gstBilltaxrepo
             ' Index 0 takes all invoices. Index 1 takes only registered customers, where CU_GST is
             ' not empty. Index 2 takes only unregistered customers, where CU_GST is empty.
             If cmbinvty.SelectedIndex = 0 Then
-                strSeed = " and D.SALEDATE between @Sdate and @Edate "
+                strSeed = " and D.SALEDATE >= @Sdate and D.SALEDATE < @Edate "
             ElseIf cmbinvty.SelectedIndex = 1 Then
-                strSeed = " AND MD.CU_GST!=''  and D.SALEDATE between @Sdate and @Edate "
+                strSeed = " AND MD.CU_GST!=''  and D.SALEDATE >= @Sdate and D.SALEDATE < @Edate "
             ElseIf cmbinvty.SelectedIndex = 2 Then
-                strSeed = " AND MD.CU_GST=''  and D.SALEDATE between @Sdate and @Edate "
+                strSeed = " AND MD.CU_GST=''  and D.SALEDATE >= @Sdate and D.SALEDATE < @Edate "
             End If
             ' Rows are grouped by the exact cgstamt and sgstamt values, so the same model at
             ' different tax amounts gives separate lines. A row with CGST but zero SGST is
@@ -36,11 +36,11 @@ Partial Public Class gstBilltaxrepo
             cmd = New SqlDataAdapter(selstk, con.dupcon())
         Else
             If cmbinvty.SelectedIndex = 0 Then
-                strSeed = " and D.PDATE between @Sdate and @Edate "
+                strSeed = " and D.PDATE >= @Sdate and D.PDATE < @Edate "
             ElseIf cmbinvty.SelectedIndex = 1 Then
-                strSeed = " AND MD.CU_GST!=''  and D.PDATE between @Sdate and @Edate "
+                strSeed = " AND MD.CU_GST!=''  and D.PDATE >= @Sdate and D.PDATE < @Edate "
             ElseIf cmbinvty.SelectedIndex = 2 Then
-                strSeed = " AND MD.CU_GST=''  and D.PDATE between @Sdate and @Edate "
+                strSeed = " AND MD.CU_GST=''  and D.PDATE >= @Sdate and D.PDATE < @Edate "
             End If
             ' The tax rate is the sum of the two rates, e.g. 9 + 9 gives 18. Purchases have no
             ' cess, so Cess is returned empty to keep the column set the same as for sales.
@@ -48,9 +48,9 @@ Partial Public Class gstBilltaxrepo
             cmd = New SqlDataAdapter(selstk, con.dupcon())
         End If
         cmd.SelectCommand.Parameters.Add("@Sdate", SqlDbType.DateTime).Value = dtfrom.Value.ToShortDateString
-        ' One day is added because the picker value becomes midnight, and BETWEEN would otherwise
-        ' drop sales later on the To day. For example, To = the 5th gives an upper bound of the
-        ' 6th at 00:00.
+        ' One day is added because the picker value becomes midnight, and the upper bound would
+        ' otherwise drop sales later on the To day. For example, To = the 5th gives an exclusive
+        ' upper bound of the 6th at 00:00.
         cmd.SelectCommand.Parameters.Add("@edate", SqlDbType.DateTime).Value = dtTo.Value.AddDays(1).ToShortDateString
         If con.dupcon().State = ConnectionState.Closed Then
             con.dupcon().Open()
@@ -62,7 +62,7 @@ Partial Public Class gstBilltaxrepo
         con.dupcon().Close()
 
         Dim FILENAME As String
-        SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*"
+        SaveFileDialog1.Filter = "(Excel)|*.xls|All files (*.*)|*.*"
 
         ' Cancelling leaves without starting Excel. The data has already been fetched.
         If (SaveFileDialog1.ShowDialog() = DialogResult.OK) Then
@@ -158,7 +158,7 @@ Partial Public Class gstBilltaxrepo
     ''' </summary>
     Sub title(ByVal path As String)
         Dim MyMissing As Object = System.Reflection.Missing.Value
-        Dim ExApp As New Microsoft.Office.Interop.Excel.Application
+        Dim ExApp As Microsoft.Office.Interop.Excel.Application
         Dim filename As String
         filename = path
         ExApp = New Microsoft.Office.Interop.Excel.ApplicationClass
@@ -174,6 +174,9 @@ Partial Public Class gstBilltaxrepo
         ExBook.Save()
         ExBook.Close()
         ExApp.Quit()
+        releaseObject(ExApp)
+        releaseObject(ExBook)
+        releaseObject(ExSheet)
     End Sub
     ''' <summary>
     ''' Appends one worksheet row per DTALUVA row through the Excel ODBC driver, using row 1 as
