@@ -135,9 +135,9 @@ Public Class machineStockTransfer
         ' Rows.Count - 2. A count of 1 means no machines have been entered.
         For i As Integer = 0 To dgv.Rows.Count - 2
             ' The same make, model and serial may appear only once on the grid.
-            If cbocompany.Text.Trim() = dgv.Rows(i).Cells("colMake").Value _
-              And cbomodel.Text.Trim() = dgv.Rows(i).Cells("colModel").Value _
-              And txtSlno.Text.Trim() = dgv.Rows(i).Cells("colMeSlno").Value Then
+            If cbocompany.Text.Trim().ToUpper() = dgv.Rows(i).Cells("colMake").Value _
+              And cbomodel.Text.Trim().ToUpper() = dgv.Rows(i).Cells("colModel").Value _
+              And txtSlno.Text.Trim().ToUpper() = dgv.Rows(i).Cells("colMeSlno").Value Then
 
                 MsgBox("The machine is already entered", MsgBoxStyle.Information, "Duplicate Entry")
                 cbocompany.Focus()
@@ -344,11 +344,16 @@ Public Class machineStockTransfer
                 con1.Close()
                 MsgBox("successfully submitted the details")
                 btnRefresh_Click(sender, e)
+            Else
+                trans.Rollback()
+                con1.Close()
+                MsgBox("The details were not saved")
             End If
         Catch ex As Exception
             ' Rolls back only the commands enlisted in trans.
             trans.Rollback()
             con1.Close()
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -539,13 +544,13 @@ Public Class machineStockTransfer
         lblId.Text = genid(cboType.Text.Trim())
     End Sub
     ''' <summary>
-    ''' Runs on con.sqlcon with no transaction and opens and closes that connection itself.
+    ''' Runs on con1 inside trans, so a rolled-back transfer leaves no stock row behind.
     ''' </summary>
     Public Function insertstock(ByVal code As String, ByVal company As String, ByVal model As String, ByVal meslno As String, ByVal p_price As Double, ByVal s_price As Double, ByVal tax As Double, ByVal macid As String, ByVal uid As String, ByVal companyname As String, ByVal stocktype As String) As Integer
         Dim cmd As SqlClient.SqlCommand
 
         Dim qry As String = "insert into machine_stock(code,company,model,meslno,p_price,s_price,TAXper,stocktype,macid,uid,companyname) values(@code,@company,@model,@meslno,@p_price,@s_price,@taxper,@stocktype,@macid,@uid,@companyname)"
-        cmd = New SqlClient.SqlCommand(qry, con.sqlcon)
+        cmd = New SqlClient.SqlCommand(qry, con1, trans)
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         cmd.Parameters.Add("@code", SqlDbType.VarChar, 500).Value = code
         cmd.Parameters.Add("@model", SqlDbType.VarChar, 500).Value = model
@@ -558,12 +563,7 @@ Public Class machineStockTransfer
         cmd.Parameters.Add("@s_price", SqlDbType.Money, 50).Value = s_price
         cmd.Parameters.Add("@taxper", SqlDbType.Float, 50).Value = tax
 
-        If con.sqlcon.State = ConnectionState.Closed Then
-            con.sqlcon.Open()
-        End If
-
         Dim i As Integer = cmd.ExecuteNonQuery()
-        con.sqlcon.Close()
         Return (i)
     End Function
 
@@ -600,41 +600,33 @@ Public Class machineStockTransfer
 
     End Function
     ''' <summary>
-    ''' Puts a machine back in stock on its own connection, outside trans.
+    ''' Puts a machine back in stock, on con1 inside trans.
     ''' </summary>
     Public Function updatestockstatusFalse(ByVal company As String, ByVal model As String, ByVal slno As String) As Integer
         Dim cmd As SqlClient.SqlCommand
 
         Dim qry As String = "update machine_stock set status=0 where company=@company and model=@model and meslno=@meslno "
-        cmd = New SqlClient.SqlCommand(qry, con.sqlcon)
+        cmd = New SqlClient.SqlCommand(qry, con1, trans)
 
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 300).Value = company
         cmd.Parameters.Add("@model", SqlDbType.VarChar, 300).Value = model
         cmd.Parameters.Add("@meslno", SqlDbType.VarChar, 300).Value = slno
-        If con.sqlcon.State = ConnectionState.Closed Then
-            con.sqlcon.Open()
-        End If
         Dim i As Integer = cmd.ExecuteNonQuery()
-        con.sqlcon.Close()
         Return (i)
     End Function
     ''' <summary>
-    ''' Reverses the status only for stamped rows, and runs outside the transaction on con.sqlcon.
+    ''' Reverses the status only for stamped rows, on con1 inside trans.
     ''' </summary>
     Public Function updatestockstatusFalseStampingStatus(ByVal company As String, ByVal model As String, ByVal slno As String) As Integer
         Dim cmd As SqlClient.SqlCommand
 
         Dim qry As String = "update stamping_details set status=0 where company=@company and model=@model and meslno=@meslno  and stampstatus=1"
-        cmd = New SqlClient.SqlCommand(qry, con.sqlcon)
+        cmd = New SqlClient.SqlCommand(qry, con1, trans)
 
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 300).Value = company
         cmd.Parameters.Add("@model", SqlDbType.VarChar, 300).Value = model
         cmd.Parameters.Add("@meslno", SqlDbType.VarChar, 300).Value = slno
-        If con.sqlcon.State = ConnectionState.Closed Then
-            con.sqlcon.Open()
-        End If
         Dim i As Integer = cmd.ExecuteNonQuery()
-        con.sqlcon.Close()
         Return (i)
     End Function
     ''' <summary>
@@ -891,19 +883,19 @@ Public Class machineStockTransfer
         ' status 0, along with their stamped stamping_details rows.
         Dim dt1 As New DataTable
         dt1 = loadstocktransferdetails(txtsearch.Text.Trim().ToUpper())
-        If stocktype = "SR" Then
-            For i As Integer = 0 To dt1.Rows.Count - 1
-                updatestockTrue(dt1.Rows(i)(0), dt1.Rows(i)(1), dt1.Rows(i)(2))
-            Next
-        Else
-            For i As Integer = 0 To dt1.Rows.Count - 1
-                updatestockstatusFalse(dt1.Rows(i)(0), dt1.Rows(i)(1), dt1.Rows(i)(2))
-                updatestockstatusFalseStampingStatus(dt1.Rows(i)(0), dt1.Rows(i)(1), dt1.Rows(i)(2))
-            Next
-        End If
         Try
             con1.Open()
             trans = con1.BeginTransaction
+            If stocktype = "SR" Then
+                For i As Integer = 0 To dt1.Rows.Count - 1
+                    updatestockTrue(dt1.Rows(i)(0), dt1.Rows(i)(1), dt1.Rows(i)(2))
+                Next
+            Else
+                For i As Integer = 0 To dt1.Rows.Count - 1
+                    updatestockstatusFalse(dt1.Rows(i)(0), dt1.Rows(i)(1), dt1.Rows(i)(2))
+                    updatestockstatusFalseStampingStatus(dt1.Rows(i)(0), dt1.Rows(i)(1), dt1.Rows(i)(2))
+                Next
+            End If
             rval1 = updatestocktransfermaster(txtPurpose.Text.Trim().ToUpper(), txtName.Text.Trim().ToUpper(), dtpstockdate.Text.Trim().ToUpper(), cboType.Text.Trim(), txtsearch.Text.Trim().ToUpper())
 
             If rval1 > 0 Then
@@ -929,6 +921,7 @@ Public Class machineStockTransfer
                 Else
                     For i As Integer = 0 To dgv.Rows.Count - 2
                         rval4 = updatestockTrue(dgv.Rows(i).Cells("colMake").Value, dgv.Rows(i).Cells("colModel").Value, dgv.Rows(i).Cells("colMeSlno").Value)
+                        updatestockTrueStampingStatus(dgv.Rows(i).Cells("colMake").Value, dgv.Rows(i).Cells("colModel").Value, dgv.Rows(i).Cells("colMeSlno").Value)
                     Next
                 End If
             End If
@@ -937,10 +930,15 @@ Public Class machineStockTransfer
                 con1.Close()
                 MsgBox("successfully Modified ")
                 btnRefresh_Click(sender, e)
+            Else
+                trans.Rollback()
+                con1.Close()
+                MsgBox("The details were not saved")
             End If
         Catch ex As Exception
             trans.Rollback()
             con1.Close()
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
