@@ -378,8 +378,7 @@ Partial Public Class machinepurchaseentryvb
                 cbocompany.Focus()
             End If
         Catch es As SqlException
-            Me.Close()
-            login.Show()
+            MsgBox(es.Message, MsgBoxStyle.Critical, "Database Error")
         End Try
     End Sub
 
