@@ -114,8 +114,8 @@ Partial Public Class machinepurchaseentryvbOld
         numRows = dgv.RowCount - 1
         If numRows > 0 Then
             MsgBox("Please remove item details to change state")
-            ' Clearing the text empties the chosen state while item rows remain.
-            Me.cmbstate.Text = ""
+            ' Closing the list keeps the chosen state while item rows remain.
+            Me.cmbstate.DroppedDown = False
         Else
             Exit Sub
         End If
