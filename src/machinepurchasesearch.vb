@@ -6,8 +6,8 @@ Imports System.Data.SqlClient
 Public Class machinepurchasesearch
     Dim mac As New machinepurchasesearchclass
     ''' <summary>
-    ''' Any failure during a search leaves both grids empty. The totals boxes keep whatever they had
-    ''' summed up to that point.
+    ''' Any failure during a search leaves both grids empty. The totals boxes are reset to zero and
+    ''' the error is shown to the user.
     ''' </summary>
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         Try
@@ -15,6 +15,11 @@ Public Class machinepurchasesearch
         Catch ex As Exception
             dgv.Rows.Clear()
             dgv1.Rows.Clear()
+            txttaxamt.Text = 0
+            txttotal.Text = 0
+            txtpaid.Text = 0
+            txtbalamt.Text = 0
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Sub loaddistributer()
