@@ -40,11 +40,8 @@ Public Class machinepurchasesearchclass
             con.sqlcon().Open()
         End If
         cmd.Fill(dt)
-        If dt.Rows(0)(0) Is DBNull.Value Then
-
-        Else
-            Return dt
-        End If
+        ' No purchases in the range give an empty table, as fetchbyall does.
+        Return dt
 
     End Function
     Public Function loaddistributer() As ArrayList
@@ -65,7 +62,7 @@ Public Class machinepurchasesearchclass
         Return ar
     End Function
     Public Function fetchdetails(ByVal pno As Integer) As DataTable
-        ' Any failure is caught and not rethrown, and the function then returns Nothing.
+        ' Any failure is caught and rethrown to the caller.
         Try
             Dim dt As New DataTable
             Dim cmd As SqlDataAdapter
@@ -77,7 +74,7 @@ Public Class machinepurchasesearchclass
             cmd.Fill(dt)
             Return dt
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Function
