@@ -9,13 +9,13 @@ Partial Public Class machinesalesentry
         Try
             update_model = True
             Dim cmd As New SqlClient.SqlCommand("select update_model from companymaster ", con.sqlcon)
-            Dim dtr As SqlClient.SqlDataReader = cmd.ExecuteReader
+            Using dtr As SqlClient.SqlDataReader = cmd.ExecuteReader
             While dtr.Read
                 ' The flag is inverted: a True column gives False. Only the last row read decides,
                 ' and an empty table leaves the result True.
                 If dtr(0) = True Then update_model = False Else update_model = True
             End While
-            dtr.Close()
+            End Using
             Return update_model
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -184,8 +184,8 @@ Partial Public Class machinesalesentry
     End Sub
 
     Private Sub cmbstate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbstate.Click
-        ' The last grid row is not counted, so a single row does not block the change. Clearing
-        ' the text keeps the user from picking a new state.
-        If dgv.RowCount - 1 > 0 Then MsgBox("Please remove item details to change state") : cmbstate.Text = "" : Exit Sub
+        ' The last grid row is not counted, so a single row does not block the change. Closing
+        ' the list keeps the chosen state while item rows remain.
+        If dgv.RowCount - 1 > 0 Then MsgBox("Please remove item details to change state") : cmbstate.DroppedDown = False : Exit Sub
     End Sub
 End Class
