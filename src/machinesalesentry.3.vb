@@ -45,6 +45,7 @@ Partial Public Class machinesalesentry
             If dtr(0) Is System.DBNull.Value Then
                 MsgBox("Company GST No is not inserted", MsgBoxStyle.Information)
                 ' Returns Nothing when the value is null. With no rows the result is also Nothing.
+                dtr.Close()
                 Exit Function
             Else
                 stateGST_No = dtr(0)
@@ -172,9 +173,12 @@ Partial Public Class machinesalesentry
         dgv.Columns("Colsensi").ReadOnly = aa
         dgv.Columns("colClass").ReadOnly = aa
         dgv.Columns("colGuaranty").ReadOnly = aa
-        ' fetchstate clears and reloads the state list set above and always ends with KERALA as
-        ' the text. The handler is then called directly so dependent fields follow that state.
+        ' fetchstate clears and reloads the state list set above and ends with KERALA as the
+        ' text; a local sale then takes the company's state again, now that the list holds it
+        ' (set above, the list was still empty). The handler is then called directly so
+        ' dependent fields follow that state.
         fetchstate()
+        If cmbchoice.Text = "Local" Then cmbstate.Text = dt.Rows(0).Item(1)
         cmbstate_SelectedIndexChanged(sender, e)
     End Sub
     Function fetchstate()
