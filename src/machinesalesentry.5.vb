@@ -312,6 +312,7 @@ Partial Public Class machinesalesentry
 
         End If
         trans = con1.BeginTransaction()
+        Try
 
         ' Creates the cash state row or the bank state row when none exists. Later balance updates
         ' depend on it.
@@ -389,10 +390,11 @@ Partial Public Class machinesalesentry
                     z = se.updateamcdetails(dt1.Rows(i).Item(0), dt1.Rows(i).Item(1), dt1.Rows(i).Item(2), con1, trans)
                     aa = se.updatecustomerrecords(dt1.Rows(i).Item(0), dt1.Rows(i).Item(1), dt1.Rows(i).Item(2), con1, trans)
                     l = ch.updateMachinehistory(dt1.Rows(i).Item(0), dt1.Rows(i).Item(1), dt1.Rows(i).Item(2), con1, trans)
+                    If x <= 0 Or y <= 0 Or aa <= 0 Then Exit For
                 Next
             End If
-            ' Only the counts from the last loop pass are tested, because each pass overwrites x,
-            ' y, z and aa. z may be 0, which lets the sale proceed when no warranty rows were
+            ' The loop stops at the first pass whose x, y or aa is 0, so those counts are tested.
+            ' z may be 0, which lets the sale proceed when no warranty rows were
             ' updated.
             If x > 0 And y > 0 And z >= 0 And aa > 0 Then
                 ab = se.Deletesalesreport(txtInvoiceNo.Text.Trim, con1, trans)
@@ -459,7 +461,7 @@ Partial Public Class machinesalesentry
 
             End If
             ' Both invoice branches reach the label below whatever their step counts were. From
-            ' there, q is reassigned by the bank step, and the later chain depends only on that.
+            ' there, q is reassigned by the bank step, and the later chain depends on that and on w.
             If w > 0 Then
                 GoTo ok
 
@@ -467,9 +469,9 @@ Partial Public Class machinesalesentry
 
 
         Else
-            ' For DC entries, the warranty end date uses cell 6 of the grid's current row only,
+            ' For DC entries, the warranty end date uses cell 6 of the grid's first row only,
             ' not each row.
-            q = se.updatedcqueuemasterentry(txtInvoiceNo.Text, dtpPaydate.Value.ToShortDateString(), txtName.Text, txtaddress.Text, txtplace.Text, txtPhone.Text, txtPhone.Text, cboSaleType.Text, 0, Val(txtTaxAmt.Text), Val(txtCess.Text), Val(txtTotal.Text), Val(txtdiscount.Text), Val(txtGtot.Text), Val(txtPaidAmt.Text), Val(txtTotal.Text), Val(txtBalAmt.Text), cboexecutive.Text.Trim, dtpPaydate.Value.AddYears(dgv.CurrentRow.Cells(6).Value), p, lblno.Text.Trim, paymode, txtcno.Text.Trim, Val(txtcamt.Text.Trim), cbobank.Text.Trim, dtpchdate.Value.ToShortDateString(), Val(txtoldbalance.Text.Trim), cboexchange.Text.Trim, Val(txtFright.Text), cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper, loc, con1, trans)
+            q = se.updatedcqueuemasterentry(txtInvoiceNo.Text, dtpPaydate.Value.ToShortDateString(), txtName.Text, txtaddress.Text, txtplace.Text, txtPhone.Text, txtPhone.Text, cboSaleType.Text, 0, Val(txtTaxAmt.Text), Val(txtCess.Text), Val(txtTotal.Text), Val(txtdiscount.Text), Val(txtGtot.Text), Val(txtPaidAmt.Text), Val(txtTotal.Text), Val(txtBalAmt.Text), cboexecutive.Text.Trim, dtpPaydate.Value.AddYears(dgv.Rows(0).Cells(6).Value), p, lblno.Text.Trim, paymode, txtcno.Text.Trim, Val(txtcamt.Text.Trim), cbobank.Text.Trim, dtpchdate.Value.ToShortDateString(), Val(txtoldbalance.Text.Trim), cboexchange.Text.Trim, Val(txtFright.Text), cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper, loc, con1, trans)
             If q > 0 Then
 
                 dt1 = se.fetchmachinefromdcdetails(txtInvoiceNo.Text.Trim, con1, trans)
@@ -591,7 +593,7 @@ ok:
         End If
 
         ' New grid machines leave stock only after the bank step returns a positive count.
-        If q > 0 Then
+        If q > 0 And w > 0 Then
 
             For g = 0 To dgv.Rows.Count - 2
                 r = se.removefromstock(dgv.Rows(g).Cells(2).Value, dgv.Rows(g).Cells(3).Value, dgv.Rows(g).Cells(4).Value, con1, trans)
@@ -635,7 +637,7 @@ ok:
         End If
 
         ' And binds tighter than Or, so this reads: cheque text is "nill", or (it is empty and
-        ' txtmodacno is not empty). The same grouping applies to the conditions at 591 and 596.
+        ' txtmodacno is not empty). The same grouping applies to the condition at 591.
         If txtcheque.Text = "nill" Or txtcheque.Text = "" And txtmodacno.Text <> "" Then
             bank.deletetrans("ms" & txtInvoiceNo.Text.Trim.ToUpper, con1, trans)
             bank.redusebankbalance1(txtmodacno.Text.Trim, txtmodchamt.Text.Trim, con1, trans)
@@ -665,7 +667,7 @@ ok:
 
             End If
 
-            If txtcheque.Text.Trim <> "nill" Or txtcheque.Text <> "" And s2 = "True" Then
+            If (txtcheque.Text.Trim <> "nill" Or txtcheque.Text <> "") And s2 = "True" Then
                 ogid = oe.modifyotherexpenseswithidordinary("ms" & txtInvoiceNo.Text.Trim, dtpPaydate.Value.ToShortDateString(), txtPaidAmt.Text.Trim, txtName.Text.Trim.ToUpper & "-Sales through bank Cash(both)", "Credit", "Sales", txtoeid.Text.Trim(), con1, trans)
             End If
 
@@ -717,7 +719,7 @@ ok:
             ' message is shown here.
             If constring <> "" Then
                 ProgressBackgroundForOnline1.ProgressBar1.Value = 0
-                ProgressBackgroundForOnline1.BackgroundWorker1.RunWorkerAsync()
+                If Not ProgressBackgroundForOnline1.BackgroundWorker1.IsBusy Then ProgressBackgroundForOnline1.BackgroundWorker1.RunWorkerAsync()
 
             Else
                 MsgBox("Modified successfully", MsgBoxStyle.Information, "Insertion success")
@@ -734,6 +736,11 @@ ok:
             MsgBox("failed")
             con1.Close()
         End If
+        Catch ex As Exception
+            If trans.Connection IsNot Nothing Then trans.Rollback()
+            con1.Close()
+            Throw
+        End Try
 
     End Sub
 
