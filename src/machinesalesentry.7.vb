@@ -39,7 +39,7 @@ Partial Public Class machinesalesentry
     ''' </summary>
     Private Sub txtInvoiceNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtInvoiceNo.KeyDown
         If e.KeyCode = Keys.Enter Then
-            If txtInvoiceNo.Text <> "" Then
+            If txtInvoiceNo.Text.Trim <> "" Then
                 txtInvoiceNo.Text = txtInvoiceNo.Text.Trim.ToUpper
                 flag = 1
                 If txtInvoiceNo.Text.Trim.ToString.Substring(0, 1) = "A" Or txtInvoiceNo.Text.Trim.ToString.Substring(0, 1) = "a" Or txtInvoiceNo.Text.Trim.ToString.Substring(0, 1) = "B" Or txtInvoiceNo.Text.Trim.ToString.Substring(0, 1) = "b" Then
