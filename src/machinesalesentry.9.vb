@@ -138,7 +138,7 @@ Partial Public Class machinesalesentry
         lblmin.Text = se.Fetchminvalue(cboCompany.Text.Trim().ToUpper(), cboModel.Text.Trim().ToUpper())
         lblmax.Text = se.Fetchmaxvalue(cboCompany.Text.Trim().ToUpper(), cboModel.Text.Trim().ToUpper())
         lblsensitive.Text = se.Fetchsensitivity(cboCompany.Text.Trim().ToUpper(), cboModel.Text.Trim().ToUpper())
-        lblModel.Text = cboModel.SelectedText
+        lblModel.Text = cboModel.Text
     End Sub
 
     Private Sub cboCompany_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboCompany.SelectedIndexChanged
@@ -344,9 +344,9 @@ Partial Public Class machinesalesentry
                                     txtsgstt.Text = Math.Round(Val(txtsgstt.Text) + dgv.Rows(i).Cells("colsgstamt").Value, 2)
                                     txtcgstt.Text = Math.Round(Val(txtcgstt.Text) + dgv.Rows(i).Cells("colcgstamt").Value, 2)
                                 Next
-                                txtBillAmt.Text = Val(txtnetAmt.Text) + Val(txtTaxAmt.Text) + Val(txtCess.Text)
-                                txtGtot.Text = Math.Round(Val(txtTotal.Text) - Val(txtdiscount.Text), 2)
-                                txtBalAmt.Text = Math.Round(Val(txtGtot.Text) - Val(txtPaidAmt.Text), 2)
+                                txtBillAmt.Text = Val(txtTotal.Text.Trim) + Val(txtFright.Text) + Val(txtRounding.Text) + Val(txtForward.Text) + Val(txtOtStamping.Text) - Val(txtdiscount.Text.Trim)
+                                txtGtot.Text = Val(txtoldbalance.Text) + Val(txtTotal.Text.Trim) + Val(txtFright.Text) + Val(txtRounding.Text) + Val(txtForward.Text) + Val(txtOtStamping.Text) - Val(txtdiscount.Text.Trim)
+                                txtBalAmt.Text = Val(txtGtot.Text.Trim) - (Val(txtcamt.Text.Trim) + Val(txtPaidAmt.Text.Trim))
                                 ' When its text actually changes, setting this raises
                                 ' txtPaidAmt.TextChanged. That reruns changes(), which overwrites
                                 ' the bill, grand total and balance set just above.
