@@ -592,16 +592,14 @@ Public Class machinesalesentryclass
                 ' Every status=1 row is compared here in VB rather than filtered in the WHERE
                 ' clause, so the time taken grows with the size of stamping_details.
                 If company = reader.Item(0) And model = reader.Item(1) And UCase(meslno) = UCase(reader.Item(2)) Then
+                    reader.Close()
                     Return Nothing
-                Else
-                    result = Company_ModelAndMeslnoCheckD(company, model, meslno)
                 End If
             End While
-        Else
-            result = Company_ModelAndMeslnoCheckD(company, model, meslno)
         End If
         reader.Close()
         con.sqlcon.Close()
+        result = Company_ModelAndMeslnoCheckD(company, model, meslno)
         Return result
     End Function
     ''' <summary>
@@ -619,6 +617,7 @@ Public Class machinesalesentryclass
         If reader.HasRows Then
             While reader.Read
                 If UCase(company) = UCase(reader.Item(0)) And UCase(model) = UCase(reader.Item(1)) And UCase(meslno) = UCase(reader.Item(2)) Then
+                    reader.Close()
                     Return Nothing
                 Else
                     result = "Invalid machine model"
@@ -785,6 +784,7 @@ Public Class machinesalesentryclass
         Dim reader As SqlDataReader = cmd.ExecuteReader
         While reader.Read
             If reader.Item(0) = panchayath And reader.Item(1) = lmo And reader.Item(2) = lmoregion Then
+                reader.Close()
                 Return 1
             End If
         End While
@@ -1002,12 +1002,15 @@ Public Class machinesalesentryclass
             i = cmd.ExecuteNonQuery
             Return i
         Catch ex As Exception
-            ' Any failure of the full insert lands here, whatever its cause, and a shorter insert
-            ' is tried. The shorter insert leaves out stampeddate, sensitivity, Machine_ID, the
-            ' three prev* columns and the CGST/SGST columns. One such case is a stampeddate left
-            ' at Date's default value: that value is below the range of SQL Server datetime, so
+            ' A shorter insert is tried only when stampeddate is below the range of SQL Server
+            ' datetime; any other failure of the full insert goes to the caller. The shorter
+            ' insert leaves out stampeddate, sensitivity, Machine_ID, the three prev* columns and
+            ' the CGST/SGST columns. One such case is a stampeddate left at Date's default value:
             ' the first command fails before it is sent, and this one succeeds because it has no
             ' stampeddate.
+            If stampeddate >= System.Data.SqlTypes.SqlDateTime.MinValue.Value Then
+                Throw
+            End If
             Dim cmd2 As New SqlCommand("INSERT INTO machine_sale_details(invoiceno, ItemSlno, Company, Model, MeSlno, Price, TaxPer, TaxAmt, netvalue,warantystatus,certno,capacity,garanty,minvalue,maxvalue,s_choice,state,saledate,Mclass,cess)VALUES(@invoiceno, @ItemSlno, @Company, @Model, @MeSlno,@Price, @TaxPer, @TaxAmt, @netvalue,@warantystatus,@certno,@capacity,@garanty,@minvalue,@maxvalue,@s_choice,@state,@saledate,@Mclass,@cess)", con1, trans)
             cmd2.Parameters.Add("@invoiceno", SqlDbType.VarChar, 300).Value = invoiceno
             cmd2.Parameters.Add("@itemslno", SqlDbType.Int, 300).Value = itemslno
@@ -1455,7 +1458,7 @@ Public Class machinesalesentryclass
         Return i
     End Function
     Public Function updatedcaccounts(ByVal invoiceno As String, ByVal name As String, ByVal amt As String, ByVal company As String, ByVal model As String, ByVal meslno As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
-        Dim cmd As New SqlCommand("update  dcaccounts set name=@name,amt=@amt,company=@company,model=@model,meslno=@meslno where invoiceno=@invoiceno and status=0", con.sqlcon)
+        Dim cmd As New SqlCommand("update  dcaccounts set name=@name,amt=@amt,company=@company,model=@model,meslno=@meslno where invoiceno=@invoiceno and status=0", con1, trans)
         cmd.Parameters.Add("@invoiceno", SqlDbType.VarChar, 500).Value = invoiceno
         cmd.Parameters.Add("@name", SqlDbType.VarChar, 500).Value = name
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
@@ -1799,8 +1802,9 @@ Public Class machinesalesentryclass
                 While reader.Read
                     If reader.Item(0) Is DBNull.Value Then
                         getduedate = "0"
+                    Else
+                        getduedate = reader.Item(0) & ":" & Convert.ToDateTime(reader.Item(1)).Year
                     End If
-                    getduedate = reader.Item(0) & ":" & Convert.ToDateTime(reader.Item(1)).Year
                 End While
             Else
                 getduedate = "0"
@@ -2384,7 +2388,10 @@ Public Class machinesalesentryclass
         Return list
     End Function
     Public Function fetchwarrenty(ByVal company As String, ByVal model As String, ByVal meslno As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Double
-        Dim cmd As New SqlCommand("SELECT GUARANTY FROM  MECHINE_DETAILS company=@company and model=@model and meslno =@meslno and status=0", con1, trans)
+        Dim cmd As New SqlCommand("SELECT GUARANTY FROM  MECHINE_DETAILS where company=@company and model=@model and meslno =@meslno and status=0", con1, trans)
+        cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
+        cmd.Parameters.Add("@model", SqlDbType.VarChar, 500).Value = model
+        cmd.Parameters.Add("@meslno", SqlDbType.VarChar, 500).Value = meslno
         Dim wc As Double
         wc = cmd.ExecuteScalar
         Return wc
