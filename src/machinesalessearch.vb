@@ -389,7 +389,7 @@ Public Class machinesalessearch
 
             Next
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -722,15 +722,18 @@ Public Class machinesalessearch
 
         End If
 
-        dr = cmd.ExecuteReader
         Dim price As Double
-        While (dr.Read = True)
+        Try
+            dr = cmd.ExecuteReader
+            While (dr.Read = True)
 
-            price = dr(0)
+                price = dr(0)
 
-        End While
-        dr.Close()
-        con.sqlcon.Close()
+            End While
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            con.sqlcon.Close()
+        End Try
         Return price
 
     End Function
