@@ -93,7 +93,7 @@ Public Class machinesalessearchclass
                 con.sqlcon.Open()
             End If
             adp.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
             Else
                 con.sqlcon.Close()
                 Return dt
@@ -114,7 +114,7 @@ Public Class machinesalessearchclass
                 con.sqlcon.Open()
             End If
             adp.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
 
             Else
                 con.sqlcon.Close()
@@ -134,7 +134,7 @@ Public Class machinesalessearchclass
             con.sqlcon.Open()
         End If
         adp.Fill(dt)
-        If dt.Rows(0)(0) Is DBNull.Value Then
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
 
         Else
             con.sqlcon.Close()
@@ -153,7 +153,7 @@ Public Class machinesalessearchclass
                 con.sqlcon.Open()
             End If
             adp.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
 
             Else
 
@@ -177,7 +177,7 @@ Public Class machinesalessearchclass
                 con.sqlcon.Open()
             End If
             adp.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
 
             Else
                 con.sqlcon.Close()
@@ -197,7 +197,7 @@ Public Class machinesalessearchclass
                 con.sqlcon.Open()
             End If
             adp.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
 
             Else
                 con.sqlcon.Close()
@@ -240,7 +240,7 @@ Public Class machinesalessearchclass
                 con.sqlcon.Open()
             End If
             adp.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
 
             Else
                 con.sqlcon.Close()
