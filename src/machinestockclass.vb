@@ -195,7 +195,8 @@ Public Class machinestockclass
             con.sqlcon.Close()
             Return dt
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Return New DataTable
         End Try
     End Function
 
@@ -207,7 +208,7 @@ Public Class machinestockclass
             con.sqlcon.Open()
         End If
         adp.Fill(dt)
-        If dt.Rows(0)(0) Is DBNull.Value Then
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
 
         Else
             con.sqlcon.Close()
