@@ -6,17 +6,16 @@ Public Class master
     Dim trans As SqlTransaction
     Dim user As New clsUserRights
     Private Sub rb1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles rb1.KeyDown
-        ' Enter opens the module directly, without calling Main or applying the setupadmin menu
-        ' rule used by btngo.
+        ' Enter opens the module through the same path as btngo, including Main and the
+        ' setupadmin menu rule.
         If e.KeyCode = Keys.Enter Then
-            master1.lblUser.Text = lblUser.Text
-            user.SetUserRights(lblUser.Text)
-            master1.Show()
+            rb1.Checked = True
+            btngo_Click(btngo, EventArgs.Empty)
         End If
     End Sub
     Private Sub rb2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles rb2.KeyDown
         If e.KeyCode = Keys.Enter Then
-            master1.lblUser.Text = lblUser.Text
+            master2.lblUser.Text = lblUser.Text
             user.SetUserRights(lblUser.Text)
             master2.Show()
         End If
