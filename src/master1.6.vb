@@ -134,7 +134,8 @@ Partial Public Class master1
             MsgBox("Completed", MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
         Catch ex As Exception
             MsgBox(ex.Message)
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
+            con1.Close()
         End Try
 
     End Sub
@@ -242,7 +243,7 @@ Partial Public Class master1
         UserRights.Show()
     End Sub
     Private Sub ShowMenu(ByVal Flag As Boolean)
-        ' Any error, including a failed query, is swallowed, and the menus stay hidden.
+        ' Any error, including a failed query, is shown in a message, and the menus stay hidden.
         Try
             ' Everything is hidden first, so afterwards only names returned by the query are
             ' visible. A child can be visible while its parent stays hidden if the parent's name
@@ -312,7 +313,7 @@ Partial Public Class master1
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub Showall()
@@ -323,7 +324,7 @@ Partial Public Class master1
                 itm.Visible = True
                 For Each itm1 As ToolStripMenuItem In itm.DropDown.Items
                     itm1.Visible = True
-                    For Each itm2 As ToolStripMenuItem In itm.DropDown.Items
+                    For Each itm2 As ToolStripMenuItem In itm1.DropDown.Items
                         itm2.Visible = True
                         For Each itm3 As ToolStripMenuItem In itm2.DropDown.Items
                             itm3.Visible = True
