@@ -313,7 +313,8 @@ Public Class master2
             MsgBox("Completed", MsgBoxStyle.Information)
         Catch ex As Exception
             MsgBox(ex.Message)
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
+            con1.Close()
         End Try
 
     End Sub
@@ -358,7 +359,7 @@ Public Class master2
                 mnu1.Visible = True
                 For Each mnu2 In mnu1.DropDown.Items
                     mnu2.Visible = True
-                    For Each mnu3 In mnu1.DropDown.Items
+                    For Each mnu3 In mnu2.DropDown.Items
                         mnu3.Visible = True
                         For Each mnu4 In mnu3.DropDown.Items
                             mnu4.Visible = True
@@ -420,7 +421,9 @@ Public Class master2
                             If mnu2.Name.ToUpper = UCase(read.Item(0)) Then mnu2.Visible = True
                             For Each mnu3 In mnu2.DropDown.Items
                                 If mnu3.Name.ToUpper = UCase(read.Item(0)) Then mnu3.Visible = True
-
+                                For Each mnu4 In mnu3.DropDown.Items
+                                    If mnu4.Name.ToUpper = UCase(read.Item(0)) Then mnu4.Visible = True
+                                Next
                             Next
                         Next
                     Next
@@ -429,6 +432,7 @@ Public Class master2
             read.Close()
             Me.con1.Close()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
