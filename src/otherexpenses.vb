@@ -38,9 +38,10 @@ Public Class otherexpenses
                 txtamount.Clear()
                 txtamount.Focus()
             Else
+                dtp.Value = DateTime.Now
                 If cb1.Checked = False Then
-                    ' The entry date comes from dtp, which stays hidden. It keeps the value it
-                    ' started with, the current date when the picker was created. The amount is
+                    ' The entry date comes from dtp, which stays hidden. It is set to the current
+                    ' date just before the insert. The amount is
                     ' passed as trimmed text.
                     Status = oe.insertdetails1ordinary(dtp.Value.ToShortDateString, txtpurpose.Text.Trim, txtamount.Text.Trim, cboCD.Text.Trim)
                 Else
@@ -216,9 +217,9 @@ Public Class otherexpenses
                 If cb1.Checked = False Then
 
                 Else
-                    ' The amount goes through Val, so text such as "12abc" would pass as 12.
-                    ' IsNumeric above rejects that case first.
-                    Status = oe.modifydetails(Label6.Text, dtp.Value.ToShortDateString, txtpurpose.Text.Trim, Val(txtamount.Text.Trim), cboCD.Text.Trim, txtfyear.Text.Trim)
+                    ' The amount goes through CDbl, which reads the same text that IsNumeric
+                    ' above accepted.
+                    Status = oe.modifydetails(Label6.Text, dtp.Value.ToShortDateString, txtpurpose.Text.Trim, CDbl(txtamount.Text.Trim), cboCD.Text.Trim, txtfyear.Text.Trim)
                 End If
 
                 If Status = 1 Then
@@ -281,8 +282,6 @@ Public Class otherexpenses
                 End If
             Next
             Return dt
-        Catch ex As Exception
-
         Catch ex As SqlException
             Me.Close()
             login.Show()
@@ -290,6 +289,8 @@ Public Class otherexpenses
             login.Txt_user.Text = ""
             login.Focus()
             login.Txt_user.Focus()
+        Catch ex As Exception
+
         End Try
     End Function
     Public Function loadoriginaldb() As DataTable
@@ -329,8 +330,6 @@ Public Class otherexpenses
                 End If
             Next
             Return dt
-        Catch ex As Exception
-
         Catch ex As SqlException
             Me.Close()
             login.Show()
@@ -338,6 +337,8 @@ Public Class otherexpenses
             login.Txt_user.Text = ""
             login.Focus()
             login.Txt_user.Focus()
+        Catch ex As Exception
+
         End Try
     End Function
 
@@ -398,8 +399,6 @@ Public Class otherexpenses
                 End If
             Next
             Return dt
-        Catch ex As Exception
-
         Catch ex As SqlException
             Me.Close()
             login.Show()
@@ -407,6 +406,8 @@ Public Class otherexpenses
             login.Txt_user.Text = ""
             login.Focus()
             login.Txt_user.Focus()
+        Catch ex As Exception
+
         End Try
     End Function
 
@@ -446,8 +447,6 @@ Public Class otherexpenses
                     Label12.ForeColor = Color.Red
                 End If
             Next
-        Catch ex As Exception
-
         Catch ex As SqlException
             Me.Close()
             login.Show()
@@ -455,6 +454,8 @@ Public Class otherexpenses
             login.Txt_user.Text = ""
             login.Focus()
             login.Txt_user.Focus()
+        Catch ex As Exception
+
         End Try
     End Sub
 
@@ -764,8 +765,11 @@ Public Class otherexpenses
         cmd.SelectCommand.Parameters.Add("@edate", SqlDbType.DateTime).Value = dtpTo.Value.ToShortDateString()
         cmd.SelectCommand.Parameters.Add("@type", SqlDbType.NVarChar).Value = TypeValue
         cmd.SelectCommand.Parameters.Add("@purpose", SqlDbType.NVarChar).Value = PurposeValue
-        cmd.Fill(dt1)
-        con1.Close()
+        Try
+            cmd.Fill(dt1)
+        Finally
+            con1.Close()
+        End Try
         Dim rowindex As Integer
         dgv.Rows.Clear()
         dgv.Rows.Clear()
