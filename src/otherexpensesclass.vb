@@ -10,7 +10,7 @@ Public Class otherexpensesclass
     Public Function insertdetails(ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String) As Integer
         qry = ("insert into other_expenses(pdate,purpose,amount,amounttype)values(@pdate,@purpose,@amount,@amounttype)")
         Dim cmd As New SqlClient.SqlCommand(qry, cn.sqlcon)
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 500).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 500).Value = purpose
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
         cmd.Parameters.Add("@amounttype", SqlDbType.VarChar, 500).Value = amounttype
@@ -26,7 +26,7 @@ Public Class otherexpensesclass
         ' reads back.
         qry = ("insert into other_expenses(pdate,purpose,amount,amounttype,otherstatus)values(@pdate,@purpose,@amount,@amounttype,1)")
         Dim cmd As New SqlClient.SqlCommand(qry, cn.sqlcon)
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 500).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 500).Value = purpose
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
         cmd.Parameters.Add("@amounttype", SqlDbType.VarChar, 500).Value = amounttype
@@ -88,7 +88,7 @@ Public Class otherexpensesclass
             cn.sqlcon.Open()
         End If
         da.Fill(dt)
-        If dt.Rows(0).Item(0) Is DBNull.Value Then
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value Then
         Else
             cn.sqlcon.Close()
             Return dt
@@ -106,7 +106,7 @@ Public Class otherexpensesclass
             cn.sqlcon.Open()
         End If
         da.Fill(dt)
-        If dt.Rows(0).Item(0) Is DBNull.Value Then
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value Then
         Else
             cn.sqlcon.Close()
             Return dt
