@@ -16,7 +16,7 @@ Public Class otherexpensesclassnew
     Public Function insertdetails(ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String, ByVal fyear As String) As Integer
         qry = "insert into other_expenses(pdate,purpose,amount,amounttype,otherstatus,fina_year)values(@pdate,@purpose,@amount,@amounttype,1,@fina_year)"
         Dim cmd1 As SqlCommand = New SqlCommand(qry, con.dupcon)
-        cmd1.Parameters.Add("@pdate", SqlDbType.VarChar, 100).Value = pdate
+        cmd1.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         ' For VarChar the declared size caps the text sent, so a purpose longer than 100
         ' characters is cut to 100 here. The sizes on Money, BigInt, DateTime and Bit parameters
         ' have no effect.
@@ -39,7 +39,7 @@ Public Class otherexpensesclassnew
     Public Function insertdetails1(ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String, ByVal fyear As String) As Integer
         qry = "insert into other_expenses(pdate,purpose,amount,amounttype,otherstatus,fina_year)values(@pdate,@purpose,@amount,@amounttype,1,@fina_year)"
         Dim cmd1 As SqlCommand = New SqlCommand(qry, con.dupcon)
-        cmd1.Parameters.Add("@pdate", SqlDbType.VarChar, 300).Value = pdate
+        cmd1.Parameters.Add("@pdate", SqlDbType.DateTime, 300).Value = pdate
         cmd1.Parameters.Add("@purpose", SqlDbType.VarChar, 300).Value = purpose
         cmd1.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
         cmd1.Parameters.Add("@amounttype", SqlDbType.VarChar, 300).Value = amounttype
@@ -58,7 +58,7 @@ Public Class otherexpensesclassnew
     Public Function insertdetails1ordinary(ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String) As Integer
         qry = "insert into other_expenses(pdate,purpose,amount,amounttype,otherstatus)values(@pdate,@purpose,@amount,@amounttype,1)"
         Dim cmd1 As SqlCommand = New SqlCommand(qry, con.sqlcon)
-        cmd1.Parameters.Add("@pdate", SqlDbType.VarChar, 100).Value = pdate
+        cmd1.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd1.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
         cmd1.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
         cmd1.Parameters.Add("@amounttype", SqlDbType.VarChar, 100).Value = amounttype
@@ -198,10 +198,10 @@ Public Class otherexpensesclassnew
             con.dupcon.Open()
         End If
         adp.Fill(dt)
-        ' With no matching row, Rows(0) raises IndexOutOfRangeException, which is not caught here
-        ' and reaches the caller. When the first row's slno is DBNull, the empty branch runs and
-        ' the function returns Nothing. Callers therefore see a table, Nothing or an exception.
-        If dt.Rows(0).Item(0) Is DBNull.Value Then
+        ' With no matching row, the connection is closed and the empty table is returned. When
+        ' the first row's slno is DBNull, the empty branch runs and the function returns
+        ' Nothing. Callers therefore see a table or Nothing.
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value Then
         Else
             con.dupcon.Close()
             Return dt
@@ -1055,7 +1055,7 @@ Public Class otherexpensesclassnew
         cmd1.Parameters.Add("@mode", SqlDbType.VarChar, 100).Value = mode
         cmd1.Parameters.Add("@branch", SqlDbType.VarChar, 100).Value = branch
         cmd1.Parameters.Add("@accno", SqlDbType.VarChar, 100).Value = accno
-        cmd1.Parameters.Add("@chdate", SqlDbType.VarChar, 100).Value = chdate
+        cmd1.Parameters.Add("@chdate", SqlDbType.DateTime, 100).Value = chdate
         cmd1.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = fyear
         If con.dupcon.State = ConnectionState.Closed Then
             con.dupcon.Open()
