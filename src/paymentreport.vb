@@ -92,7 +92,7 @@ Public Class paymentreport
             ' give 500, 1200 and 1700.
             chqamt = Val(chqamt) + Val(dgv1.Rows(n).Cells("colchequeamt").Value)
             total = Val(total) + Val(dgv1.Rows(n).Cells("colamt").Value)
-            G_total = G_total + dgv1.Rows(n).Cells("colamt").Value + dgv1.Rows(n).Cells("colchequeamt").Value
+            G_total = G_total + Val(dgv1.Rows(n).Cells("colamt").Value) + Val(dgv1.Rows(n).Cells("colchequeamt").Value)
         Next
         lblAmt.Text = total
         lblchamt.Text = chqamt
@@ -147,7 +147,9 @@ Public Class paymentreport
             dtreport.Rows(i)("MODE") = dgv1.Rows(i).Cells("colmode").Value
             dtreport.Rows(i)("AMOUNT") = dgv1.Rows(i).Cells("colamt").Value
             dtreport.Rows(i)("CHEQUENO") = dgv1.Rows(i).Cells("colchequeno").Value
-            dtreport.Rows(i)("CHEQUEDATE") = Convert.ToDateTime(dgv1.Rows(i).Cells("colchequedate").Value).ToShortDateString()
+            If Not IsDBNull(dgv1.Rows(i).Cells("colchequedate").Value) Then
+                dtreport.Rows(i)("CHEQUEDATE") = Convert.ToDateTime(dgv1.Rows(i).Cells("colchequedate").Value).ToShortDateString()
+            End If
             dtreport.Rows(i)("CHEQUEAMOUNT") = dgv1.Rows(i).Cells("colchequeamt").Value
             dtreport.Rows(i)("PAYMODE") = dgv1.Rows(i).Cells("colpaymode").Value
             ' The totals and the date range are repeated on every row because the report table is
