@@ -34,7 +34,7 @@ Public Class pricelist
             ' grid.
             cboCompany.SelectedIndex = 0
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -54,13 +54,9 @@ Public Class pricelist
             For i As Integer = 0 To x.Count - 1
                 cboModel.Items.Add(x(i))
             Next
-            Try
-                ' This throws when the make has no models. Selecting a model fires its handler,
-                ' but the loop below replaces those rows, so the grid shows the whole make.
-                cboModel.SelectedIndex = 0
-            Catch ex As Exception
-
-            End Try
+            ' No model is shown as picked: the grid below lists the whole make, and picking a
+            ' model, the first one included, filters it.
+            cboModel.Text = ""
         End If
         dgv1.Rows.Clear()
         For i As Integer = 0 To dt.Rows.Count - 1
