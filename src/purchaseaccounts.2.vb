@@ -78,10 +78,9 @@ Partial Public Class purchaseaccounts
         Dim str3 As SqlDataReader
         str3 = cmdname.ExecuteReader()
         While str3.Read()
-            ' A null name stops the read. The function then returns Nothing rather than the names
-            ' gathered so far.
+            ' A null name is skipped and reading carries on.
             If str3(0) Is DBNull.Value Then
-                Exit Function
+                Continue While
             End If
             col.Add(str3(0))
         End While
