@@ -92,8 +92,8 @@ Partial Public Class purchaseaccounts
             End If
 
         Catch ex As Exception
-            ' This path runs when the grid load fails. Here the balance is always total minus
-            ' paid, even when CheckIsDebtor is set, and any error raised in this block is silently
+            ' This path runs when the grid load fails. Here the balance follows the same rules as
+            ' the main path, and any error raised in this block is silently
             ' ignored.
             clear1()
             Try
@@ -109,7 +109,11 @@ Partial Public Class purchaseaccounts
                 txtpaidamt.Text = Math.Round(ar.Item(1), 2)
 
 
-                txtBalance.Text = Math.Round(Val(txttotalamt.Text) - Val(txtpaidamt.Text), 2)
+                If Trn_Type <> "" AndAlso CheckIsDebtor Then
+                    txtBalance.Text = Math.Round(Val(txttotalamt.Text) + Val(txtpaidamt.Text), 2)
+                Else
+                    txtBalance.Text = Math.Round(Val(txttotalamt.Text) - Val(txtpaidamt.Text), 2)
+                End If
                 txtGtotal.Text = txtBalance.Text
 
                 txtBAmt.Text = txtGtotal.Text.Trim()
