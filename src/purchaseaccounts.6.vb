@@ -53,7 +53,9 @@ Partial Public Class purchaseaccounts
             trans.Commit()
             con1.Close()
         Catch ex As Exception
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
             con1.Close()
         End Try
         ' A zero result, including a failed check, means no cash-in-hand entry exists. The payment
@@ -378,7 +380,8 @@ Partial Public Class purchaseaccounts
             Return GetRctAmount
         Catch ex As Exception
             MsgBox(ex.Message)
-
+        Finally
+            con1.Close()
         End Try
 
 
@@ -431,6 +434,8 @@ Partial Public Class purchaseaccounts
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            con1.Close()
         End Try
     End Function
 #End Region
