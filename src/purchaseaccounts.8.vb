@@ -92,9 +92,8 @@ Public Class purchaseaccountsclass
         Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
         While dr.Read
             If dr(0) Is DBNull.Value Then
-                ' A NULL name ends the function at once, so the caller receives Nothing rather
-                ' than a partial list.
-                Exit Function
+                ' A NULL name is skipped and reading carries on.
+                Continue While
             Else
                 allids.Add(dr.Item(0))
             End If
@@ -166,6 +165,7 @@ Public Class purchaseaccountsclass
         Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
         While dr.Read
             If dr(0) Is DBNull.Value Then
+                dr.Close()
                 Exit Function
             Else
                 allids.Add(dr.Item(0))
