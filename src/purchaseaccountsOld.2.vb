@@ -131,8 +131,8 @@ Partial Public Class purchaseaccountsOld
             txtPAmt.Focus()
         Catch ex As Exception
             ' On any failure the form is cleared and the totals are loaded again without the grid;
-            ' this path always subtracts paid from total, whatever CheckIsDebtor holds, and any
-            ' error inside it is ignored.
+            ' this path applies the same balance rule as above, and any error inside it is
+            ' ignored.
             clear1()
             Try
                 If Trn_Type = "" Then
@@ -143,7 +143,11 @@ Partial Public Class purchaseaccountsOld
 
                 txttotalamt.Text = Math.Round(totals(0), 2)
                 txtpaidamt.Text = Math.Round(totals(1), 2)
-                txtBalance.Text = Math.Round(Val(txttotalamt.Text) - Val(txtpaidamt.Text), 2)
+                If Trn_Type <> "" AndAlso CheckIsDebtor = True Then
+                    txtBalance.Text = Math.Round(Val(txttotalamt.Text) + Val(txtpaidamt.Text), 2)
+                Else
+                    txtBalance.Text = Math.Round(Val(txttotalamt.Text) - Val(txtpaidamt.Text), 2)
+                End If
                 txtGtotal.Text = txtBalance.Text
                 txtBAmt.Text = txtGtotal.Text.Trim
                 btnPay.Enabled = True
