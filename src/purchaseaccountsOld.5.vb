@@ -98,8 +98,10 @@ Partial Public Class purchaseaccountsOld
                     con.dupcon.Open()
                 End If
                 Dim dr As SqlDataReader = cmd.ExecuteReader
+                Dim found As Boolean = dr.HasRows
+                dr.Close()
                 con.dupcon.Close()
-                If dr.HasRows Then
+                If found Then
 
                     fetchdetails()
                 Else
@@ -115,8 +117,10 @@ Partial Public Class purchaseaccountsOld
                     con.dupcon.Open()
                 End If
                 Dim dr As SqlDataReader = cmd.ExecuteReader
+                Dim found As Boolean = dr.HasRows
+                dr.Close()
                 con.dupcon.Close()
-                If dr.HasRows Then
+                If found Then
                     IsDebtor()
                     fetchdetails()
                     txtRctAmt.Text = GetRctAmount()
@@ -366,10 +370,11 @@ Partial Public Class purchaseaccountsOld
 
 
     ''' <summary>
-    ''' This handler runs on both check and uncheck, so it also fires when another mode is chosen.
+    ''' This handler is raised on both check and uncheck, but acts only when rb1 becomes checked.
     ''' It is the cash-only mode: cheque fields are disabled, and "nill" fills the cheque number.
     ''' </summary>
     Private Sub rb1_CheckedChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles rb1.CheckedChanged
+        If Not rb1.Checked Then Exit Sub
         txtPAmt.Clear()
         txtPAmt.Focus()
         dtpchdate.Enabled = False
@@ -404,7 +409,7 @@ Partial Public Class purchaseaccountsOld
             trans.Commit()
             con1.Close()
         Catch ex As Exception
-
+            con1.Close()
         End Try
 
         ' Cash entry stays disabled until a cash in hand amount exists for the company.
@@ -574,7 +579,9 @@ Partial Public Class purchaseaccountsOld
             trans.Commit()
             con1.Close()
         Catch ex As Exception
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection Is con1 Then
+                trans.Rollback()
+            End If
             con1.Close()
         End Try
 
