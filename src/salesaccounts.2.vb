@@ -76,7 +76,7 @@ Partial Public Class salesaccounts
         Dim datareader As SqlDataReader = namevalue.ExecuteReader()
         While datareader.Read()
             If datareader(0) Is DBNull.Value Then
-                Exit Function
+                Continue While
             End If
             collectionname.Add(datareader(0))
         End While
