@@ -22,11 +22,12 @@ Partial Public Class salesaccounts
                 con.dupcon.Open()
             End If
             dr = cmd.ExecuteReader
-
+            Dim found As Boolean = dr.HasRows
+            dr.Close()
 
             con.dupcon.Close()
             Dim selectedRowIndex As Integer
-            If dr.HasRows Then
+            If found Then
                 ' Passing short date strings drops the time of day from both pickers.
                 dt = fetchaccountdetails(cbosuper.Text.Trim(), dtpFrom.Value.ToShortDateString, dtpTo.Value.ToShortDateString)
                 For i = 0 To dt.Rows.Count - 1
@@ -111,6 +112,7 @@ Partial Public Class salesaccounts
                 cbosuper.Enabled = False
                 txtPAmt.Focus()
             Catch ex1 As Exception
+                MsgBox(ex1.Message, MsgBoxStyle.Critical)
 
             End Try
         End Try
@@ -161,7 +163,7 @@ Partial Public Class salesaccounts
 
 
             End While
-            dr.Close()
+            dr1.Close()
             con.sqlcon.Close()
             array = arr
             Return array
