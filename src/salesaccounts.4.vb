@@ -216,19 +216,9 @@ Partial Public Class salesaccounts
                 bankcredit = bank.fetchcreditamountduplicate
 
                 ' balanceamount is credits minus debits. For example, credits of 100000 and debits
-                ' of 950000 give -850000, which is blocked because 850000 >= 800000. A positive
-                ' balance is blocked only when it is above 800000.
+                ' of 950000 give -850000, which is blocked because 850000 >= 800000.
                 balanceamount = bankcredit - bankamount
-                If balanceamount >= 0 Then
-
-
-                    If balanceamount > 800000 Then
-                        MsgBox("Your OD limit is 800000 only", MsgBoxStyle.Information, "Bank_Details")
-                        Exit Sub
-
-                    End If
-
-                Else
+                If balanceamount < 0 Then
 
                     If -(balanceamount) >= 800000 Then
                         MsgBox("Your OD limit is 800000 only", MsgBoxStyle.Information, "Bank_Details")
@@ -279,10 +269,12 @@ Partial Public Class salesaccounts
                     ' checking the cheque number is duplicated
                     Dim Type As String
                     Type = bank.duplication_check_dup(txtcno.Text.Trim, txtbank.Text.Trim.ToUpper, lblid.Text.Trim, con1, trans)
-                    If status = 1 Then
+                    If Type = "Exist" Then
 
 
                         MsgBox("Invalid Cheque", MsgBoxStyle.Information, "Sales Account")
+                        trans.Rollback()
+                        con1.Close()
                         Exit Sub
 
                     End If
@@ -522,12 +514,18 @@ Partial Public Class salesaccounts
                         ' above used lblid, so the next receipt gets its own.
                         lblid.Text = op.gen_id_SA
 
+                    Else
+                        trans.Rollback()
+                        con1.Close()
                     End If
+                Else
+                    trans.Rollback()
+                    con1.Close()
                 End If
 
 
             Catch ex As Exception
-                trans.Rollback()
+                If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
                 con1.Close()
                 MsgBox("Failed..!")
             End Try
