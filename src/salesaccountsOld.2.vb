@@ -111,7 +111,9 @@ Partial Public Class salesaccountsOld
             ' The reader is used only to test that the customer exists; the entries themselves
             ' come from fetchaccountdetails.
             Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
-            If dr.HasRows Then
+            Dim found As Boolean = dr.HasRows
+            dr.Close()
+            If found Then
                 ' Dates are passed as short date strings, so their format follows the current
                 ' culture.
                 dt = fetchaccountdetails(cbosuper.Text.Trim, dtpFrom.Value.ToShortDateString, dtpTo.Value.ToShortDateString)
@@ -179,6 +181,7 @@ Partial Public Class salesaccountsOld
                 cbosuper.Enabled = False
                 txtPAmt.Focus()
             Catch ex1 As Exception
+                MsgBox(ex1.Message, MsgBoxStyle.Critical)
 
             End Try
         End Try
