@@ -69,7 +69,7 @@ Public Class salesaccountsclass
         dr = cmd.ExecuteReader
         While dr.Read()
             If dr(0) Is DBNull.Value Then
-                Exit Function
+                Continue While
             Else
                 str.Add(dr(0))
             End If
@@ -125,7 +125,7 @@ Public Class salesaccountsclass
 
         While dr.Read()
             If dr(0) Is DBNull.Value Then
-                Exit Function
+                Continue While
             Else
                 str.Add(dr(0))
             End If
@@ -297,7 +297,7 @@ Public Class salesaccountsclass
 
         End While
 
-        dr.Close()
+        dr1.Close()
         cn.sqlcon.Close()
         arr = arr1
         Return arr
