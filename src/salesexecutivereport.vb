@@ -166,6 +166,8 @@ Public Class salesexecutivereport
             con1.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            con1.Close()
         End Try
     End Sub
 
