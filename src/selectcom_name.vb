@@ -48,8 +48,11 @@ Public Class selectcom_name
         Dim dainward As SqlDataAdapter = New SqlDataAdapter("Select company from dbpath where status=0 ", cn)
         If cn.State = ConnectionState.Closed Then cn.Open()
         Dim dtinward As New DataTable
-        dainward.Fill(dtinward)
-        cn.Close()
+        Try
+            dainward.Fill(dtinward)
+        Finally
+            cn.Close()
+        End Try
         Return dtinward
     End Function
 
