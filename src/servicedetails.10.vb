@@ -87,10 +87,13 @@ Partial Public Class servicedetails
         com.Parameters.Add("@model", SqlDbType.VarChar, 500).Value = model
         com.Parameters.Add("@slno", SqlDbType.VarChar, 500).Value = slno
         Dim dr As SqlDataReader = com.ExecuteReader
-        While dr.Read
-            FetchMachineID = dr.Item(0)
-        End While
-        dr.Close()
+        Try
+            While dr.Read
+                FetchMachineID = dr.Item(0)
+            End While
+        Finally
+            dr.Close()
+        End Try
         ' With no rows, the result is Nothing, and VB treats Nothing = "" as True, so the fallback
         ' to customer_records runs. If neither table matches, Nothing is returned.
         If FetchMachineID = "" Then
