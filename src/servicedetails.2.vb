@@ -140,6 +140,14 @@ Partial Public Class servicedetails
             ' Returns Nothing if the query or any field assignment throws.
             Return cmp
         Catch ex As Exception
+            lblEngg.Text = ""
+            txtcustname.Text = ""
+            txtPlace.Text = ""
+            txtphone.Text = ""
+            txtcomplaint.Text = ""
+            txtcustaddress.Text = ""
+            Button1.Enabled = False
+            MsgBox(ex.Message)
 
         End Try
     End Function
