@@ -183,6 +183,7 @@ Partial Public Class servicedetails
                If verifiedstatus = "yes" Then
                   For sval = 0 To dgviewspares.Rows.Count - 2
                      q = sp.reducestockService(dgviewspares.Rows(sval).Cells("colCategory").Value, dgviewspares.Rows(sval).Cells("colSubCategory").Value, dgviewspares.Rows(sval).Cells("colSpare").Value.ToString, dgviewspares.Rows(sval).Cells(5).Value, dgviewspares.Rows(sval).Cells("colBatchcode").Value, lblEngg.Text.Trim, con1, trans)
+                     If q <= 0 Then Exit For
 
                      j = insertsparedetails(dgviewspares.Rows(sval).Cells("colcode").Value.ToString, dgviewspares.Rows(sval).Cells("colSpare").Value.ToString, dgviewspares.Rows(sval).Cells("colqty").Value, dgviewspares.Rows(sval).Cells("colup").Value, dgviewspares.Rows(sval).Cells("coltax").Value, dgviewspares.Rows(sval).Cells("coltamt").Value, dgviewspares.Rows(sval).Cells("colBatchcode").Value, txtCmpNo.Text.Trim, dgviewspares.Rows(sval).Cells("colCategory").Value, dgviewspares.Rows(sval).Cells("colSubCategory").Value, con1, trans)
                   Next
@@ -191,7 +192,8 @@ Partial Public Class servicedetails
                End If
             End If
 
-            ' q holds the result of the last reduceStockService call in the loop.
+            ' q holds the result of the last reduceStockService call in the loop, which stops at
+            ' the first spare whose stock reduction fails.
             If q > 0 Then
 nospareusedservice:
                ' Stamp details are written only for a new machine. Otherwise control jumps to the
@@ -263,6 +265,7 @@ nomlmidentry:
                   Else
                      p = 1
                   End If
+                  If p <> 1 Then Exit For
                Next
             End If
             ' p = 1 is the condition for posting cash and committing. Any other value rolls back
@@ -274,6 +277,8 @@ nomlmidentry:
                cashstatus = cash.cashstatuscheck(com.fetch_company, con1, trans)
                If cashstatus = 0 Then
                   MsgBox("please do the cashinhand entry", MsgBoxStyle.Information, "cash in hand entry")
+                  trans.Rollback()
+                  con1.Close()
                   Exit Sub
                End If
                cash.addcashinhand(com.fetch_companyTrans(con1, trans), Val(txttotalamount.Text), con1, trans)
@@ -292,7 +297,7 @@ nomlmidentry:
                ' user gets a plain completion message.
                If exp <> "" Then
                   ProgressBackgroundForOnline1.ProgressBar1.Value = 0
-                  ProgressBackgroundForOnline1.BackgroundWorker1.RunWorkerAsync()
+                  If Not ProgressBackgroundForOnline1.BackgroundWorker1.IsBusy Then ProgressBackgroundForOnline1.BackgroundWorker1.RunWorkerAsync()
                Else
                   MsgBox("The work has been completed ", MsgBoxStyle.Information, "Completed")
                End If
@@ -308,8 +313,8 @@ nomlmidentry:
             End If
          Catch ex As Exception
             ' Any exception inside the transaction rolls back all inserts and stock changes made
-            ' so far.
-            trans.Rollback()
+            ' so far, unless it was already committed.
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
             con1.Close()
             MsgBox("failed!..Try Again")
          End Try
