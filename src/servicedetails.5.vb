@@ -10,6 +10,7 @@ Partial Public Class servicedetails
                 ' A click in column 2 loads the categories for that engineer.
                 LoadCategory(dgviewspare.CurrentRow.Cells("colsname").Value)
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Information, "Category")
             End Try
         Else
             Button1.Enabled = True
@@ -83,7 +84,7 @@ Partial Public Class servicedetails
                 ' Rows.Count - 2 skips the trailing new-row placeholder. A spare counts as a
                 ' duplicate only when both its name and its batch code match an existing row.
                 For i = 0 To dgviewspares.Rows.Count - 2
-                    If dgviewspares.Rows().Item(i).Cells(4).Value = cmbspare.Text And dgviewspares.Rows().Item(i).Cells("colBatchcode").Value = cbobcode.Text Then
+                    If dgviewspares.Rows().Item(i).Cells(4).Value = cmbspare.Text.Trim.ToUpper And dgviewspares.Rows().Item(i).Cells("colBatchcode").Value = cbobcode.Text Then
                         MsgBox("Item already entered")
                         cmbspare.Text = ""
                         Try
@@ -192,9 +193,10 @@ Partial Public Class servicedetails
                     End If
 
                 End If
-                ' Once only the placeholder remains, both totals are reset to zero.
+                ' Once only the placeholder remains, the spare cost is reset to zero and the total
+                ' keeps the service charge and verification fee.
                 If dgviewspares.Rows.Count = 1 Then
-                    txttotalamount.Text = 0
+                    txttotalamount.Text = Val(txtservicecharge.Text) + Val(txtverification.Text)
                     txtsparecost.Text = 0
                 End If
             End If
@@ -334,11 +336,13 @@ Partial Public Class servicedetails
 
                 MsgBox("Complaint cancelled failed", MsgBoxStyle.Information, "")
             End If
-        Catch ex As SqlException
-            ' A SQL failure rolls back both updates, so neither table is left half-cancelled.
-            trans.Rollback()
+        Catch ex As Exception
+            ' A failure rolls back both updates, so neither table is left half-cancelled.
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
             con1.Close()
-
+            MsgBox("Complaint cancel failed: " & ex.Message, MsgBoxStyle.Information, "Cancel Service")
         End Try
 
     End Sub
