@@ -120,6 +120,7 @@ Partial Public Class servicedetails
         ' Prints one copy, uncollated, of page 1 through page 1, so only the first page is
         ' printed.
         report.PrintToPrinter(1, False, 1, 1)
+        report.Close()
     End Sub
     Private Sub txtverification_KeyDown(sender As Object, e As KeyEventArgs) Handles txtverification.KeyDown
         If (e.KeyCode = Keys.Enter) Then
@@ -468,11 +469,13 @@ Partial Public Class servicedetails
                     rbno1.Checked = True
                 End If
                 txtcno.Text = reader(23)
+                reader.Close()
                 Return
             End While
             txtcomplaint.ReadOnly = True
 
         End If
+        reader.Close()
 
     End Sub
 
