@@ -128,6 +128,7 @@ Partial Public Class servicedetails
             ' Every call below that receives con1 and trans becomes permanent only at the Commit
             ' on 230.
             trans = con1.BeginTransaction
+            Try
 
 
             ' Cash state is switched on before any cash entry is posted in this transaction.
@@ -251,7 +252,9 @@ Partial Public Class servicedetails
             If adretail = 0 Then
 
                 MsgBox("please do the cashinhand entry", MsgBoxStyle.Information, "cash in hand entry")
-                ' This leaves without committing the transaction opened at 123.
+                ' This rolls back the transaction opened at 123 and leaves.
+                trans.Rollback()
+                con1.Close()
                 Exit Sub
             Else
                 ' Cash in hand is re-posted as a difference. The old total in txtmodTotal comes
@@ -267,6 +270,12 @@ Partial Public Class servicedetails
             cr.updateprintcomplaint(dgviewspare.CurrentRow.Cells("colCust").Value.ToString.Trim, dgviewspare.CurrentRow.Cells("coladdress").Value.ToString.Trim, dgviewspare.CurrentRow.Cells("colplace").Value.ToString.Trim, dgviewspare.CurrentRow.Cells("colphone").Value.ToString.Trim, dgviewspare.CurrentRow.Cells("cxolComapny").Value.ToString.Trim, dgviewspare.CurrentRow.Cells("colModel").Value.ToString.Trim, dgviewspare.CurrentRow.Cells("colslno").Value.ToString.Trim, CDbl(txtservicecharge.Text.Trim), dtppDate.Value.ToShortDateString, Val(txtsparecost.Text), Val(txtIncentive.Text), con1, trans)
             trans.Commit()
             con1.Close()
+            Catch ex As Exception
+                If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
+                Throw
+            Finally
+                con1.Close()
+            End Try
             Dim localconstr As String
             localconstr = ""
             localconstr = con.getconnstr()
@@ -274,7 +283,7 @@ Partial Public Class servicedetails
             ' completion is confirmed right away.
             If localconstr <> "" Then
                 ProgressBackgroundForOnline1.ProgressBar1.Value = 0
-                ProgressBackgroundForOnline1.BackgroundWorker1.RunWorkerAsync()
+                If Not ProgressBackgroundForOnline1.BackgroundWorker1.IsBusy Then ProgressBackgroundForOnline1.BackgroundWorker1.RunWorkerAsync()
             Else
 
                 MsgBox("The work has been completed ", MsgBoxStyle.Information, "Completed")
