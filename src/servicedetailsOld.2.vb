@@ -73,7 +73,7 @@ Partial Public Class servicedetailsOld
 #Region "Loads the Miscept Details"
 
     Sub loadreport()
-        ' Any error here ends the fill with no message, leaving the rows added so far in the grid.
+        ' Any error here ends the fill with a message, leaving the rows added so far in the grid.
         Try
             Dim dt As New DataTable
             Dim index As Integer
@@ -115,6 +115,7 @@ Partial Public Class servicedetailsOld
 
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 #End Region
