@@ -143,9 +143,10 @@ Partial Public Class servicedetailsOld
                     If hs = "yes" Then
                         'sparedetails
                         For sid = 0 To dgviewspares.Rows.Count - 2
-                            ' sprid is overwritten for each row, so the check after this loop sees
-                            ' only the final row's result from reducing the engineer's stock.
+                            ' The loop stops at the first row whose stock reduction fails, so the
+                            ' check after this loop sees that failure.
                             sprid = sp.reducestockService(dgviewspares.Rows(sid).Cells("colCategory").Value, dgviewspares.Rows(sid).Cells("colSubCategory").Value, dgviewspares.Rows(sid).Cells("colSpare").Value.ToString, dgviewspares.Rows(sid).Cells(5).Value, dgviewspares.Rows(sid).Cells("colBatchcode").Value, lblEngg.Text.Trim, con1, trans)
+                            If sprid <= 0 Then Exit For
                             ''sparedetails
                             spdid = insertsparedetails(dgviewspares.Rows(sid).Cells("colcode").Value.ToString, dgviewspares.Rows(sid).Cells("colSpare").Value.ToString, dgviewspares.Rows(sid).Cells("colqty").Value, dgviewspares.Rows(sid).Cells("colup").Value, dgviewspares.Rows(sid).Cells("coltax").Value, dgviewspares.Rows(sid).Cells("coltamt").Value, dgviewspares.Rows(sid).Cells("colBatchcode").Value, txtComplaintRegno.Text.Trim, dgviewspares.Rows(sid).Cells("colCategory").Value, dgviewspares.Rows(sid).Cells("colSubCategory").Value, con1, trans)
                         Next
@@ -203,6 +204,8 @@ Partial Public Class servicedetailsOld
                     cashst = cash.cashstatuscheck(com.fetch_company, con1, trans)
                     If cashst = 0 Then
                         MsgBox("please do the cashinhand entry", MsgBoxStyle.Information, "cash in hand entry")
+                        trans.Rollback()
+                        con1.Close()
                         Exit Sub
                     End If
                     ' The full total amount goes into cash in hand, and the cash transaction is
@@ -255,7 +258,7 @@ Partial Public Class servicedetailsOld
 
                         ' The worker runs asynchronously, so the form is cleared and reloaded
                         ' while the copy is still running.
-                        ProgressBackgroundForOnline1.BackgroundWorker1.RunWorkerAsync()
+                        If Not ProgressBackgroundForOnline1.BackgroundWorker1.IsBusy Then ProgressBackgroundForOnline1.BackgroundWorker1.RunWorkerAsync()
 
                     Else
                         MsgBox("The work has been completed ", MsgBoxStyle.Information, "Completed")
@@ -265,6 +268,8 @@ Partial Public Class servicedetailsOld
                     assignwork_Load(sender, e)
 
                 Else
+                    trans.Rollback()
+                    con1.Close()
                     MsgBox("failed")
                 End If
             End If
@@ -272,6 +277,11 @@ Partial Public Class servicedetailsOld
         Catch ex As SqlClient.SqlException
             ' Any SQL error closes this form and returns to login. Other exception types are not
             ' caught here.
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
+            con1.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
             Me.Close()
             login.Show()
         End Try
