@@ -10,8 +10,9 @@ Partial Public Class servicedetailsOld
             Button1.Enabled = True
             bntcompleted.Enabled = True
             dgviewspare.CurrentRow.Selected = True
-            ' A null cell raises NullReferenceException, which is swallowed. Fields filled before
-            ' that point keep their values, and the rest keep earlier text.
+            ' A null cell raises NullReferenceException, which is reported and the row's buttons
+            ' are disabled. Fields filled before that point keep their values, and the rest keep
+            ' earlier text.
             Try
 
                 txtcustname.Text = ""
@@ -70,13 +71,16 @@ Partial Public Class servicedetailsOld
                 LoadCategory(dgviewspare.CurrentRow.Cells("colsname").Value)
                 LoadSubCategory(dgviewspare.CurrentRow.Cells("colsname").Value)
             Catch ex As NullReferenceException
+                Button1.Enabled = False
+                bntcompleted.Enabled = False
+                MsgBox(ex.Message)
             Catch ex As SqlException
                 ' The form is closed before the error message is shown.
                 Me.Close()
                 MsgBox(ex.Message)
             End Try
         End If
-        txtservicecharge.Enabled = True
+        If dgviewspare.Columns(e.ColumnIndex).Name <> "btnselect" Then txtservicecharge.Enabled = True
     End Sub
 
     Private Sub rbyes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbyes.CheckedChanged
@@ -135,7 +139,7 @@ Partial Public Class servicedetailsOld
 
                 ' A row is a duplicate only when both spare and batch code match, so the same
                 ' spare from another batch is accepted.
-                If dgviewspares.Rows(j).Cells(4).Value = cmbspare.Text And dgviewspares.Rows(j).Cells("colBatchcode").Value = cbobcode.Text Then
+                If dgviewspares.Rows(j).Cells(4).Value = cmbspare.Text.Trim.ToUpper And dgviewspares.Rows(j).Cells("colBatchcode").Value = cbobcode.Text.Trim Then
                     MsgBox("Item already entered")
                     cmbspare.Text = ""
                     Try
@@ -232,7 +236,7 @@ Partial Public Class servicedetailsOld
                     ' A count of 1 means only the placeholder row is left, so both totals reset to
                     ' 0.
                     If dgviewspares.Rows.Count = 1 Then
-                        txttotalamount.Text = 0
+                        txttotalamount.Text = Val(txtservicecharge.Text) + Val(txtverification.Text)
                         txtsparecost.Text = 0
                     End If
 
@@ -246,6 +250,7 @@ Partial Public Class servicedetailsOld
                 txtsparecost.Text = Val(txtsparecost.Text) + dgviewspares.Rows(i).Cells("coltamt").Value
 
             Next
+            txttotalamount.Text = Val(txtservicecharge.Text) + Val(txtverification.Text) + Val(txtsparecost.Text)
         Catch ex As InvalidOperationException
 
         Catch ex As NullReferenceException
@@ -447,12 +452,12 @@ Partial Public Class servicedetailsOld
         End Try
     End Sub
     Sub serviceprint()
+        Dim repo As ReportDocument = Nothing
 
         Try
 
             Dim dad, dad1 As SqlDataAdapter
             Dim dta, dta1 As DataTable
-            Dim repo As ReportDocument
             dta = New DataTable
             dta1 = New DataTable
             repo = New ReportDocument
@@ -481,6 +486,8 @@ Partial Public Class servicedetailsOld
                 MsgBox("There is no records to print")
                 Exit Sub
             End If
+            repo.Close()
+            repo.Dispose()
             repo = New serviceprintreportOld() ' create object for normal report
             ' Table indexes must follow the report's own table order: service rows first, company
             ' details second.
@@ -492,6 +499,11 @@ Partial Public Class servicedetailsOld
         Catch ex As Exception
             MsgBox(ex.Message)
 
+        Finally
+            If repo IsNot Nothing Then
+                repo.Close()
+                repo.Dispose()
+            End If
         End Try
 
     End Sub
