@@ -334,6 +334,7 @@ Partial Public Class servicedetailsOld
             ' The complaint is locked only when a record was found.
             txtcomplaint.ReadOnly = True
         End If
+        reader.Close()
 
     End Sub
 
@@ -367,6 +368,7 @@ Partial Public Class servicedetailsOld
                 dgviewspares.Rows(index).Cells("colSubCategory").Value = reader(9)
             End While
         End If
+        reader.Close()
 
     End Sub
 
