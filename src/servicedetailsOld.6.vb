@@ -86,6 +86,7 @@ Partial Public Class servicedetailsOld
 
                 con1.Open()
                 trans = con1.BeginTransaction
+                Try
                 ' When the cash state check returns 0, the state is changed first, inside the same
                 ' transaction as every step below.
                 chk = cash.checkcashstate(com.fetch_companyTrans(con1, trans), con1, trans)
@@ -179,6 +180,7 @@ Partial Public Class servicedetailsOld
                 ' When no cash-in-hand entry exists, the user is told to make one and the save
                 ' stops here, before the commit.
                 If chk = 0 Then
+                    trans.Rollback()
                     MsgBox("please do the cashinhand entry", MsgBoxStyle.Information, "cash in hand entry")
                     Exit Sub
                 End If
@@ -202,6 +204,12 @@ Partial Public Class servicedetailsOld
                 ' Every step above that was given trans becomes permanent here, together.
                 trans.Commit()
                 con1.Close()
+                Catch ex As Exception
+                    If trans.Connection IsNot Nothing Then trans.Rollback()
+                    Throw
+                Finally
+                    con1.Close()
+                End Try
                 '''''''''''''''''''''''''online transaction trigger'''''''''''''''''''
                 Dim stroff As String = ""
                 stroff = con.getconnstr()
@@ -212,7 +220,7 @@ Partial Public Class servicedetailsOld
                     With ProgressBackgroundForOnline1
                         .Label5.Text = "Online Connection attained!.. updatation started.."
                         .ProgressBar1.Value = 0
-                        .BackgroundWorker1.RunWorkerAsync()
+                        If Not .BackgroundWorker1.IsBusy Then .BackgroundWorker1.RunWorkerAsync()
                     End With
 
                 Else
