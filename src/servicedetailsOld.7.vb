@@ -52,12 +52,13 @@ Partial Public Class servicedetailsOld
     'Show incentives yes or no 
     Private Function Enable_Incentive() As Boolean
         Dim flag As Boolean
+        Dim datareader As SqlDataReader = Nothing
         Try
             If con.dupcon().State = ConnectionState.Closed Then
                 con.dupcon().Open()
             End If
             Dim cmd As New SqlCommand("select show_incentive from companymaster ", con.sqlcon())
-            Dim datareader As SqlDataReader = cmd.ExecuteReader()
+            datareader = cmd.ExecuteReader()
             ' Every row is read and the last one wins; with no rows, or after an error shown in a
             ' message box, the result stays False unless a row was read first.
             While (datareader.Read())
@@ -67,6 +68,7 @@ Partial Public Class servicedetailsOld
             con.dupcon().Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+            If datareader IsNot Nothing Then datareader.Close()
 
         End Try
 
