@@ -21,7 +21,7 @@ Public Class servicedetailsclass
             End If
             sda.Fill(dtp)
 
-            If dtp.Rows(0).Item(0) Is System.DBNull.Value Then
+            If dtp.Rows.Count = 0 OrElse dtp.Rows(0).Item(0) Is System.DBNull.Value Then
             Else
                 con.sqlcon.Close()
                 Return dtp
@@ -66,7 +66,7 @@ Public Class servicedetailsclass
         End If
         ' sqlcon stays open after this returns.
         sda.Fill(dtp)
-        If dtp.Rows(0).Item(0) Is System.DBNull.Value Then
+        If dtp.Rows.Count = 0 OrElse dtp.Rows(0).Item(0) Is System.DBNull.Value Then
         Else
             Return dtp
         End If
@@ -174,7 +174,7 @@ Public Class servicedetailsclass
     Public Function getmaximumqty(ByVal itemname As String, ByVal bcode As String) As Integer
         Dim stkint As Integer = 0
         ' MAX gives a single row, so the loop runs at most once; with no matching stock the result
-        ' stays 0 only if the database returns no row.
+        ' is NULL and stkint stays 0.
         Dim cmd2 As New SqlClient.SqlCommand("select max(quantity) from spares_stock where itemname=@itemname and batchcode=@batchcode and status=0", con.sqlcon)
         cmd2.Parameters.Add("@itemname", SqlDbType.VarChar, 300).Value = itemname
         cmd2.Parameters.Add("@batchcode", SqlDbType.VarChar, 300).Value = bcode
@@ -185,7 +185,7 @@ Public Class servicedetailsclass
         dr = cmd2.ExecuteReader
 
         While dr.Read
-            stkint = dr(0)
+            If Not dr.IsDBNull(0) Then stkint = dr(0)
         End While
         dr.Close()
         con.sqlcon.Close()
@@ -209,7 +209,7 @@ Public Class servicedetailsclass
         dr = cmd2.ExecuteReader
 
         While dr.Read
-            stkint = dr(0)
+            If Not dr.IsDBNull(0) Then stkint = dr(0)
         End While
         dr.Close()
         con.sqlcon.Close()
