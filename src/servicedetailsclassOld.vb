@@ -22,10 +22,9 @@ Public Class servicedetailsclassOld
                 con.sqlcon.Open()
             End If
             da.Fill(dt)
-            ' With no matching rows, Rows(0) throws. The Catch swallows that, and so does an early
-            ' Exit Try, so the function returns Nothing and the connection is not closed. Callers
-            ' must check for Nothing rather than an empty table.
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            ' With no matching rows the empty table is returned; an error, or a NULL first
+            ' column (the early Exit Try), returns Nothing.
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
                 Exit Try
             End If
             con.sqlcon.Close()
@@ -163,9 +162,9 @@ Public Class servicedetailsclassOld
         End If
         Dim dr As SqlDataReader = cmd.ExecuteReader()
         While dr.Read()
-            ' MAX returns one row even when nothing matches, holding NULL in that case, so this
-            ' assignment throws on an unknown item or batch.
-            qty = dr(0)
+            ' MAX returns one row even when nothing matches, holding NULL in that case, and qty
+            ' then stays 0.
+            If Not dr.IsDBNull(0) Then qty = dr(0)
         End While
         dr.Close()
         con.sqlcon.Close()
@@ -175,7 +174,7 @@ Public Class servicedetailsclassOld
         Dim Qty As Integer = 0
         ' This is the engineer's available quantity for the batch, summed over all matching rows.
         ' Transfers of 10 and 5 with 3 used give 12. With no matching row the sums are NULL, and
-        ' assigning that to an Integer throws.
+        ' Qty stays 0.
         Dim cmd As New SqlCommand("SELECT sum(trn_qty)-sum(used_qty) " & _
 "FROM  eng_stock where itemname=@itemname and batchcode=@batchcode and category=@category and Subcategory=@Subcategory and engname=@purpose ", con.dupcon)
         cmd.Parameters.Add("@itemname", SqlDbType.VarChar, 300).Value = itemname
@@ -189,7 +188,7 @@ Public Class servicedetailsclassOld
         End If
         Dim dr As SqlDataReader = cmd.ExecuteReader()
         While dr.Read()
-            Qty = dr(0)
+            If Not dr.IsDBNull(0) Then Qty = dr(0)
         End While
         dr.Close()
         con.sqlcon.Close()
