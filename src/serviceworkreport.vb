@@ -31,7 +31,7 @@ Public Class serviceworkreport
         End Try
     End Sub
     ''' <summary>
-    ''' Errors are swallowed here, so on failure the list may hold only "ALL".
+    ''' Errors are passed on to the Load handler, which shows them and runs no search.
     ''' </summary>
     Sub loadengineer()
         Dim ar As ArrayList
@@ -47,6 +47,7 @@ Public Class serviceworkreport
             ' Selecting "ALL" makes the first search cover every engineer.
             cboengineer.SelectedIndex = 0
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     'get the work report for the slected update.................................
@@ -67,7 +68,7 @@ Public Class serviceworkreport
             sa.SelectCommand.Parameters.Add("@todate", SqlDbType.DateTime, 100).Value = dtpTodate.Value.ToShortDateString
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             sa.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
             End If
             con.sqlcon.Close()
             For i As Integer = 0 To dt.Rows.Count - 1 Step +1
@@ -94,6 +95,7 @@ Public Class serviceworkreport
                 dgviewdetails.Rows(k).Cells(15).Value = dt.Rows(i)(14)
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Function
     'get the work report for the slected update..............
@@ -132,6 +134,7 @@ Public Class serviceworkreport
                 dgviewdetails.Rows(k).Cells(15).Value = dt.Rows(i)(14)
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Function
     Private Sub bntSearch_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntSearch.Click
@@ -201,6 +204,7 @@ Public Class serviceworkreport
                     dgvD.Rows(k).Cells(3).Value = dt.Rows(i)(2)
                 Next
             Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
         End If
     End Sub
