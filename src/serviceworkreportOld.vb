@@ -37,6 +37,7 @@ Public Class serviceworkreportOld
             ' Load runs its own.
             cboengineer.SelectedIndex = 0
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -44,8 +45,8 @@ Public Class serviceworkreportOld
     Public Function GetCompleteReport()
         Try
             Dim dt As New DataTable
-            ' Errors in the loop below are swallowed, so the grid can be left empty or partly
-            ' filled.
+            ' Errors in the loop below are passed on to the caller, so the grid can be left empty
+            ' or partly filled.
             dgviewdetails.Rows.Clear()
 
             dt = wk.loadreportbyall(dtpFromdate.Value.ToShortDateString, dtpTodate.Value.ToShortDateString)
@@ -75,6 +76,7 @@ Public Class serviceworkreportOld
 
             Next
         Catch ex As Exception
+            Throw
         End Try
     End Function
 
@@ -107,6 +109,7 @@ Public Class serviceworkreportOld
                 dgviewdetails.Rows(n).Cells("colIncentive").Value = dt.Rows(I)(14)
             Next
         Catch ex As Exception
+            Throw
         End Try
     End Function
     Private Sub bntSearch_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntSearch.Click
