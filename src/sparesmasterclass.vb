@@ -115,7 +115,7 @@ Public Class sparesmasterclass
                 con.sqlcon.Open()
             End If
             da.Fill(dt)
-            If dt.Rows(0).Item(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value Then
                 Exit Try
             Else
                 con.sqlcon.Close()
