@@ -282,12 +282,7 @@ Partial Public Class SPARESPURCHASEENTRY
             ccredit = bank.fetchcreditamountduplicate()
             bal = ccredit - cdebit
 
-            If bal >= 0 Then
-                If bal > 800000 Then
-                    MsgBox("Your OD limit is 800000 only", MsgBoxStyle.Information, "Bank_Details")
-                    Exit Sub
-                End If
-            Else
+            If bal < 0 Then
 
                 If -bal >= 800000 Then
                     MsgBox("Your OD limit is 800000 only", MsgBoxStyle.Information, "Bank_Details")
@@ -359,10 +354,11 @@ Partial Public Class SPARESPURCHASEENTRY
             If ck = 1 Then
                 Dim counter As Integer = 0
 
-                ' Runs to Count - 2, so the last grid row is never written. Item_detail keeps only
-                ' the final row's result, and that alone decides whether the stock step runs.
+                ' Runs to Count - 2, so the last grid row is never written. A failed row stops the
+                ' loop, and Item_detail then decides whether the stock step runs.
                 For counter = 0 To dgv.Rows.Count - 2
                     Item_detail = sp.insertpurchasedetails(lblPNo.Text, Val(dgv.Rows(counter).Cells("colslno").Value), dgv.Rows(counter).Cells("colCategory").Value.ToString(), dgv.Rows(counter).Cells("colSubCategory").Value.ToString(), dgv.Rows(counter).Cells("colitemname").Value, dgv.Rows(counter).Cells("colitemcode").Value, dgv.Rows(counter).Cells("colquantity").Value, dgv.Rows(counter).Cells("colactualamount").Value, dgv.Rows(counter).Cells("coltaxamt").Value, dgv.Rows(counter).Cells("colSprice").Value, dgv.Rows(counter).Cells("colSaletax").Value, dgv.Rows(counter).Cells("colBcode").Value, dgv.Rows(counter).Cells("coltax").Value, dtppDate.Value.ToShortDateString, CDbl(dgv.Rows(counter).Cells("colCGST").Value), CDbl(dgv.Rows(counter).Cells("colSGST").Value), CDbl(dgv.Rows(counter).Cells("colcgstamt").Value), CDbl(dgv.Rows(counter).Cells("colsgstamt").Value), con1, trans)
+                    If Item_detail <= 0 Then Exit For
                 Next
 
             End If
@@ -488,7 +484,7 @@ Partial Public Class SPARESPURCHASEENTRY
             End If
         Catch ex As Exception
             ' Any exception in the chain undoes every write made since BeginTransaction.
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
             con1.Close()
             MsgBox(ex.Message)
         End Try
