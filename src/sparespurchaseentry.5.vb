@@ -177,9 +177,7 @@ Partial Public Class SPARESPURCHASEENTRY
 
             End If
         Catch ex As SqlException
-            ' Any SqlException closes this form and returns to the login form.
-            Me.Close()
-            login.Show()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Database Error")
         End Try
 
     End Sub
@@ -189,8 +187,9 @@ Partial Public Class SPARESPURCHASEENTRY
             If e.KeyCode = Keys.Enter Then
                 Me.txtbcode.Focus()
             End If
-            ' This fires on any D key press, including typing the letter into the item box.
-            If e.KeyCode = Keys.D Then
+            ' This fires on Ctrl+D only, as on the machine forms' company box, so the letter can
+            ' still be typed into the item box.
+            If e.Control AndAlso e.KeyCode = Keys.D Then
                 Me.txtdiscount.Focus()
             End If
             If e.KeyCode = Keys.Escape Then
@@ -229,6 +228,8 @@ Partial Public Class SPARESPURCHASEENTRY
                     txtpaidamount.Text = ""
                     txtBAmt.Text = ""
                     txtNetTax.Text = Val(txtNetTax.Text.Trim) - dgv.CurrentRow.Cells(8).Value
+                    txtcgstt.Text = Math.Round(Val(txtcgstt.Text) - Val(dgv.CurrentRow.Cells("colcgstamt").Value), 2)
+                    txtsgstt.Text = Math.Round(Val(txtsgstt.Text) - Val(dgv.CurrentRow.Cells("colsgstamt").Value), 2)
                     ' Discount is cleared first, so it adds 0 to both sums. Example: old balance
                     ' 100, tax 108 and amount 600 give a total of 808 and a bill of 708.
                     txtdiscount.Clear()
