@@ -43,7 +43,7 @@ Public Class sparespurchaseentryclass
     Function itemcheck(ByVal Category As String, ByVal Subcategory As String, ByVal name As String) As String
         Dim ir As SqlDataReader
         Dim cmd As SqlCommand
-        itemcheck = "exist"
+        itemcheck = "No such spare"
         cmd = New SqlCommand("select itemname from sparesmaster where itemname=@name and category=@category and subcategory=@subcategory ", con.sqlcon)
         cmd.Parameters.Add("@Name", SqlDbType.VarChar, 500).Value = name
         cmd.Parameters.Add("@Category", SqlDbType.VarChar, 500).Value = Category
@@ -221,8 +221,7 @@ Public Class sparespurchaseentryclass
 
     ''' <summary>
     ''' Merges places from machine and spare purchases; a place found in both tables appears twice.
-    ''' A NULL place raises InvalidCastException on Add, and the catch then makes the function
-    ''' return Nothing rather than the part already read.
+    ''' NULL places are skipped, as in autocompletebankname.
     ''' </summary>
     Function AutoCompleteplace() As AutoCompleteStringCollection
         Try
@@ -235,7 +234,7 @@ Public Class sparespurchaseentryclass
             End If
             ir = cmd.ExecuteReader
             While ir.Read
-                places.Add(ir(0))
+                If ir(0) IsNot DBNull.Value Then places.Add(ir(0))
             End While
             ir.Close()
             con.sqlcon.Close()
@@ -248,7 +247,7 @@ Public Class sparespurchaseentryclass
             End If
             ir2 = cmd2.ExecuteReader
             While ir2.Read
-                places.Add(ir2(0))
+                If ir2(0) IsNot DBNull.Value Then places.Add(ir2(0))
             End While
             ir2.Close()
             con.sqlcon.Close()
