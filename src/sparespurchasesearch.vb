@@ -19,9 +19,12 @@ Public Class sparespurchasesearch
     End Sub
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         Try
-            ' Any exception from the search ends here with both grids empty, so it never reaches
-            ' the callers' SqlException handlers.
+            ' A database error sends the user back to login, as the callers' handlers do; any
+            ' other exception ends here with both grids empty.
             searchdata()
+        Catch ex As SqlClient.SqlException
+            Me.Close()
+            login.Show()
         Catch ex As Exception
             dgv.Rows.Clear()
             dgv1.Rows.Clear()
@@ -172,6 +175,9 @@ Public Class sparespurchasesearch
         dgv1.Rows.Clear()
         ' Cell 2 holds the purchase number that keys the item lookup.
         dt = sp.fetchdetails(dgv.CurrentRow.Cells(2).Value)
+        If dt Is Nothing Then
+            Exit Sub
+        End If
         For j = 0 To dt.Rows.Count - 1
             i = dgv1.NewRowIndex
             dgv1.Rows.Add()
