@@ -157,6 +157,7 @@ Partial Public Class sparessalesentry
             ' A database error during load closes this form and returns to the login screen.
             Me.Close()
             login.Show()
+            Exit Sub
         End Try
         fetchstate()
         ' fetchstate sets the default state, and the handler is then called directly so the
@@ -176,6 +177,7 @@ Partial Public Class sparessalesentry
         While dr.Read
             If dr(0) Is DBNull.Value Then
                 MsgBox("Company GST No is not inserted", MsgBoxStyle.Information)
+                dr.Close()
                 Exit Function
             Else
                 str = dr(0)
