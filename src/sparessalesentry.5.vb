@@ -134,7 +134,7 @@ Partial Public Class sparessalesentry
             For r = 0 To dgv.Rows.Count - 1
                 ' Only one grid line is allowed per category, subcategory, item and batch. A
                 ' repeat is rejected rather than merged.
-                If dgv.Rows(r).Cells("ColCategory").Value = (cmbCategory.Text.ToUpper.Trim) And dgv.Rows(r).Cells("ColSubCategory").Value = cmbSubcategory.Text.ToUpper.Trim And dgv.Rows(r).Cells("colitemname").Value = cmbItemname.Text And cbobcode.Text.Trim = dgv.Rows(r).Cells("colBatchcode").Value Then
+                If dgv.Rows(r).Cells("ColCategory").Value = (cmbCategory.Text.ToUpper.Trim) And dgv.Rows(r).Cells("ColSubCategory").Value = cmbSubcategory.Text.ToUpper.Trim And dgv.Rows(r).Cells("colitemname").Value = cmbItemname.Text.Trim.ToUpper And cbobcode.Text.Trim = dgv.Rows(r).Cells("colBatchcode").Value Then
                     MsgBox("Item already entered", MsgBoxStyle.Information, "Duplicate Entry")
                     cmbItemname.Text = ""
                     Try
@@ -277,8 +277,8 @@ Partial Public Class sparessalesentry
 
                 cbobcode.Focus()
             End If
-            ' The D key on the item box jumps to the discount field.
-            If e.KeyCode = Keys.D Then
+            ' Ctrl+D on the item box jumps to the discount field; a plain D is typed.
+            If e.Control AndAlso e.KeyCode = Keys.D Then
 
                 txtdiscount.Focus()
             End If
