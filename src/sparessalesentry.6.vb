@@ -194,6 +194,7 @@ Partial Public Class sparessalesentry
             End If
             ' Every call below passes con1 and trans. Closing the connection on an early exit
             ' rolls back whatever was already done under trans.
+            Try
             con1.Open()
             trans = con1.BeginTransaction
             ' "sse" plus a number is the reference shared by the bank, cash and income records of
@@ -379,13 +380,13 @@ Partial Public Class sparessalesentry
             ' 500 out, then 500 in.
             If CDbl(txtmodpamt.Text.Trim) <> 0 Then
                 cash.subtractcashinhand(com.fetch_companyTrans(con1, trans), CDbl(txtmodpamt.Text.Trim), con1, trans)
-                cash.deletecashtrans(getcashid("sse" & txtInvoiceNo.Text.Trim), con1, trans)
+                cash.deletecashtrans(getcashid("sse" & txtsearch.Text.Trim), con1, trans)
             End If
             ' rb4 (Both) also posts its cash part here. Its cheque or bank part is handled
             ' separately.
             If rb1.Checked = True Or rb4.Checked = True Then
                 cash.addcashinhand(com.fetch_companyTrans(con1, trans), CDbl(txtpaidamount.Text), con1, trans)
-                cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), CDate(dtppDate.Value.ToShortDateString), CDbl(txtpaidamount.Text.Trim), 0, "sse" & txtsearch.Text.Trim, txtDistributer.Text.Trim.ToUpper & "-Spares Sales", txtfyear.Text.Trim, con1, trans)
+                cash.addcashtransaction(cash.generate_cashTrasaction_Id(con1, trans), CDate(dtppDate.Value.ToShortDateString), CDbl(txtpaidamount.Text.Trim), 0, "sse" & txtInvoiceNo.Text.Trim, txtDistributer.Text.Trim.ToUpper & "-Spares Sales", txtfyear.Text.Trim, con1, trans)
             End If
             ' "nill", or a blank cheque with a previous account number, means the earlier bank
             ' entry is reversed: its transaction is removed and its amount is deducted from that
@@ -446,6 +447,9 @@ Partial Public Class sparessalesentry
             End If
 
 
+            Finally
+                con1.Close()
+            End Try
         End If
     End Sub
 End Class
