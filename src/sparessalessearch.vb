@@ -34,10 +34,19 @@ Public Class sparessalessearch
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         Try
             Dim p As New Point
-            ' Any failure here, including a SqlException, is caught below and leaves both grids
-            ' empty, so the SqlException handlers of the callers never see it.
+            ' Any failure here is caught below and leaves both grids empty; a SqlException is
+            ' then passed on to the SqlException handler of the caller.
             searchdata()
 
+        Catch ex As SqlException
+            dgv.Rows.Clear()
+            dgv1.Rows.Clear()
+            If sender Is btnSearch Then
+                Me.Close()
+                login.Show()
+            Else
+                Throw
+            End If
         Catch ex As Exception
             dgv.Rows.Clear()
             dgv1.Rows.Clear()
@@ -86,6 +95,7 @@ Public Class sparessalessearch
         txttotal.Text = 0
         txtpaid.Text = 0
         txtbalamt.Text = 0
+        txtProfit.Text = "0.00"
 
         ' Dates are passed as short date strings, so their format follows the current culture.
         dr = sp.fetchbyall(dtpFrom.Value.ToShortDateString, dtpTo.Value.ToShortDateString)
