@@ -35,10 +35,7 @@ Public Class sparessalessearchclass
             con.sqlcon.Open()
         End If
         da.Fill(dt)
-        If dt.Rows(0).Item(0) Is System.DBNull.Value Then
-        Else
-            Return dt
-        End If
+        Return dt
     End Function
     Public Function fetchbydistributer(ByVal fromdate As DateTime, ByVal todate As DateTime, ByVal distributer As String) As DataTable
         Dim dt As New DataTable
@@ -52,15 +49,12 @@ Public Class sparessalessearchclass
             con.sqlcon.Open()
         End If
         da.Fill(dt)
-        If dt.Rows(0).Item(0) Is System.DBNull.Value Then
-        Else
-            Return dt
-        End If
+        Return dt
 
     End Function
     Public Function fetchdetails(ByVal purchaseno As Int32) As DataTable
         ' Any failure here, a database error included, is caught, and the caller then gets
-        ' Nothing.
+        ' an empty table.
         Try
             Dim dt As New DataTable
             Dim da As New SqlClient.SqlDataAdapter("select itemslno,itemcode,itemname,quantity,purchaseprice,category,subcategory,batchcode from spares_sales_details where purchaseno=@purchaseno and status=0", con.sqlcon())
@@ -70,11 +64,9 @@ Public Class sparessalessearchclass
                 con.sqlcon.Open()
             End If
             da.Fill(dt)
-            If dt.Rows(0).Item(0) Is System.DBNull.Value Then
-            Else
-                Return dt
-            End If
+            Return dt
         Catch ex As Exception
+            Return New DataTable
         End Try
     End Function
 
