@@ -10,7 +10,7 @@ Public Class sparesstockreportclass
             con.sqlcon.Open()
         End If
         da.Fill(dt)
-        If dt.Rows(0)(0) Is DBNull.Value Then
+        If dt.Rows.Count = 0 OrElse dt.Rows(0)(0) Is DBNull.Value Then
         Else
             Return dt
         End If
