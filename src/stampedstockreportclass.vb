@@ -4,8 +4,7 @@ Public Class stampedstockreportclass
     Dim con As New connectionclass
 
     Public Function loadstampedreport(ByVal ch As String, ByVal opt As String) As DataTable
-        ' Any exception, including reading row 0 of an empty result, ends in the empty Catch and
-        ' the function returns Nothing.
+        ' Any exception ends in the empty Catch and the function returns Nothing.
         Try
             Dim dt As New DataTable
             Dim da As New SqlDataAdapter
@@ -28,9 +27,6 @@ Public Class stampedstockreportclass
                 con.sqlcon.Open()
             End If
             da.Fill(dt)
-            If dt.Rows(0).Item(0) Is DBNull.Value Then
-                Exit Try
-            End If
             con.sqlcon.Close()
             Return dt
         Catch ex As Exception
