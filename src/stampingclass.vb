@@ -140,6 +140,7 @@ Class stampingclass
         If con.sqlcon.State = ConnectionState.Closed Then
             con.sqlcon.Open()
         End If
+        dt = New DataTable
         dr.Fill(dt)
         con.sqlcon.Close()
         Return dt
@@ -223,6 +224,7 @@ Class stampingclass
         If con.sqlcon.State = ConnectionState.Closed Then
             con.sqlcon.Open()
         End If
+        arr = New ArrayList
         dr1 = com.ExecuteReader
         While dr1.Read
             ' Each sale row adds four entries in this order: customer, address, phone, saledate.
@@ -263,6 +265,7 @@ Class stampingclass
             If con.sqlcon.State = ConnectionState.Closed Then
                 con.sqlcon.Open()
             End If
+            dt = New DataTable
             adp.Fill(dt)
             con.sqlcon.Close()
             Return dt
