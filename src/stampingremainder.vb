@@ -51,6 +51,7 @@ Public Class stampingremainder
             cmbpanchayath.SelectedIndex = 0
             LoadGrid()
         Catch ex As SqlException
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -643,8 +644,8 @@ Public Class stampingremainder
     End Sub
     ''' <summary>
     ''' Rebuilds the print table from the visible grid rows and opens the reminder report in the
-    ''' viewer form. Only SqlException is absorbed while filling the table; the report step runs in
-    ''' either case.
+    ''' viewer form. A SqlException while filling the table is reported and the report is not
+    ''' opened.
     ''' </summary>
     Private Function PrintRemainder()
         Try
@@ -702,6 +703,8 @@ Public Class stampingremainder
                 Next
             End If
         Catch ex As SqlException
+            MsgBox(ex.Message)
+            Exit Function
         End Try
 
         ' The report is bound to the print table, not to the grid, so it shows what the inserts
@@ -783,8 +786,13 @@ Public Class stampingremainder
                         End If
                     End If
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
             End If
+        Catch ex As SqlException
+            MsgBox(ex.Message)
+        Catch ex As InvalidOperationException
+            MsgBox(ex.Message)
         Catch ex As Exception
         End Try
     End Sub
@@ -840,9 +848,9 @@ Public Class stampingremainder
                     RvStampingRequest.lblmin.Text = se.Fetchminvalue(dgv.CurrentRow.Cells(2).Value, dgv.CurrentRow.Cells(3).Value)
                     RvStampingRequest.lblmax.Text = se.Fetchmaxvalue(dgv.CurrentRow.Cells(2).Value, dgv.CurrentRow.Cells(3).Value)
                     RvStampingRequest.lblsensitive.Text = se.Fetchsensitivity(dgv.CurrentRow.Cells(2).Value, dgv.CurrentRow.Cells(3).Value)
-                    RvStampingRequest.cbopanchayath.Text = dgv.CurrentRow.Cells("colpanchayath").Value
-                    RvStampingRequest.txtlmo.Text = dgv.CurrentRow.Cells("collmo").Value
-                    RvStampingRequest.txtCircle.Text = dgv.CurrentRow.Cells("colcircle").Value
+                    RvStampingRequest.cbopanchayath.Text = Convert.ToString(dgv.CurrentRow.Cells("colpanchayath").Value)
+                    RvStampingRequest.txtlmo.Text = Convert.ToString(dgv.CurrentRow.Cells("collmo").Value)
+                    RvStampingRequest.txtCircle.Text = Convert.ToString(dgv.CurrentRow.Cells("colcircle").Value)
                     Dim dt1 As New DataTable
                     ' fetchstampcharge must return at least one row; only a null first value is
                     ' tolerated. The fee is rounded to 2 decimals.
