@@ -113,7 +113,7 @@ Public Class stamprequestclass
     End Function
     ''' <summary>
     ''' Runs on the caller's connection and transaction, so the caller decides to commit or roll
-    ''' back. Returns the number of rows deleted, or 0 if an exception occurs.
+    ''' back. Returns the number of rows deleted. Exceptions are passed on to the caller.
     ''' </summary>
     Public Function DeletestampingRequest(ByVal reqid As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
         Try
@@ -125,19 +125,19 @@ Public Class stamprequestclass
             con.sqlcon.Close()
             Return n
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
     ''' <summary>
     ''' Rewrites the master row inside the caller's transaction. qty is stored as nooftmachine.
-    ''' Returns the number of rows changed, or 0 if an exception occurs.
+    ''' Returns the number of rows changed. Exceptions are passed on to the caller.
     ''' </summary>
     Public Function updatestampingRequestMaster(ByVal qty As Integer, ByVal panchayath As String, ByVal circle As String, ByVal lmo As String, ByVal reqdate As Date, ByVal atsite As String, ByVal conveyance As Double, ByVal totalamt As Double, ByVal reqid As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
         Try
             Dim n As Integer
 
 
-            Dim cmd As New SqlCommand("UPDATE    stampingrequestMaster SET   panchayath = @panchayath, lmo = @lmo, circle = @circle, nooftmachine = @nooftmachine, conveyance = @conveyance, totalamt = @totalamt, atsite = @atsite,totalcollection=@totalcollection WHERE (reqid = @reqid)", con1, trans)
+            Dim cmd As New SqlCommand("UPDATE    stampingrequestMaster SET   panchayath = @panchayath, lmo = @lmo, circle = @circle, reqdate = @reqdate, nooftmachine = @nooftmachine, conveyance = @conveyance, totalamt = @totalamt, atsite = @atsite,totalcollection=@totalcollection WHERE (reqid = @reqid)", con1, trans)
             cmd.Parameters.Add("@panchayath", SqlDbType.VarChar, 300).Value = panchayath
             cmd.Parameters.Add("@lmo", SqlDbType.VarChar, 300).Value = lmo
             cmd.Parameters.Add("@reqid", SqlDbType.VarChar, 300).Value = reqid
@@ -157,7 +157,7 @@ Public Class stamprequestclass
             Return n
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
