@@ -18,7 +18,7 @@ Public Class stamprequestprint
 
 
         Dim str As String
-        Dim report As New ReportDocument
+        Dim report As ReportDocument
         da = New SqlDataAdapter
         str = "select * from stampingRequestBillmaster "
         da = New SqlDataAdapter(str, con.sqlcon)
@@ -34,6 +34,8 @@ Public Class stamprequestprint
             report = New stampingrequestreportDealer
         ElseIf TrnType = "DueList" Then
             report = New stampingrequestreport
+        Else
+            report = New ReportDocument
         End If
 
 
@@ -45,5 +47,14 @@ Public Class stamprequestprint
 
 
 
+    End Sub
+
+    Private Sub stamprequestprint_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Dim shown As ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, ReportDocument)
+        Me.CrystalReportViewer1.ReportSource = Nothing
+        If shown IsNot Nothing Then
+            shown.Close()
+            shown.Dispose()
+        End If
     End Sub
 End Class
