@@ -17,7 +17,7 @@ Public Class updategst_spares
             loadCompanyItemSubCat()
             cmbcate.Text = "-All-"
         Catch ex As SqlException
-            MsgBox(ex)
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Function loadCat()
