@@ -155,7 +155,7 @@ Public Class vendorReport
                 Next
             End If
         Else
-            dt = fetch_details_org(dtp1.Value.ToShortDateString, dtp2.Value.ToShortDateString, cbobatchcode.Text.Trim)
+            dt = fetch_details_org(dtp1.Value.ToShortDateString, dtp2.Value.ToShortDateString, If(cbobatchcode.SelectedIndex = 0, Nothing, cbobatchcode.Text.Trim))
             dgv.Rows.Clear()
             For i = 0 To dt.Rows.Count - 1
                 rowindex = dgv.NewRowIndex
@@ -173,10 +173,10 @@ Public Class vendorReport
     End Sub
     Function fetch_details_org(ByVal fdate As DateTime, ByVal tdate As DateTime, ByVal bcode As String) As DataTable
         ' Result columns are 0 invoiceNo, 1 ventor, 2 sop, 3 qty, in select order.
-        Dim cmd As New SqlDataAdapter("select invoiceNo,ventor,sop,qty from salesdetails where status=0 and sop between @fdate and @tdate and bcode=@bcode", con.sqlcon)
+        Dim cmd As New SqlDataAdapter("select invoiceNo,ventor,sop,qty from salesdetails where status=0 and sop between @fdate and @tdate and (@bcode is null or bcode=@bcode)", con.sqlcon)
         cmd.SelectCommand.Parameters.Add("@fdate", SqlDbType.DateTime, 300).Value = fdate
         cmd.SelectCommand.Parameters.Add("@tdate", SqlDbType.DateTime, 300).Value = tdate
-        cmd.SelectCommand.Parameters.Add("@bcode", SqlDbType.VarChar, 300).Value = bcode
+        cmd.SelectCommand.Parameters.Add("@bcode", SqlDbType.VarChar, 300).Value = If(bcode Is Nothing, DBNull.Value, CObj(bcode))
         Dim arr As New DataTable
         ' Fill leaves the connection in the state it found it, so it is opened here and closed
         ' explicitly after.
@@ -287,7 +287,7 @@ Public Class vendorReport
     ''' The quantity is a count, not a sum.
     ''' </summary>
     Function fetch_sqty(ByVal company As String, ByVal item As String, ByVal bcode As String, ByVal ventor As String, ByVal fdate As DateTime, ByVal tdate As DateTime) As Integer
-        Dim cmd As New SqlCommand("select count(*) from machine_sale_details where status=0 and company=@company and model=@model  and ventor=@ventor and sop between @fdate and @tdate", con.dupcon)
+        Dim cmd As New SqlCommand("select count(*) from machine_sale_details where status=0 and company=@company and model=@model  and ventor=@ventor and bcode=@bcode and sop between @fdate and @tdate", con.dupcon)
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 300).Value = company
         cmd.Parameters.Add("@model", SqlDbType.VarChar, 300).Value = item
         cmd.Parameters.Add("@bcode", SqlDbType.VarChar, 300).Value = bcode
