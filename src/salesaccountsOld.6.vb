@@ -111,7 +111,7 @@ Partial Public Class salesaccountsOld
                     MsgBox("Failed..!")
                 End If
             Catch ex As Exception
-                trans.Rollback()
+                If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
                 con1.Close()
                 MsgBox("Failed..!")
             End Try
@@ -310,10 +310,10 @@ Partial Public Class salesaccountsOld
                 Return False
             End If
         End If
-        ' The bank's credits less its debits, refused above 800000 or overdrawn by 800000 or more.
+        ' The bank's credits less its debits, refused when overdrawn by 800000 or more.
         If rb2.Checked = True Or rb3.Checked = True Then
             Dim balanceamount As Double = bank.fetchcreditamountduplicate - bank.fetchdebitamountduplicate
-            If balanceamount > 800000 Or -(balanceamount) >= 800000 Then
+            If -(balanceamount) >= 800000 Then
                 MsgBox("Your OD limit is 800000 only", MsgBoxStyle.Information, "Bank_Details")
                 Return False
             End If
