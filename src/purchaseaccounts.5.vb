@@ -422,10 +422,10 @@ Partial Public Class purchaseaccounts
     End Sub
 
     ''' <summary>
-    ''' This handler has no Checked test, so it runs both when rb1 is selected and when it is
-    ''' deselected.
+    ''' This handler is raised on both check and uncheck, but acts only when rb1 becomes checked.
     ''' </summary>
     Private Sub rb1_CheckedChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles rb1.CheckedChanged
+        If Not rb1.Checked Then Exit Sub
         txtPAmt.Clear()
         txtPAmt.Focus()
         dtpchdate.Enabled = False
@@ -457,6 +457,7 @@ Partial Public Class purchaseaccounts
             trans.Commit()
             con1.Close()
         Catch ex As Exception
+            con1.Close()
         End Try
         ' Cash payments need a cash-in-hand entry first. Without one, the paid amount stays
         ' disabled.
@@ -622,7 +623,9 @@ Partial Public Class purchaseaccounts
             trans.Commit()
             con1.Close()
         Catch ex As Exception
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
             con1.Close()
         End Try
         If cashstatus = 0 Then
