@@ -53,7 +53,9 @@ Partial Public Class purchaseaccountsOld
             trans.Commit()
             con1.Close()
         Catch ex As Exception
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
             con1.Close()
         End Try
         If c = 0 Then
@@ -342,6 +344,8 @@ Partial Public Class purchaseaccountsOld
             Return GetRctAmount
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            con1.Close()
         End Try
     End Function
 
@@ -380,6 +384,8 @@ Partial Public Class purchaseaccountsOld
             con1.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            con1.Close()
         End Try
     End Function
 
