@@ -236,16 +236,10 @@ Partial Public Class purchaseaccounts
             creditamount = bank.fetchcreditamountduplicate()
             '3. balance
             Dim balanceamount As Double
-            ' Credit 100000 and debit 950000 give -850000, which is refused. Credit 900000 and
-            ' debit 50000 give 850000, which is also refused.
+            ' Credit 100000 and debit 950000 give -850000, which is refused.
             balanceamount = creditamount - debitamount
             '4. check with the OD limit of 800000
-            If balanceamount >= 0 Then
-                If balanceamount > 800000 Then
-                    MsgBox("Your OD limit is 800000 only", MsgBoxStyle.Information, "Bank_Details")
-                    Exit Sub
-                End If
-            Else
+            If balanceamount < 0 Then
                 If -balanceamount >= 800000 Then
                     MsgBox("Your OD limit is 800000 only", MsgBoxStyle.Information, "Bank_Details")
                     Exit Sub
@@ -448,11 +442,16 @@ Partial Public Class purchaseaccounts
                         txtGtotal.Text = Val(txttotalamt.Text) + Val(txtpaidamt.Text)
                     End If
                 End If
+            Else
+                trans.Rollback()
+                con1.Close()
             End If
         Catch ex As Exception
             ' Rollback undoes every write made under trans, from the state changes to the cash and
             ' bank rows.
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
             con1.Close()
             MsgBox(ex.Message)
         End Try
