@@ -196,15 +196,9 @@ Partial Public Class purchaseaccountsOld
             bankdebit = bank.fetchdebitamountduplicate()
             bankcredit = bank.fetchcreditamountduplicate()
             bankbal = bankcredit - bankdebit
-            If bankbal >= 0 Then
-                ' The balance is credit minus debit. A positive balance is refused only above
-                ' 800000, so exactly 800000 passes. A negative one is refused at 800000 or more:
-                ' credit 500000 with debit 1300000 gives -800000 and is refused.
-                If bankbal > 800000 Then
-                    MsgBox("Your OD limit is 800000 only", MsgBoxStyle.Information, "Bank_Details")
-                    Exit Sub
-                End If
-            Else
+            ' The balance is credit minus debit. A negative one is refused at 800000 or more:
+            ' credit 500000 with debit 1300000 gives -800000 and is refused.
+            If bankbal < 0 Then
                 If Math.Abs(bankbal) >= 800000 Then
                     MsgBox("Your OD limit is 800000 only", MsgBoxStyle.Information, "Bank_Details")
                     Exit Sub
@@ -418,11 +412,16 @@ Partial Public Class purchaseaccountsOld
                     txtRctAmt.Visible = False
                 End If
 
+            Else
+                trans.Rollback()
+                con1.Close()
             End If
         Catch ex As Exception
             ' Any exception from the posting calls, including a failed CInt, undoes the whole
             ' transaction.
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
             con1.Close()
             MsgBox(ex.Message)
 
