@@ -654,7 +654,7 @@ Public Class Machine_Purch_Tax
                     Dgv.Rows(i).Cells(2).Value = dt.Rows(i).Item(1)
                     ' The TIN placeholder rule is the same as in Purchase: shorter than 11
                     ' characters or null gives "99999999999".
-                    Dgv.Rows(i).Cells(3).Value = IIf(Len(dt.Rows(i).Item(2)) < 11 Or IsDBNull(dt.Rows(i).Item(2)), "99999999999", dt.Rows(i).Item(2))
+                    Dgv.Rows(i).Cells(3).Value = IIf(Len(dt.Rows(i).Item(2).ToString) < 11 Or IsDBNull(dt.Rows(i).Item(2)), "99999999999", dt.Rows(i).Item(2))
                     Dgv.Rows(i).Cells(4).Value = dt.Rows(i).Item(3)
                     Dgv.Rows(i).Cells(5).Value = dt.Rows(i).Item(4)
 
@@ -732,7 +732,7 @@ Public Class Machine_Purch_Tax
 
                     Dgv.Rows(Dgv.Rows.Count - 1).Cells(1).Value = dt.Rows(i).Item(0)
                     Dgv.Rows(Dgv.Rows.Count - 1).Cells(2).Value = dt.Rows(i).Item(1)
-                    Dgv.Rows(Dgv.Rows.Count - 1).Cells(3).Value = IIf(Len(dt.Rows(i).Item(2)) < 11 Or IsDBNull(dt.Rows(i).Item(2)), "99999999999", dt.Rows(i).Item(2))
+                    Dgv.Rows(Dgv.Rows.Count - 1).Cells(3).Value = IIf(Len(dt.Rows(i).Item(2).ToString) < 11 Or IsDBNull(dt.Rows(i).Item(2)), "99999999999", dt.Rows(i).Item(2))
                     Dgv.Rows(Dgv.Rows.Count - 1).Cells(4).Value = dt.Rows(i).Item(3)
                     Dgv.Rows(Dgv.Rows.Count - 1).Cells(5).Value = dt.Rows(i).Item(4)
 
@@ -825,7 +825,7 @@ Public Class Machine_Purch_Tax
                         pno1 = dt.Rows(i).Item(11)
                         dgv.Rows(i).Cells(1).Value = dt.Rows(i).Item(0)
                         dgv.Rows(i).Cells(2).Value = dt.Rows(i).Item(1)
-                        dgv.Rows(i).Cells(3).Value = IIf(Len(dt.Rows(i).Item(2)) < 11 Or IsDBNull(dt.Rows(i).Item(2)), "99999999999", dt.Rows(i).Item(2))
+                        dgv.Rows(i).Cells(3).Value = IIf(Len(dt.Rows(i).Item(2).ToString) < 11 Or IsDBNull(dt.Rows(i).Item(2)), "99999999999", dt.Rows(i).Item(2))
                         dgv.Rows(i).Cells(4).Value = dt.Rows(i).Item(3)
                         dgv.Rows(i).Cells(5).Value = dt.Rows(i).Item(4)
                         dgv.Rows(i).Cells(9).Value = dt.Rows(i).Item(8)
@@ -913,7 +913,7 @@ Public Class Machine_Purch_Tax
 
                         dgv.Rows(dgv.Rows.Count - 1).Cells(1).Value = dt.Rows(i).Item(0)
                         dgv.Rows(dgv.Rows.Count - 1).Cells(2).Value = dt.Rows(i).Item(1)
-                        dgv.Rows(dgv.Rows.Count - 1).Cells(3).Value = IIf(Len(dt.Rows(i).Item(2)) < 11 Or IsDBNull(dt.Rows(i).Item(2)), "99999999999", dt.Rows(i).Item(2))
+                        dgv.Rows(dgv.Rows.Count - 1).Cells(3).Value = IIf(Len(dt.Rows(i).Item(2).ToString) < 11 Or IsDBNull(dt.Rows(i).Item(2)), "99999999999", dt.Rows(i).Item(2))
                         dgv.Rows(dgv.Rows.Count - 1).Cells(4).Value = dt.Rows(i).Item(3)
                         dgv.Rows(dgv.Rows.Count - 1).Cells(5).Value = dt.Rows(i).Item(4)
                         dgv.Rows(dgv.Rows.Count - 1).Cells(9).Value = Format(dt.Rows(i).Item(8), "0.00")
