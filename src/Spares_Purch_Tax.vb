@@ -842,7 +842,7 @@ Public Class Spares_Purch_Tax
                     Dgv.Rows(i).Cells(1).Value = dt.Rows(i)(0)
                     Dgv.Rows(i).Cells(2).Value = dt.Rows(i)(1)
                     ' A TIN shorter than 11 characters, or null, is shown as eleven 9s.
-                    Dgv.Rows(i).Cells(3).Value = IIf(Len(dt.Rows(i)(2)) < 11 Or IsDBNull(dt.Rows(i)(2)), "99999999999", dt.Rows(i)(2))
+                    Dgv.Rows(i).Cells(3).Value = IIf(Len(dt.Rows(i)(2).ToString) < 11 Or IsDBNull(dt.Rows(i)(2)), "99999999999", dt.Rows(i)(2))
                     Dgv.Rows(i).Cells(4).Value = dt.Rows(i)(3)
                     Dgv.Rows(i).Cells(5).Value = dt.Rows(i)(4)
                     Dgv.Rows(i).Cells(6).Value = dt.Rows(i)(5)
@@ -918,7 +918,7 @@ Public Class Spares_Purch_Tax
                     Dgv.Rows(Dgv.Rows.Count - 1).Cells(0).Value = i + 1
                     Dgv.Rows(Dgv.Rows.Count - 1).Cells(1).Value = dt.Rows(i)(0)
                     Dgv.Rows(Dgv.Rows.Count - 1).Cells(2).Value = dt.Rows(i)(1)
-                    Dgv.Rows(Dgv.Rows.Count - 1).Cells(3).Value = IIf(Len(dt.Rows(i)(2)) < 11 Or IsDBNull(dt.Rows(i)(2)), "99999999999", dt.Rows(i)(2))
+                    Dgv.Rows(Dgv.Rows.Count - 1).Cells(3).Value = IIf(Len(dt.Rows(i)(2).ToString) < 11 Or IsDBNull(dt.Rows(i)(2)), "99999999999", dt.Rows(i)(2))
                     Dgv.Rows(Dgv.Rows.Count - 1).Cells(4).Value = dt.Rows(i)(3)
                     Dgv.Rows(Dgv.Rows.Count - 1).Cells(5).Value = dt.Rows(i)(4)
                     Dgv.Rows(Dgv.Rows.Count - 1).Cells(6).Value = dt.Rows(i)(5)
@@ -1111,9 +1111,9 @@ Public Class Spares_Purch_Tax
         If TrnTyp = "PUR" Then
             ' The HSN export filters on the detail table's own date column (PDATE for purchases,
             ' SALEDATE for sales), not on the master's pdate used by the grids.
-            athu = " and D.PDATE between @Sdate and @Edate "
+            athu = " and D.PDATE >= @Sdate and D.PDATE < @Edate "
         Else
-            athu = " and D.SALEDATE between @Sdate and @Edate "
+            athu = " and D.SALEDATE >= @Sdate and D.SALEDATE < @Edate "
         End If
         ' The GROUP BY includes d.CGSTamt and d.SGSTamt, which lets the CASE test them per group.
         ' It also splits an item into separate rows for each distinct pair of tax amounts. A group
@@ -1153,7 +1153,7 @@ Public Class Spares_Purch_Tax
         Dim path As String
 
 
-        SaveFileDialog1.Filter = ("(Excel)|.xls|All files (*.*)|*.*")
+        SaveFileDialog1.Filter = ("(Excel)|*.xls|All files (*.*)|*.*")
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             path = SaveFileDialog1.FileName.Trim
         Else
@@ -1279,7 +1279,7 @@ Public Class Spares_Purch_Tax
     Sub title(ByVal path As String)
         Dim misValue As Object = System.Reflection.Missing.Value
 
-        Dim xlApp1 As Microsoft.Office.Interop.Excel._Application = New Microsoft.Office.Interop.Excel.Application
+        Dim xlApp1 As Microsoft.Office.Interop.Excel._Application
         Dim path1 As String = path
         xlApp1 = New Microsoft.Office.Interop.Excel.Application
         xlApp1.Visible = True
@@ -1289,6 +1289,9 @@ Public Class Spares_Purch_Tax
         xlWorkBook.Save()
         xlWorkBook.Close()
         xlApp1.Quit()
+        releaseObject(xlApp1)
+        releaseObject(xlWorkBook)
+        releaseObject(xlWorkSheet1)
     End Sub
 
     ''' <summary>
