@@ -273,8 +273,7 @@ Public Class sparessalesentryclass
     End Function
 
     ''' <summary>
-    ''' A NULL place cannot convert to String and raises InvalidCastException. The method then
-    ''' returns Nothing instead of a collection.
+    ''' NULL places are skipped, as in sparespurchaseentryclass.AutoCompleteplace.
     ''' </summary>
     Function AutoCompleteplace() As AutoCompleteStringCollection
         Try
@@ -285,7 +284,7 @@ Public Class sparessalesentryclass
             End If
             Dim da As SqlDataReader = cmd.ExecuteReader
             While da.Read
-                col.Add(da(0))
+                If da(0) IsNot DBNull.Value Then col.Add(da(0))
             End While
             da.Close()
             con.sqlcon.Close()
