@@ -344,7 +344,7 @@ Partial Public Class sparessalesentry
                 Catch ex As Exception
                     ' Any exception inside the transaction, including one from opening the
                     ' connection, rolls back with no message shown.
-                    trans.Rollback()
+                    If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
                     con1.Close()
                 End Try
             End If
