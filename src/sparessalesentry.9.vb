@@ -205,7 +205,7 @@ Partial Public Class sparessalesentry
     Private Sub cmbstate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmbstate.Click
         If dgv.RowCount - 1 > 0 Then
             MsgBox("Please remove item details to change state")
-            cmbstate.Text = ""
+            cmbstate.DroppedDown = False
         End If
     End Sub
 
