@@ -538,8 +538,7 @@ Partial Public Class machinepurchaseentryvbOld
                 End If
             End If
         Catch ex As SqlException
-            Close()
-            login.Show()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Database Error")
         End Try
 
     End Sub
