@@ -213,20 +213,15 @@ Partial Public Class purchaseaccounts
                     End If
                 End If
                 ' Overdraft rule for cheque and bank-cash payments, based on the credit and debit
-                ' totals before this payment. The payment is refused when credit minus debit is
-                ' more than 800000, or when debit minus credit is 800000 or more. With credit
-                ' 100000 and debit 900000 the difference is -800000, and the payment is stopped.
+                ' totals before this payment. The payment is refused when debit minus credit is
+                ' 800000 or more. With credit 100000 and debit 900000 the difference is -800000,
+                ' and the payment is stopped.
                 If (rb2.Checked = True Or rb3.Checked = True) Then
                     Dim od, credit, debit As Double
                     debit = bank.fetchdebitamountduplicate()
                     credit = bank.fetchcreditamountduplicate()
                     od = credit - debit
-                    If od >= 0 Then
-                        If od > 800000 Then
-                            MsgBox("Your OD limit is 800000 only", MsgBoxStyle.Information, "Bank_Details")
-                            Return
-                        End If
-                    Else
+                    If od < 0 Then
                         If -od >= 800000 Then
                             MsgBox("Your OD limit is 800000 only", MsgBoxStyle.Information, "Bank_Details")
                             Return
