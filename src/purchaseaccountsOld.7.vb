@@ -203,15 +203,10 @@ step2:
                     db = (bank.fetchdebitamountduplicate())
                     cr = (bank.fetchcreditamountduplicate())
                     bal1 = cr - db
-                    ' bal1 is credits minus debits. It is rejected when it is above 800000, or
-                    ' when the account is overdrawn by 800000 or more. For example, credits 100000
-                    ' and debits 950000 give -850000, which is rejected.
-                    If bal1 >= 0 Then
-                        If bal1 > 800000 Then
-                            MsgBox("Your OD limit is 800000 only", MsgBoxStyle.Information, "Bank_Details")
-                            Exit Sub
-                        End If
-                    ElseIf -bal1 >= 800000 Then
+                    ' bal1 is credits minus debits. It is rejected when the account is overdrawn
+                    ' by 800000 or more. For example, credits 100000 and debits 950000 give
+                    ' -850000, which is rejected.
+                    If -bal1 >= 800000 Then
                         MsgBox("Your OD limit is 800000 only", MsgBoxStyle.Information, "Bank_Details")
                         Exit Sub
                     End If
