@@ -66,10 +66,10 @@ Partial Public Class salesaccounts
                         Exit Sub
                     End If
                 End If
-                ' The bank's credits less its debits, refused above 800000 or overdrawn by 800000 or more.
+                ' The bank's credits less its debits, refused when overdrawn by 800000 or more.
                 If rb2.Checked = True Or rb3.Checked = True Then
                     Dim balanceamount As Double = bank.fetchcreditamountduplicate - bank.fetchdebitamountduplicate
-                    If balanceamount > 800000 Or -(balanceamount) >= 800000 Then
+                    If -(balanceamount) >= 800000 Then
                         MsgBox("Your OD limit is 800000 only", MsgBoxStyle.Information, "Bank_Details")
                         Exit Sub
                     End If
