@@ -38,11 +38,15 @@ Public Class DcreturnList
     End Sub
 
     ''' <summary>
-    ''' This search has no Try, unlike the other search boxes, so its exceptions are not caught
-    ''' here.
+    ''' A SqlException closes this form and brings back the login form, as in the other search boxes.
     ''' </summary>
     Private Sub txtcname_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtcname.TextChanged
-        loadreportbyname()
+        Try
+            loadreportbyname()
+        Catch ex As SqlException
+            Close()
+            login.Show()
+        End Try
     End Sub
 
     Private Sub dgviewmachine_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgviewmachine.CellContentClick
@@ -154,6 +158,8 @@ Public Class DcreturnList
             End If
             con1.Close()
             MsgBox("Failed to return", MsgBoxStyle.Information, "DC Return")
+        Finally
+            con1.Close()
         End Try
 
     End Sub
