@@ -57,6 +57,8 @@ Public Class AccountsJobsTests
                      .btnPay.PerformClick()
                  End With
              End Sub)
+        ' The bank book's credits run 900000 ahead of its debits: a healthy balance, no overdraft.
+        Exec("insert into bank_details(pdate,purpose,amount,amounttype) values('2026-01-01','DEPOSIT',900000,'Income')")
         Act(Sub()
                  With F.salesaccountsOld
                      .rb3.Checked = True : .txtbank.Text = "INDIAN" : .txtbranch.Text = "KOLLAM" : .txtaccno.Text = "3333" : .txtcamt.Text = "800" : .txtPAmt.Text = "0"

@@ -137,6 +137,27 @@ Public Class CashTests
         Assert.Equal(bank0 + 3000, BankBalance())
     End Sub
 
+    ''' <summary>A deposit picked in the grid and deleted after its amount box was changed: the saved amount goes back.</summary>
+    <Fact>
+    Public Sub DepositDeletedAfterAnEditTakesBackTheSavedAmount()
+        SignIn()
+        Dim cash0 = CashInHand(), bank0 = BankBalance()
+        Ui.Run(Sub()
+                   F.master1.DepositToolStripMenuItem.PerformClick()
+                   With F.Depositform
+                       .txtincharge.Text = "SLIP" : .txtamt.Text = "800" : .cbobank.Text = Bank : .cbobranch.Text = Branch : .cboaccno.Text = AccNo
+                       .btnsave.PerformClick()
+                       ClickCell(.dgv, "colselect", RowOf(.dgv, "colincharge", "SLIP"))
+                       .txtamt.Text = "80"
+                       .btndelete.PerformClick()
+                       Assert.Contains("Records deleted successfully!", Ui.Messages)
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(cash0, CashInHand())
+        Assert.Equal(bank0, BankBalance())
+    End Sub
+
     ''' <summary>Two cheque vouchers; Transaction > Cheque > Payments passes one and cancels the other.</summary>
     <Fact>
     Public Sub ChequeIsPassedAndAnotherCancelled()

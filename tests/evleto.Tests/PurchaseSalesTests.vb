@@ -200,6 +200,44 @@ Public Class PurchaseSalesTests
     End Sub
 
     <Fact>
+    Public Sub J41_RemovingALineKeepsTheFreightInTheGrandTotal()
+        Buy("P41R", "R41-1", "R41-2")
+        Ui.Run(Sub()
+                   Menu(F.master1.ToolStripMenuItem2)
+                   With F.machinesalesentry
+                       FillSale("Domestic", "0", "R41-1", "R41-2")
+                       .txtFright.Text = "500"
+                       Idle() : Click(.dgv, RowOf(.dgv, "colSlno", "R41-2"), "btnRemove")
+                       Assert.Equal({"R41-1"}, Shown(.dgv, "colSlno"))
+                       Assert.Equal(Val(.txtoldbalance.Text) + Val(.txtTotal.Text) + 500, Val(.txtGtot.Text))
+                       Assert.Equal(Val(.txtGtot.Text), Val(.txtBalAmt.Text))
+                       .Close()
+                   End With
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J41_LocalSaleTakesTheStateOfACompanyOutsideKerala()
+        Dim st = Scalar("select state from companymaster where status=0")
+        Dim sn = Scalar("select salesnativeplace from companymaster where status=0")
+        Exec("update companymaster set state='TAMIL NADU', salesnativeplace='TAMIL NADU' where status=0")
+        Try
+            Ui.Run(Sub()
+                       Menu(F.master1.ToolStripMenuItem2)
+                       With F.machinesalesentry
+                           Assert.Equal("Local", .cmbchoice.Text)
+                           Assert.Equal("TAMIL NADU", .cmbstate.Text)
+                           ' Within the company's state the tax is split into CGST and SGST.
+                           Assert.Equal("CGST %", .Label28.Text)
+                           .Close()
+                       End With
+                   End Sub)
+        Finally
+            Exec("update companymaster set state=" & If(IsDBNull(st), "null", "'" & CStr(st) & "'") & ", salesnativeplace=" & If(IsDBNull(sn), "null", "'" & CStr(sn) & "'") & " where status=0")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub J46_SalesReturnBringsTheMachineBackAndTheCashOut()
         Buy("P46", "S46-1")
         Dim inv As String = ""
@@ -326,6 +364,37 @@ Public Class PurchaseSalesTests
     End Sub
 
     <Fact>
+    Public Sub J89_SparesPurchaseWithCgstSgstKeepsTheTaxOfTheLinesLeftAfterARemove()
+        Jobs(spares:=True)
+        SparesMaster()
+        Gst(True)
+        Try
+            Ui.Run(Sub()
+                       Menu(F.master2.EntryToolStripMenuItem)
+                       With F.SPARESPURCHASEENTRY
+                           .txtInvoiceNo.Text = "SP89G" : .txtDistributer.Text = "GST PARTS" : .txtplace.Text = "KOCHI"
+                           .txtSalesman.Text = "ROAD" : .txtRemarks.Text = "NA"
+                           For Each n In {"WEIGHT", "HOOK"}
+                               .cmbCategory.Text = "PARTS" : .cmbSubcategory.Text = "METAL" : .cmbItemname.Text = n
+                               .txtbcode.Text = "SPG" : .txtQuantity.Text = "10" : .txtup.Text = "100"
+                               .txtcgstp.Text = "9" : .txtsgstp.Text = "9" : .txtSalesprice.Text = "150" : .txtcgst.Text = "9" : .txtsgst.Text = "9"
+                               Idle() : .bntAdd.PerformClick()
+                           Next
+                           Idle() : ClickCell(.dgv, "bntremove", 1)
+                           .rb1.Checked = True : .txtpaidamount.Text = "1000"
+                           Idle() : .btnPurchase.PerformClick()
+                           Assert.Contains("Purchase added successfully to the database", Ui.Messages)
+                           .Close()
+                       End With
+                   End Sub)
+        Finally
+            Gst(False)
+        End Try
+        ' One line of 10 x 100 is left: CGST and SGST 9% of 1000 each.
+        Assert.Equal({90.0, 90.0}, {Num("select cgst from spares_purchase_master where billno='SP89G'"), Num("select sgst from spares_purchase_master where billno='SP89G'")})
+    End Sub
+
+    <Fact>
     Public Sub J98_SparesSaleWithALineRemovedIsSavedAndPrinted()
         Jobs(spares:=True)
         SparesMaster()
@@ -348,6 +417,8 @@ Public Class PurchaseSalesTests
                        Next
                        ' The HOOK line is removed from the grid again (Remove clears the discount box).
                        Idle() : ClickCell(.dgv, "bntremove", 1)
+                       ' The discount box is left blank: the print takes it as no discount.
+                       .txtdiscount.Text = ""
                        .rb1.Checked = True
                        .txtpaidamount.Text = "300"
                        Idle() : .btnPurchase.PerformClick()

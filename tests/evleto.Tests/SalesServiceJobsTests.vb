@@ -140,6 +140,8 @@ Public Class SalesServiceJobsTests
                    With F.customewithoutAmcAndWarrenty
                        Assert.True(RowOf(.dgviewmachine, "colslno", "WR-2") >= 0)
                        Assert.Equal(-1, RowOf(.dgviewmachine, "colslno", "WR-1"))
+                       ' the total counts the machines listed
+                       Assert.Equal(Shown(.dgviewmachine, "colslno").Length.ToString, .txttotal.Text)
                        .Close()
                    End With
                End Sub)

@@ -81,26 +81,33 @@ Public Class ServiceTests
                End Sub)
     End Sub
 
+    ' Opens service entry on the assigned complaint's machine: the machine-wise form lists it, the other takes it typed.
+    Private Shared Function OpenAssignedMachine(machineWise As Boolean, cno As String, slno As String) As Form
+        F.master1.ServiceDetailsToolStripMenuItem1.PerformClick()
+        Dim frm As Form = If(machineWise, CType(F.servicedetailsOld, Form), F.servicedetails)
+        Dim c = Function(n As String) frm.Controls.Find(n, True)(0)
+        Dim machines = CType(c("dgviewspare"), DataGridView)
+        If machineWise Then
+            ClickCell(machines, "btnselect", RowOf(machines, "colcno", cno))
+        Else
+            Dim complaints = CType(c("dgvcmp"), DataGridView)
+            ClickCell(complaints, complaints.Columns(0).Name, RowOf(complaints, complaints.Columns(1).Name, cno))
+            c("cboCompany").Text = "ESSAE"
+            c("cboModel").Text = "DS-215"
+            c("txtSlNo").Text = slno
+            CType(c("btnAmcAdd"), Button).PerformClick()
+            machines.CurrentCell = machines.Rows(0).Cells("colsname")
+            GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(machines, New Object() {New DataGridViewCellEventArgs(2, 0)})
+        End If
+        Return frm
+    End Function
+
     ' Completes the assigned complaint on the service entry screen: the machine, one spare from
     ' the engineer's stock, service type and a service charge of 200 (servicedetails prints the bill first).
     Private Shared Sub CompleteService(machineWise As Boolean, cno As String, slno As String)
         Ui.Run(Sub()
-                   F.master1.ServiceDetailsToolStripMenuItem1.PerformClick()
-                   Dim frm As Form = If(machineWise, CType(F.servicedetailsOld, Form), F.servicedetails)
+                   Dim frm = OpenAssignedMachine(machineWise, cno, slno)
                    Dim c = Function(n As String) frm.Controls.Find(n, True)(0)
-                   Dim machines = CType(c("dgviewspare"), DataGridView)
-                   If machineWise Then
-                       ClickCell(machines, "btnselect", RowOf(machines, "colcno", cno))
-                   Else
-                       Dim complaints = CType(c("dgvcmp"), DataGridView)
-                       ClickCell(complaints, complaints.Columns(0).Name, RowOf(complaints, complaints.Columns(1).Name, cno))
-                       c("cboCompany").Text = "ESSAE"
-                       c("cboModel").Text = "DS-215"
-                       c("txtSlNo").Text = slno
-                       CType(c("btnAmcAdd"), Button).PerformClick()
-                       machines.CurrentCell = machines.Rows(0).Cells("colsname")
-                       GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(machines, New Object() {New DataGridViewCellEventArgs(2, 0)})
-                   End If
                    CType(c("rbyes"), RadioButton).Checked = True
                    If machineWise Then CType(c("rbyes1"), RadioButton).Checked = True : c("txtcapacity").Text = "30 KG"
                    Dim spare = CType(c("cmbspare"), ComboBox)
@@ -333,6 +340,29 @@ Public Class ServiceTests
         Assert.Equal(cash0 + 672, CashInHand())
         Assert.Equal(1, CInt(Scalar("select count(*) from customer_records where status=0 and name=@p0 and company='ESSAE' and model='DS-215' and meslno=@p1", name, sl)))
         If Not machineWise Then Assert.Equal(1.0, CDbl(Scalar("select qty from printservice where spare='DISPLAY BOARD'"))) Else Assert.Equal(1, CInt(Scalar("select count(*) from stamping_details where company='ESSAE' and model='DS-215' and meslno=@p0", sl)))
+    End Sub
+
+    ' The service charge is typed before the spare; the spare is then taken off again.
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub ServiceEntry_keeps_the_service_charge_in_the_total_when_the_only_spare_is_removed(machineWise As Boolean)
+        Prepare(machineWise)
+        Dim sl = If(machineWise, "K1101", "K1100")
+        Dim cno = RegisterComplaint(machineWise, If(machineWise, "KANNAN", "KAVYA"), sl)
+        AssignWork("RAVI", cno)
+        Ui.Run(Sub()
+                   Dim frm = OpenAssignedMachine(machineWise, cno, sl)
+                   Dim c = Function(n As String) frm.Controls.Find(n, True)(0)
+                   c("txtservicecharge").Text = "200"
+                   CType(c("rbyes"), RadioButton).Checked = True
+                   Dim spare = CType(c("cmbspare"), ComboBox)
+                   spare.SelectedIndex = spare.FindStringExact("DISPLAY BOARD")
+                   c("txtquantity").Text = "1"
+                   CType(c("bntadd"), Button).PerformClick()
+                   Assert.Equal(672.0, Val(c("txttotalamount").Text))
+                   ClickCell(CType(c("dgviewspares"), DataGridView), "bntremove", 0)
+                   Assert.Equal(200.0, Val(c("txttotalamount").Text))
+                   frm.Close()
+               End Sub)
     End Sub
 
     <Theory, InlineData(False), InlineData(True)>

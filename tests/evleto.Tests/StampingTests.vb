@@ -206,6 +206,50 @@ Public Class StampingTests
     End Sub
 
     <Fact>
+    Public Sub StampingRequest_modify_saves_the_changed_request_date()
+        StockMachine("SD1", "M905")
+        Ui.Run(Sub()
+                   Dim fm = F.StampingRequest
+                   fm.TrnType = "ManuFact"
+                   fm.Show()
+                   fm.cbopanchayath.Text = "PANCH1"
+                   fm.txtAtsite.Text = "AT OFFICE"
+                   fm.txtConveyance.Text = "100"
+                   fm.cboCompany.Text = "ESSAE"
+                   fm.cboModel.Text = "DS-215"
+                   fm.cbomeSlno.Text = "SD1"
+                   fm.txtCollectAmt.Text = "500"
+                   fm.btnAdd.PerformClick()
+                   fm.btnSubmit.PerformClick()
+                   Assert.Contains("Successfully submitted the Request", Ui.Messages)
+                   Dim reqid As String = fm.lblid.Text
+                   fm.cbosearchid.Text = reqid
+                   fm.btnSearch.PerformClick()
+                   fm.btnEdit.PerformClick()
+                   fm.dtpReqDate.Value = Today.AddDays(-1)
+                   fm.btnModify.PerformClick()
+                   Assert.Contains("Successfully Modified the Request", Ui.Messages)
+                   Assert.Equal(Today.AddDays(-1), CDate(Scalar("select reqdate from stampingrequestmaster where reqid='" & reqid & "'")).Date)
+                   fm.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StampingDueList_selects_a_machine_with_no_panchayath_lmo_or_circle()
+        Exec("insert into stamping_details(code,company,model,meslno,capacity,stampdate,todate,stampstatus,soldstatus,name,place,phone,stampquarter,custtype,custid,machine_id) values('ME1','ESSAE','DS-215','NL1','30 KG','" & Today.AddDays(-363).ToString("yyyy-MM-dd") & "','" & Today.AddDays(2).ToString("yyyy-MM-dd") & "',1,1,'MENON','KOCHI','999','A Quarter','old','CU-NL1','M-NL1')")
+        Ui.Run(Sub()
+                   Dim d = F.stampingremainder
+                   d.Show()
+                   ClickCell(d.dgv, "btnselect", d.dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(4).Value & "" = "NL1").Index)
+                   Dim fm = F.RvStampingRequest
+                   Assert.Equal("NL1", fm.cbomeSlno.Text)
+                   Assert.Equal("CU-NL1", fm.lblCustID.Text)
+                   fm.Close()
+                   d.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub StampingRemoveList_lists_live_stampings_and_finds_them_by_name()
         CustomerMachine("RL1", "NAIR", Today.AddDays(100), "D Quarter")
         CustomerMachine("RL2", "PILLAI", Today.AddDays(100), "D Quarter")

@@ -130,6 +130,21 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub EnterOnMachineOpensMaster1AsGoDoes()
+        Ui.Run(Sub()
+                   Dim company = "STKEY" & Stamp
+                   Register(company)
+                   SelectAndSignIn(company, "setupadmin", "1")
+                   F.Trial.Hide()
+                   GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(F.master.rb1, {New KeyEventArgs(Keys.Enter)})
+                   Assert.True(F.master1.Visible)
+                   Assert.True(F.master1.SettingsToolStripMenuItem.Available)
+                   Assert.False(F.master1.MasterToolStripMenuItem.Available)
+                   F.master1.Hide()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LogOutReturnsToLogin()
         Ui.Run(Sub()
                    Dim company = "STOUT" & Stamp

@@ -293,4 +293,25 @@ Public Class StockTests
                    End With
                End Sub)
     End Sub
+
+    ''' <summary>A return of a serial not in stock that cannot be saved (it has no stamping row) leaves no stock row behind.</summary>
+    <Fact>
+    Public Sub AnUnsavedStockReturnLeavesNoStockRow()
+        SignIn()
+        Machine("RNCO", "RN-1")
+        Ui.Run(Sub()
+                   F.machineStockTransfer.MdiParent = F.master1
+                   F.machineStockTransfer.Show()
+                   With F.machineStockTransfer
+                       .cboType.Text = "Stock_Return"
+                       .txtPurpose.Text = "DEMO" : .txtName.Text = "CUSTOMER B"
+                       .cbocompany.Text = "RNCO" : .cbomodel.Text = "RN-1" : .txtSlno.Text = "RN-SN1" : .txtTax.Text = "0" : .txtPPrice.Text = "100" : .txtSPrice.Text = "200"
+                       .btnEnter.PerformClick()
+                       .btnSubmit.PerformClick()
+                       Assert.Contains("The details were not saved", Ui.Messages)
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(0, CInt(Scalar("select count(*) from machine_stock where meslno='RN-SN1'")))
+    End Sub
 End Class
