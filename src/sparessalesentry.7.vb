@@ -84,12 +84,12 @@ Partial Public Class sparessalesentry
                         ' Invoice-level totals are copied onto every item row. These text values
                         ' are converted to Money only when the command runs, so a non-numeric
                         ' box fails at that point. A blank box stores 0.
-                        cmd.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = IIf(txtNetTax.Text.Trim = "", 0, txtNetTax.Text.Trim)
-                        cmd.Parameters.Add("@cess_amount", SqlDbType.Money, 100).Value = IIf(txtcess.Text.Trim = "", 0, txtcess.Text.Trim)
-                        cmd.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = IIf(txtTAmt.Text.Trim = "", 0, txtTAmt.Text.Trim)
+                        cmd.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = operations.check_null(txtNetTax.Text.Trim)
+                        cmd.Parameters.Add("@cess_amount", SqlDbType.Money, 100).Value = operations.check_null(txtcess.Text.Trim)
+                        cmd.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = operations.check_null(txtTAmt.Text.Trim)
 
-                        cmd.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = IIf(txttotalamount.Text.Trim = "", 0, txttotalamount.Text.Trim)
-                        cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = IIf(txtdiscount.Text.Trim = "", 0, txtdiscount.Text.Trim)
+                        cmd.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = operations.check_null(txttotalamount.Text.Trim)
+                        cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = operations.check_null(txtdiscount.Text.Trim)
                         ' Unit price is read from column 7 by position. Form 8B reads
                         ' colactualamount by name instead.
                         cmd.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgv.Rows(r).Cells(7).Value()
@@ -167,12 +167,12 @@ Partial Public Class sparessalesentry
                         ' here.
                         cmd1.Parameters.Add("@total", SqlDbType.Money, 100).Value = dgv.Rows(r).Cells("coltotal").Value()
 
-                        cmd1.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = IIf(txtNetTax.Text.Trim = "", 0, txtNetTax.Text.Trim)
-                        cmd1.Parameters.Add("@cess_amount", SqlDbType.Money, 100).Value = IIf(txtcess.Text.Trim = "", 0, txtcess.Text.Trim)
-                        cmd1.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = IIf(txtTAmt.Text.Trim = "", 0, txtTAmt.Text.Trim)
+                        cmd1.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = operations.check_null(txtNetTax.Text.Trim)
+                        cmd1.Parameters.Add("@cess_amount", SqlDbType.Money, 100).Value = operations.check_null(txtcess.Text.Trim)
+                        cmd1.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = operations.check_null(txtTAmt.Text.Trim)
 
-                        cmd1.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = IIf(txttotalamount.Text.Trim = "", 0, txttotalamount.Text.Trim)
-                        cmd1.Parameters.Add("@discount", SqlDbType.Money, 100).Value = IIf(txtdiscount.Text.Trim = "", 0, txtdiscount.Text.Trim)
+                        cmd1.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = operations.check_null(txttotalamount.Text.Trim)
+                        cmd1.Parameters.Add("@discount", SqlDbType.Money, 100).Value = operations.check_null(txtdiscount.Text.Trim)
                         cmd1.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgv.Rows(r).Cells("colactualamount").Value()
 
                         cmd1.Parameters.Add("@grant_total", SqlDbType.Money, 100).Value = Val(txttotalamount.Text.Trim)
@@ -283,12 +283,12 @@ Partial Public Class sparessalesentry
                     cmd1.Parameters.Add("@total", SqlDbType.Money, 100).Value = dgv.Rows(r).Cells("colquantity").Value() * dgv.Rows(r).Cells("colactualamount").Value()
                     cmd1.Parameters.Add("@total1", SqlDbType.Money, 100).Value = dgv.Rows(r).Cells("coltotal").Value()
 
-                    cmd1.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = IIf(txtNetTax.Text.Trim = "", 0, txtNetTax.Text.Trim)
-                    cmd1.Parameters.Add("@cess_amount", SqlDbType.Money, 100).Value = IIf(txtcess.Text.Trim = "", 0, txtcess.Text.Trim)
-                    cmd1.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = IIf(txtTAmt.Text.Trim = "", 0, txtTAmt.Text.Trim)
+                    cmd1.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = operations.check_null(txtNetTax.Text.Trim)
+                    cmd1.Parameters.Add("@cess_amount", SqlDbType.Money, 100).Value = operations.check_null(txtcess.Text.Trim)
+                    cmd1.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = operations.check_null(txtTAmt.Text.Trim)
 
-                    cmd1.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = IIf(txttotalamount.Text.Trim = "", 0, txttotalamount.Text.Trim)
-                    cmd1.Parameters.Add("@discount", SqlDbType.Money, 100).Value = IIf(txtdiscount.Text.Trim = "", 0, txtdiscount.Text.Trim)
+                    cmd1.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = operations.check_null(txttotalamount.Text.Trim)
+                    cmd1.Parameters.Add("@discount", SqlDbType.Money, 100).Value = operations.check_null(txtdiscount.Text.Trim)
                     cmd1.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgv.Rows(r).Cells(7).Value()
 
                     cmd1.Parameters.Add("@grant_total", SqlDbType.Money, 100).Value = Val(txttotalamount.Text.Trim)
