@@ -3,7 +3,7 @@ Partial Public Class sparessalesentry
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The print code in sparessalesentry.7.vb runs each command on sqlcon; every read gives a new,
+    ''' The print code in sparessalesentry.Print.vb runs each command on sqlcon; every read gives a new,
     ''' already-open connection (connectionclass.sqlcon).
     ''' </summary>
     Private ReadOnly Property sqlcon As SqlConnection
