@@ -5,7 +5,7 @@ Partial Public Class PaymentEntry
     Dim oe As New otherexpensesclass
 
     ''' <summary>
-    ''' Cash, bank and ledger helpers of the save, modify and delete: each runs on con1 inside trans
+    ''' Cash, bank and ledger calls of the save, modify and delete: each runs on con1 inside trans
     ''' through cashclass, bankdetailsclass and otherexpensesclass.
     ''' </summary>
     Function fetch_company() As String
@@ -226,8 +226,7 @@ Partial Public Class PaymentEntry
                 End If
             End If
             reversepayment(txtid.Text.Trim)
-            Dim i As Integer = modifydetails(txtid.Text.Trim, txtpurpose.Text.Trim, txtincharge.Text.Trim, mode, cbobank.Text.Trim, cboaccno.Text.Trim, cheque, chdate.Value.ToShortDateString(), wdate.Value.ToShortDateString(), camount, chamount, cbobranch.Text, cbopay.Text, checkstate)
-            If i > 0 Then
+            If modifydetails(txtid.Text.Trim, txtpurpose.Text.Trim, txtincharge.Text.Trim, mode, cbobank.Text.Trim, cboaccno.Text.Trim, cheque, chdate.Value.ToShortDateString(), wdate.Value.ToShortDateString(), camount, chamount, cbobranch.Text, cbopay.Text, checkstate) > 0 Then
                 postpayment(txtid.Text.Trim, camount)
                 trans.Commit()
                 con1.Close()
