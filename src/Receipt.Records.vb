@@ -22,7 +22,7 @@ Partial Public Class Receipt
         If result Is DBNull.Value Then
             Return "R" & 1
         End If
-        Return "R" & CDbl(CStr(result)) + 1
+        Return "R" & CDbl(result) + 1
     End Function
 
     ''' <summary>
@@ -94,7 +94,7 @@ Partial Public Class Receipt
     End Sub
 
     ''' <summary>
-    ''' Cash and bank helpers of the save, modify and delete: each runs on con1 inside trans through
+    ''' Cash and bank calls of the save, modify and delete: each runs on con1 inside trans through
     ''' cashclass, bankdetailsclass and otherexpensesclass.
     ''' </summary>
     Function cashstatuscheck(ByVal company As String) As Integer
