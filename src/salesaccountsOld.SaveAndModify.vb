@@ -371,8 +371,7 @@ Partial Public Class salesaccountsOld
     End Sub
 
     Sub loadbankname_dupe()
-        Dim dt As New DataTable
-        dt = bank.getbankname1_dupe()
+        Dim dt As DataTable = bank.getbankname1_dupe()
         txtbank.Items.Clear()
         For i As Integer = 0 To dt.Rows.Count - 1
             txtbank.Items.Add(dt.Rows(i)(0))
