@@ -271,7 +271,7 @@ Public Class StockTests
         Exec("insert into machine_stock(code,company,model,meslno,status,soldstatus,stocktype,machine_id) values('SRCOSR-1','SRCO','SR-1','SR-SN1',0,0,'op','M9001')",
              "insert into stamping_details(code,company,model,meslno,capacity,machine_id) values('SRCOSR-1','SRCO','SR-1','SR-SN1','30 KG','M9001')")
         Ui.Run(Sub()
-                   ' Both menu items are hidden (master1.2.vb); the forms are opened as their handlers do.
+                   ' Both menu items are hidden (master1.MenuLayout.vb); the forms are opened as their handlers do.
                    For Each type In {"Stock_Transfer", "Stock_Return"}
                        F.machineStockTransfer.MdiParent = F.master1
                        F.machineStockTransfer.Show()
