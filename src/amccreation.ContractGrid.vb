@@ -12,13 +12,13 @@ Partial Public Class amccreation
         Dim cmd As New SqlCommand("select max(slno) from amc_details ", con.sqlcon())
         Dim obj As Object = cmd.ExecuteScalar()
         If obj Is System.DBNull.Value Then
-            id = 1
+            id = "1"
         Else
             Dim sid As String = obj
             id = sid + 1
         End If
         cmd.Connection.Close()
-        Return id.ToString()
+        Return id
     End Function
 
     ''' <summary>
@@ -46,13 +46,13 @@ Partial Public Class amccreation
         Dim cmd As New SqlCommand("select max(slno) from other_expenses where type='Amc'", con.sqlcon())
         Dim obj As Object = cmd.ExecuteScalar()
         If obj Is System.DBNull.Value Then
-            id = 1
+            id = "1"
         Else
             Dim sid As String = obj
             id = sid + 1
         End If
         cmd.Connection.Close()
-        Return id.ToString()
+        Return id
     End Function
 #End Region
 
