@@ -226,7 +226,7 @@ Partial Public Class companyregistrationmaster
         Return ival
     End Function
 
-#Region "TABLES READ BY LIVE JOBS"
+#Region "REPORT TABLES"
     ' Read by gstBilltaxrepo, ProfitAndLossAccount and the company master; they add no step to
     ' the progress bar.
 
