@@ -1,4 +1,4 @@
-' A stand-in for SQL Server: translates the program's Tt-SQL statements into PostgreSQL statements.
+' A stand-in for SQL Server: translates the program's T-SQL statements into PostgreSQL statements.
 ' Identifiers fold to lower case (bracketed ones are quoted in lower case), strings become citext,
 ' bit becomes boolean (with int<->bool operators installed by Databases.SetupSql), money numeric(19,4).
 Imports System.Globalization
@@ -81,7 +81,7 @@ Public Class Translator
     Private lits As New List(Of LitSpan)
     Private Shared ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
 
-    ' bare words that PostgreSQL reserves but Tt-SQL lets the program use as names
+    ' bare words that PostgreSQL reserves but T-SQL lets the program use as names
     Private Shared ReadOnly PgOnlyReserved As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
         "limit", "offset", "analyse", "analyze", "array", "asymmetric", "both", "do", "fetch", "lateral", "leading",
         "only", "placing", "returning", "symmetric", "trailing", "variadic", "verbose", "window", "freeze", "ilike",
