@@ -67,7 +67,7 @@ Public Class TsqlError
 End Class
 
 Public Class Translator
-    Private ReadOnly Tt As List(Of Tok)
+    Private ReadOnly Tokens As List(Of Tok)
     Private ReadOnly Prm As Dictionary(Of String, ParamVal)
     Private ReadOnly InTx As Boolean
     ''' <summary>The session's database (SQL Server name), for db_name().</summary>
@@ -92,7 +92,7 @@ Public Class Translator
         "is", "in", "like", "between", "exists", "on", "join", "inner", "left", "right", "outer", "cross", "full", "union", "select"}
 
     Public Sub New(toks As List(Of Tok), params As Dictionary(Of String, ParamVal), inTransaction As Boolean)
-        Tt = toks : Prm = params : InTx = inTransaction
+        Tokens = toks : Prm = params : InTx = inTransaction
     End Sub
 
     ' ---------- output helpers ----------
@@ -119,7 +119,7 @@ Public Class Translator
     End Function
 
     Private Function At(i As Integer) As Tok
-        If i >= 0 AndAlso i < Tt.Count Then Return Tt(i)
+        If i >= 0 AndAlso i < Tokens.Count Then Return Tokens(i)
         Return New Tok(TK.Semi, "")
     End Function
 
@@ -131,7 +131,7 @@ Public Class Translator
     End Function
 
     Private Sub EmitParam(i As Integer)
-        Dim p = FindParam(Tt(i).Text)
+        Dim p = FindParam(Tokens(i).Text)
         Dim v = p.Value
         Dim prevOp = At(i - 1).Kind = TK.Op AndAlso "+-*/%".Contains(At(i - 1).Text)
         Dim nextOp = At(i + 1).Kind = TK.Op AndAlso "+-*/%".Contains(At(i + 1).Text)
@@ -204,25 +204,25 @@ Public Class Translator
     ''' <summary>Notes a parameter that is the whole value written into a varchar column.</summary>
     Private Sub MarkTextTarget(tbl As String, colTok As Integer, valA As Integer, valB As Integer)
         Dim x = valA, y = valB
-        While y - x >= 3 AndAlso Tt(x).Kind = TK.LParen AndAlso MatchParen(Tt, x, y) = y - 1
+        While y - x >= 3 AndAlso Tokens(x).Kind = TK.LParen AndAlso MatchParen(Tokens, x, y) = y - 1
             x += 1 : y -= 1
         End While
-        If y - x <> 1 OrElse Tt(x).Kind <> TK.Param OrElse ColType Is Nothing OrElse Prm Is Nothing OrElse Not Tt(colTok).IsName Then Return
+        If y - x <> 1 OrElse Tokens(x).Kind <> TK.Param OrElse ColType Is Nothing OrElse Prm Is Nothing OrElse Not Tokens(colTok).IsName Then Return
         Dim p As ParamVal = Nothing
-        If Not Prm.TryGetValue(Tt(x).Low, p) Then Return
+        If Not Prm.TryGetValue(Tokens(x).Low, p) Then Return
         Dim v = p.Value
         If Not (TypeOf v Is DateTime OrElse TypeOf v Is Double OrElse TypeOf v Is Single OrElse TypeOf v Is Decimal) Then Return
-        Dim ty = ColType(tbl, Tt(colTok).Text.Trim().ToLowerInvariant())
+        Dim ty = ColType(tbl, Tokens(colTok).Text.Trim().ToLowerInvariant())
         If ty IsNot Nothing AndAlso TextTypes.Contains(ty) Then TextTargets.Add(x)
     End Sub
 
     Private Sub MarkInsertTargets(tbl As String, listAt As Integer)
-        If listAt >= Tt.Count OrElse Tt(listAt).Kind <> TK.LParen Then Return
-        Dim close = MatchParen(Tt, listAt)
+        If listAt >= Tokens.Count OrElse Tokens(listAt).Kind <> TK.LParen Then Return
+        Dim close = MatchParen(Tokens, listAt)
         If Not At(close + 1).IsWord("values") OrElse At(close + 2).Kind <> TK.LParen Then Return
-        Dim vclose = MatchParen(Tt, close + 2)
-        Dim cols = SplitTop(Tt, listAt + 1, close)
-        Dim vals = SplitTop(Tt, close + 3, vclose)
+        Dim vclose = MatchParen(Tokens, close + 2)
+        Dim cols = SplitTop(Tokens, listAt + 1, close)
+        Dim vals = SplitTop(Tokens, close + 3, vclose)
         If cols.Count <> vals.Count Then Return
         For k = 0 To cols.Count - 1
             If cols(k).Item2 > cols(k).Item1 Then MarkTextTarget(tbl, cols(k).Item2 - 1, vals(k).Item1, vals(k).Item2)
@@ -231,25 +231,25 @@ Public Class Translator
 
     Private Sub MarkUpdateTargets()
         Dim setAt = -1, d = 0
-        For k = 1 To Tt.Count - 1
-            If Tt(k).Kind = TK.LParen Then d += 1
-            If Tt(k).Kind = TK.RParen Then d -= 1
-            If d = 0 AndAlso Tt(k).IsWord("set") Then setAt = k : Exit For
+        For k = 1 To Tokens.Count - 1
+            If Tokens(k).Kind = TK.LParen Then d += 1
+            If Tokens(k).Kind = TK.RParen Then d -= 1
+            If d = 0 AndAlso Tokens(k).IsWord("set") Then setAt = k : Exit For
         Next
-        If setAt < 2 OrElse Not Tt(setAt - 1).IsName Then Return
-        Dim tbl = Tt(setAt - 1).Text.Trim().ToLowerInvariant()
+        If setAt < 2 OrElse Not Tokens(setAt - 1).IsName Then Return
+        Dim tbl = Tokens(setAt - 1).Text.Trim().ToLowerInvariant()
         Dim e = setAt + 1
         d = 0
-        While e < Tt.Count
-            If Tt(e).Kind = TK.LParen Then d += 1
-            If Tt(e).Kind = TK.RParen Then d -= 1
-            If d = 0 AndAlso (Tt(e).IsWord("where") OrElse Tt(e).IsWord("from") OrElse Tt(e).IsWord("output")) Then Exit While
+        While e < Tokens.Count
+            If Tokens(e).Kind = TK.LParen Then d += 1
+            If Tokens(e).Kind = TK.RParen Then d -= 1
+            If d = 0 AndAlso (Tokens(e).IsWord("where") OrElse Tokens(e).IsWord("from") OrElse Tokens(e).IsWord("output")) Then Exit While
             e += 1
         End While
-        For Each a In SplitTop(Tt, setAt + 1, e)
+        For Each a In SplitTop(Tokens, setAt + 1, e)
             Dim eq = -1
             For k = a.Item1 To a.Item2 - 1
-                If Tt(k).Kind = TK.Op AndAlso Tt(k).Text = "=" Then eq = k : Exit For
+                If Tokens(k).Kind = TK.Op AndAlso Tokens(k).Text = "=" Then eq = k : Exit For
             Next
             If eq > a.Item1 Then MarkTextTarget(tbl, eq - 1, eq + 1, a.Item2)
         Next
@@ -282,7 +282,7 @@ Public Class Translator
         frames.Push(New Frame)
         Dim i = a
         While i < b
-            Dim t = Tt(i)
+            Dim t = Tokens(i)
             Dim f = frames.Peek()
             If f.InOrder AndAlso t.Kind <> TK.Comma AndAlso t.Kind <> TK.RParen Then
                 If t.IsWord("union") OrElse t.IsWord("for") OrElse t.IsWord("option") Then
@@ -354,7 +354,7 @@ Public Class Translator
                 If low = "top" Then
                     Dim nt = At(i + 1)
                     If nt.Kind = TK.LParen Then
-                        Dim j = MatchParen(Tt, i + 1, b)
+                        Dim j = MatchParen(Tokens, i + 1, b)
                         f.Top = TopValue(i + 2, j)
                         i = j + 1
                     Else
@@ -378,7 +378,7 @@ Public Class Translator
                 W(t.Text) : f.OrderDesc = (low = "desc") : i += 1 : Continue While
             End If
             If At(i + 1).Kind = TK.LParen AndAlso Specials.Contains(low) Then
-                Dim j = MatchParen(Tt, i + 1, b)
+                Dim j = MatchParen(Tokens, i + 1, b)
                 EmitSpecial(low, i + 2, j)
                 i = j + 1 : Continue While
             End If
@@ -399,9 +399,9 @@ Public Class Translator
 
     Private Function TopValue(a As Integer, b As Integer) As String
         If b - a = 1 Then
-            If Tt(a).Kind = TK.Num Then Return Tt(a).Text
-            If Tt(a).Kind = TK.Param Then
-                Dim p = FindParam(Tt(a).Text)
+            If Tokens(a).Kind = TK.Num Then Return Tokens(a).Text
+            If Tokens(a).Kind = TK.Param Then
+                Dim p = FindParam(Tokens(a).Text)
                 Return Convert.ToInt64(p.Value).ToString(Inv)
             End If
         End If
@@ -415,13 +415,13 @@ Public Class Translator
 
     Private Function TypeText(a As Integer, b As Integer) As (String, String, List(Of String))
         ' returns (tsql type name lower, raw, args)
-        Dim name = If(a < b, Tt(a).Text.Trim().ToLowerInvariant(), "")
+        Dim name = If(a < b, Tokens(a).Text.Trim().ToLowerInvariant(), "")
         Dim args As New List(Of String)
-        If a + 1 < b AndAlso Tt(a + 1).Kind = TK.LParen Then
-            Dim j = MatchParen(Tt, a + 1, b)
-            For Each r In SplitTop(Tt, a + 2, j)
+        If a + 1 < b AndAlso Tokens(a + 1).Kind = TK.LParen Then
+            Dim j = MatchParen(Tokens, a + 1, b)
+            For Each r In SplitTop(Tokens, a + 2, j)
                 Dim s = ""
-                For k = r.Item1 To r.Item2 - 1 : s &= Tt(k).Text : Next
+                For k = r.Item1 To r.Item2 - 1 : s &= Tokens(k).Text : Next
                 args.Add(s.Trim().ToLowerInvariant())
             Next
         End If
@@ -493,20 +493,20 @@ Public Class Translator
             Case "count"
                 W("(count(") : EmitRange(a, b) : W("))::int")
             Case "iif"
-                Dim parts = SplitTop(Tt, a, b)
+                Dim parts = SplitTop(Tokens, a, b)
                 W("(CASE WHEN") : EmitRange(parts(0).Item1, parts(0).Item2) : W("THEN")
                 EmitRange(parts(1).Item1, parts(1).Item2) : W("ELSE") : EmitRange(parts(2).Item1, parts(2).Item2) : W("END)")
             Case "cast", "try_cast"
                 Dim asAt = -1, d = 0
                 For k = a To b - 1
-                    If Tt(k).Kind = TK.LParen Then d += 1
-                    If Tt(k).Kind = TK.RParen Then d -= 1
-                    If d = 0 AndAlso Tt(k).IsWord("as") Then asAt = k
+                    If Tokens(k).Kind = TK.LParen Then d += 1
+                    If Tokens(k).Kind = TK.RParen Then d -= 1
+                    If d = 0 AndAlso Tokens(k).IsWord("as") Then asAt = k
                 Next
                 If asAt < 0 Then W("CAST(") : EmitRange(a, b) : W(")") : Return
                 EmitCast(a, asAt, asAt + 1, b, -1, -1)
             Case "convert", "try_convert"
-                Dim parts = SplitTop(Tt, a, b)
+                Dim parts = SplitTop(Tokens, a, b)
                 If parts.Count < 2 Then W("CAST(") : EmitRange(a, b) : W(")") : Return
                 If parts.Count >= 3 Then
                     EmitCast(parts(1).Item1, parts(1).Item2, parts(0).Item1, parts(0).Item2, parts(2).Item1, parts(2).Item2)
@@ -514,10 +514,10 @@ Public Class Translator
                     EmitCast(parts(1).Item1, parts(1).Item2, parts(0).Item1, parts(0).Item2, -1, -1)
                 End If
             Case "datediff", "dateadd", "datepart", "datename"
-                Dim parts = SplitTop(Tt, a, b)
+                Dim parts = SplitTop(Tokens, a, b)
                 W("tsql_" & name & "(")
                 Dim unit = ""
-                For k = parts(0).Item1 To parts(0).Item2 - 1 : unit &= Tt(k).Text : Next
+                For k = parts(0).Item1 To parts(0).Item2 - 1 : unit &= Tokens(k).Text : Next
                 WLit(unit.ToLowerInvariant())
                 For pi = 1 To parts.Count - 1
                     W(",") : EmitRange(parts(pi).Item1, parts(pi).Item2)
@@ -552,65 +552,65 @@ Public Class Translator
     End Sub
 
     ' ---------- result column names as SQL Server gives them ----------
-    Public Shared Function SelectNames(Tt As List(Of Tok)) As List(Of String)
+    Public Shared Function SelectNames(toks As List(Of Tok)) As List(Of String)
         Dim start = -1
         Dim d = 0, best = Integer.MaxValue
-        For i = 0 To Tt.Count - 1
-            If Tt(i).Kind = TK.LParen Then d += 1
-            If Tt(i).Kind = TK.RParen Then d -= 1
-            If Tt(i).IsWord("select") AndAlso d < best Then best = d : start = i
+        For i = 0 To toks.Count - 1
+            If toks(i).Kind = TK.LParen Then d += 1
+            If toks(i).Kind = TK.RParen Then d -= 1
+            If toks(i).IsWord("select") AndAlso d < best Then best = d : start = i
             If d = 0 AndAlso start >= 0 Then Exit For
         Next
         If start < 0 Then Return Nothing
         Dim k = start + 1
-        If Tt.Count > k AndAlso (Tt(k).IsWord("distinct") OrElse Tt(k).IsWord("all")) Then k += 1
-        If Tt.Count > k AndAlso Tt(k).IsWord("top") Then
-            If Tt.Count > k + 1 AndAlso Tt(k + 1).Kind = TK.LParen Then k = MatchParen(Tt, k + 1) + 1 Else k += 2
-            If Tt.Count > k AndAlso Tt(k).IsWord("percent") Then k += 1
+        If toks.Count > k AndAlso (toks(k).IsWord("distinct") OrElse toks(k).IsWord("all")) Then k += 1
+        If toks.Count > k AndAlso toks(k).IsWord("top") Then
+            If toks.Count > k + 1 AndAlso toks(k + 1).Kind = TK.LParen Then k = MatchParen(toks, k + 1) + 1 Else k += 2
+            If toks.Count > k AndAlso toks(k).IsWord("percent") Then k += 1
         End If
         ' find end of the select list
         Dim e = k
         d = 0
         Dim stops = New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {"from", "into", "where", "group", "order", "union", "having", "option", "for"}
-        While e < Tt.Count
-            If Tt(e).Kind = TK.LParen Then d += 1
-            If Tt(e).Kind = TK.RParen Then
+        While e < toks.Count
+            If toks(e).Kind = TK.LParen Then d += 1
+            If toks(e).Kind = TK.RParen Then
                 If d = 0 Then Exit While
                 d -= 1
             End If
-            If d = 0 AndAlso Tt(e).Kind = TK.Ident AndAlso stops.Contains(Tt(e).Text) Then Exit While
+            If d = 0 AndAlso toks(e).Kind = TK.Ident AndAlso stops.Contains(toks(e).Text) Then Exit While
             e += 1
         End While
         Dim names As New List(Of String)
-        For Each r In SplitTop(Tt, k, e)
-            names.Add(ItemName(Tt, r.Item1, r.Item2))
+        For Each r In SplitTop(toks, k, e)
+            names.Add(ItemName(toks, r.Item1, r.Item2))
         Next
         Return names
     End Function
 
-    Private Shared Function ItemName(Tt As List(Of Tok), a As Integer, b As Integer) As String
+    Private Shared Function ItemName(toks As List(Of Tok), a As Integer, b As Integer) As String
         Dim n = b - a
         If n <= 0 Then Return ""
-        Dim last = Tt(b - 1)
+        Dim last = toks(b - 1)
         If n = 1 AndAlso last.Kind = TK.Op AndAlso last.Text = "*" Then Return Nothing
-        If n >= 2 AndAlso last.Kind = TK.Op AndAlso last.Text = "*" AndAlso Tt(b - 2).Kind = TK.Dot Then Return Nothing
-        If n >= 3 AndAlso Tt(a + 1).Kind = TK.Op AndAlso Tt(a + 1).Text = "=" AndAlso (Tt(a).IsName OrElse Tt(a).Kind = TK.Str) Then Return Tt(a).Text
-        If n >= 2 AndAlso Tt(b - 2).IsWord("as") AndAlso (last.IsName OrElse last.Kind = TK.Str) Then Return last.Text
+        If n >= 2 AndAlso last.Kind = TK.Op AndAlso last.Text = "*" AndAlso toks(b - 2).Kind = TK.Dot Then Return Nothing
+        If n >= 3 AndAlso toks(a + 1).Kind = TK.Op AndAlso toks(a + 1).Text = "=" AndAlso (toks(a).IsName OrElse toks(a).Kind = TK.Str) Then Return toks(a).Text
+        If n >= 2 AndAlso toks(b - 2).IsWord("as") AndAlso (last.IsName OrElse last.Kind = TK.Str) Then Return last.Text
         ' plain column reference a / t.a / (a)
         Dim x = a, y = b
-        While y - x >= 3 AndAlso Tt(x).Kind = TK.LParen AndAlso MatchParen(Tt, x, y) = y - 1
+        While y - x >= 3 AndAlso toks(x).Kind = TK.LParen AndAlso MatchParen(toks, x, y) = y - 1
             x += 1 : y -= 1
         End While
         Dim plain = True
         For k = x To y - 1
             Dim want = ((k - x) Mod 2 = 0)
-            If want AndAlso Not Tt(k).IsName Then plain = False
-            If Not want AndAlso Tt(k).Kind <> TK.Dot Then plain = False
+            If want AndAlso Not toks(k).IsName Then plain = False
+            If Not want AndAlso toks(k).Kind <> TK.Dot Then plain = False
         Next
-        If plain AndAlso (y - x) Mod 2 = 1 Then Return Tt(y - 1).Text
+        If plain AndAlso (y - x) Mod 2 = 1 Then Return toks(y - 1).Text
         ' alias without AS
         If n >= 2 AndAlso last.IsName AndAlso Not NotAlias.Contains(last.Text) Then
-            Dim prev = Tt(b - 2)
+            Dim prev = toks(b - 2)
             If prev.Kind = TK.RParen OrElse prev.Kind = TK.Str OrElse prev.Kind = TK.Num OrElse prev.Kind = TK.Param OrElse
                prev.Kind = TK.QIdent OrElse (prev.Kind = TK.Ident AndAlso Not NotAlias.Contains(prev.Text)) Then
                 Return last.Text
@@ -625,19 +625,19 @@ Public Class Translator
     End Function
 
     Public Function Translate() As PgStmt
-        If Tt.Count = 0 Then Return Done(StmtKind.Noop)
-        Dim f = Tt(0)
+        If Tokens.Count = 0 Then Return Done(StmtKind.Noop)
+        Dim f = Tokens(0)
         Dim low = If(f.Kind = TK.Ident, f.Low, "")
-        Dim second = If(Tt.Count > 1, Tt(1).Low, "")
+        Dim second = If(Tokens.Count > 1, Tokens(1).Low, "")
         If f.Kind = TK.LParen OrElse low = "select" OrElse low = "with" Then
-            EmitRange(0, Tt.Count)
+            EmitRange(0, Tokens.Count)
             Dim r = Done(StmtKind.Query, &HC1)
-            r.Names = SelectNames(Tt)
-            For k = 0 To Tt.Count - 2
-                If (Tt(k).IsWord("from") OrElse Tt(k).IsWord("join") OrElse (Tt(k).Kind = TK.Comma AndAlso r.FromTables.Count > 0)) AndAlso Tt(k + 1).IsName Then
+            r.Names = SelectNames(Tokens)
+            For k = 0 To Tokens.Count - 2
+                If (Tokens(k).IsWord("from") OrElse Tokens(k).IsWord("join") OrElse (Tokens(k).Kind = TK.Comma AndAlso r.FromTables.Count > 0)) AndAlso Tokens(k + 1).IsName Then
                     Dim e = k + 1
-                    While e + 2 < Tt.Count AndAlso Tt(e + 1).Kind = TK.Dot AndAlso Tt(e + 2).IsName : e += 2 : End While
-                    r.FromTables.Add(Tt(e).Text.Trim().ToLowerInvariant())
+                    While e + 2 < Tokens.Count AndAlso Tokens(e + 1).Kind = TK.Dot AndAlso Tokens(e + 2).IsName : e += 2 : End While
+                    r.FromTables.Add(Tokens(e).Text.Trim().ToLowerInvariant())
                 End If
             Next
             Return r
@@ -646,38 +646,38 @@ Public Class Translator
             Case "insert"
                 W("INSERT INTO")
                 Dim i = 1
-                If Tt.Count > 1 AndAlso Tt(1).IsWord("into") Then i = 2
+                If Tokens.Count > 1 AndAlso Tokens(1).IsWord("into") Then i = 2
                 ' table name
                 Dim nameEnd = i
-                While nameEnd < Tt.Count AndAlso (Tt(nameEnd).IsName OrElse Tt(nameEnd).Kind = TK.Dot) AndAlso
-                      Not (Tt(nameEnd).IsWord("values") OrElse Tt(nameEnd).IsWord("select") OrElse Tt(nameEnd).IsWord("default"))
+                While nameEnd < Tokens.Count AndAlso (Tokens(nameEnd).IsName OrElse Tokens(nameEnd).Kind = TK.Dot) AndAlso
+                      Not (Tokens(nameEnd).IsWord("values") OrElse Tokens(nameEnd).IsWord("select") OrElse Tokens(nameEnd).IsWord("default"))
                     nameEnd += 1
                 End While
                 EmitRange(i, nameEnd)
-                Dim tbl = If(nameEnd > i, Tt(nameEnd - 1).Text.Trim().ToLowerInvariant(), "")
+                Dim tbl = If(nameEnd > i, Tokens(nameEnd - 1).Text.Trim().ToLowerInvariant(), "")
                 MarkInsertTargets(tbl, nameEnd)
                 Dim r As PgStmt
-                If nameEnd < Tt.Count AndAlso (Tt(nameEnd).IsWord("values") OrElse Tt(nameEnd).IsWord("select")) Then
+                If nameEnd < Tokens.Count AndAlso (Tokens(nameEnd).IsWord("values") OrElse Tokens(nameEnd).IsWord("select")) Then
                     Dim at = sb.Length
-                    EmitRange(nameEnd, Tt.Count)
+                    EmitRange(nameEnd, Tokens.Count)
                     r = Done(StmtKind.Dml, &HC3)
                     r.InsertTable = tbl : r.InsertColsAt = at
                 Else
-                    EmitRange(nameEnd, Tt.Count)
+                    EmitRange(nameEnd, Tokens.Count)
                     r = Done(StmtKind.Dml, &HC3)
                 End If
                 Return r
             Case "update"
                 MarkUpdateTargets()
-                EmitRange(0, Tt.Count)
+                EmitRange(0, Tokens.Count)
                 Return Done(StmtKind.Dml, &HC5)
             Case "delete"
                 W("DELETE FROM")
                 Dim i = If(second = "from", 2, 1)
-                EmitRange(i, Tt.Count)
+                EmitRange(i, Tokens.Count)
                 Return Done(StmtKind.Dml, &HC4)
             Case "truncate"
-                EmitRange(0, Tt.Count) : W("RESTART IDENTITY")
+                EmitRange(0, Tokens.Count) : W("RESTART IDENTITY")
                 Return Done(StmtKind.Ddl)
             Case "create"
                 If second = "table" Then Return CreateTable()
@@ -689,23 +689,23 @@ Public Class Translator
                 Dim r = Done(StmtKind.Ddl) : r.DdlChange = True : Return r
             Case "alter"
                 If second = "table" Then Return AlterTable()
-                EmitRange(0, Tt.Count)
+                EmitRange(0, Tokens.Count)
                 Return Done(StmtKind.Ddl)
             Case "drop"
                 If second = "database" Then
                     Dim r = Done(StmtKind.DropDb)
-                    r.DbName = If(Tt.Count > 2, Tt(2).Text.Trim(), "")
+                    r.DbName = If(Tokens.Count > 2, Tokens(2).Text.Trim(), "")
                     Return r
                 End If
-                If second = "index" AndAlso Tt.Count >= 5 AndAlso Tt(3).Kind = TK.Dot Then
-                    W("DROP INDEX") : W(QuoteName(Tt(4).Text))
+                If second = "index" AndAlso Tokens.Count >= 5 AndAlso Tokens(3).Kind = TK.Dot Then
+                    W("DROP INDEX") : W(QuoteName(Tokens(4).Text))
                     Return Done(StmtKind.Ddl)
                 End If
-                EmitRange(0, Tt.Count)
+                EmitRange(0, Tokens.Count)
                 Dim r2 = Done(StmtKind.Ddl) : r2.DdlChange = True : Return r2
             Case "use"
                 Dim r = Done(StmtKind.UseDb)
-                r.DbName = If(Tt.Count > 1, Tt(1).Text.Trim(), "")
+                r.DbName = If(Tokens.Count > 1, Tokens(1).Text.Trim(), "")
                 Return r
             Case "set", "print"
                 Return Done(StmtKind.Noop)
@@ -721,7 +721,7 @@ Public Class Translator
         If low = "exec" OrElse low = "execute" OrElse low = "declare" OrElse low = "if" OrElse low = "while" Then
             Throw New TsqlError(2812, "'" & f.Text & "' statements are not supported by this SQL Server stand-in.")
         End If
-        EmitRange(0, Tt.Count)
+        EmitRange(0, Tokens.Count)
         Return Done(StmtKind.Ddl)
     End Function
 
@@ -729,13 +729,13 @@ Public Class Translator
         ' CREATE [UNIQUE] [CLUSTERED|NONCLUSTERED] INDEX ... / CREATE VIEW ...
         Dim keep As New List(Of Tok)
         Dim i = 0
-        While i < Tt.Count
-            Dim t = Tt(i)
+        While i < Tokens.Count
+            Dim t = Tokens(i)
             If t.IsWord("clustered") OrElse t.IsWord("nonclustered") Then i += 1 : Continue While
-            If t.IsWord("with") AndAlso i + 1 < Tt.Count AndAlso Tt(i + 1).Kind = TK.LParen AndAlso keep.Exists(Function(x) x.IsWord("index")) Then
-                i = MatchParen(Tt, i + 1) + 1 : Continue While
+            If t.IsWord("with") AndAlso i + 1 < Tokens.Count AndAlso Tokens(i + 1).Kind = TK.LParen AndAlso keep.Exists(Function(x) x.IsWord("index")) Then
+                i = MatchParen(Tokens, i + 1) + 1 : Continue While
             End If
-            If t.IsWord("on") AndAlso i + 1 < Tt.Count AndAlso Tt(i + 1).IsWord("primary") Then i += 2 : Continue While
+            If t.IsWord("on") AndAlso i + 1 < Tokens.Count AndAlso Tokens(i + 1).IsWord("primary") Then i += 2 : Continue While
             keep.Add(t) : i += 1
         End While
         Dim tr As New Translator(keep, Prm, InTx)
@@ -746,10 +746,10 @@ Public Class Translator
     Private Function TableNameAt(ByRef i As Integer) As String
         ' reads [db].[dbo].[name] forms; returns the last part
         Dim name = ""
-        While i < Tt.Count AndAlso (Tt(i).IsName OrElse Tt(i).Kind = TK.Dot)
-            If Tt(i).IsName Then
-                If name <> "" AndAlso Tt(i - 1).Kind <> TK.Dot Then Exit While
-                name = Tt(i).Text.Trim()
+        While i < Tokens.Count AndAlso (Tokens(i).IsName OrElse Tokens(i).Kind = TK.Dot)
+            If Tokens(i).IsName Then
+                If name <> "" AndAlso Tokens(i - 1).Kind <> TK.Dot Then Exit While
+                name = Tokens(i).Text.Trim()
             End If
             i += 1
         End While
@@ -762,10 +762,10 @@ Public Class Translator
         If name.StartsWith("#") Then Throw New TsqlError(2812, "Temporary tables are not supported by this SQL Server stand-in.")
         W("CREATE TABLE " & QuoteName(name) & " (")
         Dim r As New PgStmt With {.Kind = StmtKind.Ddl, .MetaTable = name.ToLowerInvariant(), .MetaTableName = name, .DdlChange = True}
-        If i >= Tt.Count OrElse Tt(i).Kind <> TK.LParen Then Throw New TsqlError(102, "Incorrect syntax near '" & name & "'.")
-        Dim close = MatchParen(Tt, i)
+        If i >= Tokens.Count OrElse Tokens(i).Kind <> TK.LParen Then Throw New TsqlError(102, "Incorrect syntax near '" & name & "'.")
+        Dim close = MatchParen(Tokens, i)
         Dim first = True
-        For Each item In SplitTop(Tt, i + 1, close)
+        For Each item In SplitTop(Tokens, i + 1, close)
             If item.Item2 <= item.Item1 Then Continue For
             If Not first Then W(",")
             first = False
@@ -781,14 +781,14 @@ Public Class Translator
 
     ''' <summary>Writes one column definition (or table constraint); returns its metadata.</summary>
     Private Function ColumnDef(a As Integer, b As Integer) As ColMeta
-        If Tt(a).Kind = TK.Ident AndAlso TableConstraintWords.Contains(Tt(a).Text) Then
+        If Tokens(a).Kind = TK.Ident AndAlso TableConstraintWords.Contains(Tokens(a).Text) Then
             Dim keep As New List(Of Tok)
             Dim i = a
             While i < b
-                Dim t = Tt(i)
+                Dim t = Tokens(i)
                 If t.IsWord("clustered") OrElse t.IsWord("nonclustered") OrElse t.IsWord("asc") OrElse t.IsWord("desc") Then i += 1 : Continue While
-                If t.IsWord("with") AndAlso i + 1 < b AndAlso Tt(i + 1).Kind = TK.LParen Then i = MatchParen(Tt, i + 1, b) + 1 : Continue While
-                If t.IsWord("on") AndAlso i + 1 < b AndAlso Tt(i + 1).IsWord("primary") Then i += 2 : Continue While
+                If t.IsWord("with") AndAlso i + 1 < b AndAlso Tokens(i + 1).Kind = TK.LParen Then i = MatchParen(Tokens, i + 1, b) + 1 : Continue While
+                If t.IsWord("on") AndAlso i + 1 < b AndAlso Tokens(i + 1).IsWord("primary") Then i += 2 : Continue While
                 keep.Add(t) : i += 1
             End While
             Dim tr As New Translator(keep, Prm, InTx)
@@ -796,28 +796,28 @@ Public Class Translator
             W(tr.sb.ToString())
             Return Nothing
         End If
-        Dim m As New ColMeta With {.Name = Tt(a).Text.Trim()}
+        Dim m As New ColMeta With {.Name = Tokens(a).Text.Trim()}
         m.Col = m.Name.ToLowerInvariant()
         W(QuoteName(m.Name))
         Dim k = a + 1
         ' type
         Dim te = k + 1
-        If te < b AndAlso Tt(te).Kind = TK.Ident AndAlso Tt(k).IsWord("double") AndAlso Tt(te).IsWord("precision") Then te += 1
-        If te < b AndAlso Tt(te).Kind = TK.LParen Then te = MatchParen(Tt, te, b) + 1
+        If te < b AndAlso Tokens(te).Kind = TK.Ident AndAlso Tokens(k).IsWord("double") AndAlso Tokens(te).IsWord("precision") Then te += 1
+        If te < b AndAlso Tokens(te).Kind = TK.LParen Then te = MatchParen(Tokens, te, b) + 1
         Dim ty = TypeText(k, te)
         W(MapType(ty.Item1, ty.Item3, m))
         W(LengthCheck(m))
         k = te
         While k < b
-            Dim t = Tt(k)
+            Dim t = Tokens(k)
             If t.IsWord("identity") Then
                 m.IsIdent = True
                 Dim seed = "1", inc = "1"
-                If k + 1 < b AndAlso Tt(k + 1).Kind = TK.LParen Then
-                    Dim j = MatchParen(Tt, k + 1, b)
-                    Dim parts = SplitTop(Tt, k + 2, j)
-                    If parts.Count >= 1 AndAlso parts(0).Item2 > parts(0).Item1 Then seed = Join(Tt, parts(0))
-                    If parts.Count >= 2 Then inc = Join(Tt, parts(1))
+                If k + 1 < b AndAlso Tokens(k + 1).Kind = TK.LParen Then
+                    Dim j = MatchParen(Tokens, k + 1, b)
+                    Dim parts = SplitTop(Tokens, k + 2, j)
+                    If parts.Count >= 1 AndAlso parts(0).Item2 > parts(0).Item1 Then seed = Join(Tokens, parts(0))
+                    If parts.Count >= 2 Then inc = Join(Tokens, parts(1))
                     k = j + 1
                 Else
                     k += 1
@@ -825,18 +825,18 @@ Public Class Translator
                 W("GENERATED BY DEFAULT AS IDENTITY (START WITH " & seed & " INCREMENT BY " & inc & ")")
                 Continue While
             End If
-            If t.IsWord("not") AndAlso k + 1 < b AndAlso Tt(k + 1).IsWord("for") Then k += 3 : Continue While
-            If t.IsWord("not") AndAlso k + 1 < b AndAlso Tt(k + 1).IsWord("null") Then W("NOT NULL") : k += 2 : Continue While
+            If t.IsWord("not") AndAlso k + 1 < b AndAlso Tokens(k + 1).IsWord("for") Then k += 3 : Continue While
+            If t.IsWord("not") AndAlso k + 1 < b AndAlso Tokens(k + 1).IsWord("null") Then W("NOT NULL") : k += 2 : Continue While
             If t.IsWord("null") Then W("NULL") : k += 1 : Continue While
             If t.IsWord("constraint") AndAlso k + 1 < b Then
-                W("CONSTRAINT " & QuoteName(Tt(k + 1).Text)) : k += 2 : Continue While
+                W("CONSTRAINT " & QuoteName(Tokens(k + 1).Text)) : k += 2 : Continue While
             End If
             If t.IsWord("default") Then
                 Dim ds = k + 1, de As Integer
-                If ds < b AndAlso Tt(ds).Kind = TK.LParen Then
-                    de = MatchParen(Tt, ds, b) + 1
-                ElseIf ds + 1 < b AndAlso Tt(ds + 1).Kind = TK.LParen Then
-                    de = MatchParen(Tt, ds + 1, b) + 1
+                If ds < b AndAlso Tokens(ds).Kind = TK.LParen Then
+                    de = MatchParen(Tokens, ds, b) + 1
+                ElseIf ds + 1 < b AndAlso Tokens(ds + 1).Kind = TK.LParen Then
+                    de = MatchParen(Tokens, ds + 1, b) + 1
                 Else
                     de = ds + 1
                 End If
@@ -845,14 +845,14 @@ Public Class Translator
                 m.DefText = DefaultText(ds, de)
                 k = de : Continue While
             End If
-            If t.IsWord("primary") AndAlso k + 1 < b AndAlso Tt(k + 1).IsWord("key") Then
+            If t.IsWord("primary") AndAlso k + 1 < b AndAlso Tokens(k + 1).IsWord("key") Then
                 W("PRIMARY KEY") : k += 2
-                While k < b AndAlso (Tt(k).IsWord("clustered") OrElse Tt(k).IsWord("nonclustered")) : k += 1 : End While
+                While k < b AndAlso (Tokens(k).IsWord("clustered") OrElse Tokens(k).IsWord("nonclustered")) : k += 1 : End While
                 Continue While
             End If
             If t.IsWord("collate") Then k += 2 : Continue While
             If t.IsWord("rowguidcol") OrElse t.IsWord("sparse") OrElse t.IsWord("clustered") OrElse t.IsWord("nonclustered") Then k += 1 : Continue While
-            If t.IsWord("on") AndAlso k + 1 < b AndAlso Tt(k + 1).IsWord("primary") Then k += 2 : Continue While
+            If t.IsWord("on") AndAlso k + 1 < b AndAlso Tokens(k + 1).IsWord("primary") Then k += 2 : Continue While
             EmitRange(k, k + 1) : k += 1
         End While
         Return m
@@ -870,28 +870,28 @@ Public Class Translator
         Return If(n.Length > 63, n.Substring(0, 63), n)
     End Function
 
-    Private Shared Function Join(Tt As List(Of Tok), r As (Integer, Integer)) As String
+    Private Shared Function Join(toks As List(Of Tok), r As (Integer, Integer)) As String
         Dim s = ""
-        For k = r.Item1 To r.Item2 - 1 : s &= Tt(k).Text : Next
+        For k = r.Item1 To r.Item2 - 1 : s &= toks(k).Text : Next
         Return s
     End Function
 
     Private Function DefaultText(a As Integer, b As Integer) As String
         ' SQL Server keeps a default as ((0)), ('text') or (getdate())
         Dim x = a, y = b
-        While y - x >= 3 AndAlso Tt(x).Kind = TK.LParen AndAlso MatchParen(Tt, x, y) = y - 1
+        While y - x >= 3 AndAlso Tokens(x).Kind = TK.LParen AndAlso MatchParen(Tokens, x, y) = y - 1
             x += 1 : y -= 1
         End While
-        If y - x = 1 AndAlso Tt(x).Kind = TK.Num Then Return "((" & Tt(x).Text & "))"
-        If y - x = 2 AndAlso Tt(x).Kind = TK.Op AndAlso Tt(x).Text = "-" AndAlso Tt(x + 1).Kind = TK.Num Then Return "((-" & Tt(x + 1).Text & "))"
-        If y - x = 1 AndAlso Tt(x).Kind = TK.Str Then Return "('" & Tt(x).Text.Replace("'", "''") & "')"
+        If y - x = 1 AndAlso Tokens(x).Kind = TK.Num Then Return "((" & Tokens(x).Text & "))"
+        If y - x = 2 AndAlso Tokens(x).Kind = TK.Op AndAlso Tokens(x).Text = "-" AndAlso Tokens(x + 1).Kind = TK.Num Then Return "((-" & Tokens(x + 1).Text & "))"
+        If y - x = 1 AndAlso Tokens(x).Kind = TK.Str Then Return "('" & Tokens(x).Text.Replace("'", "''") & "')"
         Dim s As New StringBuilder("(")
         For k = x To y - 1
-            Select Case Tt(k).Kind
-                Case TK.Str : s.Append("'" & Tt(k).Text.Replace("'", "''") & "'")
-                Case TK.QIdent : s.Append("[" & Tt(k).Text & "]")
-                Case TK.Ident : s.Append(Tt(k).Text.ToLowerInvariant())
-                Case Else : s.Append(Tt(k).Text)
+            Select Case Tokens(k).Kind
+                Case TK.Str : s.Append("'" & Tokens(k).Text.Replace("'", "''") & "'")
+                Case TK.QIdent : s.Append("[" & Tokens(k).Text & "]")
+                Case TK.Ident : s.Append(Tokens(k).Text.ToLowerInvariant())
+                Case Else : s.Append(Tokens(k).Text)
             End Select
         Next
         Return s.Append(")").ToString()
@@ -902,26 +902,26 @@ Public Class Translator
         Dim name = TableNameAt(i)
         Dim r As New PgStmt With {.Kind = StmtKind.Ddl, .MetaTable = name.ToLowerInvariant(), .MetaTableName = name, .DdlChange = True}
         W("ALTER TABLE " & QuoteName(name))
-        If i >= Tt.Count Then Throw New TsqlError(102, "Incorrect syntax near '" & name & "'.")
-        Dim verb = Tt(i).Low
+        If i >= Tokens.Count Then Throw New TsqlError(102, "Incorrect syntax near '" & name & "'.")
+        Dim verb = Tokens(i).Low
         If verb = "add" Then
             i += 1
             Dim first = True
-            For Each item In SplitTop(Tt, i, Tt.Count)
+            For Each item In SplitTop(Tokens, i, Tokens.Count)
                 If Not first Then W(",")
                 first = False
-                If Tt(item.Item1).Kind = TK.Ident AndAlso TableConstraintWords.Contains(Tt(item.Item1).Text) Then
+                If Tokens(item.Item1).Kind = TK.Ident AndAlso TableConstraintWords.Contains(Tokens(item.Item1).Text) Then
                     ' ADD CONSTRAINT [x] DEFAULT (v) FOR [col]
                     Dim forAt = -1
                     For k = item.Item1 To item.Item2 - 1
-                        If Tt(k).IsWord("for") Then forAt = k
+                        If Tokens(k).IsWord("for") Then forAt = k
                     Next
                     Dim defAt = -1
                     For k = item.Item1 To item.Item2 - 1
-                        If Tt(k).IsWord("default") Then defAt = k : Exit For
+                        If Tokens(k).IsWord("default") Then defAt = k : Exit For
                     Next
                     If defAt >= 0 AndAlso forAt > defAt Then
-                        W("ALTER COLUMN " & QuoteName(Tt(forAt + 1).Text) & " SET DEFAULT")
+                        W("ALTER COLUMN " & QuoteName(Tokens(forAt + 1).Text) & " SET DEFAULT")
                         EmitRange(defAt + 1, forAt)
                     Else
                         W("ADD") : ColumnDef(item.Item1, item.Item2)
@@ -934,38 +934,38 @@ Public Class Translator
             Next
         ElseIf verb = "drop" Then
             i += 1
-            If i < Tt.Count AndAlso Tt(i).IsWord("column") Then
+            If i < Tokens.Count AndAlso Tokens(i).IsWord("column") Then
                 i += 1
                 Dim first = True
-                For Each item In SplitTop(Tt, i, Tt.Count)
+                For Each item In SplitTop(Tokens, i, Tokens.Count)
                     If Not first Then W(",")
                     first = False
-                    W("DROP COLUMN " & QuoteName(Tt(item.Item1).Text))
+                    W("DROP COLUMN " & QuoteName(Tokens(item.Item1).Text))
                 Next
             Else
-                If i < Tt.Count AndAlso Tt(i).IsWord("constraint") Then i += 1
-                W("DROP CONSTRAINT IF EXISTS " & QuoteName(Tt(i).Text))
+                If i < Tokens.Count AndAlso Tokens(i).IsWord("constraint") Then i += 1
+                W("DROP CONSTRAINT IF EXISTS " & QuoteName(Tokens(i).Text))
             End If
         ElseIf verb = "alter" Then
             i += 1
-            If i < Tt.Count AndAlso Tt(i).IsWord("column") Then i += 1
-            Dim col = Tt(i).Text
+            If i < Tokens.Count AndAlso Tokens(i).IsWord("column") Then i += 1
+            Dim col = Tokens(i).Text
             Dim m As New ColMeta With {.Name = col.Trim(), .Col = col.Trim().ToLowerInvariant()}
             Dim te = i + 2
-            If te < Tt.Count AndAlso Tt(te).Kind = TK.LParen Then te = MatchParen(Tt, te) + 1
+            If te < Tokens.Count AndAlso Tokens(te).Kind = TK.LParen Then te = MatchParen(Tokens, te) + 1
             Dim ty = TypeText(i + 1, te)
             Dim pg = MapType(ty.Item1, ty.Item3, m)
             W("DROP CONSTRAINT IF EXISTS " & QuoteName(LenCheckName(col)) & ", ALTER COLUMN " & QuoteName(col) & " TYPE " & pg & " USING " & QuoteName(col) & "::" & pg)
             Dim chk = LengthCheck(m)
             If chk <> "" Then W(", ADD " & chk)
-            If te < Tt.Count AndAlso Tt(te).IsWord("not") Then
+            If te < Tokens.Count AndAlso Tokens(te).IsWord("not") Then
                 W(", ALTER COLUMN " & QuoteName(col) & " SET NOT NULL")
-            ElseIf te < Tt.Count AndAlso Tt(te).IsWord("null") Then
+            ElseIf te < Tokens.Count AndAlso Tokens(te).IsWord("null") Then
                 W(", ALTER COLUMN " & QuoteName(col) & " DROP NOT NULL")
             End If
             r.Meta.Add(m)
         Else
-            EmitRange(i, Tt.Count)
+            EmitRange(i, Tokens.Count)
         End If
         r.Sql = sb.ToString() : r.Literals = lits
         Return r
@@ -973,10 +973,10 @@ Public Class Translator
 
     Private Function CreateDatabase() As PgStmt
         Dim r = Done(StmtKind.CreateDb)
-        r.DbName = If(Tt.Count > 2, Tt(2).Text.Trim(), "")
-        For k = 3 To Tt.Count - 2
-            If Tt(k).IsWord("filename") AndAlso Tt(k + 1).Kind = TK.Op AndAlso Tt(k + 1).Text = "=" AndAlso k + 2 < Tt.Count AndAlso Tt(k + 2).Kind = TK.Str Then
-                r.FileName = Tt(k + 2).Text
+        r.DbName = If(Tokens.Count > 2, Tokens(2).Text.Trim(), "")
+        For k = 3 To Tokens.Count - 2
+            If Tokens(k).IsWord("filename") AndAlso Tokens(k + 1).Kind = TK.Op AndAlso Tokens(k + 1).Text = "=" AndAlso k + 2 < Tokens.Count AndAlso Tokens(k + 2).Kind = TK.Str Then
+                r.FileName = Tokens(k + 2).Text
                 Exit For
             End If
         Next
