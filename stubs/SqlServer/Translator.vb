@@ -413,8 +413,8 @@ Public Class Translator
         Return r
     End Function
 
-    Private Function TypeText(a As Integer, b As Integer) As (String, String, List(Of String))
-        ' returns (tsql type name lower, raw, args)
+    Private Function TypeText(a As Integer, b As Integer) As (String, List(Of String))
+        ' returns (tsql type name lower, args)
         Dim name = If(a < b, Tokens(a).Text.Trim().ToLowerInvariant(), "")
         Dim args As New List(Of String)
         If a + 1 < b AndAlso Tokens(a + 1).Kind = TK.LParen Then
@@ -428,7 +428,7 @@ Public Class Translator
         ' two-word types
         If name = "double" Then name = "float"
         If name = "national" OrElse name = "character" Then name = "nvarchar"
-        Return (name, name, args)
+        Return (name, args)
     End Function
 
     Public Shared Function MapType(name As String, args As List(Of String), m As ColMeta) As String
@@ -529,7 +529,7 @@ Public Class Translator
     Private Sub EmitCast(ea As Integer, eb As Integer, ta As Integer, tb As Integer, sa As Integer, sb2 As Integer)
         Dim ty = TypeText(ta, tb)
         Dim name = ty.Item1
-        Dim pgType = MapType(name, ty.Item3, Nothing)
+        Dim pgType = MapType(name, ty.Item2, Nothing)
         Select Case name
             Case "int", "integer", "smallint", "tinyint"
                 W("tsql_int(") : EmitRange(ea, eb) : W(")")
@@ -537,7 +537,7 @@ Public Class Translator
                 W("tsql_bigint(") : EmitRange(ea, eb) : W(")")
             Case "varchar", "nvarchar", "char", "nchar"
                 Dim n As Integer = -1
-                If ty.Item3.Count > 0 Then Integer.TryParse(ty.Item3(0), n)
+                If ty.Item2.Count > 0 Then Integer.TryParse(ty.Item2(0), n)
                 Dim pre = If(n > 0, "left(", "")
                 W(pre & "tsql_str(")
                 EmitRange(ea, eb)
@@ -805,7 +805,7 @@ Public Class Translator
         If te < b AndAlso Tokens(te).Kind = TK.Ident AndAlso Tokens(k).IsWord("double") AndAlso Tokens(te).IsWord("precision") Then te += 1
         If te < b AndAlso Tokens(te).Kind = TK.LParen Then te = MatchParen(Tokens, te, b) + 1
         Dim ty = TypeText(k, te)
-        W(MapType(ty.Item1, ty.Item3, m))
+        W(MapType(ty.Item1, ty.Item2, m))
         W(LengthCheck(m))
         k = te
         While k < b
@@ -954,7 +954,7 @@ Public Class Translator
             Dim te = i + 2
             If te < Tokens.Count AndAlso Tokens(te).Kind = TK.LParen Then te = MatchParen(Tokens, te) + 1
             Dim ty = TypeText(i + 1, te)
-            Dim pg = MapType(ty.Item1, ty.Item3, m)
+            Dim pg = MapType(ty.Item1, ty.Item2, m)
             W("DROP CONSTRAINT IF EXISTS " & QuoteName(LenCheckName(col)) & ", ALTER COLUMN " & QuoteName(col) & " TYPE " & pg & " USING " & QuoteName(col) & "::" & pg)
             Dim chk = LengthCheck(m)
             If chk <> "" Then W(", ADD " & chk)
