@@ -574,7 +574,7 @@ Public Class Session
         Return st.Sql.Substring(0, st.InsertColsAt) & ins & st.Sql.Substring(st.InsertColsAt)
     End Function
 
-    ''' <summary>T-SQL converts '' to 0 and reads month/day/year text; retry with the literal PostgreSQL refused, mended.</summary>
+    ''' <summary>T-SQL converts '' to 0 and reads month/day/year text; the literal PostgreSQL refused is rewritten that way for a retry.</summary>
     Private Function FixLiteral(ex As PostgresException, sql As String, lits As List(Of LitSpan)) As String
         If ex.SqlState <> "22P02" AndAlso ex.SqlState <> "22007" AndAlso ex.SqlState <> "22008" Then Return Nothing
         If ex.Position <= 0 Then Return Nothing
