@@ -255,8 +255,7 @@ Public Class Session
                 End While
                 Dim lastRpc = r.Remaining <= 1
                 Dim ok = True
-                Dim pn2 = procName.ToLowerInvariant()
-                If pn2.EndsWith("sp_executesql") Then
+                If procName.ToLowerInvariant().EndsWith("sp_executesql") Then
                     If ps.Count = 0 Then Throw New TsqlError(201, "Procedure or function 'sp_executesql' expects parameter '@statement', which was not supplied.")
                     Dim stmt = Convert.ToString(ps(0).Value)
                     Dim dict As New Dictionary(Of String, ParamVal)
@@ -659,8 +658,7 @@ Public Class Session
                 Dim k = 0
                 For Each nm In names
                     If nm Is Nothing Then
-                        Dim cnt = n - fixedCount
-                        For z = 1 To cnt
+                        For z = 1 To n - fixedCount
                             cols(k).Name = pgNameFor(k) : k += 1
                         Next
                     Else
@@ -781,8 +779,7 @@ Public Class Session
     End Function
 
     Private Function ColumnNames(table As String) As List(Of String)
-        Dim toks = Tokenize(table)
-        Dim name = toks.Last(Function(t) t.IsName).Text
+        Dim name = Tokenize(table).Last(Function(t) t.IsName).Text
         Dim r As New List(Of String)
         Using c = Databases.Open(PgDb)
             Using cmd As New NpgsqlCommand("SELECT a.attname FROM pg_attribute a JOIN pg_class t ON t.oid=a.attrelid JOIN pg_namespace n ON n.oid=t.relnamespace " &
@@ -915,9 +912,8 @@ Public Class Session
                 Dim n = r.U8()
                 ms.WriteByte(CByte(n))
                 ms.Write(r.Bytes(n), 0, n)
-                Dim tr As New TdsReader(ms.ToArray())
                 Dim dummy As Byte
-                Return ReadParamValue(tr, dummy)
+                Return ReadParamValue(New TdsReader(ms.ToArray()), dummy)
             Case &HA7, &HAF, &HE7, &HEF, &HA5, &HAD
                 Dim data As Byte()
                 If ti.Item2 = &HFFFF Then
