@@ -437,7 +437,7 @@ Public Module TdsTypes
             Case &H26
                 Select Case n
                     Case 1 : Return CByte(r.U8())
-                    Case 2 : Return CShort(BitConverter.ToInt16(r.Bytes(2), 0))
+                    Case 2 : Return BitConverter.ToInt16(r.Bytes(2), 0)
                     Case 4 : Return r.I32()
                     Case Else : Return r.I64()
                 End Select
