@@ -15,7 +15,8 @@ Public Module Databases
 
     Private ReadOnly TypeMaps As New ConcurrentDictionary(Of String, Dictionary(Of String, Dictionary(Of String, String)))
 
-    Public Sub ForgetCase(pgdb As String)
+    ''' <summary>Drops the cached column maps of a database (names, names by table, types), so they are read again.</summary>
+    Public Sub ForgetColumnMaps(pgdb As String)
         Dim a As Dictionary(Of String, String) = Nothing
         Dim b As Dictionary(Of String, Dictionary(Of String, String)) = Nothing
         CaseMaps.TryRemove(pgdb, a)
@@ -249,7 +250,7 @@ Public Module Databases
             End Using
             Dim dummy As Boolean
             SetupDone.TryRemove(pg, dummy)
-            ForgetCase(pg)
+            ForgetColumnMaps(pg)
             Dropped.Add(pg) ' Npgsql keeps the type numbers it read per database name: a new database takes a new name
         End SyncLock
     End Sub

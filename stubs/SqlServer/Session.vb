@@ -98,7 +98,7 @@ Public Class Session
 
     Private Sub DropTx()
         TxTypes = Nothing
-        If TxDdl Then Databases.ForgetCase(PgDb)
+        If TxDdl Then Databases.ForgetColumnMaps(PgDb)
         TxDdl = False
         Try
             If Tx IsNot Nothing Then Tx.Rollback()
@@ -500,7 +500,7 @@ Public Class Session
                 End Try
             Loop
             If st.DdlChange OrElse st.Meta.Count > 0 Then
-                Databases.ForgetCase(PgDb)
+                Databases.ForgetColumnMaps(PgDb)
                 TxTypes = Nothing
                 If Tx IsNot Nothing Then TxDdl = True
             End If
