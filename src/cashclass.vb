@@ -11,7 +11,6 @@ Public Class cashclass
     Dim con As New connectionclass
     Dim bank As New bankdetailsclass
     Dim qry As String
-    Dim i As Integer
 
     ''' <summary>
     ''' Runs in the caller's transaction and returns 1 when cashstatus is set for the company.
@@ -40,9 +39,7 @@ Public Class cashclass
     Function changecashstate(ByVal company As String, ByVal con1 As SqlClient.SqlConnection, ByVal trans As SqlClient.SqlTransaction) As Integer
         Dim cmd As New SqlClient.SqlCommand("update cashstatus set cashstatus=1 where company=@company and status=0 and cashstatus=0", con1, trans)
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
-        Dim i As Integer
-        i = cmd.ExecuteNonQuery
-        Return i
+        Return cmd.ExecuteNonQuery
     End Function
     ''' <summary>
     ''' Number of live cashstatus rows for the company. 0 means the cash in hand entry has not
@@ -54,26 +51,23 @@ Public Class cashclass
         Return CInt(cmd.ExecuteScalar)
     End Function
     ''' <summary>
-    ''' Adds to the company's live cash in hand and marks cashstatus as 1 in the same statement
-    ''' (moved here from Receipt.updatecashstatus).
+    ''' Adds to the company's live cash in hand and marks cashstatus as 1 in the same statement.
     ''' </summary>
     Function addcashinhand(ByVal company As String, ByVal amount As Double, ByVal con1 As SqlClient.SqlConnection, ByVal trans As SqlClient.SqlTransaction) As Integer
         Dim cmd As New SqlClient.SqlCommand("update cashstatus set cashinhand=cashinhand+@cashinhand,cashstatus=1 where company=@company and status=0", con1, trans)
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         cmd.Parameters.Add("@cashinhand", SqlDbType.Money, 500).Value = amount
-        i = cmd.ExecuteNonQuery()
-        Return i
+        Return cmd.ExecuteNonQuery()
     End Function
     ''' <summary>
-    ''' Takes the amount out of the company's live cash in hand (moved here from
-    ''' PaymentEntry.updatecashstatusforcinhand). The balance is not checked and can go below zero.
+    ''' Takes the amount out of the company's live cash in hand. The balance is not checked and can
+    ''' go below zero.
     ''' </summary>
     Function subtractcashinhand(ByVal company As String, ByVal amount As Double, ByVal con1 As SqlClient.SqlConnection, ByVal trans As SqlClient.SqlTransaction) As Integer
         Dim cmd As New SqlClient.SqlCommand("update cashstatus set cashinhand=cashinhand-@cashinhand,cashstatus=1 where company=@company and status=0", con1, trans)
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         cmd.Parameters.Add("@cashinhand", SqlDbType.Money, 500).Value = amount
-        i = cmd.ExecuteNonQuery()
-        Return i
+        Return cmd.ExecuteNonQuery()
     End Function
     ''' <summary>
     ''' Cash in hand as seen inside the caller's transaction. The caller has already posted its
@@ -105,8 +99,7 @@ Public Class cashclass
 
     ''' <summary>
     ''' Next cash history id is "cash" plus one more than the highest slno, e.g. a max of 41 gives
-    ''' "cash42"; an empty table gives "cash1" (moved here from Depositform). Deleted rows still
-    ''' count toward the max.
+    ''' "cash42"; an empty table gives "cash1". Deleted rows still count toward the max.
     ''' </summary>
     Public Function generate_cashTrasaction_Id(ByVal con1 As SqlClient.SqlConnection, ByVal trans As SqlClient.SqlTransaction) As String
         Dim cmd As SqlCommand = New SqlCommand("select max(slno) from cashtransactionhistory", con1, trans)
@@ -119,7 +112,7 @@ Public Class cashclass
             sid = num
             id = "cash" & sid + 1
         End If
-        Return id.ToString
+        Return id
     End Function
     Public Function generate_cashTrasaction_Id() As String
         Dim cn As SqlClient.SqlConnection = con.dupcon
@@ -140,8 +133,7 @@ Public Class cashclass
         cmd.Parameters.Add("@payid", SqlDbType.VarChar, 200).Value = payid
         cmd.Parameters.Add("@particular", SqlDbType.VarChar, 500).Value = particular
         cmd.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = fyear
-        i = cmd.ExecuteNonQuery()
-        Return i
+        Return cmd.ExecuteNonQuery()
     End Function
     ''' <summary>
     ''' Deposit form: same row on its own connection. refid is the deposit id, which the deposit
@@ -177,8 +169,7 @@ Public Class cashclass
     Function deletecashtrans(ByVal cashid As String, ByVal con1 As SqlClient.SqlConnection, ByVal trans As SqlClient.SqlTransaction) As Integer
         Dim cmd As New SqlClient.SqlCommand("update cashtransactionhistory set status=1 where cashid=@cashid", con1, trans)
         cmd.Parameters.Add("@cashid", SqlDbType.VarChar, 200).Value = cashid
-        i = cmd.ExecuteNonQuery
-        Return i
+        Return cmd.ExecuteNonQuery
     End Function
     Function delete_cashtrans(ByVal cashid As String) As Integer
         Dim cn As SqlClient.SqlConnection = con.dupcon
@@ -197,7 +188,7 @@ Public Class cashclass
         If obj Is System.DBNull.Value Then
             Return "DE" & 1
         End If
-        Return "DE" & CStr(CDbl(CStr(obj)) + 1)
+        Return "DE" & CStr(CDbl(obj) + 1)
     End Function
     ''' <summary>
     ''' Inserts the deposit on its own connection and returns the rows inserted.
@@ -214,9 +205,9 @@ Public Class cashclass
         cmd.Parameters.Add("@branch", SqlDbType.VarChar, 500).Value = branch
         cmd.Parameters.Add("@accno", SqlDbType.VarChar, 500).Value = accno
         cmd.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = fyear
-        i = cmd.ExecuteNonQuery()
+        Dim count = cmd.ExecuteNonQuery()
         cn.Close()
-        Return i
+        Return count
     End Function
     ''' <summary>
     ''' Only a live deposit changes; a deleted or unknown id returns 0.
@@ -232,17 +223,17 @@ Public Class cashclass
         cmd.Parameters.Add("@bank", SqlDbType.VarChar, 500).Value = bank
         cmd.Parameters.Add("@branch", SqlDbType.VarChar, 500).Value = branch
         cmd.Parameters.Add("@accno", SqlDbType.VarChar, 500).Value = accno
-        i = cmd.ExecuteNonQuery()
+        Dim count = cmd.ExecuteNonQuery()
         cn.Close()
-        Return i
+        Return count
     End Function
     Function delete_depost(ByVal id As String) As Integer
         Dim cn As SqlClient.SqlConnection = con.dupcon
         Dim cmd As New SqlClient.SqlCommand("update DEPOSIT_BANK set status=1 where id=@id and status=0", cn)
         cmd.Parameters.Add("@id", SqlDbType.VarChar, 500).Value = id
-        i = cmd.ExecuteNonQuery()
+        Dim count = cmd.ExecuteNonQuery()
         cn.Close()
-        Return i
+        Return count
     End Function
     ''' <summary>
     ''' Live deposits of the year, columns in the order the deposit grid reads them.
@@ -306,8 +297,7 @@ Public Class cashclass
     Function deletetrans(ByVal transid As String, ByVal con1 As SqlClient.SqlConnection, ByVal trans As SqlClient.SqlTransaction) As Integer
         Dim cmd As New SqlClient.SqlCommand("update TranscationHistory set status=1 where transid=@transid", con1, trans)
         cmd.Parameters.Add("@transid", SqlDbType.VarChar, 50).Value = transid
-        i = cmd.ExecuteNonQuery
-        Return i
+        Return cmd.ExecuteNonQuery
     End Function
     Function deletetrans(ByVal transid As String) As Integer
         Dim cn As SqlClient.SqlConnection = con.dupcon
