@@ -60,7 +60,7 @@ Public Class Bankchequedetails
         ' Pass and Cancel apply to pending cheques only.
         colpass.Visible = (cbostate.Text = "Pending")
         colcancel.Visible = (cbostate.Text = "Pending")
-        For m As Integer = 0 To 3
+        For m As Integer = 0 To modes.Length - 1
             Dim dt As DataTable = chq.loadcheques(modes(m), cbostate.Text, dtp1.Value, dtp2.Value, txtfyear.Text.Trim, cbobank.Text.Trim, cbobranch.Text.Trim, cboaccno.Text.Trim)
             For i As Integer = 0 To dt.Rows.Count - 1
                 Dim r As Integer = dgv.Rows.Add()
