@@ -47,7 +47,7 @@ Public Class ManufacturingMaster
         dgv.Rows.Clear()
         For i As Integer = 0 To dt.Rows.Count - 1
             dgv.Rows.Add()
-            For j As Integer = 0 To 4
+            For j As Integer = 0 To dt.Columns.Count - 1
                 dgv.Rows(i).Cells(j + 1).Value = dt.Rows(i).Item(j)
             Next
         Next
