@@ -16,12 +16,12 @@ Public Class stampingremainderclass
     Private Function LoadDue(ByVal fromdate As Date, Optional ByVal name As String = Nothing, Optional ByVal lmo As String = Nothing, Optional ByVal quarter As String = Nothing, Optional ByVal panchayath As String = Nothing) As DataTable
         Dim dt As New DataTable
         Dim sql As String = "select company,model,meslno,capacity,stampdate,name,PLACE,PHONE,lmo,lmoregion,panchayath,custID,machine_iD from stamping_details where todate<=@fromdate+10 and  soldSTATUS=1 and status=0"
-        Dim wher As String = ""
-        If name IsNot Nothing Then wher &= " and name like @name "
-        If lmo IsNot Nothing Then wher &= " and lmoregion like @lmo "
-        If quarter IsNot Nothing Then wher &= " and stampquarter=@stampquarter "
-        If panchayath IsNot Nothing Then wher &= " and panchayath=@panchayath "
-        Dim da As New SqlDataAdapter(sql & wher & " order by 1", con.sqlcon)
+        Dim filters As String = ""
+        If name IsNot Nothing Then filters &= " and name like @name "
+        If lmo IsNot Nothing Then filters &= " and lmoregion like @lmo "
+        If quarter IsNot Nothing Then filters &= " and stampquarter=@stampquarter "
+        If panchayath IsNot Nothing Then filters &= " and panchayath=@panchayath "
+        Dim da As New SqlDataAdapter(sql & filters & " order by 1", con.sqlcon)
         da.SelectCommand.Parameters.Add("@fromdate", SqlDbType.DateTime, 100).Value = fromdate
         If name IsNot Nothing Then da.SelectCommand.Parameters.Add("@name", SqlDbType.VarChar, 500).Value = name
         If lmo IsNot Nothing Then da.SelectCommand.Parameters.Add("@lmo", SqlDbType.VarChar, 500).Value = lmo
@@ -84,7 +84,7 @@ Public Class stampingremainderclass
     ''' </summary>
     Private Function LoadLive(ByVal ParamArray colval() As String) As DataTable
         Dim dt As New DataTable
-        Dim wher As String = ""
+        Dim filters As String = ""
         Dim da As New SqlDataAdapter("", con.sqlcon)
         For n As Integer = 0 To colval.Length - 1 Step 2
             Dim col As String
@@ -96,10 +96,10 @@ Public Class stampingremainderclass
                 Case Else
                     Throw New ArgumentException("Unknown filter column: " & colval(n))
             End Select
-            wher &= " and " & col & " like @v" & n
+            filters &= " and " & col & " like @v" & n
             da.SelectCommand.Parameters.Add("@v" & n, SqlDbType.VarChar, 500).Value = colval(n + 1)
         Next
-        da.SelectCommand.CommandText = "select company,model,meslno,capacity,stampdate,name,PLACE,PHONE,lmo,lmoregion,panchayath,custID,machine_iD from stamping_details where status=0" & wher & " order by 1"
+        da.SelectCommand.CommandText = "select company,model,meslno,capacity,stampdate,name,PLACE,PHONE,lmo,lmoregion,panchayath,custID,machine_iD from stamping_details where status=0" & filters & " order by 1"
         da.Fill(dt)
         da.SelectCommand.Connection.Close()
         Return dt
