@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 ' The ServiceReport typed table of WeighDataset (the service work report's columns), written in the
-' generated style of its sibling tables; its Row class, RowChangeEvent and delegate stand in the other pieces.
+' generated style of its sibling tables; its Row class, RowChangeEvent and delegate are in the other parts of WeighDataset.
 Partial Public Class WeighDataset
     Inherits Global.System.Data.DataSet
     
