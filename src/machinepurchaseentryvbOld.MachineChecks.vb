@@ -7,8 +7,7 @@ Partial Public Class machinepurchaseentryvbOld
     ''' </summary>
     Private Function GenerateMachineID() As Integer
         Dim cmd As New SqlCommand("select no from machineid  ", con.dupcon)
-        Dim maxno As Integer = IIf(IsDBNull(cmd.ExecuteScalar) = False, cmd.ExecuteScalar, 1)
-        Return maxno
+        Return IIf(IsDBNull(cmd.ExecuteScalar) = False, cmd.ExecuteScalar, 1)
     End Function
     ''' <summary>
     ''' Moves the counter on inside the save's transaction (con1/trans).
