@@ -403,8 +403,7 @@ Partial Public Class machinesalesentry
             Else
                 sun.insertsundrydetailsSales(inv, name, Val(txtBalAmt.Text), "Debtor", txtCustID.Text.Trim, con1, trans)
             End If
-            Dim rt As Double = sun.getbalancesalesaccounts(name, "Debtor", con1, trans)
-            sun.modifysundrydetailsSales("", name, rt, "Debtor", txtCustID.Text.Trim, con1, trans)
+            sun.modifysundrydetailsSales("", name, sun.getbalancesalesaccounts(name, "Debtor", con1, trans), "Debtor", txtCustID.Text.Trim, con1, trans)
 
             bank.insertdetailsordinary_dup("ms" & inv, dtpPaydate.Value.ToShortDateString(), name & "-Sales", Val(txtcamt.Text), "Credit", cbobank.Text.Trim.ToUpper, dtpchdate.Value.ToShortDateString(), txtcno.Text.Trim, 0, "False", tran, loc, cbobranch.Text.Trim, cboaccno.Text.Trim, "Sales", 0, txtfyear.Text.Trim, 0, con1, trans)
 
