@@ -712,7 +712,7 @@ Partial Public Class companyregistrationmaster
                     If pb.Value = 92 Then lblStatus.Text = "StateMaster Created successfully"
                 End If
 
-                ' Tables that live jobs read and no step above creates; they add no step.
+                ' Tables that the screens read and no step above creates; they add no progress-bar step.
                 Createsalesmaster()
                 Createsalesdetails()
                 Createpurchasedetails()
