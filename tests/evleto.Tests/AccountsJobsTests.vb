@@ -35,7 +35,7 @@ Public Class AccountsJobsTests
 
     ''' <summary>Sales > Accounts: a cash and a bank receipt (to an account of its own) against a sale bill, then the cash one modified.</summary>
     <Fact>
-    Public Sub J42_ReceiptsAgainstASaleBillAreSavedListedAndModified()
+    Public Sub ReceiptsAgainstASaleBillAreSavedListedAndModified()
         Buy("AR1", "AR-1")
         Sell("LEELA STORES", "3000", "AR-1")
         Act(Sub()
@@ -88,7 +88,7 @@ Public Class AccountsJobsTests
 
     ''' <summary>Transaction > Voucher Entry > Receipt: refused without a ledger, then a ledger's cash receipt saved, listed and printed.</summary>
     <Fact>
-    Public Sub J65_LedgerReceiptIsSavedListedAndPrinted()
+    Public Sub LedgerReceiptIsSavedListedAndPrinted()
         Act(Sub()
                  Menu(F.master1.DebtorToolStripMenuItem)
                  F.sundrydetails.txtname.Text = "BROKERAGE" : F.sundrydetails.txtBalance.Text = "100" : F.sundrydetails.txtCreditLimit.Text = "0"
@@ -119,7 +119,7 @@ Public Class AccountsJobsTests
 
     ''' <summary>Transaction > Voucher Entry > Receipt for a staff user without Purchase (the newer salesaccounts): a ledger's cash receipt modified.</summary>
     <Fact>
-    Public Sub J65_StaffModifiesALedgerReceipt()
+    Public Sub StaffModifiesALedgerReceipt()
         Act(Sub()
                  Menu(F.master1.DebtorToolStripMenuItem)
                  F.sundrydetails.txtname.Text = "COMMISSION" : F.sundrydetails.txtBalance.Text = "0" : F.sundrydetails.txtCreditLimit.Text = "0"
@@ -163,7 +163,7 @@ Public Class AccountsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J83_TrialBalanceBalancesAndPrints()
+    Public Sub TrialBalanceBalancesAndPrints()
         Act(Sub()
                    Menu(F.master1.TrialBalanceToolStripMenuItem)
                    With F.TrialBalanceOld
@@ -181,7 +181,7 @@ Public Class AccountsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J84_ProfitAndLossBalancesAndPrints()
+    Public Sub ProfitAndLossBalancesAndPrints()
         Dim before = Prints()
         Act(Sub()
                    Menu(F.master1.ProfitAndLossAccountsToolStripMenuItem)
@@ -199,7 +199,7 @@ Public Class AccountsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J86_BalanceSheetBalancesAndPrints()
+    Public Sub BalanceSheetBalancesAndPrints()
         Dim before = Prints()
         Act(Sub()
                    Menu(F.master1.BalanceSheetToolStripMenuItem)

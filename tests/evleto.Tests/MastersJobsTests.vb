@@ -11,7 +11,7 @@ Public Class MastersJobsTests
     End Sub
 
     <Fact>
-    Public Sub J3_CompanySettingsAreSaved()
+    Public Sub CompanySettingsAreSaved()
         Act(Sub()
                    Menu(F.master1.CompanySettingsToolStripMenuItem)
                    F.CompanySettings.txtPrintName.Text = "acme scales"
@@ -41,7 +41,7 @@ Public Class MastersJobsTests
     End Sub
 
     <Fact>
-    Public Sub J10_LmoAndStatesAreEnteredAndModified()
+    Public Sub LmoAndStatesAreEnteredAndModified()
         Act(Sub()
                    Menu(F.master1.LmoToolStripMenuItem)
                    With F.LmoMaster
@@ -73,7 +73,7 @@ Public Class MastersJobsTests
 
     ''' <summary>Delete on the state master removes the state chosen with Select, where the grid's current row went after.</summary>
     <Fact>
-    Public Sub J10_DeleteRemovesTheSelectedStateNotTheGridsCurrentRow()
+    Public Sub DeleteRemovesTheSelectedStateNotTheGridsCurrentRow()
         Dim a = "STA" & Stamp, b = "STB" & Stamp
         Act(Sub()
                    Menu(F.master1.LmoToolStripMenuItem)
@@ -98,7 +98,7 @@ Public Class MastersJobsTests
 
     ''' <summary>Modify GST of the machine master lists the opening stock already taxed for the company's state.</summary>
     <Fact>
-    Public Sub J11_ModifyGstListsTheTaxedOpeningStockOfTheCompanysState()
+    Public Sub ModifyGstListsTheTaxedOpeningStockOfTheCompanysState()
         Exec("insert into machine_stock(code,company,model,status,stocktype,state,CGST,SGST,TAXper) values('GSTM1','GSTMAKE','GM-1',0,'op','KERALA',9,9,18)")
         Try
             Act(Sub()
@@ -117,7 +117,7 @@ Public Class MastersJobsTests
     End Sub
 
     <Fact>
-    Public Sub J12_StaffAreEnteredAndModified()
+    Public Sub StaffAreEnteredAndModified()
         Act(Sub()
                    Menu(F.master1.StaffToolStripMenuItem)
                    With F.engineermaster
@@ -139,7 +139,7 @@ Public Class MastersJobsTests
     End Sub
 
     <Fact>
-    Public Sub J17_BankAccountsAreSavedAndModified()
+    Public Sub BankAccountsAreSavedAndModified()
         Act(Sub()
                    Menu(F.master1.BankCreationToolStripMenuItem)
                    With F.Bankcreation
@@ -168,7 +168,7 @@ Public Class MastersJobsTests
     End Sub
 
     <Fact>
-    Public Sub J21_SundryCreditorsAndDebtorsAreEnteredAndListed()
+    Public Sub SundryCreditorsAndDebtorsAreEnteredAndListed()
         Act(Sub()
                    Menu(F.master1.SundryCreditorsToolStripMenuItem)
                    With F.sundrydetailsOld
@@ -196,7 +196,7 @@ Public Class MastersJobsTests
     End Sub
 
     <Fact>
-    Public Sub J63_ExpenseAndIncomeLedgersAreCreatedAndSearched()
+    Public Sub ExpenseAndIncomeLedgersAreCreatedAndSearched()
         Act(Sub()
                    Menu(F.master1.CreditorToolStripMenuItem)
                    With F.sundrydetails
@@ -223,7 +223,7 @@ Public Class MastersJobsTests
     End Sub
 
     <Fact>
-    Public Sub J66_QuotationListsTheMachineModelsAtTheirSellingPrice()
+    Public Sub QuotationListsTheMachineModelsAtTheirSellingPrice()
         Act(Sub()
                    Menu(F.master1.MachineToolStripMenuItem)
                    With F.machinemaster

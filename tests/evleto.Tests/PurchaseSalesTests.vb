@@ -34,7 +34,7 @@ Public Class PurchaseSalesTests
     End Sub
 
     <Fact>
-    Public Sub J19_PurchaseWithSerialNumbersIsSavedSearchedAndModified()
+    Public Sub PurchaseWithSerialNumbersIsSavedSearchedAndModified()
         Dim cash0 As Double = Num("select cashinhand from cashstatus")
         Dim pno As String = ""
         Ui.Run(Sub()
@@ -76,7 +76,7 @@ Public Class PurchaseSalesTests
     End Sub
 
     <Fact>
-    Public Sub J19_PurchaseWithoutSerialNumbersMakesTheQuantityInStock()
+    Public Sub PurchaseWithoutSerialNumbersMakesTheQuantityInStock()
         Dim before As Double = Num("select count(*) from machine_stock where status=0")
         Ui.Run(Sub()
                    Settings(True)
@@ -110,7 +110,7 @@ Public Class PurchaseSalesTests
     End Sub
 
     <Fact>
-    Public Sub J22_PurchaseReturnTakesTheMachinesOutOfStock()
+    Public Sub PurchaseReturnTakesTheMachinesOutOfStock()
         Buy("P22", "P22-1", "P22-2")
         Dim pno As String = Num("select max(purchaseno) from mechine_purchase_master").ToString
         Ui.Run(Sub()
@@ -149,7 +149,7 @@ Public Class PurchaseSalesTests
     End Sub
 
     <Fact>
-    Public Sub J41_SaleWithGstIsSavedAndPrintedAndWrongBillsAreRefused()
+    Public Sub SaleWithGstIsSavedAndPrintedAndWrongBillsAreRefused()
         Buy("P41", "S41-1", "S41-2")
         Gst(True)
         Dim cash0 As Double = Num("select cashinhand from cashstatus")
@@ -200,7 +200,7 @@ Public Class PurchaseSalesTests
     End Sub
 
     <Fact>
-    Public Sub J41_RemovingALineKeepsTheFreightInTheGrandTotal()
+    Public Sub RemovingALineKeepsTheFreightInTheGrandTotal()
         Buy("P41R", "R41-1", "R41-2")
         Ui.Run(Sub()
                    Menu(F.master1.ToolStripMenuItem2)
@@ -217,7 +217,7 @@ Public Class PurchaseSalesTests
     End Sub
 
     <Fact>
-    Public Sub J41_LocalSaleTakesTheStateOfACompanyOutsideKerala()
+    Public Sub LocalSaleTakesTheStateOfACompanyOutsideKerala()
         Dim st = Scalar("select state from companymaster where status=0")
         Dim sn = Scalar("select salesnativeplace from companymaster where status=0")
         Exec("update companymaster set state='TAMIL NADU', salesnativeplace='TAMIL NADU' where status=0")
@@ -238,7 +238,7 @@ Public Class PurchaseSalesTests
     End Sub
 
     <Fact>
-    Public Sub J46_SalesReturnBringsTheMachineBackAndTheCashOut()
+    Public Sub SalesReturnBringsTheMachineBackAndTheCashOut()
         Buy("P46", "S46-1")
         Dim inv As String = ""
         Ui.Run(Sub()
@@ -274,7 +274,7 @@ Public Class PurchaseSalesTests
     End Sub
 
     <Fact>
-    Public Sub J45_DcIsEnteredAndAccounted()
+    Public Sub DcIsEnteredAndAccounted()
         Buy("P45", "D45-1", "D45-2")
         Dim inv As String = ""
         Ui.Run(Sub()
@@ -338,7 +338,7 @@ Public Class PurchaseSalesTests
     End Sub
 
     <Fact>
-    Public Sub J89_SparesPurchaseOfTwoItemsIsSaved()
+    Public Sub SparesPurchaseOfTwoItemsIsSaved()
         Jobs(spares:=True)
         SparesMaster()
         Dim before As Double = Num("select coalesce(sum(quantity),0) from spares_stock where status=0 and batchcode='SP1'")
@@ -364,7 +364,7 @@ Public Class PurchaseSalesTests
     End Sub
 
     <Fact>
-    Public Sub J89_SparesPurchaseWithCgstSgstKeepsTheTaxOfTheLinesLeftAfterARemove()
+    Public Sub SparesPurchaseWithCgstSgstKeepsTheTaxOfTheLinesLeftAfterARemove()
         Jobs(spares:=True)
         SparesMaster()
         Gst(True)
@@ -395,7 +395,7 @@ Public Class PurchaseSalesTests
     End Sub
 
     <Fact>
-    Public Sub J98_SparesSaleWithALineRemovedIsSavedAndPrinted()
+    Public Sub SparesSaleWithALineRemovedIsSavedAndPrinted()
         Jobs(spares:=True)
         SparesMaster()
         BuySpares()

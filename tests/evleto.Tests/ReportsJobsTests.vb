@@ -11,7 +11,7 @@ Public Class ReportsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J67_DayBookListsThePurchasePaymentAndPrints()
+    Public Sub DayBookListsThePurchasePaymentAndPrints()
         Buy("DB1", "DB-1")
         Act(Sub()
                    Menu(F.master1.IncomeExpenseToolStripMenuItem)
@@ -27,7 +27,7 @@ Public Class ReportsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J73_BankReportsShowTheAccountAndItsEntries()
+    Public Sub BankReportsShowTheAccountAndItsEntries()
         Act(Sub()
                    Menu(F.master1.BankBalanceReportToolStripMenuItem)
                    With F.bankbalreport
@@ -47,7 +47,7 @@ Public Class ReportsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J74_CashReportListsTheCashEntriesAndTheBalance()
+    Public Sub CashReportListsTheCashEntriesAndTheBalance()
         Buy("CR1", "CR-1")
         Act(Sub()
                    Menu(F.master1.CashBalanceReportToolStripMenuItem)
@@ -61,7 +61,7 @@ Public Class ReportsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J77_J78_ReceiptAndPaymentReportsListTheVouchers()
+    Public Sub ReceiptAndPaymentReportsListTheVouchers()
         Act(Sub()
                    For Each who In {"KUMAR", "RAJAN"}
                        F.master1.ReceipEntryToolStripMenuItem.PerformClick()
@@ -104,7 +104,7 @@ Public Class ReportsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J79_PurchaseReturnListShowsTheReturnAndItsMachines()
+    Public Sub PurchaseReturnListShowsTheReturnAndItsMachines()
         Buy("RL1", "RL-1", "RL-2")
         Dim pno = CStr(Scalar("select max(purchaseno) from mechine_purchase_master"))
         Act(Sub()
@@ -132,7 +132,7 @@ Public Class ReportsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J81_ManufacturedStockReportListsTheBatchesAndPrints()
+    Public Sub ManufacturedStockReportListsTheBatchesAndPrints()
         For Each m In {"MF1", "MF2"}
             Exec("insert into MANUFACTURINGMASTER(Mid,mdate,machinecode,productcode,machinename,model,Capacity,Qty,status) values('" & m & "','" & Today.ToString("yyyy-MM-dd") & "','USHAXL200','P1','USHA','XL200','30 KG',2,0)")
         Next
@@ -149,7 +149,7 @@ Public Class ReportsJobsTests
                End Sub)
     End Sub
     <Fact>
-    Public Sub J68_SalesExecutiveReportListsTheSalesAndPrints()
+    Public Sub SalesExecutiveReportListsTheSalesAndPrints()
         Buy("SX1", "SX-1", "SX-2")
         Sell("OMANA", "10000", "SX-1")
         Sell("PAULY", "10000", "SX-2")
@@ -172,7 +172,7 @@ Public Class ReportsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J69_ServiceWorkReportListsTheCompletedServices()
+    Public Sub ServiceWorkReportListsTheCompletedServices()
         For Each c In {"QUEEN", "ROSE"}
             Complaint(c, c & "-1")
             Dim cno = CStr(Scalar("select max(cno) from complaint_records where custname='" & c & "'"))
@@ -196,7 +196,7 @@ Public Class ReportsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J71_J72_CustomersAreSearchedAndAMachinesHistoryShown()
+    Public Sub CustomersAreSearchedAndAMachinesHistoryShown()
         Buy("CU1", "CU-1", "CU-2")
         Sell("SUMA STORES", "10000", "CU-1")
         Sell("SUNIL TRADERS", "10000", "CU-2")
@@ -224,7 +224,7 @@ Public Class ReportsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J75_DealerRegisterCountsThePeriodsPurchasesAndSales()
+    Public Sub DealerRegisterCountsThePeriodsPurchasesAndSales()
         Buy("DR1", "DR-1", "DR-2")
         Sell("TOMY", "10000", "DR-1")
         Act(Sub()
@@ -252,7 +252,7 @@ Public Class ReportsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J76_StatusReportShowsThePurchaseAgainstTheSale()
+    Public Sub StatusReportShowsThePurchaseAgainstTheSale()
         Buy("SP1", "SP-1", "SP-2")
         Sell("UMA", "10000", "SP-1")
         Act(Sub()
@@ -269,7 +269,7 @@ Public Class ReportsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J80_SalesReturnListShowsTheReturnedSale()
+    Public Sub SalesReturnListShowsTheReturnedSale()
         Buy("RT1", "RT-1")
         Sell("VIJI", "10000", "RT-1")
         Dim inv = CStr(Scalar("select max(invoiceno) from machine_sale_master where status=0 and customer='VIJI'"))

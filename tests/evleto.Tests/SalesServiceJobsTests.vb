@@ -12,7 +12,7 @@ Public Class SalesServiceJobsTests
     End Sub
 
     <Fact>
-    Public Sub J51_AmcCustomerListShowsTheContractsAndPrints()
+    Public Sub AmcCustomerListShowsTheContractsAndPrints()
         Amc("ANIL", "AM-1", "AM-2")
         Act(Sub()
                    Menu(F.master1.CustomerListToolStripMenuItem)
@@ -33,7 +33,7 @@ Public Class SalesServiceJobsTests
     End Sub
 
     <Fact>
-    Public Sub J52_AmcDueListShowsTheMachinesDueAndPrints()
+    Public Sub AmcDueListShowsTheMachinesDueAndPrints()
         Amc("BINU", "AD-1", "AD-2")
         Act(Sub()
                    Menu(F.master1.DueListToolStripMenuItem)
@@ -50,7 +50,7 @@ Public Class SalesServiceJobsTests
     End Sub
 
     <Fact>
-    Public Sub J43_CollectionReportListsTheBalancesAndPrints()
+    Public Sub CollectionReportListsTheBalancesAndPrints()
         Buy("CL1", "CL-1", "CL-2")
         Sell("FAIZAL", "4000", "CL-1")
         Sell("GOPAN", "6000", "CL-2")
@@ -71,7 +71,7 @@ Public Class SalesServiceJobsTests
     End Sub
 
     <Fact>
-    Public Sub J44_J49_DcMachineIsReturnedAndListed()
+    Public Sub DcMachineIsReturnedAndListed()
         Buy("DC1", "DC-1", "DC-2")
         SellAs("DC", "HARI", "3000", "DC-1")
         SellAs("DC", "INDU", "3000", "DC-2")
@@ -94,7 +94,7 @@ Public Class SalesServiceJobsTests
     End Sub
 
     <Fact>
-    Public Sub J47_SalesSearchListsTheSalesAndTheirMachines()
+    Public Sub SalesSearchListsTheSalesAndTheirMachines()
         Buy("SS2", "SA-1", "SA-2", "SA-3")
         Sell("JOJI", "20000", "SA-1", "SA-2")
         Sell("KIRAN", "10000", "SA-3")
@@ -114,7 +114,7 @@ Public Class SalesServiceJobsTests
     End Sub
 
     <Fact>
-    Public Sub J58_J59_WarrantyAndUncoveredCustomersAreListed()
+    Public Sub WarrantyAndUncoveredCustomersAreListed()
         Buy("WR1", "WR-1", "WR-2")
         Sell("LALU", "10000", "WR-1")
         SellAs("DC", "MANOJ", "10000", "WR-2")

@@ -35,7 +35,7 @@ Public Class SparesJobsTests
     End Sub
 
     <Fact>
-    Public Sub J87_SparesAreEnteredAndModified()
+    Public Sub SparesAreEnteredAndModified()
         Act(Sub()
                    Menu(F.master2.LmoToolStripMenuItem)
                    With F.sparesmaster
@@ -58,7 +58,7 @@ Public Class SparesJobsTests
     End Sub
 
     <Fact>
-    Public Sub J88_OpeningStockIsEntered()
+    Public Sub OpeningStockIsEntered()
         Act(Sub()
                    Menu(F.master2.OpeningStockToolStripMenuItem)
                    F.openingStockSpares.bntAdd.PerformClick()
@@ -71,7 +71,7 @@ Public Class SparesJobsTests
     End Sub
 
     <Fact>
-    Public Sub J93_StockReportListsAndPrintsTheSpares()
+    Public Sub StockReportListsAndPrintsTheSpares()
         Spares()
         Act(Sub()
                    Menu(F.master2.ReportToolStripMenuItem)
@@ -96,7 +96,7 @@ Public Class SparesJobsTests
     End Sub
 
     <Fact>
-    Public Sub J90_PurchaseListShowsTheBillsAndTheirItems()
+    Public Sub PurchaseListShowsTheBillsAndTheirItems()
         Bill("purchase", 9001, "SPARE HOUSE", "LOAD CELL", "DISPLAY")
         Bill("purchase", 9002, "PARTS MART", "DISPLAY")
         Act(Sub()
@@ -114,7 +114,7 @@ Public Class SparesJobsTests
     End Sub
 
     <Fact>
-    Public Sub J99_SalesListShowsTheBillsAndTheirItems()
+    Public Sub SalesListShowsTheBillsAndTheirItems()
         Bill("sales", 9101, "SCALE SHOP", "LOAD CELL", "DISPLAY")
         Bill("sales", 9102, "WEIGH HOUSE", "DISPLAY")
         Act(Sub()

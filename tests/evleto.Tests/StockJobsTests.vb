@@ -11,7 +11,7 @@ Public Class StockJobsTests
     End Sub
 
     <Fact>
-    Public Sub J14_PriceListShowsTheStockAndPrints()
+    Public Sub PriceListShowsTheStockAndPrints()
         Buy("PL1", "PL-1", "PL-2")
         Act(Sub()
                    Menu(F.master1.ToolStripMenuItem6)
@@ -27,9 +27,9 @@ Public Class StockJobsTests
                End Sub)
     End Sub
 
-    ''' <summary>The return itself is PurchaseSalesTests.J22's; here the form's refusal of an unknown number.</summary>
+    ''' <summary>The return itself is PurchaseSalesTests.PurchaseReturnTakesTheMachinesOutOfStock; here the form's refusal of an unknown number.</summary>
     <Fact>
-    Public Sub J22_PurchaseReturnRefusesAnUnknownNumber()
+    Public Sub PurchaseReturnRefusesAnUnknownNumber()
         Act(Sub()
                    Menu(F.master1.PurchaseReturnToolStripMenuItem)
                    With F.PurchaseReturn
@@ -42,7 +42,7 @@ Public Class StockJobsTests
     End Sub
 
     <Fact>
-    Public Sub J23_PurchaseSearchListsTheBillsAndTheirMachines()
+    Public Sub PurchaseSearchListsTheBillsAndTheirMachines()
         Buy("PS1", "PS-1")
         Buy("PS2", "PS-2", "PS-3")
         Act(Sub()
@@ -63,7 +63,7 @@ Public Class StockJobsTests
     End Sub
 
     <Fact>
-    Public Sub J28_StockReportListsAndPrintsTheMachines()
+    Public Sub StockReportListsAndPrintsTheMachines()
         Buy("SR1", "SR-1", "SR-2")
         Act(Sub()
                    Menu(F.master1.ReportToolStripMenuItem)
@@ -79,7 +79,7 @@ Public Class StockJobsTests
     End Sub
 
     <Fact>
-    Public Sub J29_ReorderListShowsModelsAtOrBelowTheQuantity()
+    Public Sub ReorderListShowsModelsAtOrBelowTheQuantity()
         Buy("RO1", "RO-1", "RO-2")
         Act(Sub()
                    Menu(F.master1.ReorderlistToolStripMenuItem)
@@ -100,7 +100,7 @@ Public Class StockJobsTests
                End Sub)
     End Sub
     <Fact>
-    Public Sub J31_StampedStockListsTheStampedMachinesAndPrints()
+    Public Sub StampedStockListsTheStampedMachinesAndPrints()
         Buy("SS1", "SS-1", "SS-2", "SS-3")
         Exec("update stamping_details set stampstatus=1 where meslno in ('SS-1','SS-2')")
         Act(Sub()
@@ -118,7 +118,7 @@ Public Class StockJobsTests
     End Sub
 
     <Fact>
-    Public Sub J32_J33_MachinesAreTransferredOutAndListed()
+    Public Sub MachinesAreTransferredOutAndListed()
         Buy("ST1", "ST-1", "ST-2")
         Act(Sub()
                    Menu(F.master1.StockTransferToolStripMenuItem)
@@ -150,7 +150,7 @@ Public Class StockJobsTests
     End Sub
 
     <Fact>
-    Public Sub J36_StampingRequestReportShowsTheRequestAndItsMachines()
+    Public Sub StampingRequestReportShowsTheRequestAndItsMachines()
         Buy("RQ1", "RQ-1", "RQ-2")
         Act(Sub()
                    Menu(F.master1.ManufactureToolStripMenuItem)
