@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Issue 14, machine sales and service lists (jobs.md §6.6-6.7) from master1's Sales and Services menus: collection
 ''' (balance) payments, DC queue and DC return list, sales search, AMC customer list, AMC due list, warranty customers
-''' and customers without AMC. AMC visits (J53) and the complaint register print (J56) are tried in ServiceTests.
+''' and customers without AMC. AMC visits and the complaint register print are tried in ServiceTests.
 ''' </summary>
 <Collection("program")>
 Public Class SalesServiceJobsTests
