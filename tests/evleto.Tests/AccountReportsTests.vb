@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 12, the accounts reports: trial balance, day book, receipt and payment reports and the bank cheque register
+''' The accounts reports: trial balance, day book, receipt and payment reports and the bank cheque register
 ''' each show the entries of their period (and account) and no others; a period without entries shows an empty
 ''' report, not an error. In a company of their own, with a financial year, two bank accounts and cash in hand.
 ''' </summary>

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Issue 14, final accounts (jobs.md §6.10) from master1's Accounts menu, after a purchase, the opening cash and the
-''' bank account: trial balance, profit and loss account and balance sheet each balance and print. Issue 18, receipts on
+''' Final accounts from master1's Accounts menu, after a purchase, the opening cash and the
+''' bank account: trial balance, profit and loss account and balance sheet each balance and print. Receipts on
 ''' the administrator's older receipt screen (salesaccountsOld): against a customer's sale bill and from a ledger.
 ''' </summary>
 <Collection("program")>

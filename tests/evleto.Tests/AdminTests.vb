@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Administration and settings (issue 11): users and rights, the shortcut panel, company master,
+''' Administration and settings: users and rights, the shortcut panel, company master,
 ''' financial years, Transfer Data, Alter Db Tables, the Form1 database compare and ModifyDatabase3,
 ''' each on a company of this run registered, selected and signed into from the program's start.
 ''' </summary>

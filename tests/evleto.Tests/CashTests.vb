@@ -1,5 +1,5 @@
 ''' <summary>
-''' Cash, bank and vouchers (issue 6): cash in hand, payment vouchers, receipts, deposits, cheques and
+''' Cash, bank and vouchers: cash in hand, payment vouchers, receipts, deposits, cheques and
 ''' the deposit report, tried as a new user would: signed into the company of this run, each job is
 ''' opened from its menu and driven through its form.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The company the job tests of issue 14 work in, made as a new user makes it: registered and signed in
+''' The company the tests that inherit JobsTest work in, made as a new user makes it: registered and signed in
 ''' (Session), then a financial year, a machine model, cash in hand, a bank account, the company details, an
 ''' LMO and a sales executive entered on their forms; machines bought and sold through the purchase and sales
 ''' entry forms, AMCs and complaints through theirs. Each step is one user action after a pause (Act).

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 14, masters and settings (jobs.md §6.1-6.3, §6.8): company settings, LMO and state masters, staff,
+''' Masters and settings: company settings, LMO and state masters, staff,
 ''' price list, bank accounts, sundry creditors/debtors and expense/income ledgers, and the quotation of the machine
 ''' models, each opened from master1's menu.
 ''' </summary>

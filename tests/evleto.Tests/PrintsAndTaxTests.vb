@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 12, prints, tax reports and Excel exports in the jobs company (JobsTest): each report holds the entries made
+''' Prints, tax reports and Excel exports in the jobs company (JobsTest): each report holds the entries made
 ''' (the period's or the chosen party's) and no others. The Crystal stand-in's viewer shows a report's tables as grids
 ''' and PrintToPrinter writes them to $EVLETO_PRINT_DIR; the Excel stand-in writes TSV to $EVLETO_EXPORT_DIR.
 ''' </summary>

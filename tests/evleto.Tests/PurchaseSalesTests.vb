@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 9, machine and spares purchase and sales (jobs.md §6.3, §6.6, §6.11), each job opened from its menu in the
+''' Machine and spares purchase and sales, each job opened from its menu in the
 ''' jobs company (JobsTest): purchase entry with and without serial numbers, purchase return, sales entry with GST and
 ''' with the Form 8 invoice, sales return, DC accounts, spares purchase and spares sales.
 ''' </summary>

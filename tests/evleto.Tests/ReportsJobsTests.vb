@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 14, master1's Reports menu (jobs.md §6.9): day book, work reports, customer search, machine history, bank
+''' The Reports menu of master1: day book, work reports, customer search, machine history, bank
 ''' and cash reports, statutory registers, status, receipt and payment reports, return lists, manufactured stock.
 ''' </summary>
 <Collection("program")>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 14, machine sales and service lists (jobs.md §6.6-6.7) from master1's Sales and Services menus: collection
+''' Machine sales and service lists from master1's Sales and Services menus: collection
 ''' (balance) payments, DC queue and DC return list, sales search, AMC customer list, AMC due list, warranty customers
 ''' and customers without AMC. AMC visits and the complaint register print are tried in ServiceTests.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' AMC, complaints and service (issue 8), tried as a new user would: signed into the company of this
+''' AMC, complaints and service, tried as a new user would: signed into the company of this
 ''' run, each job is driven through its form from master1's Services menu, with each value of the
 ''' company setting Machine_Wise_Service where the menu chooses between a form and its Old twin. Before
 ''' them, what a new user enters first: the company details, a financial year, the cash in hand, the

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 14, the spares module (jobs.md §6.11), each job opened from master2's menu: spares master, opening stock,
+''' The spares module, each job opened from master2's menu: spares master, opening stock,
 ''' stock report, purchase and sales lists (StockTests tries the spares transfers and their reports).
 ''' </summary>
 <Collection("program")>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Stamping and customers (issue 7), tried as a new user would: signed into the company of this run,
+''' Stamping and customers, tried as a new user would: signed into the company of this run,
 ''' each job is driven through its form. Before them, what a new user enters first: the company
 ''' details, a financial year, the cash in hand, one machine model and its LMO.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Start, registration and sign-in (issues 4 and 5): the registration screen builds the company
+''' Start, registration and sign-in: the registration screen builds the company
 ''' database, Select Company finds it and writes the connection files, login checks LOGIN and opens
 ''' Trial and master, master opens master1 or master2, Log Out returns to login. Each run uses new
 ''' company names and a new database folder.

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 14, machine purchase and stock (jobs.md §6.2-6.5): price list, purchase return (its refusal), purchase search,
+''' Machine purchase and stock: price list, purchase return (its refusal), purchase search,
 ''' stock report, reorder list, stamped stock, stock transfer and its two lists, stamping request report. The machines are
 ''' bought on the purchase entry form first.
 ''' </summary>

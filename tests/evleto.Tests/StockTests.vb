@@ -1,5 +1,5 @@
 ''' <summary>
-''' Machine master, opening stock, manufacturing and spares transfers (issue 10), tried as a new
+''' Machine master, opening stock, manufacturing and spares transfers, tried as a new
 ''' user would: signed into the company of this run, each job is opened from its menu and driven
 ''' through its form.
 ''' </summary>
