@@ -130,8 +130,7 @@ Public Class PrintsAndTaxTests
                        .Close()
                    End With
                    Dim viewer As Form = If(F.PrintWithOutBranch8Lazer.Visible, CType(F.PrintWithOutBranch8Lazer, Form), F.PrintWithOurBranch8bLazer)
-                   Dim shown = Report(viewer.Controls.Find("CrystalReportViewer1", True)(0), "meslno")
-                   Assert.Equal({"F8-1", "F8-2"}, Sorted(shown))
+                   Assert.Equal({"F8-1", "F8-2"}, Sorted(Report(viewer.Controls.Find("CrystalReportViewer1", True)(0), "meslno")))
                    viewer.Close()
                    ' On Welnorio India stationery the invoice's subreport gets the bill too.
                    For Each form In {"Form 8", "Form 8B"}

@@ -119,8 +119,7 @@ Public Class ReportsJobsTests
                    With F.Btnprnt
                        .dtp1.Value = Today.AddDays(-1) : .dtp2.Value = Today.AddDays(1)
                        .btnsearch.PerformClick()
-                       Dim r = RowOf(.dgv, "colpno", "mpu" & pno)
-                       Click(.dgv, r, "btnselect")
+                       Click(.dgv, RowOf(.dgv, "colpno", "mpu" & pno), "btnselect")
                        .Btnprnt1.PerformClick()
                        .Close()
                    End With

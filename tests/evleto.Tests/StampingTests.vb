@@ -173,8 +173,7 @@ Public Class StampingTests
                    Dim fm = F.RvStampingRequest
                    For Each sl In {"RV1", "RV2"}
                        d.Show()
-                       Dim row = d.dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(4).Value & "" = sl).Index
-                       ClickCell(d.dgv, "btnselect", row)
+                       ClickCell(d.dgv, "btnselect", d.dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(4).Value & "" = sl).Index)
                        Assert.Equal(sl, fm.cbomeSlno.Text)
                        Assert.Equal("CU-" & sl, fm.lblCustID.Text)
                        fm.txtclass.Text = "III"
@@ -273,8 +272,7 @@ Public Class StampingTests
         Ui.Run(Sub()
                    Dim fm = F.Ovstamping
                    fm.Show()
-                   Dim row = RowOf(fm.dgv1, "colMeslno", "OV1")
-                   fm.dgv1.Rows(row).Cells("colSelect").Value = True
+                   fm.dgv1.Rows(RowOf(fm.dgv1, "colMeslno", "OV1")).Cells("colSelect").Value = True
                    fm.cbopanchayath.SelectedIndex = fm.cbopanchayath.FindStringExact("PANCH1")
                    fm.txtcertno.Text = "OVC1"
                    fm.btnSave.PerformClick()

@@ -167,8 +167,7 @@ Public Class StockJobsTests
                    Menu(F.master1.RequestReportToolStripMenuItem)
                    With F.StamprequestReport
                        .dtpFrom.Value = Today.AddDays(-1) : .dtpTo.Value = Today.AddDays(1)
-                       Dim r = RowOf(.dgvmaster, "colPanchayath", "PANCH1")
-                       Click(.dgvmaster, r, "colbtnSelect")
+                       Click(.dgvmaster, RowOf(.dgvmaster, "colPanchayath", "PANCH1"), "colbtnSelect")
                        Assert.Equal({"RQ-1", "RQ-2"}, .dgv.Rows.Cast(Of DataGridViewRow).Where(Function(x) Not x.IsNewRow).Select(Function(x) CStr(x.Cells("colSlno").Value)).OrderBy(Function(x) x).ToArray())
                        .Close()
                    End With
