@@ -98,7 +98,7 @@ Public Class sparesmaster
     End Sub
 
     Private Sub btnModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntModify.Click
-        If Not User.Right_To_Mod_Trn Then
+        If Not User.Right_To_Mod_Mst Then
             MsgBox("You Have No Right To Modify Master", MsgBoxStyle.Critical)
             Exit Sub
         End If

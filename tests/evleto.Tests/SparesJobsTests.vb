@@ -57,6 +57,37 @@ Public Class SparesJobsTests
         Assert.Equal(75.0, CDbl(Scalar("select salesprice from sparesmaster where itemname='BATTERY'")))
     End Sub
 
+    ''' <summary>A user with the transaction-modify right but not the master-modify right tries to modify a spare.</summary>
+    <Fact>
+    Public Sub SpareIsNotModifiedWithoutTheMasterModifyRight()
+        Spares()
+        Act(Sub()
+                 F.UserRights.Show()
+                 With F.UserRights
+                     .txtUserName.Text = "SPMOD1" : .txtPassword.Text = "pw1" : .chkTrnMod.Checked = True
+                     For Each row As DataGridViewRow In .dgvMenus.Rows
+                         If {"MasterToolStripMenuItem", "LmoToolStripMenuItem"}.Contains(Scalar("select menu_name from user_menus where master_form=2 and menu_id=@p0", row.Cells(1).Value) & "") Then row.Cells(0).Value = True
+                     Next
+                     .btnSave.PerformClick()
+                     .Close()
+                 End With
+                 SelectAndSignIn("JOBS" & Stamp, "SPMOD1", "pw1")
+                 F.master.rb2.Checked = True
+                 F.master.btngo.PerformClick()
+             End Sub)
+        Act(Sub()
+                 Menu(F.master2.LmoToolStripMenuItem)
+                 With F.sparesmaster
+                     Click(.dgv, RowOf(.dgv, "colitem", "DISPLAY"), "btnselect")
+                     .txtSalesprice.Text = "999"
+                     .bntModify.PerformClick()
+                     Assert.Contains("You Have No Right To Modify Master", Ui.Messages)
+                     .Close()
+                 End With
+             End Sub)
+        Assert.Equal(150.0, CDbl(Scalar("select salesprice from sparesmaster where itemname='DISPLAY'")))
+    End Sub
+
     <Fact>
     Public Sub OpeningStockIsEntered()
         Act(Sub()
