@@ -177,6 +177,9 @@ Public Class openingStockSpares
                 ' search filter.
                 openingStockSpares_Load(sender, e)
                 dgv.Focus()
+            Else
+                trans.Rollback()
+                con1.Close()
             End If
         Catch ex As Exception
             ' Rolling back here also discards the existence check made inside the same
