@@ -26,7 +26,8 @@ Public Class cashinhandreport
         Dim dt As New DataTable
         ' Column order matters because loadgrid1 reads these fields by index 0 to 3. Rows where
         ' both amounts are zero are left out.
-        Dim da As New SqlDataAdapter("select cashdate,particular,cashinc,cashexp from cashtransactionhistory where status=0  and (cashinc>0 or cashexp>0) order by slno desc", con.dupcon)
+        Dim da As New SqlDataAdapter("select cashdate,particular,cashinc,cashexp from cashtransactionhistory where status=0  and fina_year=@fina_year and (cashinc>0 or cashexp>0) order by slno desc", con.dupcon)
+        da.SelectCommand.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = fyear
         If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         da.Fill(dt)
         con.dupcon.Close()

@@ -47,13 +47,15 @@ Public Class ReportsJobsTests
     End Sub
 
     <Fact>
-    Public Sub CashReportListsTheCashEntriesAndTheBalance()
+    Public Sub CashReportListsTheYearsCashEntriesAndTheBalance()
         Buy("CR1", "CR-1")
+        Exec("insert into cashtransactionhistory(cashid,cashdate,cashinc,cashexp,payid,particular,fina_year) values('cashold','2001-05-01',500,0,'old','LAST YEAR CASH','2001/2002')")
         Act(Sub()
                    Menu(F.master1.CashBalanceReportToolStripMenuItem)
                    With F.cashinhandreport
                        Assert.Contains("Opening Cash In Hand", Shown(.dgv1, "colparticular"))
                        Assert.Contains("ACME SCALES-Purchase", Shown(.dgv1, "colparticular"))
+                       Assert.DoesNotContain("LAST YEAR CASH", Shown(.dgv1, "colparticular"))
                        Assert.Equal(CDbl(Scalar("select cashinhand from cashstatus where status=0")), CDbl(.txtcashbal.Text))
                        .Close()
                    End With
