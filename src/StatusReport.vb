@@ -8,7 +8,9 @@ Public Class StatusReport
     Function loadstock_dup() As DataTable
         ' The loop reads these columns by position (0 company, 1 model, 2 meslno, 3 p_price, 4
         ' s_price, 5 soldstatus), so reordering this list shifts every grid cell.
-        Dim dp As New SqlDataAdapter("SELECT company, model, meslno, p_price, s_price,soldstatus FROM   machine_stock  ", con.sqlcon())
+        Dim dp As New SqlDataAdapter("SELECT company, model, meslno, p_price, s_price,soldstatus FROM   machine_stock where pdate between @fdate and @tdate ", con.sqlcon())
+        dp.SelectCommand.Parameters.Add("@fdate", SqlDbType.DateTime, 50).Value = dtp1.Value.Date
+        dp.SelectCommand.Parameters.Add("@tdate", SqlDbType.DateTime, 50).Value = dtp2.Value.Date
         Dim dt As New DataTable
         If con.sqlcon.State = ConnectionState.Closed Then
             con.sqlcon.Open()

@@ -253,9 +253,10 @@ Public Class ReportsJobsTests
     End Sub
 
     <Fact>
-    Public Sub StatusReportShowsThePurchaseAgainstTheSale()
+    Public Sub StatusReportShowsThePeriodsPurchasesAgainstTheSales()
         Buy("SP1", "SP-1", "SP-2")
         Sell("UMA", "10000", "SP-1")
+        Exec("insert into machine_stock(company,model,meslno,pdate,p_price,s_price,status,soldstatus) values('USHA','XL200','SP-OLD','2001-05-01',8000,10000,0,0)")
         Act(Sub()
                 Menu(F.master1.StatusReportToolStripMenuItem)
                 With F.StatusReport
@@ -264,6 +265,7 @@ Public Class ReportsJobsTests
                     Dim sold = .dgv.Rows(RowOf(.dgv, "colmeslno", "SP-1"))
                     Assert.Equal(2000.0, CDbl(sold.Cells("colprofit").Value))
                     Assert.Equal(0.0, CDbl(.dgv.Rows(RowOf(.dgv, "colmeslno", "SP-2")).Cells("colsqty").Value))
+                    Assert.DoesNotContain("SP-OLD", Shown(.dgv, "colmeslno"))
                     .Close()
                 End With
             End Sub)
