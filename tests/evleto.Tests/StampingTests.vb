@@ -123,6 +123,7 @@ Public Class StampingTests
                    Assert.Contains("Successfully submitted the Request", Ui.Messages)
                    Dim reqid As String = fm.lblid.Text
                    Assert.Equal(cash0 - 350 + 500, CDec(Scalar("select cashinhand from cashstatus where status=0")))
+                   Assert.Equal(Scalar("select cst from company_master where status=0"), Scalar("select cst from stampingrequest where meslno='SR1'"))
                    fm.cbosearchid.Text = reqid
                    fm.btnSearch.PerformClick()
                    fm.btnEdit.PerformClick()
@@ -131,6 +132,7 @@ Public Class StampingTests
                    Assert.Contains("Successfully Modified the Request", Ui.Messages)
                    Assert.Equal(cash0 - 400 + 500, CDec(Scalar("select cashinhand from cashstatus where status=0")))
                    Assert.Equal(150D, CDec(Scalar("select conveyance from stampingrequestmaster where reqid='" & reqid & "'")))
+                   Assert.Equal(Scalar("select cst from company_master where status=0"), Scalar("select cst from stampingrequest where meslno='SR1'"))
                    fm.btnPrint.PerformClick()
                    Dim v = F.stamprequestprint.CrystalReportViewer1
                    Assert.Equal({"SR1"}, PrintsAndTaxTests.Report(v, "meslno"))
@@ -185,6 +187,7 @@ Public Class StampingTests
                    fm.btnSubmit.PerformClick()
                    Assert.Contains("Successfully submitted the Request", Ui.Messages)
                    Assert.Equal("CU-RV1", Scalar("select custid from stampingrequest where meslno='RV1'"))
+                   Assert.Equal(Scalar("select cst from company_master where status=0"), Scalar("select cst from stampingrequest where meslno='RV1'"))
                    Dim reqid As String = fm.lblid.Text
                    Dim cash1 As Decimal = Scalar("select cashinhand from cashstatus where status=0")
                    fm.cbosearchid.Text = reqid
