@@ -296,11 +296,12 @@ a:
 
                     If (txtcheque.Text.Trim = "Nil" And txt2.Text.Trim <> 0) Then
                         ' An entry with no cheque and a non-zero txt2 has its bank transaction
-                        ' removed, and modifybalance is applied to txt1 with that amount.
+                        ' removed, and modifybalance takes that amount from the selected row's
+                        ' bank, branch and account (txt1).
                         Dim transid As String
                         transid = gettransid(txtid.Text.Trim)
                         deletetrans(transid)
-                        ooor = modifybalance(txt1.Text.Trim, CDbl(txt2.Text.Trim))
+                        ooor = modifybalance(dgv1.CurrentRow.Cells("coltobank").Value, dgv1.CurrentRow.Cells("colbranch").Value, txt1.Text.Trim, CDbl(txt2.Text.Trim))
                     End If
 
                     '133-INSERT CASH TRANSACTION AND UPDATE CASH IN HAND---START

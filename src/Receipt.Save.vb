@@ -477,13 +477,15 @@ cashup:
         Return res
 
     End Function
-    Public Function modifybalance(ByVal accno As String, ByVal camt As Double) As Integer
+    Public Function modifybalance(ByVal bname As String, ByVal place As String, ByVal accno As String, ByVal camt As Double) As Integer
 
         Dim cmd As SqlCommand
         Dim res As Integer
-        ' Matches on account number alone, so every active balance row with that number is
-        ' reduced.
-        cmd = New SqlCommand("update balance set camt=camt-@camt where status=0 and accno=@accno", con1, trans)
+        ' Matches bank, place and account number, as updatebalance does, so only that bank's
+        ' active balance row is reduced.
+        cmd = New SqlCommand("update balance set camt=camt-@camt where status=0 and bname=@bname and place=@place and accno=@accno", con1, trans)
+        cmd.Parameters.Add("@bname", SqlDbType.VarChar, 500).Value = bname
+        cmd.Parameters.Add("@place", SqlDbType.VarChar, 500).Value = place
         cmd.Parameters.Add("@accno", SqlDbType.VarChar, 500).Value = accno
         cmd.Parameters.Add("@camt", SqlDbType.Money, 500).Value = camt
         res = cmd.ExecuteNonQuery()

@@ -86,6 +86,34 @@ Public Class AccountsJobsTests
         Assert.Equal(bal0 - 2300, CDbl(Scalar("select bal from sundry_details where status=0 and type='Debtor' and name='LEELA STORES'")))
     End Sub
 
+    ''' <summary>Receipt Entry: a cash-through-bank receipt modified moves only its own bank's balance, not another bank's account of the same number.</summary>
+    <Fact>
+    Public Sub ModifiedBankReceiptLeavesAnotherBankWithTheSameAccountNumber()
+        Act(Sub()
+                 For Each b In {"CANARA", "FEDERAL"}
+                     Menu(F.master1.BankCreationToolStripMenuItem)
+                     F.Bankcreation.txtbname.Text = b : F.Bankcreation.txtplace.Text = b & " TOWN" : F.Bankcreation.txtaccno.Text = "7777" : F.Bankcreation.txtiamt.Text = "10000"
+                     F.Bankcreation.btnadd.PerformClick()
+                     F.Bankcreation.Close()
+                 Next
+             End Sub)
+        Act(Sub()
+                 Menu(F.master1.ReceipEntryToolStripMenuItem)
+                 With F.Receipt
+                     .cbostation.Text = "SERVICE" : .txtincharge.Text = "MOHAN" : .rb3.Checked = True : .txtbank.Text = "CASH"
+                     .txttobank.Text = "CANARA" : .cbobranch.Text = "CANARA TOWN" : .txtaccno.Text = "7777" : .txtcamt.Text = "800"
+                     .btnPay.PerformClick()
+                     ClickCell(.dgv1, "btnselect", RowOf(.dgv1, "colincharge", "MOHAN"))
+                     .txtcamt.Text = "500"
+                     .btnmodify.PerformClick()
+                     Assert.Contains(" Payment details Modified successfully!", Ui.Messages)
+                     .Close()
+                 End With
+             End Sub)
+        Assert.Equal(10500.0, CDbl(Scalar("select camt from balance where status=0 and bname='CANARA'")))
+        Assert.Equal(10000.0, CDbl(Scalar("select camt from balance where status=0 and bname='FEDERAL'")))
+    End Sub
+
     ''' <summary>Transaction > Voucher Entry > Receipt: refused without a ledger, then a ledger's cash receipt saved, listed and printed.</summary>
     <Fact>
     Public Sub LedgerReceiptIsSavedListedAndPrinted()
