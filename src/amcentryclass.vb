@@ -338,7 +338,7 @@ Public Class amcentryclass
         da.SelectCommand.Parameters.Add("@sampledate", SqlDbType.DateTime, 100).Value = sampledate
         If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
         da.Fill(dt)
-        If dt.Rows(0).Item(0) IsNot DBNull.Value Then
+        If dt.Rows.Count = 0 OrElse dt.Rows(0).Item(0) IsNot DBNull.Value Then
             con.sqlcon.Close()
             Return dt
         End If
