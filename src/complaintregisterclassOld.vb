@@ -68,7 +68,7 @@ Public Class complaintregisterclassOld
             da.SelectCommand.Parameters.Add("@customer", SqlDbType.VarChar, 500).Value = brand
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then Exit Try
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then Exit Try
             con.sqlcon.Close()
             Return dt
         Catch ex As Exception
@@ -83,7 +83,7 @@ Public Class complaintregisterclassOld
             da.SelectCommand.Parameters.Add("@customer", SqlDbType.VarChar, 500).Value = meslno
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then Exit Try
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then Exit Try
             con.sqlcon.Close()
             Return dt
         Catch ex As Exception
@@ -129,7 +129,7 @@ Public Class complaintregisterclassOld
             da.SelectCommand.Parameters.Add("@customer", SqlDbType.VarChar, 500).Value = model
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then Exit Try
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then Exit Try
             con.sqlcon.Close()
             Return dt
         Catch ex As Exception
@@ -148,7 +148,7 @@ Public Class complaintregisterclassOld
             da.SelectCommand.Parameters.Add("@todate", SqlDbType.DateTime, 500).Value = todate
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then Exit Try
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then Exit Try
             con.sqlcon.Close()
             Return dt
         Catch ex As Exception
@@ -163,7 +163,7 @@ Public Class complaintregisterclassOld
             da.SelectCommand.Parameters.Add("@todate", SqlDbType.DateTime, 500).Value = todate
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then Exit Try
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then Exit Try
             con.sqlcon.Close()
             Return dt
         Catch ex As Exception
@@ -178,7 +178,7 @@ Public Class complaintregisterclassOld
             da.SelectCommand.Parameters.Add("@todate", SqlDbType.DateTime, 500).Value = todate
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then Exit Try
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then Exit Try
             con.sqlcon.Close()
             Return dt
         Catch ex As Exception
@@ -193,7 +193,7 @@ Public Class complaintregisterclassOld
             da.SelectCommand.Parameters.Add("@todate", SqlDbType.DateTime, 500).Value = todate
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then Exit Try
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then Exit Try
             con.sqlcon.Close()
             Return dt
         Catch ex As Exception
@@ -208,7 +208,7 @@ Public Class complaintregisterclassOld
             da.SelectCommand.Parameters.Add("@todate", SqlDbType.DateTime, 500).Value = todate
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then Exit Try
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then Exit Try
             con.sqlcon.Close()
             Return dt
         Catch ex As Exception
@@ -223,7 +223,7 @@ Public Class complaintregisterclassOld
             da.SelectCommand.Parameters.Add("@todate", SqlDbType.DateTime, 500).Value = todate
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then Exit Try
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then Exit Try
             con.sqlcon.Close()
             Return dt
         Catch ex As Exception
