@@ -391,7 +391,7 @@ Public Class sundrydetailsOld
                 Exit Sub
             End If
 
-            ' Only the Creditor branch sends the typed limit. The Debtor, Pmt_Creditor and
+            ' The Creditor and Debtor branches send the typed limit. The Pmt_Creditor and
             ' Rct_Debtor branches overwrite the box with 0 before sending it.
             If cboCD.Text = "Creditor" Then
                 kulam = sun.modifypurchaseaccounts(txtname.Text.Trim.ToUpper, Val(txtBalance.Text.Trim))
@@ -407,7 +407,6 @@ Public Class sundrydetailsOld
                 End If
 
             ElseIf cboCD.Text = "Debtor" Then
-                txtCreditLimit.Text = 0
                 kulam = sun.modifysalesaccounts(txtname.Text.Trim.ToUpper, Val(txtBalance.Text.Trim))
                 If kulam = 1 Then
                     Check = sun.modify(lblno.Text.Trim, Val(txtBalance.Text.Trim), "Debtor", txtCreditLimit.Text.Trim)

@@ -168,7 +168,7 @@ Public Class MastersJobsTests
     End Sub
 
     <Fact>
-    Public Sub SundryCreditorsAndDebtorsAreEnteredAndListed()
+    Public Sub SundryCreditorsAndDebtorsAreEnteredModifiedAndListed()
         Act(Sub()
                    Menu(F.master1.SundryCreditorsToolStripMenuItem)
                    With F.sundrydetailsOld
@@ -186,6 +186,11 @@ Public Class MastersJobsTests
                            .txtname.Text = n : .txtBalance.Text = "200" : .txtCreditLimit.Text = "1000"
                            .bnEnter.PerformClick()
                        Next
+                       ' Modify after Select keeps the debtor's limit (checked below).
+                       Click(.dgvcreditor, RowOf(.dgvcreditor, "colName1", "RAJU"), "colselect1")
+                       .txtBalance.Text = "250"
+                       .btnmodify.PerformClick()
+                       Assert.Contains("Account details modified successfully to the database", Ui.Messages)
                        .txtsearch.Text = "RAV"
                        Assert.Equal(1, .dgvcreditor.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
                        .Close()
