@@ -203,7 +203,7 @@ Public Class engineermaster
                                 one = con.getconnstr()
                                 If Not one = "" Then
                                     ProgressBackgroundForOnline1.Label5.Text = "Online Connection attained!.. removing started.."
-                                    ProgressBackgroundForOnline1.onlinecopy("SERVICE_ENGINEER_DETAILS", " Where slno=(Select MAX(Slno) from SERVICE_ENGINEER_DETAILS)")
+                                    ProgressBackgroundForOnline1.onlinecopy("SERVICE_ENGINEER_DETAILS", " Where EmpCode='" & srlno.Replace("'", "''") & "'")
                                     ProgressBackgroundForOnline1.ProgressBar1.Value = 0
                                     If ProgressBackgroundForOnline1.BackgroundWorker1.IsBusy Then
                                         MsgBox("Data deleted. Online copy is still running, please try again later", vbInformation, "Deleted")

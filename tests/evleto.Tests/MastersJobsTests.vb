@@ -138,6 +138,38 @@ Public Class MastersJobsTests
         Assert.Equal("NEW ADDR", Scalar("select address from service_engineer_details where empname='BINU'"))
     End Sub
 
+    ''' <summary>Delete on the staff master copies the deleted engineer's row to the online database.</summary>
+    <Fact>
+    Public Sub StaffDeleteIsCopiedOnline()
+        Dim online = "Data Source=.;Initial Catalog=ONLINE" & Stamp & ";Integrated Security=True"
+        ExecOn("Data Source=.;Initial Catalog=master;Integrated Security=True", "create database ONLINE" & Stamp)
+        ExecOn(online, "create table SERVICE_ENGINEER_DETAILS(SLNO bigint, empCode varchar(500), dateofjoining datetime, EmpName varchar(500), Address varchar(2000), Phone varchar(100), Mob varchar(100), designation varchar(500), status bit)")
+        Dim worker As ComponentModel.BackgroundWorker = Nothing
+        Act(Sub()
+                   Menu(F.master1.StaffToolStripMenuItem)
+                   With F.engineermaster
+                       For Each n In {"CHANDRAN", "DEVAN"}
+                           .txtName.Text = n : .txtphone.Text = "9847" : .txtdesignation.SelectedIndex = 1 : .txtaddress.Text = "ADDR"
+                           .bntAdd.PerformClick()
+                       Next
+                   End With
+               End Sub)
+        Scalar("update companymaster set onlinecon=@p0 where status=0", online)
+        Try
+            Act(Sub()
+                       Click(F.engineermaster.dgv, RowOf(F.engineermaster.dgv, "colcomn", "CHANDRAN"), "colbtnSelect")
+                       F.engineermaster.bntDelete.PerformClick()
+                       worker = F.engineermaster.ProgressBackgroundForOnline1.BackgroundWorker1
+                   End Sub)
+            While worker.IsBusy : Threading.Thread.Sleep(100) : End While
+            Act(Sub() F.engineermaster.Close())
+        Finally
+            Exec("update companymaster set onlinecon='' where status=0")
+        End Try
+        Assert.Equal("CHANDRAN", ScalarOn(online, "select EmpName from SERVICE_ENGINEER_DETAILS where status=1"))
+        Assert.Equal(1, CInt(ScalarOn(online, "select count(*) from SERVICE_ENGINEER_DETAILS")))
+    End Sub
+
     <Fact>
     Public Sub BankAccountsAreSavedAndModified()
         Act(Sub()
