@@ -57,7 +57,7 @@ Public Class ImportFromMachineExcel
             ' company, model, capacity, capacity unit, sensitivity, sensitivity unit, guaranty,
             ' min value, min unit, max value, max unit, stamping charge, class, HSN. Purchase
             ' price, sale price and tax are always saved as 0.
-            insert(newmachine(), dgv.Rows(i).Cells(1).Value, dgv.Rows(i).Cells(0).Value, dgv.Rows(i).Cells(2).Value, dgv.Rows(i).Cells(4).Value, dgv.Rows(i).Cells(6).Value, 0, 0, 0, dgv.Rows(i).Cells(3).Value, dgv.Rows(i).Cells(5).Value, dgv.Rows(i).Cells(7).Value, dgv.Rows(i).Cells(9).Value, dgv.Rows(i).Cells(8).Value, dgv.Rows(i).Cells(10).Value, dgv.Rows(i).Cells(11).Value, dgv.Rows(i).Cells(12).Value, dgv.Rows(i).Cells(13).Value)
+            insert(newmachine(), dgv.Rows(i).Cells(1).Value & "", dgv.Rows(i).Cells(0).Value & "", dgv.Rows(i).Cells(2).Value & "", dgv.Rows(i).Cells(4).Value & "", Val(dgv.Rows(i).Cells(6).Value & ""), 0, 0, 0, dgv.Rows(i).Cells(3).Value & "", dgv.Rows(i).Cells(5).Value & "", dgv.Rows(i).Cells(7).Value & "", dgv.Rows(i).Cells(9).Value & "", dgv.Rows(i).Cells(8).Value & "", dgv.Rows(i).Cells(10).Value & "", Val(dgv.Rows(i).Cells(11).Value & ""), dgv.Rows(i).Cells(12).Value & "", dgv.Rows(i).Cells(13).Value & "")
         Next
     End Sub
 

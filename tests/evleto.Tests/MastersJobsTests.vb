@@ -259,6 +259,22 @@ Public Class MastersJobsTests
         Assert.Equal(2, CInt(Scalar("select count(*) from salesaccounts where typ=1 and distributer in ('COMMISSION','INTEREST')")))
     End Sub
 
+    ''' <summary>Import Details saves a sheet row whose unit, stamping charge and HSN cells are empty.</summary>
+    <Fact>
+    Public Sub ImportSavesAMachineWithEmptyCells()
+        Dim sheet As New DataTable
+        For k = 0 To 13 : sheet.Columns.Add("F" & (k + 1), If(k = 6 OrElse k = 11, GetType(Double), GetType(String))) : Next
+        sheet.Rows.Add("IMPCO", "IMP-1", "30", DBNull.Value, "5", "G", 1, "100", "G", "30", "KG", DBNull.Value, "III", DBNull.Value)
+        Act(Sub()
+                   Menu(F.master1.ImportDetailsToolStripMenuItem)
+                   F.ImportIems.dgv.DataSource = sheet
+                   F.ImportIems.Button2.PerformClick()
+                   F.ImportIems.Close()
+               End Sub)
+        Assert.Equal("", Scalar("select capacitymeasure from mechine_details where company='IMPCO' and model='IMP-1'"))
+        Assert.Equal("", Scalar("select hsn from mechine_details where company='IMPCO' and model='IMP-1'"))
+    End Sub
+
     <Fact>
     Public Sub QuotationListsTheMachineModelsAtTheirSellingPrice()
         Act(Sub()
