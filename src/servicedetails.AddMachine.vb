@@ -451,16 +451,17 @@ Partial Public Class servicedetails
                 End If
 
                 Dim dt, dtloadReport As New DataTable
-                ' Loaded before Rows.Add, so an empty report throws into the Catch without leaving
-                ' a half-filled row.
+                ' Its first row is read before Rows.Add, so an empty report throws into the Catch
+                ' without leaving a half-filled row.
                 dtloadReport = loadreport(txtCmpNo.Text.Trim.ToUpper)
+                Dim serviceno As Object = dtloadReport.Rows(0)(0)
                 dgviewspare.Rows.Add()
                 j = dgviewspare.Rows.Count - 1
                 dgviewspare.Rows(j).Cells(0).Value = "Remove"
                 dgviewspare.Rows(j).Cells("cxolComapny").Value = cboCompany.Text.Trim.ToUpper()
                 dgviewspare.Rows(j).Cells("colModel").Value = cboModel.Text.Trim.ToUpper()
                 dgviewspare.Rows(j).Cells("colslno").Value = txtSlNo.Text.Trim.ToUpper()
-                dgviewspare.Rows(j).Cells(1).Value = dtloadReport.Rows(0)(0)
+                dgviewspare.Rows(j).Cells(1).Value = serviceno
                 dgviewspare.Rows(j).Cells(2).Value = lblEngg.Text.ToUpper.Trim
                 dgviewspare.Rows(j).Cells(3).Value = txtcustname.Text.ToUpper.Trim()
                 dgviewspare.Rows(j).Cells(4).Value = txtcustaddress.Text.ToUpper.Trim

@@ -365,6 +365,25 @@ Public Class ServiceTests
                End Sub)
     End Sub
 
+    ' A machine added under a complaint number that has no open service.
+    <Fact>
+    Public Sub ServiceEntry_adds_no_machine_for_a_complaint_without_a_service()
+        Prepare(False)
+        Ui.Run(Sub()
+                   F.master1.ServiceDetailsToolStripMenuItem1.PerformClick()
+                   With F.servicedetails
+                       Dim rows = .dgviewspare.Rows.Count
+                       .txtCmpNo.Text = "999999"
+                       .cboCompany.Text = "ESSAE"
+                       .cboModel.Text = "DS-215"
+                       .txtSlNo.Text = "Q1400"
+                       .btnAmcAdd.PerformClick()
+                       Assert.Equal(rows, .dgviewspare.Rows.Count)
+                       .Close()
+                   End With
+               End Sub)
+    End Sub
+
     <Theory, InlineData(False), InlineData(True)>
     Public Sub ServiceWorkReport_lists_the_completed_service_of_the_engineer(machineWise As Boolean)
         Prepare(machineWise)
