@@ -22,7 +22,7 @@ Partial Public Class servicedetails
             loadservicemaster(cmbSearch.Text.Trim)
             'CODE FOR DISPLAYING PARTS IN THE GRID
             For cnt As Integer = 0 To dtbl.Rows.Count - 1
-                Dim verificationstatus As String
+                Dim verificationstatus As String = dtbl.Rows(cnt).Item(16).ToString.Trim
                 If verificationstatus = "no" Then
                     MsgBox("The complaint does not completed")
                     Exit Sub

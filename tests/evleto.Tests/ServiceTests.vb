@@ -384,6 +384,34 @@ Public Class ServiceTests
                End Sub)
     End Sub
 
+    ' A completed complaint is found with Ctrl+F and loaded for modification; once its service row
+    ' is open again beside the service master row, it is refused.
+    <Fact>
+    Public Sub ServiceModify_loads_a_completed_complaint_and_refuses_an_open_one()
+        Prepare(False)
+        Dim cno = RegisterComplaint(False, "PAUL", "P1500")
+        AssignWork("RAVI", cno)
+        CompleteService(False, cno, "P1500")
+        Dim load = Function() As Integer
+                       Dim n As Integer
+                       Ui.Run(Sub()
+                                  F.master1.ServiceDetailsToolStripMenuItem1.PerformClick()
+                                  With F.servicedetails
+                                      Raise(F.servicedetails, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.F))
+                                      .cmbSearch.SelectedIndex = .cmbSearch.FindStringExact(cno)
+                                      n = Shown(.dgviewspare, "colslno").Count(Function(s) s = "P1500")
+                                      .Close()
+                                  End With
+                              End Sub)
+                       Return n
+                   End Function
+        Assert.Equal(1, load())
+        Exec("update service_details set completed='no' where status=0 and cno='" & cno & "'")
+        Ui.ClearMessages()
+        Assert.Equal(0, load())
+        Assert.Contains("The complaint does not completed", Ui.Messages)
+    End Sub
+
     <Theory, InlineData(False), InlineData(True)>
     Public Sub ServiceWorkReport_lists_the_completed_service_of_the_engineer(machineWise As Boolean)
         Prepare(machineWise)
