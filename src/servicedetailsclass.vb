@@ -49,7 +49,7 @@ Public Class servicedetailsclass
         Dim dtp As New DataTable
         dtp.Rows.Clear()
         ' Service rows are joined through c.cno=s.receiptno, while the filter uses c.receiptno.
-        Dim sda As New SqlClient.SqlDataAdapter("select s.serviceno,s.engineer,s.customer,s.address,s.place,s.phone,s.machine,s.model,s.meslno,c.complaint,c.cno,c.amctodate,c.withspare,c.servicestatus,c.cdate,c.type,d.completed,d.servicedate,s.machine_id from servicemaster s,complaint_records c, service_details d where  c.cno=s.receiptno and d.cno=c.cno and c.status=0 and s.status=0 and c.receiptno=@receiptno", con.dupcon)
+        Dim sda As New SqlClient.SqlDataAdapter("select s.serviceno,s.engineer,s.customer,s.address,s.place,s.phone,s.machine,s.model,s.meslno,c.complaint,c.cno,c.amctodate,c.withspare,c.servicestatus,c.cdate,c.type,d.completed,d.servicedate,s.machine_id from servicemaster s,complaint_records c, service_details d where  c.cno=s.receiptno and d.cno=c.cno and c.status=0 and s.status=0 and d.status=0 and c.receiptno=@receiptno", con.dupcon)
         sda.SelectCommand.Parameters.Add("@receiptno", SqlDbType.VarChar, 250).Value = receiptno
         ' Fill opens dupcon itself if it is closed and restores its previous state afterwards.
         sda.Fill(dtp)

@@ -384,14 +384,25 @@ Public Class ServiceTests
                End Sub)
     End Sub
 
-    ' A completed complaint is found with Ctrl+F and loaded for modification; once its service row
-    ' is open again beside the service master row, it is refused.
+    ' A completed complaint, unassigned and assigned again before its service, is found with Ctrl+F
+    ' and loaded for modification with its machine once; once its service row is open again beside
+    ' the service master row, it is refused.
     <Fact>
-    Public Sub ServiceModify_loads_a_completed_complaint_and_refuses_an_open_one()
+    Public Sub ServiceModify_loads_a_reassigned_completed_complaint_once_and_refuses_an_open_one()
         Prepare(False)
         Dim cno = RegisterComplaint(False, "PAUL", "P1500")
         AssignWork("RAVI", cno)
+        Ui.Run(Sub()
+                   F.master1.AssignWorkToolStripMenuItem.PerformClick()
+                   With F.engineerassignwork
+                       .dgvAssigned.Rows(RowOf(.dgvAssigned, "colcno2", cno)).Cells("colSelect2").Value = True
+                       .btnUnassign.PerformClick()
+                       .btnClose.PerformClick()
+                   End With
+               End Sub)
+        AssignWork("RAVI", cno)
         CompleteService(False, cno, "P1500")
+        Ui.ClearMessages()
         Dim load = Function() As Integer
                        Dim n As Integer
                        Ui.Run(Sub()
@@ -406,6 +417,7 @@ Public Class ServiceTests
                        Return n
                    End Function
         Assert.Equal(1, load())
+        Assert.DoesNotContain("The complaint does not completed", Ui.Messages)
         Exec("update service_details set completed='no' where status=0 and cno='" & cno & "'")
         Ui.ClearMessages()
         Assert.Equal(0, load())
