@@ -90,7 +90,7 @@ Public Class AccountsJobsTests
     <Fact>
     Public Sub ModifiedBankReceiptLeavesAnotherBankWithTheSameAccountNumber()
         Act(Sub()
-                 For Each b In {"CANARA", "FEDERAL"}
+                 For Each b In {"UCO", "DHANALAKSHMI"}
                      Menu(F.master1.BankCreationToolStripMenuItem)
                      F.Bankcreation.txtbname.Text = b : F.Bankcreation.txtplace.Text = b & " TOWN" : F.Bankcreation.txtaccno.Text = "7777" : F.Bankcreation.txtiamt.Text = "10000"
                      F.Bankcreation.btnadd.PerformClick()
@@ -101,7 +101,7 @@ Public Class AccountsJobsTests
                  Menu(F.master1.ReceipEntryToolStripMenuItem)
                  With F.Receipt
                      .cbostation.Text = "SERVICE" : .txtincharge.Text = "MOHAN" : .rb3.Checked = True : .txtbank.Text = "CASH"
-                     .txttobank.Text = "CANARA" : .cbobranch.Text = "CANARA TOWN" : .txtaccno.Text = "7777" : .txtcamt.Text = "800"
+                     .dtpPaydate.Value = Today.AddDays(-30) : .txttobank.Text = "UCO" : .cbobranch.Text = "UCO TOWN" : .txtaccno.Text = "7777" : .txtcamt.Text = "800"
                      .btnPay.PerformClick()
                      ClickCell(.dgv1, "btnselect", RowOf(.dgv1, "colincharge", "MOHAN"))
                      .txtcamt.Text = "500"
@@ -110,8 +110,8 @@ Public Class AccountsJobsTests
                      .Close()
                  End With
              End Sub)
-        Assert.Equal(10500.0, CDbl(Scalar("select camt from balance where status=0 and bname='CANARA'")))
-        Assert.Equal(10000.0, CDbl(Scalar("select camt from balance where status=0 and bname='FEDERAL'")))
+        Assert.Equal(10500.0, CDbl(Scalar("select camt from balance where status=0 and bname='UCO'")))
+        Assert.Equal(10000.0, CDbl(Scalar("select camt from balance where status=0 and bname='DHANALAKSHMI'")))
     End Sub
 
     ''' <summary>Transaction > Voucher Entry > Receipt: refused without a ledger, then a ledger's cash receipt saved, listed and printed.</summary>

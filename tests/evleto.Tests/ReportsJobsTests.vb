@@ -60,6 +60,7 @@ Public Class ReportsJobsTests
                        .Close()
                    End With
                End Sub)
+        Exec("delete from cashtransactionhistory where cashid='cashold'")
     End Sub
 
     <Fact>
@@ -269,6 +270,7 @@ Public Class ReportsJobsTests
                     .Close()
                 End With
             End Sub)
+        Exec("delete from machine_stock where meslno='SP-OLD'")
     End Sub
 
     <Fact>
