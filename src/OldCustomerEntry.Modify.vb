@@ -241,10 +241,8 @@ Partial Public Class OldCustomerEntry
             ' An empty lblCustID means no earlier ID was loaded, so nothing is cascaded.
             If COM <> "" Then
                 If UCase(COM) <> txtCustID.Text.Trim.ToUpper Then
-                    ' This runs before the transaction below is begun, so it is not part of that
-                    ' transaction.
                     If MsgBox("CustID is changed... Do you want to continue?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                        UpdateCustIDAmcService()
+                        ' The AMC and complaint rows take the new ID inside the transaction below.
                     Else
                         ' Declining restores the old ID, and the modify still goes ahead with it.
                         txtCustID.Text = COM
@@ -274,6 +272,8 @@ Partial Public Class OldCustomerEntry
             Try
                 con1.Open()
                 trans = con1.BeginTransaction()
+                ' A confirmed ID change reaches the AMC and complaint rows inside this transaction.
+                If COM <> "" AndAlso UCase(COM) <> txtCustID.Text.Trim.ToUpper Then UpdateCustIDAmcService()
 
 
                 Dim updcustrec As Integer

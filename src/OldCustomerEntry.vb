@@ -511,15 +511,15 @@ Partial Public Class OldCustomerEntry
         Next
     End Sub
     ''' <summary>
-    ''' Carries a changed customer ID (from lblCustID to txtCustID) into the AMC and complaint rows.
+    ''' Carries a changed customer ID (from lblCustID to txtCustID) into the AMC and complaint rows,
+    ''' inside the form's transaction.
     ''' </summary>
     Sub UpdateCustIDAmcService()
         For Each sql As String In {"update amc_details set custid=@custid where custid=@oldcustid and status=0", "update complaint_records set custid=@custid where custid=@oldcustid and status=0"}
-            Dim cmd As New SqlCommand(sql, con.dupcon)
+            Dim cmd As New SqlCommand(sql, con1, trans)
             cmd.Parameters.Add("@custid", SqlDbType.VarChar, 50).Value = txtCustID.Text.Trim
             cmd.Parameters.Add("@oldcustid", SqlDbType.VarChar, 50).Value = lblCustID.Text.Trim
             cmd.ExecuteNonQuery()
-            cmd.Connection.Close()
         Next
     End Sub
     Function updatecustomerCustID(ByVal company As String, ByVal model As String, ByVal meslno As String, ByVal name As String, ByVal place As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
