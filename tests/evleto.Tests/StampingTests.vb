@@ -90,6 +90,29 @@ Public Class StampingTests
     End Sub
 
     <Fact>
+    Public Sub OldCustomerEntry_failed_modify_with_a_changed_customer_id_leaves_the_amc_with_the_old_id()
+        ' a stamped machine with no customer row, so the modify fails after the ID change is confirmed
+        CustomerMachine("CI1", "KURUP", Today.AddDays(100), "D Quarter")
+        Exec("insert into amc_details(company,model,meslno,customer,place,phone,fromdate,todate,amcamount,withspare,amcstatus,address,CustID,amc_no,Total_Amt,status) values('ESSAE','DS-215','CI2','KURUP','KOCHI','999','" & Today.ToString("yyyy-MM-dd") & "','" & Today.AddDays(365).ToString("yyyy-MM-dd") & "',1000,'No','With Amc','KOCHI ROAD','CU-CI1','CI2',1000,0)")
+        Try
+            Ui.Run(Sub()
+                       Dim fm = F.OldCustomerEntry
+                       fm.Show()
+                       fm.CustType = "Old customer"
+                       ClickCell(fm.dgv, "btnselect", RowOf(fm.dgv, "colSlno", "CI1"))
+                       fm.txtaddress.Text = "KOCHI ROAD"
+                       fm.txtCustID.Text = "CU-CI9"
+                       fm.btnModify.PerformClick()
+                       Assert.Contains("Failed", Ui.Messages)
+                       fm.Close()
+                   End Sub)
+            Assert.Equal("CU-CI1", Scalar("select custid from amc_details where meslno='CI2' and status=0"))
+        Finally
+            Exec("delete from amc_details where meslno='CI2'", "delete from stamping_details where meslno='CI1'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub StampingRequest_saves_modifies_and_prints_a_request_and_moves_the_cash()
         StockMachine("SR1", "M901")
         Dim cash0 As Decimal = Scalar("select cashinhand from cashstatus where status=0")
