@@ -295,6 +295,8 @@ Public Class machineStockTransfer
                 con1.Open()
             End If
             trans = con1.BeginTransaction
+            ' The id is taken again at save, so transfers other users saved since the form opened count.
+            lblId.Text = genid(cboType.Text.Trim())
 
             ' Each stage runs only when the stage before it affected at least one row, and the
             ' commit happens only when the last stage did. rval1 keeps the count from the last
