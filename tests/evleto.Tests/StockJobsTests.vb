@@ -149,6 +149,35 @@ Public Class StockJobsTests
         Assert.Equal(0, CInt(Scalar("select count(*) from machine_stock where status=0 and meslno in ('ST-1','ST-2')")))
     End Sub
 
+    ''' <summary>Another user saves a transfer while the form is open: the form's transfer takes the next id, not the one shown at open.</summary>
+    <Fact>
+    Public Sub TransferSavedAfterAnotherUsersTakesTheNextId()
+        Exec("insert into machine_stock(code,company,model,meslno,p_price,s_price,taxper,status,soldstatus,stocktype,machine_id) values('USHAXL200','USHA','XL200','TI-1',8000,10000,18,0,0,'op','M9101')")
+        Exec("insert into stamping_details(code,company,model,meslno,capacity,machine_id) values('USHAXL200','USHA','XL200','TI-1','30 KG','M9101')")
+        Dim shown As String = Nothing
+        Act(Sub()
+                   Menu(F.master1.StockTransferToolStripMenuItem)
+                   shown = F.machineStockTransfer.lblId.Text
+               End Sub)
+        Exec("insert into stocktransfer_master(purpose,Name,Transdate,type,transId,status) values('DEMO','TI OTHER','" & Today.ToString("yyyy-MM-dd") & "','Stock_Transfer','" & shown & "',0)")
+        Act(Sub()
+                   With F.machineStockTransfer
+                       .txtPurpose.Text = "DEMO" : .txtName.Text = "TI BRANCH"
+                       .cbocompany.Text = "USHA" : .cbomodel.Text = "XL200" : .txtSlno.Text = "TI-1" : .txtTax.Text = "18" : .txtPPrice.Text = "8000" : .txtSPrice.Text = "10000"
+                       .btnEnter.PerformClick()
+                       .btnSubmit.PerformClick()
+                       Assert.Contains("successfully submitted the details", Ui.Messages)
+                       .Close()
+                   End With
+               End Sub)
+        Dim same = CInt(Scalar("select count(*) from stocktransfer_master where transid='" & shown & "'"))
+        Exec("delete from stocktransfer_details where meslno='TI-1'")
+        Exec("delete from stocktransfer_master where name in ('TI OTHER','TI BRANCH')")
+        Exec("delete from stamping_details where meslno='TI-1'")
+        Exec("delete from machine_stock where meslno='TI-1'")
+        Assert.Equal(1, same)
+    End Sub
+
     <Fact>
     Public Sub StampingRequestReportShowsTheRequestAndItsMachines()
         Buy("RQ1", "RQ-1", "RQ-2")
