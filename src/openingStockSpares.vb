@@ -184,7 +184,9 @@ Public Class openingStockSpares
         Catch ex As Exception
             ' Rolling back here also discards the existence check made inside the same
             ' transaction.
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then
+                trans.Rollback()
+            End If
             con1.Close()
             MsgBox(ex.Message)
         End Try
@@ -315,6 +317,7 @@ Public Class openingStockSpares
             con.dupcon.Close()
             Return cknum
         Catch ex As Exception
+            Throw
         End Try
     End Function
 
