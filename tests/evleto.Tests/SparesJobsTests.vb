@@ -101,6 +101,25 @@ Public Class SparesJobsTests
         Assert.Equal("B7OP", Scalar("select batchcode from spares_stock where itemname='DISPLAY'"))
     End Sub
 
+    ''' <summary>The server cannot be reached when the first opening stock is added: the error is shown.</summary>
+    <Fact>
+    Public Sub OpeningStockAddShowsTheErrorWhenTheServerIsUnreachable()
+        Spares()
+        Act(Sub()
+                   Menu(F.master2.OpeningStockToolStripMenuItem)
+                   With F.openingStockSpares
+                       .GetType().GetField("con1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(F.openingStockSpares, New SqlConnection("Data Source=127.0.0.1,1;Connect Timeout=2"))
+                       .txtItemGroup.Text = "DISPLAY"
+                       Click(.dgv, RowOf(.dgv, "colitem", "DISPLAY"), "btnselect")
+                       .txtPurchaseprice.Text = "100" : .txtSalesprice.Text = "150" : .txtbcode.Text = "UNREACH" : .txtQuantity.Text = "5" : .txtTax.Text = "18"
+                       .bntAdd.PerformClick()
+                       Assert.Single(Ui.Messages)
+                       .Close()
+                   End With
+               End Sub)
+        Assert.Equal(0, CInt(Scalar("select count(*) from spares_stock where batchcode='UNREACHOP'")))
+    End Sub
+
     <Fact>
     Public Sub StockReportListsAndPrintsTheSpares()
         Spares()
