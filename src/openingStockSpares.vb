@@ -236,9 +236,9 @@ Public Class openingStockSpares
                     openingStockSpares_Load(sender, e)
                     Exit Sub
                 End If
-                ' The batch code goes to the sales lookup without the "OP" suffix. A result of 1
-                ' means a matching sales row with status 0 exists, and removal stops there.
-                mb = Checksalesstatus(txtItemname.Text.Trim, txtbcode.Text.Trim)
+                ' The batch code goes to the sales lookup with the "OP" suffix, as sales store it. A
+                ' result of 1 means a matching sales row with status 0 exists, and removal stops there.
+                mb = Checksalesstatus(txtItemname.Text.Trim, txtbcode.Text.Trim + "OP")
                 If mb = 1 Then
                     MsgBox("This Record Cannot be Removed")
                     Clear()
