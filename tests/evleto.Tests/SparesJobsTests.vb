@@ -120,6 +120,41 @@ Public Class SparesJobsTests
         Assert.Equal(0, CInt(Scalar("select count(*) from spares_stock where batchcode='UNREACHOP'")))
     End Sub
 
+    ''' <summary>An opening stock batch that has been sold (the sale keeps its batch code with OP) is not removed.</summary>
+    <Fact>
+    Public Sub SoldOpeningStockIsNotRemoved()
+        Spares()
+        Try
+            Act(Sub()
+                       Menu(F.master2.OpeningStockToolStripMenuItem)
+                       With F.openingStockSpares
+                           .txtItemGroup.Text = "LOAD CELL"
+                           Click(.dgv, RowOf(.dgv, "colitem", "LOAD CELL"), "btnselect")
+                           .txtPurchaseprice.Text = "100" : .txtSalesprice.Text = "150" : .txtbcode.Text = "SOLD" : .txtQuantity.Text = "5" : .txtTax.Text = "18"
+                           .bntAdd.PerformClick()
+                           .Close()
+                       End With
+                   End Sub)
+            ' The item line the spares sales entry saves for one of that batch.
+            Exec("insert into spares_sales_details(purchaseno,itemslno,itemname,itemcode,quantity,purchaseprice,taxamt,tax,batchcode,saledate,Category,SubCategory,CGSTper,CGSTamt,SGSTper,SGSTamt,cess) values('9201',1,'LOAD CELL','" & Scalar("select itemcode from sparesmaster where itemname='LOAD CELL'") & "',1,150,27,18,'SOLDOP','" & Today.ToString("yyyy-MM-dd") & "','PARTS','ELECTRONIC',0,0,0,0,0)")
+            Act(Sub()
+                       Menu(F.master2.OpeningStockToolStripMenuItem)
+                       With F.openingStockSpares
+                           .txtItemGroup.Text = "LOAD CELL"
+                           Click(.dgv, RowOf(.dgv, "colitem", "LOAD CELL"), "btnselect")
+                           .txtbcode.Text = "SOLD"
+                           .bntDelete.PerformClick()
+                           Assert.Contains("This Record Cannot be Removed", Ui.Messages)
+                           .Close()
+                       End With
+                   End Sub)
+            Assert.Equal(1, CInt(Scalar("select count(*) from spares_stock where status=0 and batchcode='SOLDOP'")))
+        Finally
+            Exec("delete from spares_sales_details where purchaseno='9201'")
+            Exec("delete from spares_stock where batchcode='SOLDOP'")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub StockReportListsAndPrintsTheSpares()
         Spares()
