@@ -229,8 +229,9 @@ Partial Public Class servicedetailsOld
                     strconn = con.getconnstr
                     If strconn <> "" Then
                         ProgressBackgroundForOnline1.Label5.Text = "Online Connection attained!.. removing started.."
-                        ' Each copy takes the row with the highest slno or id, on the expectation
-                        ' that it is the row this job just wrote.
+                        ' Each copy but the spares' takes the row with the highest slno or id, on the
+                        ' expectation that it is the row this job just wrote; the spares' copy takes
+                        ' every spare row of this complaint number.
                         ProgressBackgroundForOnline1.onlinecopy("Complaint_records", " where slno=(Select MAX(Slno) from Complaint_records )")
                         ' The progress bar is reset before each table is copied.
                         ProgressBackgroundForOnline1.ProgressBar1.Value = 0
@@ -253,7 +254,7 @@ Partial Public Class servicedetailsOld
                         ProgressBackgroundForOnline1.onlinecopy("ServiceMaster", " Where slno=(Select MAX(Slno) from ServiceMaster)")
                         ProgressBackgroundForOnline1.ProgressBar1.Value = 0
 
-                        ProgressBackgroundForOnline1.onlinecopy("ServiceSpare_details", " Where slno=(Select MAX(Slno) from ServiceSpare_details)")
+                        ProgressBackgroundForOnline1.onlinecopy("SEVICESPARE_DETAILS", " Where receiptno='" & txtComplaintRegno.Text.Trim.Replace("'", "''") & "'")
                         ProgressBackgroundForOnline1.ProgressBar1.Value = 0
 
                         ' The worker runs asynchronously, so the form is cleared and reloaded
