@@ -236,13 +236,13 @@ Partial Public Class servicedetailsOld
                         ' The progress bar is reset before each table is copied.
                         ProgressBackgroundForOnline1.ProgressBar1.Value = 0
 
-                        ProgressBackgroundForOnline1.onlinecopy("customer_records", " where slno=(Select MAX(Slno) from Cusotmer_records )")
+                        ProgressBackgroundForOnline1.onlinecopy("customer_records", " where slno=(Select MAX(Slno) from customer_records )")
                         ProgressBackgroundForOnline1.ProgressBar1.Value = 0
 
-                        ProgressBackgroundForOnline1.onlinecopy("Engg_Stock", " Where id=(Select MAX(id) from Engg_Stock)")
+                        ProgressBackgroundForOnline1.onlinecopy("Eng_Stock", " Where id=(Select MAX(id) from Eng_Stock)")
                         ProgressBackgroundForOnline1.ProgressBar1.Value = 0
 
-                        ProgressBackgroundForOnline1.onlinecopy("machine_histoy", " Where slno=(Select MAX(Slno) from machine_histoy)")
+                        ProgressBackgroundForOnline1.onlinecopy("machine_history", " Where slno=(Select MAX(Slno) from machine_history)")
                         ProgressBackgroundForOnline1.ProgressBar1.Value = 0
 
                         ProgressBackgroundForOnline1.onlinecopy("Service_details", " Where slno=(Select MAX(Slno) from Service_details)")
