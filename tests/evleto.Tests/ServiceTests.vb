@@ -342,6 +342,62 @@ Public Class ServiceTests
         If Not machineWise Then Assert.Equal(1.0, CDbl(Scalar("select qty from printservice where spare='DISPLAY BOARD'"))) Else Assert.Equal(1, CInt(Scalar("select count(*) from stamping_details where company='ESSAE' and model='DS-215' and meslno=@p0", sl)))
     End Sub
 
+    ' With the online copy pointed at a database on this machine, completing a job with two spares
+    ' (one spare from two batches of the test's own engineer) copies both spare rows of the
+    ' complaint online.
+    <Fact>
+    Public Sub ServiceEntryOld_copies_every_spare_row_of_the_job_online()
+        Prepare(True)
+        Dim online = "Data Source=.;Initial Catalog=ONLINESVC" & Stamp & ";Integrated Security=True"
+        ExecOn("Data Source=.;Initial Catalog=master;Integrated Security=True", "create database ONLINESVC" & Stamp)
+        ' The online tables take the columns of the local ones, in their order.
+        Dim types As New Dictionary(Of Type, String) From {{GetType(Long), "bigint"}, {GetType(Integer), "int"}, {GetType(String), "varchar(max)"}, {GetType(Date), "datetime"}, {GetType(Decimal), "money"}, {GetType(Double), "float"}, {GetType(Boolean), "bit"}}
+        For Each t In {"complaint_records", "customer_records", "Eng_Stock", "machine_history", "Service_details", "SERVICE_ENGINEER_DETAILS", "ServiceMaster", "SEVICESPARE_DETAILS"}
+            Dim cols As New DataTable
+            Using da As New SqlDataAdapter("select * from " & t & " where 1=0", IO.File.ReadAllText(Application.StartupPath & "/connectiond.txt")) : da.Fill(cols) : End Using
+            ExecOn(online, "create table " & t & "(" & String.Join(",", cols.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName & " " & types(c.DataType))) & ")")
+        Next
+        Exec("insert into SERVICE_ENGINEER_DETAILS(empCode,dateofjoining,EmpName,Address,Phone,Mob,designation) values('E3','2024-04-01','SAJAN','TOWN','0471','9847','ENGINEER')",
+             "insert into spares_stock(itemname,itemcode,quantity,code,status,batchcode,pprice,sprice,stax,CATEGORY,SUBCATEGORY,tax,cgst,sgst) values('DISPLAY BOARD','SP1',5,'SP1',0,'B2',300,400,18,'PCB','MAIN',18,9,9)",
+             "insert into eng_stock(category,subcategory,itemname,batchcode,EngName,trn_qty,used_qty) values('PCB','MAIN','DISPLAY BOARD','B1','SAJAN',5,0)",
+             "insert into eng_stock(category,subcategory,itemname,batchcode,EngName,trn_qty,used_qty) values('PCB','MAIN','DISPLAY BOARD','B2','SAJAN',5,0)")
+        Dim cno = RegisterComplaint(True, "OMANA", "O1600")
+        AssignWork("SAJAN", cno)
+        Dim onlinecon0 = Scalar("select onlinecon from companymaster where status=0")
+        Scalar("update companymaster set onlinecon=@p0 where status=0", online)
+        Dim frm As servicedetailsOld = Nothing, copied As Integer, open As Boolean
+        Try
+            Ui.ClearMessages()
+            Ui.Run(Sub()
+                       frm = CType(OpenAssignedMachine(True, cno, "O1600"), servicedetailsOld)
+                       frm.rbyes.Checked = True
+                       frm.rbyes1.Checked = True : frm.txtcapacity.Text = "30 KG"
+                       frm.cmbspare.SelectedIndex = frm.cmbspare.FindStringExact("DISPLAY BOARD")
+                       For Each b In {"B1", "B2"}
+                           frm.cbobcode.SelectedIndex = frm.cbobcode.FindStringExact(b)
+                           frm.txtquantity.Text = "1"
+                           frm.bntadd.PerformClick()
+                       Next
+                       frm.rb1.Checked = True
+                       frm.txtservicecharge.Text = "200"
+                       frm.bntcompleted.PerformClick()
+                       ' The online worker waits for this thread, so this is what the completion's own copy left.
+                       copied = CInt(ScalarOn(online, "select count(*) from SEVICESPARE_DETAILS where receiptno=@p0", cno))
+                       open = frm.Visible
+                   End Sub)
+            While frm.ProgressBackgroundForOnline1.BackgroundWorker1.IsBusy : Threading.Thread.Sleep(100) : End While
+            Ui.Run(Sub() frm.Close())
+        Finally
+            Scalar("update companymaster set onlinecon=@p0 where status=0", onlinecon0)
+            Exec("delete from eng_stock where engname='SAJAN'", "delete from spares_stock where batchcode='B2'", "delete from SERVICE_ENGINEER_DETAILS where EmpName='SAJAN'")
+            SqlConnection.ClearAllPools()
+            ExecOn("Data Source=.;Initial Catalog=master;Integrated Security=True", "drop database ONLINESVC" & Stamp)
+        End Try
+        Assert.DoesNotContain(Ui.Messages, Function(m) m.StartsWith("Invalid object name"))
+        Assert.True(open)
+        Assert.Equal(2, copied)
+    End Sub
+
     ' The service charge is typed before the spare; the spare is then taken off again.
     <Theory, InlineData(False), InlineData(True)>
     Public Sub ServiceEntry_keeps_the_service_charge_in_the_total_when_the_only_spare_is_removed(machineWise As Boolean)
