@@ -152,8 +152,7 @@ Public Class StockJobsTests
     ''' <summary>Another user saves a transfer while the form is open: the form's transfer takes the next id, not the one shown at open.</summary>
     <Fact>
     Public Sub TransferSavedAfterAnotherUsersTakesTheNextId()
-        Exec("insert into machine_stock(code,company,model,meslno,p_price,s_price,taxper,status,soldstatus,stocktype,machine_id) values('USHAXL200','USHA','XL200','TI-1',8000,10000,18,0,0,'op','M9101')")
-        Exec("insert into stamping_details(code,company,model,meslno,capacity,machine_id) values('USHAXL200','USHA','XL200','TI-1','30 KG','M9101')")
+        Buy("TI1", "TI-1")
         Dim shown As String = Nothing
         Act(Sub()
                    Menu(F.master1.StockTransferToolStripMenuItem)
@@ -173,8 +172,6 @@ Public Class StockJobsTests
         Dim same = CInt(Scalar("select count(*) from stocktransfer_master where transid='" & shown & "'"))
         Exec("delete from stocktransfer_details where meslno='TI-1'")
         Exec("delete from stocktransfer_master where name in ('TI OTHER','TI BRANCH')")
-        Exec("delete from stamping_details where meslno='TI-1'")
-        Exec("delete from machine_stock where meslno='TI-1'")
         Assert.Equal(1, same)
     End Sub
 
